@@ -1,0 +1,55 @@
+Partial Class MdiMainForm
+    Inherits RALVELIN.Tools.Form
+
+    Friend WithEvents Mt_Email_Recive As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_Email_Send As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_Email_Reciv_List As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_Email_Send_List As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents دبیرخانهToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_AN_Send As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_AN_Send_E As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_AN_Recive As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_AN_Recive_E As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents پزشکانToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_S_Shobe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Show_Panel_Report As System.Windows.Forms.Button
+    Friend WithEvents Report_Panel As System.Windows.Forms.Panel
+    Friend WithEvents CMS_Report As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents TS_SR_Del As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TS_SR_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents TL_Short_New As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TL_Short_Save As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TL_Short_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_ST_Update As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_S_Tahsildar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_khadamat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents کاربرانToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_ST_U_Tarif As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_ST_U_Setting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_ST_U_Report As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator40 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_AN_Tamas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_AN_Tamas_E As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator41 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_AN_Note As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_AN_Note_E As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GR_Other As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdRefresh As System.Windows.Forms.Button
+    Friend WithEvents cmdPrint As System.Windows.Forms.Button
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents DGW_Other As System.Windows.Forms.DataGridView
+    Friend WithEvents GR_Note As System.Windows.Forms.GroupBox
+End Class

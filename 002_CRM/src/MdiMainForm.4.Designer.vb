@@ -1,0 +1,50 @@
+Partial Class MdiMainForm
+    Inherits RALVELIN.Tools.Form
+
+    Friend WithEvents DGW_Note As System.Windows.Forms.DataGridView
+    Friend WithEvents GR_Erja As System.Windows.Forms.GroupBox
+    Friend WithEvents DGW_Erja As System.Windows.Forms.DataGridView
+    Friend WithEvents Show_Panel As System.Windows.Forms.Button
+    Friend WithEvents Z_Date1 As CRM.Z_Date
+    Friend WithEvents Time_Event As System.Windows.Forms.Timer
+    Friend WithEvents Tim_Panel As System.Windows.Forms.Timer
+    Friend WithEvents Tim_RENMENO As System.Windows.Forms.Timer
+    Friend WithEvents ToolStripSeparator43 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Tsl_Tavalod_KH As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Time_First_Load As System.Windows.Forms.Timer
+    Friend WithEvents Mt_S_ADD_Convert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CallLine1 As RALVELIN.VOIP.CallLine
+    Friend WithEvents Mt_S_ADD_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator54 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MT_FM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripStatusLabel6 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Mt_ST_About As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSL_Update As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripSeparator58 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Mt_Report_Tamas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents مدیریتToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TL_RENMENO_Short_Save As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TL_RENMENO_Short_Edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TL_RENMENO_Short_Reset As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents تعاریفToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MT_C_Contacts As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Mt_SMS_USSD As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents فروشToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MT_F_Faktor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MT_F_Faktor_List As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MT_C_Contacts_List As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MT_F_Naghd_D As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MT_F_Naghd_D_List As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents گزارشاتToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_Report_Dashboard As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mt_S_Refresh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MT_K_Khadamat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MT_K_Khadamat_List As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MT_C_Camp_List As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MT_F_Naghd_P As System.Windows.Forms.ToolStripMenuItem
+End Class

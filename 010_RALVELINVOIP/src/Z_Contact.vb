@@ -1,0 +1,45 @@
+Imports System.Drawing
+
+Public Class Z_Contact
+    Public Property Kind As Integer
+    Public Property TelNumber As String
+    Public Property Stars As Integer
+    Public Property Code_CRM As Long
+    Public Property Date_Tavalod As String
+    Public Property Onvan As String
+    Public Property Name_Contact As String
+    Public Property Desc As String
+    Public Property Name_Soft As String
+    Public Property Color_Soft As Color
+    Public Property Price_Mande As Double
+    Public Property Picture As Image
+
+    Public Sub New(ByVal TelNumber As String)
+        Me.TelNumber = TelNumber
+        Kind = 0
+        Stars = 0
+        Code_CRM = 0
+        Date_Tavalod = Nothing
+        Onvan = Nothing
+        Name_Contact = Nothing
+        Desc = Nothing
+        Name_Soft = Nothing
+        ' White rather than an empty Color, so the product colour is always set.
+        Color_Soft = Color.White
+        Price_Mande = 0
+        Picture = Nothing
+    End Sub
+
+    Public ReadOnly Property Name_Onvan As String
+        Get
+            ' VB's = treats Nothing and "" alike, so a blank title also returns the name alone,
+            ' without a leading " - ".
+            If Onvan = Nothing Then
+                Return Name_Contact
+            Else
+                Return Onvan & " - " & Name_Contact
+            End If
+        End Get
+    End Property
+
+End Class

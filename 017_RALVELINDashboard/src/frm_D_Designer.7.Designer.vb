@@ -1,0 +1,51 @@
+Partial Class frm_D_Designer
+    Inherits RALVELIN.Tools.Form
+
+    Friend WithEvents DashboardItemDesignRibbonPage5 As DevExpress.DashboardWin.Bars.DashboardItemDesignRibbonPage
+    Friend WithEvents CommonItemDesignRibbonPageGroup5 As DevExpress.DashboardWin.Bars.CommonItemDesignRibbonPageGroup
+    Friend WithEvents ContentArrangementRibbonPageGroup2 As DevExpress.DashboardWin.Bars.ContentArrangementRibbonPageGroup
+    Friend WithEvents GaugeStyleRibbonPageGroup1 As DevExpress.DashboardWin.Bars.GaugeStyleRibbonPageGroup
+    Friend WithEvents GaugesLabelsRibbonPageGroup1 As DevExpress.DashboardWin.Bars.GaugesLabelsRibbonPageGroup
+    Friend WithEvents CardsToolsRibbonPageCategory1 As DevExpress.DashboardWin.Bars.CardsToolsRibbonPageCategory
+    Friend WithEvents DataRibbonPage7 As DevExpress.DashboardWin.Bars.DataRibbonPage
+    Friend WithEvents FilteringRibbonPageGroup7 As DevExpress.DashboardWin.Bars.FilteringRibbonPageGroup
+    Friend WithEvents MasterFilterRibbonPageGroup6 As DevExpress.DashboardWin.Bars.MasterFilterRibbonPageGroup
+    Friend WithEvents InteractivitySettingsRibbonPageGroup7 As DevExpress.DashboardWin.Bars.InteractivitySettingsRibbonPageGroup
+    Friend WithEvents DashboardItemDesignRibbonPage6 As DevExpress.DashboardWin.Bars.DashboardItemDesignRibbonPage
+    Friend WithEvents CommonItemDesignRibbonPageGroup6 As DevExpress.DashboardWin.Bars.CommonItemDesignRibbonPageGroup
+    Friend WithEvents ContentArrangementRibbonPageGroup3 As DevExpress.DashboardWin.Bars.ContentArrangementRibbonPageGroup
+    Friend WithEvents RangeFilterToolsRibbonPageCategory1 As DevExpress.DashboardWin.Bars.RangeFilterToolsRibbonPageCategory
+    Friend WithEvents DataRibbonPage8 As DevExpress.DashboardWin.Bars.DataRibbonPage
+    Friend WithEvents FilteringRibbonPageGroup8 As DevExpress.DashboardWin.Bars.FilteringRibbonPageGroup
+    Friend WithEvents InteractivitySettingsRibbonPageGroup8 As DevExpress.DashboardWin.Bars.InteractivitySettingsRibbonPageGroup
+    Friend WithEvents DashboardItemDesignRibbonPage10 As DevExpress.DashboardWin.Bars.DashboardItemDesignRibbonPage
+    Friend WithEvents CommonItemDesignRibbonPageGroup10 As DevExpress.DashboardWin.Bars.CommonItemDesignRibbonPageGroup
+    Friend WithEvents RangeFilterSeriesTypeRibbonPageGroup1 As DevExpress.DashboardWin.Bars.RangeFilterSeriesTypeRibbonPageGroup
+    Friend WithEvents RangeFilterInteractivityRibbonPageGroup1 As DevExpress.DashboardWin.Bars.RangeFilterInteractivityRibbonPageGroup
+    Friend WithEvents ColoringOptionsRibbonPageGroup4 As DevExpress.DashboardWin.Bars.ColoringOptionsRibbonPageGroup
+    Friend WithEvents ChoroplethMapToolsRibbonPageCategory1 As DevExpress.DashboardWin.Bars.ChoroplethMapToolsRibbonPageCategory
+    Friend WithEvents DataRibbonPage9 As DevExpress.DashboardWin.Bars.DataRibbonPage
+    Friend WithEvents FilteringRibbonPageGroup9 As DevExpress.DashboardWin.Bars.FilteringRibbonPageGroup
+    Friend WithEvents MasterFilterRibbonPageGroup7 As DevExpress.DashboardWin.Bars.MasterFilterRibbonPageGroup
+    Friend WithEvents InteractivitySettingsRibbonPageGroup9 As DevExpress.DashboardWin.Bars.InteractivitySettingsRibbonPageGroup
+    Friend WithEvents DashboardItemDesignRibbonPage12 As DevExpress.DashboardWin.Bars.DashboardItemDesignRibbonPage
+    Friend WithEvents CommonItemDesignRibbonPageGroup12 As DevExpress.DashboardWin.Bars.CommonItemDesignRibbonPageGroup
+    Friend WithEvents MapShapefileRibbonPageGroup1 As DevExpress.DashboardWin.Bars.MapShapefileRibbonPageGroup
+    Friend WithEvents MapNavigationPageGroup1 As DevExpress.DashboardWin.Bars.MapNavigationPageGroup
+    Friend WithEvents MapShapeLabelsAttributePageGroup1 As DevExpress.DashboardWin.Bars.MapShapeLabelsAttributePageGroup
+    Friend WithEvents MapLegendPositionPageGroup1 As DevExpress.DashboardWin.Bars.MapLegendPositionPageGroup
+    Friend WithEvents GeoPointMapToolsRibbonPageCategory1 As DevExpress.DashboardWin.Bars.GeoPointMapToolsRibbonPageCategory
+    Friend WithEvents DataRibbonPage10 As DevExpress.DashboardWin.Bars.DataRibbonPage
+    Friend WithEvents FilteringRibbonPageGroup10 As DevExpress.DashboardWin.Bars.FilteringRibbonPageGroup
+    Friend WithEvents MasterFilterRibbonPageGroup8 As DevExpress.DashboardWin.Bars.MasterFilterRibbonPageGroup
+    Friend WithEvents InteractivitySettingsRibbonPageGroup10 As DevExpress.DashboardWin.Bars.InteractivitySettingsRibbonPageGroup
+    Friend WithEvents GeoPointMapClusterizationRibbonPageGroup1 As DevExpress.DashboardWin.Bars.GeoPointMapClusterizationRibbonPageGroup
+    Friend WithEvents DashboardItemDesignRibbonPage13 As DevExpress.DashboardWin.Bars.DashboardItemDesignRibbonPage
+    Friend WithEvents CommonItemDesignRibbonPageGroup13 As DevExpress.DashboardWin.Bars.CommonItemDesignRibbonPageGroup
+    Friend WithEvents MapShapefileRibbonPageGroup2 As DevExpress.DashboardWin.Bars.MapShapefileRibbonPageGroup
+    Friend WithEvents MapNavigationPageGroup2 As DevExpress.DashboardWin.Bars.MapNavigationPageGroup
+    Friend WithEvents MapShapeLabelsAttributePageGroup2 As DevExpress.DashboardWin.Bars.MapShapeLabelsAttributePageGroup
+    Friend WithEvents BubbleMapToolsRibbonPageCategory1 As DevExpress.DashboardWin.Bars.BubbleMapToolsRibbonPageCategory
+    Friend WithEvents DataRibbonPage11 As DevExpress.DashboardWin.Bars.DataRibbonPage
+    Friend WithEvents FilteringRibbonPageGroup11 As DevExpress.DashboardWin.Bars.FilteringRibbonPageGroup
+End Class
