@@ -50,8 +50,8 @@ Public Class E_Lock
         Dim dt As String = Nothing
         If Me._lock_Date = vbNullString Then Return Nothing
         If Len(Me._lock_Date) = Len(Val(Me._lock_Date)) Then
-            dt = Microsoft.VisualBasic.Left(Me._lock_Date, 4) & Chr(34) & _
-                  Microsoft.VisualBasic.Mid(Me._lock_Date, 5, 2) & Chr(34) & _
+            dt = Microsoft.VisualBasic.Left(Me._lock_Date, 4) & "/" & _
+                  Microsoft.VisualBasic.Mid(Me._lock_Date, 5, 2) & "/" & _
                  Microsoft.VisualBasic.Right(Me._lock_Date, 2)
         Else
             dt = Me._lock_Date
@@ -278,24 +278,24 @@ L1:
                 h.Dispose()
                 FileClose()
                 FileOpen(101, "Lock.lock", OpenMode.Binary, OpenAccess.Default, OpenShare.Shared)
-                FilePut(101, Me._Stru_Lock & ";")
-                FilePut(101, Me._HOST & ";")
-                FilePut(101, Me._PROXY_PORT & ";")
-                FilePut(101, Me._SERIAL_NET_LOCK & ";")
-                FilePut(101, Me.cSN_CPU & ";")
-                FilePut(101, Me.cDemo & ";")
+                FilePut(101, Me._Stru_Lock & ",")
+                FilePut(101, Me._HOST & ",")
+                FilePut(101, Me._PROXY_PORT & ",")
+                FilePut(101, Me._SERIAL_NET_LOCK & ",")
+                FilePut(101, Me.cSN_CPU & ",")
+                FilePut(101, Me.cDemo & ",")
                 FileClose(101)
                 GoTo L0
             End If
         ElseIf Err.Number = 62 Then
             FileClose()
             FileOpen(101, "Lock.lock", OpenMode.Binary, OpenAccess.Default, OpenShare.Shared)
-            FilePut(101, Me._Stru_Lock & ";")
-            FilePut(101, Me._HOST & ";")
-            FilePut(101, Me._PROXY_PORT & ";")
-            FilePut(101, Me._SERIAL_NET_LOCK & ";")
-            FilePut(101, Me.cSN_CPU & ";")
-            FilePut(101, Me.cDemo & ";")
+            FilePut(101, Me._Stru_Lock & ",")
+            FilePut(101, Me._HOST & ",")
+            FilePut(101, Me._PROXY_PORT & ",")
+            FilePut(101, Me._SERIAL_NET_LOCK & ",")
+            FilePut(101, Me.cSN_CPU & ",")
+            FilePut(101, Me.cDemo & ",")
             FileClose(101)
             GoTo L0
         End If
@@ -372,7 +372,7 @@ L1:
                     Return False
                 End If
             Case E_Lock.xNoe_Lock.Server_Shobe
-                If Code_Server_Shobe = vbNullString Then Check_Lock_Force = False
+                If Code_Server_Shobe = vbNullString Then Return False
                 Dim DataRand As String = Me.E_Public.Mdl_EncryptStr("RALVELIN", "RALVELIN.Company")
                 Dim DataRandDec As String = Me.E_Public.Mdl_DecryptStr(Code_Server_Shobe, "RALVELIN.Company")
                 Check_Lock_Force = True
@@ -553,11 +553,14 @@ L1:
     Public Function Get_CPU_SN() As String
         Dim mp_ As String = String.Empty
         Dim al_ As String = String.Empty
-        Dim wmi As New ManagementObjectSearcher("root\CIMV2", "SELECT ProcessorId FROM Win32_Processor")
-        For Each mj As ManagementBaseObject In wmi.Get()
-            Dim mc As ManagementObject = CType(mj, ManagementObject)
-            al_ += mc("ProcessorId")
-        Next
+        Try
+            Dim wmi As New ManagementObjectSearcher("root\CIMV2", "SELECT ProcessorId FROM Win32_Processor")
+            For Each mj As ManagementBaseObject In wmi.Get()
+                Dim mc As ManagementObject = CType(mj, ManagementObject)
+                al_ += mc("ProcessorId")
+            Next
+        Catch ex As Exception
+        End Try
         mp_ = al_
         If String.IsNullOrEmpty(mp_) Then
             mp_ = Environment.MachineName

@@ -10,6 +10,8 @@ namespace RALVELIN.Public.WSDL_Support
 	public enum Noe_Request
 	{
 		_Error,
-		_Request
+		_Request,
+		// The support form (016 frm_Contact) sends a request under this name.
+		Request_Support = _Request
 	}
 }
