@@ -139,7 +139,7 @@ Public Class BackUP
     End Function
     Function Restore_Data(ByVal E_Data As Databank) As Boolean
         Dim Fr As New frm_ST_Restore(E_Data)
-        If Fr.ShowDialog = Windows.Forms.DialogResult.Yes Then Return True Else Return False
+        If Fr.ShowDialog = Windows.Forms.DialogResult.OK Then Return True Else Return False
     End Function
 #End Region
 #Region "بازگرداندن اطلاعات"
@@ -265,6 +265,7 @@ Module AppGlobals2
     Public DateUtils As New RALVELIN.Public._Date
     Public PrimaryColor As Color, SecondaryColor As Color
     Public DefaultServer As String
+    Public ErrorDirectory As String
     Public PublicSettingFile As String = "Public_Setting.RALVELIN" : Public RegistryKeyName As String = "Log_Setting.RALVELIN"
     Public CurrentUser As String
     Public LastCheckTicks As Long

@@ -128,12 +128,13 @@ Public Class Databank
             Try
                 Dim Dir_DB_REFR As String = db_Patch + xDbs_Dir + xDbs_File + ".DB"
                 SqlString_1 = ";Pooling=True;User ID=" + db_UserName + ";Password=" + db_Password + ";"
-                AppGlobals2.DefaultServer = "Data Source=" & Replace(db_ServerName, ".\SQLEXPRESS", "") & ";Initial Catalog=" & dbDataBase & SqlString_1
+                AppGlobals2.DefaultServer = "Data Source=" & db_ServerName & ";Initial Catalog=" & dbDataBase & SqlString_1
                 Con = New SqlClient.SqlConnection(AppGlobals2.DefaultServer)
                 Con.Open()
+                AppGlobals2.PublicTools.Connection = Con
                 Db_FileName = xDbs_File
                 db_Name = dbDataBase
-                If is_Insert Then REFRESH()
+                If is_Insert Then KBDFA()
                 Return True
             Catch ex As SqlException
                 If ex.Number = 4060 And Left(ex.Message, 20) = "Cannot open database" Then
@@ -239,7 +240,7 @@ Public Class Databank
             Exit Do
         Loop
     End Function
-    Public Function Open_Data(ByVal MeForm As Form, ByVal db_Table As DataSet, ByVal queryString As String, ByVal Params() As RALVELIN_Parametr, Optional ByVal Name_Adabtor As String = "DB") As Boolean
+    Public Function Open_Data(Of T As RALVELIN_Parametr)(ByVal MeForm As Form, ByVal db_Table As DataSet, ByVal queryString As String, ByVal Params() As T, Optional ByVal Name_Adabtor As String = "DB") As Boolean
 
         Do
             Try
@@ -371,7 +372,7 @@ Public Class Databank
     End Function
 
     Public Function Error_Data_SQL(ByVal Meform As Object, ByVal ErrorObj As SqlException, Optional ByVal isMSGError As Boolean = True, Optional ByVal ErrorSender As String = Nothing) As Boolean
-        Select Case ErrorObj.Message
+        Select Case ErrorObj.Message.ToUpper
             Case "ERROR [HY010] [MICROSOFT][SQLNCLI10]QUERY TIMEOUT EXPIRED", "QUERY TIMEOUT EXPIRED", "ERROR [01000] [MICROSOFT][SQLNCLI10]KILLED BY SERVER DUE TO QUERY TIMEOUT"
                 AppGlobals2.ErrorHandler.Error_Log(ErrorObj, Meform, "sql error " & ErrorSender)
                 Return Database_Open(db_Name, Db_FileName, "\")
@@ -402,7 +403,7 @@ Public Class Databank
                         AppGlobals2.ErrorHandler.MDL_MsgBox("مشکل در استفاده مجدد نام  در بانک اطلاعاتی " & " " & Re_Mesg, RALVELIN_Error.Noe_Msgbox.Error, "", RALVELIN_Error.Noe_Button.Yes_No)
                     Case 9002
                         If AppGlobals2.ErrorHandler.MDL_MsgBox("خطا در گزارش کیری بانک در حال انجام میباشد. آیا میخواهید مجدد ارتباط شود.", RALVELIN_Error.Noe_Msgbox.Warning, "", RALVELIN_Error.Noe_Button.Yes_No) = MsgBoxResult.Yes Then
-                            REFRESH()
+                            KBDFA()
                             Return Nothing
                         End If
                     Case Else
@@ -418,7 +419,7 @@ Public Class Databank
             AppGlobals2.ErrorHandler.Error_Box(Err_Obj, Meform, IS_Error_Box, "", ErrorSender)
         ElseIf TypeOf Err_Obj Is SqlException Then
             Return Error_Data_SQL(Meform, Err_Obj, IS_Error_Box, ErrorSender)
-        ElseIf Err_Obj.Message = "QUERY TIMEOUT EXPIRED" Then
+        ElseIf Err_Obj.Message.ToUpper = "QUERY TIMEOUT EXPIRED" Then
             AppGlobals2.ErrorHandler.Error_Log(Err_Obj, Meform, "sql error " & ErrorSender)
             Return Database_Open(db_Name, Db_FileName, "\")
         Else
@@ -512,7 +513,7 @@ L0:
 
     Public Function Max_Data(ByVal Meform As System.Windows.Forms.Form, ByVal Sql_Table As String, ByVal Sql_Filde As String, Optional ByVal isMin As Integer = 1) As Double
 
-        Max_Data = Val(Find_Data(Meform, "select data = max([" & Sql_Filde & "] ) from [" & Sql_Table & "]"))
+        Max_Data = Val(Find_Data(Meform, "select data = max([" & Sql_Filde & "] ) from " & If(Sql_Table.Contains(" "), Sql_Table, "[" & Sql_Table & "]")))
         Max_Data += 1
         If Max_Data = 1 Then Max_Data = isMin
     End Function
@@ -529,7 +530,7 @@ L0:
             Return False
         End If
     End Function
-    Public Function FillDataGridView(ByVal MeForm As System.Windows.Forms.Form, ByRef DGW As System.Windows.Forms.DataGridView, ByVal SqlStr_RENMENO As String, Optional ByVal cBed As Integer = -1, Optional ByVal cBes As Integer = -1) As Boolean
+    Public Function RENMENO(ByVal MeForm As System.Windows.Forms.Form, ByRef DGW As System.Windows.Forms.DataGridView, ByVal SqlStr_RENMENO As String, Optional ByVal cBed As Integer = -1, Optional ByVal cBes As Integer = -1) As Boolean
         Try
             Dim xTmp As New DataTable
             If Not Open_Data(MeForm, xTmp, AppGlobals2.PublicTools.ConvertCharArabicToPersian(SqlStr_RENMENO), True) Then Return False
@@ -629,12 +630,12 @@ L1:
         AppGlobals2.ErrorHandler.Error_Box(Err, Nothing, "", True, "")
         Return False
     End Function
-    Public Function REFRESH() As Boolean
-        REFRESH = Delete_TMP_View()
-        REFRESH = Delete_TMP_Table()
-        REFRESH = FORCED()
-        REFRESH = SHIRINK()
-        Return REFRESH
+    Public Function KBDFA() As Boolean
+        KBDFA = Delete_TMP_View()
+        KBDFA = Delete_TMP_Table()
+        KBDFA = FORCED()
+        KBDFA = SHIRINK()
+        Return KBDFA
     End Function
     Public Function Delete_TMP_View() As Boolean
         Return Sql_Command(Nothing, "Exec prc_DelTmpViews")
@@ -643,14 +644,14 @@ L1:
         Return Sql_Command(Nothing, "Exec prc_DelTmpTbl")
     End Function
     Public Function FORCED() As Boolean
-        FORCED = Sql_Command(Nothing, "ALTER DATABASE " & db_Name & " SET OFFLINE WITH ROLLBACK IMMEDIATE")
+        FORCED = Sql_Command(Nothing, "USE master ALTER DATABASE " & db_Name & " SET OFFLINE WITH ROLLBACK IMMEDIATE")
         FORCED = Sql_Command(Nothing, "exec sp_procoption prc_restart_tbl_Identity, 'startup', 'true'")
         FORCED = Sql_Command(Nothing, "exec sp_procoption prc_refresh_DB, 'startup', 'true'")
         Return FORCED
     End Function
     Public Function SHIRINK() As Boolean
         Dim sSql As String = ""
-        sSql &= "ALTER DATABASE " & db_Name & " SET ONLINE "
+        sSql &= "ALTER DATABASE " & db_Name & " SET ONLINE USE " & db_Name & " "
         sSql &= "dbcc shrinkdatabase(0) "
         sSql &= "DBCC DROPCLEANBUFFERS WITH NO_INFOMSGS "
         sSql &= "dbcc shrinkfile (1) "
@@ -746,8 +747,8 @@ L1:
                 Dim myComm As New SqlCommand
                 myComm.CommandType = CommandType
                 myComm.CommandText = AppGlobals2.PublicTools.ConvertCharArabicToPersian(CommandText)
-                For Each exSpc As RALVELIN_Parametr In Params
-                    myComm.Parameters.Add(exSpc.To_SQL_Paramter)
+                For Each exSpc As SqlParameter In Params
+                    myComm.Parameters.Add(CType(exSpc, ICloneable).Clone())
                 Next
                 myComm.CommandTimeout = ConectionTimeOut
                 myComm.Connection = Con
@@ -926,9 +927,8 @@ L1:
             Try
                 Dim V_Query As String = GetCreateTableSql(MyTable, TableName)
                 If Not ExecuteNonquery(Meform, "BEGIN TRY DROP Table [" & TableName & "] DROP Table " & TableName & " END TRY BEGIN CATCH END CATCH") Then Return False
-                If Not ExecuteNonquery(Meform, "SET IDENTITY_INSERT " & TableName & " ON") Then Return False
                 If ExecuteNonquery(Meform, V_Query) Then
-                    Using cpy_sql As New System.Data.SqlClient.SqlBulkCopy(Con)
+                    Using cpy_sql As New System.Data.SqlClient.SqlBulkCopy(Con, SqlBulkCopyOptions.KeepIdentity, Nothing)
                         cpy_sql.DestinationTableName = TableName
                         cpy_sql.WriteToServer(MyTable)
                     End Using

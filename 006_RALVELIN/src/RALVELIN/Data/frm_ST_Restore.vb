@@ -48,7 +48,7 @@ Public Class frm_ST_Restore
         LI_DatabaseCreationDate.Text = dt.Rows(in_last).Item("DatabaseCreationDate")
 
         ' Known compatibility levels map to a version label. Any other value is shown as stored.
-        Select Case dt.Rows(0).Item("CompatibilityLevel")
+        Select Case dt.Rows(in_last).Item("CompatibilityLevel")
             Case 852
                 LI_DatabaseVersion.Text = "2005"
             Case 782
@@ -172,7 +172,6 @@ Public Class frm_ST_Restore
         If E_Data.Sql_Command(frm, txt, True, "", Nothing) = False Then GoTo 1
         Call AppGlobals2.PublicTools.Mdl_Wait_Remove(frm)
         Call AppGlobals2.ErrorHandler.MDL_MsgBox("اطلاعات با موفقیت بازیابی شد", Noe_Msgbox.ME_Msgbox_Information, "", Noe_Button.ME_button_YesNo)
-        E_Data.Sql_Command(frm, "drop database " & database_name, True, "", Nothing)
         E_Data.Delete_TMP_View()
         Return True
 1:      If E_Data.Database_Open(database_name, database_name, "\") = False Then Return False

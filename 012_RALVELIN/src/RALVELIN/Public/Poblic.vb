@@ -154,7 +154,7 @@ Public Class Poblic
 #Region "UI"
     Private Const Wait_Name As String = "Z_Wait_Panel"
     ''' <summary>پیام "لطفا صبر کنید" وسط فرم و نشانگر ساعت شنی.</summary>
-    Public Sub Mdl_Wait(ByVal MeForm As Form, Optional ByVal Matn As String = "لطفا چند لحظه صبر كنيد...")
+    Public Sub Mdl_Wait(ByVal MeForm As Control, Optional ByVal Matn As String = "لطفا چند لحظه صبر كنيد...")
         Cursor.Current = Cursors.WaitCursor
         If MeForm Is Nothing OrElse MeForm.IsDisposed Then Exit Sub
         Mdl_Wait_Remove(MeForm)
@@ -165,7 +165,7 @@ Public Class Poblic
         Lbl.BringToFront()
         Lbl.Refresh()
     End Sub
-    Public Sub Mdl_Wait_Remove(ByVal MeForm As Form)
+    Public Sub Mdl_Wait_Remove(ByVal MeForm As Control)
         Cursor.Current = Cursors.Default
         If MeForm Is Nothing OrElse MeForm.IsDisposed Then Exit Sub
         For Each Ctl As Control In MeForm.Controls.Find(Wait_Name, False)
