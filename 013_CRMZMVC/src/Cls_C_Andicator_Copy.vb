@@ -15,7 +15,7 @@ Public Class Cls_C_Andicator_Copy
     Public Sub New()
         Z_Type = CType(122, Table_Type)
         Z_Caption = ""
-        Z_Name_Table = ""
+        Z_Name_Table = "C_Andicator_Copy"
         Z_Name_PK = "Code_C_Andicator_Copy"
         Z_Name_Caption = ""
         Z_Name_Form = ""

@@ -11,7 +11,7 @@ Public Class Cls_C_Survey
     ''' records and leave e-mail off.
     ''' </summary>
     Sub New()
-        Me.Z_Type = RALVELIN.EMVC.EMVC.Table_Type.Table
+        Me.Z_Type = Table_Type.C_Survey
         Me.Z_Caption = ""
         ' This is a plain string with no compile-time link to the database, so a renamed table is
         ' not caught here.
@@ -57,7 +57,7 @@ Public Class Cls_C_Survey
                                           NameOf(Code_SL_Survery),
                                           "",
                                           True,
-                                          RALVELIN.EMVC.EMVC.Noe_Child.SL_Survery,
+                                          Noe_Child.SL_Survery,
                                           RALVELIN.EMVC.EMVC.V_Object.List_View_Type.Show
                                           )
 

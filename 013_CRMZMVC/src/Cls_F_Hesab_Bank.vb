@@ -3,9 +3,9 @@ Public Class Cls_F_Hesab_Bank
     Inherits MVC_Classes
     Sub New()
         MyBase.new()
-        Z_Type = CType(152, EMVC.Table_Type)
+        Z_Type = CType(152, Table_Type)
         Z_Caption = ""
-        Z_Name_Table = ""
+        Z_Name_Table = "TM_F_Hesab"
         ' The key and display column name the Code_F_Hesab and SN_F_Hesab properties declared
         ' below, so rename them together.
         Z_Name_PK = "Code_F_Hesab"

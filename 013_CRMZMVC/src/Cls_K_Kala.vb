@@ -30,7 +30,7 @@ Public Class Cls_K_Kala
 		Me.Code_Shobe = New V_Object("Code_Shobe", "شعبه ایجاد کننده", True, 202, V_Object.List_View_Type.Edit_Only, False)
 		Me.Date_Update = New V_Object("Date_Update", "تاریخ به روز رسانی", V_Object.DataType.Date_Miladi, 0, True, V_Object.List_View_Type.Edit_Only)
 		Me.Save_Setting = New V_Object("Save_Setting", "Save_Setting", V_Object.DataType.String, 50, True, V_Object.List_View_Type.Edit_Only)
-		Me.Z_Type = RALVELIN.EMVC.EMVC.Table_Type.View_Table ' Enum Table_Type  In EMVC.vb
+		Me.Z_Type = Table_Type.K_Kala
 		Me.Z_Caption = "Watch K_Kala"
 		Me.Z_Name_Table = "V_K_Kala"
 		' These two strings name the Code_K_Kala and Name_K_Kala columns declared above and have

@@ -27,7 +27,7 @@ Public Class Cls_S_User_Event
         IP_Event = New EMVC.V_Object("IP_Event", "IP کاربر", EMVC.V_Object.DataType.STR_STR, 50, True)
         ID_Delete = New EMVC.V_Object("ID_Delete", "", EMVC.V_Object.DataType.STR_INT, 0, True)
 
-        Z_Type = EMVC.Table_Type.User_Event
+        Z_Type = Table_Type.S_User_Event
         Z_Caption = "لیست رخدادهای کاربران"
         Z_Name_Table = "Tb_S_User_Event"
         ' Must equal the column name given to ID_S_Event above. The two strings are not linked, so

@@ -37,7 +37,7 @@ Public Class Cls_User_Setting
         Code_Shobe = New RALVELIN.EMVC.EMVC.V_Object("Code_Shobe", "Code_Shobe", True, 202, RALVELIN.EMVC.EMVC.V_Object.List_View_Type.Show_In_Form, False)
         Date_Update = New RALVELIN.EMVC.EMVC.V_Object("Date_Update", "Date_Update", RALVELIN.EMVC.EMVC.V_Object.DataType.DateTime, 0, True, RALVELIN.EMVC.EMVC.V_Object.List_View_Type.Show_In_Form)
         Save_Setting = New RALVELIN.EMVC.EMVC.V_Object("Save_Setting", "Save_Setting", RALVELIN.EMVC.EMVC.V_Object.DataType.Text, 50, True, RALVELIN.EMVC.EMVC.V_Object.List_View_Type.Show_In_Form)
-        Z_Type = RALVELIN.EMVC.EMVC.Table_Type.Table
+        Z_Type = Table_Type.UserS
         Z_Caption = "تنظیمات کاربران سیستم"
         Z_Name_Table = "User_Setting"
         ' Z_Name_PK and Z_Name_Caption must equal the first argument of a column declared above.

@@ -34,7 +34,7 @@ Public Class Cls_Visitor : Inherits MVC_Classes
         Fax_Visitor = New RALVELIN.EMVC.EMVC.V_Object("Fax_Visitor", "فکس", RALVELIN.EMVC.EMVC.V_Object.DataType.Tell, 11, True, RALVELIN.EMVC.EMVC.V_Object.List_View_Type.Insert_Edit)
         ' This overload takes a Noe_Child value instead of a data type and size. It sets no
         ' length.
-        Code_SL_Noe = New RALVELIN.EMVC.EMVC.V_Object("Code_SL_Noe", "نوع فروشگاه", True, RALVELIN.EMVC.EMVC.Noe_Child.SL_Noe, RALVELIN.EMVC.EMVC.V_Object.List_View_Type.Insert_Edit)
+        Code_SL_Noe = New RALVELIN.EMVC.EMVC.V_Object("Code_SL_Noe", "نوع فروشگاه", True, Noe_Child.SL_Noe, RALVELIN.EMVC.EMVC.V_Object.List_View_Type.Insert_Edit)
 
         Matn_Visitor = New RALVELIN.EMVC.EMVC.V_Object("Matn_Visitor", "توضیحات", RALVELIN.EMVC.EMVC.V_Object.DataType.Strs, 200, True, RALVELIN.EMVC.EMVC.V_Object.List_View_Type.Insert_Edit)
         ADD_Visitor = New RALVELIN.EMVC.EMVC.V_Object("ADD_Visitor", "آدرس", RALVELIN.EMVC.EMVC.V_Object.DataType.Text_Area, Nothing, True, RALVELIN.EMVC.EMVC.V_Object.List_View_Type.Insert_Edit)
@@ -57,7 +57,7 @@ Public Class Cls_Visitor : Inherits MVC_Classes
 
         ' The table, key and caption settings below are plain strings. They must match the
         ' Inf_Visitor column names and the field names given above.
-        Z_Type = RALVELIN.EMVC.EMVC.Table_Type.Visitor
+        Z_Type = Table_Type.Visitor
         Z_Caption = "شرکت"
         Z_Name_Table = "Inf_Visitor"
         Z_Name_PK = "Code_Visitor"

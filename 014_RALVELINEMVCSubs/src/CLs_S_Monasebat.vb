@@ -33,7 +33,7 @@ Public Class CLs_S_Monasebat
         ' values cannot be copied across by position.
         Code_User = New V_Object("Code_User", "Code_User", True, 200, V_Object.List_View_Type.Show_Column, False, V_Object.DataType.TYP_UserCode)
 
-        Z_Type = Table_Type.Monasebat_
+        Z_Type = Table_Type.S_Monasebat
         Z_Caption = "Monasebat"
         ' Get_Tekrar also reads Z_Name_Table, so changing it changes that clause too.
         Z_Name_Table = "Monasebat"
@@ -50,9 +50,8 @@ Public Class CLs_S_Monasebat
 
 
     Public Function Get_Tekrar() As String
-        ' The clause opens with " WHERE ", so it must be appended straight after the table name,
-        ' never after another condition.
-        Return " WHERE " & Name_S_Monasebat.DB_Name & " = " & Z_Name_Table & " AND " & ID_S_Monasebat.DB_Name & " != " & ID_S_Monasebat.DB_Name & Date_S_Monasebat.DB_Name_Param("@P", "")
+        ' The key of another occasion on the same date (the caller binds both parameters).
+        Return "SELECT " & ID_S_Monasebat.DB_Name & " FROM " & Z_Name_Table & " WHERE " & Date_S_Monasebat.DB_Name_Param() & " AND " & ID_S_Monasebat.DB_Name & " <> @" & ID_S_Monasebat.DB_Name
     End Function
     Public Function Get_Monasebat() As String
         ' The clause opens with " AND ", so the caller's query must already hold a WHERE condition

@@ -6,7 +6,7 @@ Public Class Cls_SMS_Recive
     Sub New()
         ' The first arguments are column names, including their exact underscore counts. Z_Name_PK
         ' and Z_Name_Caption below repeat two of them and must stay identical.
-        ReceiveId = New V_Object("Code_____SMSr", "Code SMS R", V_Object.DataType.Number, 0, True, V_Object.List_View_Type.View)
+        ID_RCV = New V_Object("Code_____SMSr", "Code SMS R", V_Object.DataType.Number, 0, True, V_Object.List_View_Type.View)
         Mobile = New V_Object("Mobile_______", "Mobile_ Sned", V_Object.DataType.Mobile, 0, True, V_Object.List_View_Type.View)
         Matn_Rcv = New V_Object("Matn_Receiv_____", "Matn_Receiv____", V_Object.DataType.String_, 500, True, V_Object.List_View_Type.View)
         Date_Rcv = New V_Object("Date_Receive____", "Date_Receive__", V_Object.DataType.Date_, 10, True, V_Object.List_View_Type.View)
@@ -30,7 +30,7 @@ Public Class Cls_SMS_Recive
         IS_Identity = True
     End Sub
 
-    Public Property ReceiveId As V_Object
+    Public Property ID_RCV As V_Object
     Public Property Mobile As V_Object
     Public Property Matn_Rcv As V_Object
     Public Property Date_Rcv As V_Object
@@ -41,9 +41,9 @@ Public Class Cls_SMS_Recive
     Public Property SMS_Copy As V_Object
 
     Function SQL_SMS_Copy() As String
-        ' Sets SMS_Copy only on the row matching the ReceiveId parameter. Column names come from
+        ' Sets SMS_Copy only on the row matching the ID_RCV parameter. Column names come from
         ' the field objects, so they follow any change made there.
-        Return "Update " & Z_Name_Table & " Set " & SMS_Copy.DB_Name_Param + " Where " + ReceiveId.DB_Name_Param
+        Return "Update " & Z_Name_Table & " Set " & SMS_Copy.DB_Name_Param + " Where " + ID_RCV.DB_Name_Param
 
     End Function
     Function Last_Date_Recive() As String
@@ -107,6 +107,6 @@ Public Class Cls_SMS_Panel
 
     Function SQL_Len_Send_ADD() As String
         ' Has no Where clause, so it sets the value to zero on every row of the table.
-        Return " UPDATE [SMS_Panel] SET [Len_Send] =0"
+        Return " UPDATE " & Z_Name_Table & " SET " & Len_Send.DB_Name & " =0"
     End Function
 End Class

@@ -50,17 +50,16 @@ Public Class Cls_Email_User
         IS_Identity = True
     End Sub
     Public Function Find_ID_User() As String
-        ' The FROM part comes from ID_U_Email.DB_Name, while the user-code condition is qualified
-        ' with Z_Name_Table.
-        Return "select * from  " & ID_U_Email.DB_Name _
+        ' The user's e-mail record key; the user-code condition is qualified with Z_Name_Table.
+        Return "select " & ID_U_Email.DB_Name & " from  " & Z_Name_Table _
             & " where " & Z_Name_Table & "." _
             & Code_User.DB_Name_Param()
 
     End Function
 
     Public Function Find_Recive_Time() As String
-        ' Same shape as Find_ID_User, with the FROM part taken from Email_Read.DB_Name.
-        Return "select * from  " & Email_Read.DB_Name _
+        ' Same shape as Find_ID_User, reading Email_Read.
+        Return "select " & Email_Read.DB_Name & " from  " & Z_Name_Table _
             & " where " & Z_Name_Table & "." _
             & Code_User.DB_Name_Param()
     End Function

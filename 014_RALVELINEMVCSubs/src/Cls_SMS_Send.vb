@@ -33,19 +33,19 @@ Public Class Cls_SMS_Send
     '-----------------------------------------------
     Public Property Bgn As New V_Object("BGN", "زمان عبور دسته ای", V_Object.DataType.tBoolean, , True, V_Object.List_View_Type.Create)
     '-----------------------------------------------
-    Public Property NoeCrm As New V_Object("Noe_CRM", "نوع ارتباط با CRM", V_Object.DataType.tNumber, , , V_Object.List_View_Type.Show)
+    Public Property Noe_CRM As New V_Object("Noe_CRM", "نوع ارتباط با CRM", V_Object.DataType.tNumber, , , V_Object.List_View_Type.Show)
 #End Region
 
     Sub New()
 
 
-        Me.Z_Type = Table_Type.tbl_SMS_Send
+        Me.Z_Type = Table_Type.SMS_Send
         Me.Z_Caption = "ارسال پیام کوتاه"
         Me.Z_Name_Table = "Tbl_SMS_Send"
 
         ' Must match the column name given to ID_Send.
         Me.Z_Name_PK = "ID_Send" 'ID
-        Me.Z_Name_Caption = "CRM_Caption"
+        Me.Z_Name_Caption = "Mobile"
         Me.Z_Name_Form = "Frm_SMS_Send"
 
         Me.IS_Identity = True
@@ -53,10 +53,10 @@ Public Class Cls_SMS_Send
     End Sub
 
     ''' <summary>
-    ''' Finds rows whose SMS_Copy column matches the parameter built from ID_Send.
+    ''' Sets SMS_Copy on the row whose ID_Send matches the parameter.
     ''' </summary>
     Function SQL_SMS_Copy() As String
-        Return "Select  * From " & Z_Name_Table & " where " & SMS_Copy.DB_Name_Param & " = " & Me.ID_Send.DB_Name_Param
+        Return "Update " & Z_Name_Table & " Set " & SMS_Copy.DB_Name_Param & " Where " & Me.ID_Send.DB_Name_Param
 
     End Function
 
@@ -70,16 +70,16 @@ Public Class Cls_SMS_Send
         ' only, so which row survives is arbitrary.
         Return "With T2 As (Select ROW_NUMBER() Over (Partition By " & Me.Mobile.DB_Name & ", " & Me.Matn_Send.DB_Name & " Order By " & Me.Mobile.DB_Name & ") As Radif
                 From " & Me.Z_Name_Table & "
-                Where " & Me.Bgn.DB_Name_Param & "=1)
+                Where " & Me.Bgn.DB_Name_Param & ")
 Delete From T2 Where Radif > 1"
 
     End Function
 
     ''' <summary>
-    ''' Same shape as SQL_SMS_Copy, but filters on Bgn.
+    ''' Same shape as SQL_SMS_Copy, but sets Bgn.
     ''' </summary>
     Function SQL_BGN() As String
-        Return "Select  * From " & Z_Name_Table & " where " & Me.Bgn.DB_Name_Param & " = " & Me.ID_Send.DB_Name_Param
+        Return "Update " & Z_Name_Table & " Set " & Me.Bgn.DB_Name_Param & " Where " & Me.ID_Send.DB_Name_Param
 
 
     End Function
