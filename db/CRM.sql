@@ -941,18 +941,6 @@ CREATE TABLE [SMS_Send] (
 GO
 CREATE VIEW [Tbl_SMS_Send] AS SELECT * FROM [SMS_Send]
 GO
--- Received messages as the CRM forms read them (Mdls.Event_Save, frm_E_Event_Show).
-CREATE TABLE [SMS_Recive] (
-    [ID_RCV] INT IDENTITY(1,1) PRIMARY KEY,
-    [Code_SMS] BIGINT NULL,
-    [Mobile] NVARCHAR(15) NULL,
-    [Matn_Rcv] NVARCHAR(1000) NULL,
-    [Date_Rcv] NVARCHAR(10) NULL,
-    [Time_Rcv] DATETIME NULL,
-    [Code_IPn] INT NULL,
-    [SMS_Copy] NVARCHAR(50) NULL
-)
-GO
 -- Received messages of 014 Cls_SMS_Recive (table SMS_Receive; the column names are the class's own).
 CREATE TABLE [SMS_Receive] (
     [Code_____SMSr] INT IDENTITY(1,1) PRIMARY KEY,
@@ -964,6 +952,11 @@ CREATE TABLE [SMS_Receive] (
     [Code_______SMS] BIGINT NULL,
     [SMS_____Copy____] NVARCHAR(50) NULL
 )
+GO
+-- Received messages as the CRM forms read them (Mdls.Event_Save, frm_E_Event_Show).
+CREATE VIEW [SMS_Recive] AS SELECT [Code_____SMSr] AS [ID_RCV], [Code_______SMS] AS [Code_SMS], [Mobile_______] AS [Mobile],
+    [Matn_Receiv_____] AS [Matn_Rcv], [Date_Receive____] AS [Date_Rcv], [Time_Receive___] AS [Time_Rcv],
+    [Code_Namad] AS [Code_IPn], [SMS_____Copy____] AS [SMS_Copy] FROM [SMS_Receive]
 GO
 -- SMS provider accounts (014 Cls_SMS_Panel, key Code_Namad).
 CREATE TABLE [SMS_Panel] (

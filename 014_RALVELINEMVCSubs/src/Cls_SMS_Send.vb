@@ -31,7 +31,7 @@ Public Class Cls_SMS_Send
     Public Property Code_User As New V_Object("Code_User", "کاربر", True, 200, V_Object.List_View_Type.Create, False, V_Object.DataType.tFK)
 
     '-----------------------------------------------
-    Public Property Bgn As New V_Object("BGN", "زمان عبور دسته ای", V_Object.DataType.tBoolean, , True, V_Object.List_View_Type.Create)
+    Public Property Bgn As New V_Object("BGN", "زمان عبور دسته ای", V_Object.DataType.tNumber, , True, V_Object.List_View_Type.Create)
     '-----------------------------------------------
     Public Property Noe_CRM As New V_Object("Noe_CRM", "نوع ارتباط با CRM", V_Object.DataType.tNumber, , , V_Object.List_View_Type.Show)
 #End Region

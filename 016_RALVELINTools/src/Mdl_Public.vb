@@ -13,7 +13,10 @@ Public Module Mdl_Public
     Public RALVELIN_Adad As New RALVELIN.Public.Adad_To_Harf
     Public E_Data As New RALVELIN_Data
     Public RALVELIN_User As RALVELIN.Public.User
+    ' stays out: hides its strings (Get_Str reads a string table this copy does not have).
+#If Hidden_Strings Then
     Public FTP_U_ENC As String = Get_Str(267)
+#End If
 
     ''' <summary>
     ''' Clicks the first control with this name, searching nested containers too. Returns True only
@@ -88,6 +91,8 @@ Public Module Mdl_Public
         End If
     End Sub
 
+    ' stays out: hides its strings (Get_Str).
+#If Hidden_Strings Then
     ''' <summary>
     ''' A Nothing or empty caption leaves only the surrounding texts. Colons are removed so the
     ''' label reads inside the sentence.
@@ -99,6 +104,7 @@ Public Module Mdl_Public
         End If
         Return Get_Str(268) & " " & Lbl & Get_Str(274)
     End Function
+#End If
 
     Public Function E_Data_Max(ByVal MeForm As Form, ByVal xCls_Object As MVC_Classes) As Long
         Return E_Data.Max_Data(MeForm, xCls_Object.Z_Name_Table, xCls_Object.Z_Name_PK, 1)

@@ -1,7 +1,11 @@
 Imports RALVELIN.Error.RALVELIN_Error
 Public Class RALVELIN_Data_Web
     Public Sub New()
+        ' stays out: MDL_Class_Initialize belongs to the hidden strings of this class (its SQL and
+        ' texts are numeric tokens); nothing here decodes them.
+#If Hidden_Strings Then
         Call MDL_Class_Initialize()
+#End If
     End Sub
 
     Public Function ExecuteNonquery(ByVal MeForm As Object, ByVal CommandText As String, Optional ByVal IS_Error_Box As Boolean = True) As Boolean

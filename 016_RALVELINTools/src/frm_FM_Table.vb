@@ -5,7 +5,7 @@ Imports RALVELIN.Public
 Public Class frm_FM_Table
     Private Name_Table As String
     Dim IS_NEW As Boolean
-    Dim FM_View_List1 As New FM_View_List(Me)
+    Dim FM_View_List1 As New FM_View_List(Me, Nothing, Nothing, Nothing)
     Public Sub New(ByVal Name_Table As String)
         InitializeComponent()
         ' The parameter shadows the field, so the "Table_" prefix is added before the name is

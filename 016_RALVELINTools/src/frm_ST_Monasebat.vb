@@ -55,9 +55,8 @@ Public Class frm_ST_Monasebat
 
             Noe_S_Monasebat.Value = cls.Noe_S_Monasebat.Value
             Name_S_Monasebat.Value = cls.Name_S_Monasebat.Value
-            ' The stored date gets a "0000" prefix here, while saving keeps only the last five
-            ' characters, so only those five survive a save and reload.
-            Date_S_Monasebat.Value = CStr("0000" & cls.Date_S_Monasebat.Value)
+            ' Saving keeps only the month and day ("05/17"), read back under the year "0000".
+            Date_S_Monasebat.Value = CStr("0000/" & cls.Date_S_Monasebat.Value)
             Noe_Tatil.Value = cls.Noe_Tatil.Value
             Matn_S_Monasebat.Value = cls.Matn_S_Monasebat.Value
         Catch ex As Exception
@@ -70,7 +69,7 @@ Public Class frm_ST_Monasebat
         Parameters.Add("ID_S_Monasebat", SqlDbType.Int, _TableCode, False, 0)
         cls.Noe_S_Monasebat.Set_Param(Parameters, Noe_S_Monasebat.Value, False)
         cls.Name_S_Monasebat.Set_Param(Parameters, Name_S_Monasebat.Value, False)
-        cls.Date_S_Monasebat.Set_Param(Parameters, Right(Date_S_Monasebat.Value, 5), False)
+        cls.Date_S_Monasebat.Set_Param(Parameters, Strings.Right(Date_S_Monasebat.Value, 5), False)
         cls.Noe_Tatil.Set_Param(Parameters, Noe_Tatil.Value, False)
         cls.Matn_S_Monasebat.Set_Param(Parameters, Matn_S_Monasebat.Value, False)
         cls.Status.Set_Param(Parameters, 1, False)

@@ -45,7 +45,7 @@ Module cSmsWse
 
     ' A result of 1 or more is the message id. Anything else is a negated error code, so -3 sets
     ' ErrNo to 3 and the function returns 0.
-    ret = SmsService.SendSingleSms(UserName, Password, ServiceDomain, MobileNo, Text, SenderNumber, WS_Sepahan.SmsMode.SaveInPhone)
+    ret = SmsService.SendSingleSms(UserName, Password, ServiceDomain, Text, MobileNo, SenderNumber, WS_Sepahan.SmsMode.SaveInPhone)
     If ret >= 1 Then
       Return ret
     Else
@@ -76,7 +76,7 @@ Module cSmsWse
       ReDim BText(FetchCount - 1), BTarget(FetchCount - 1), BIds((FetchCount - 1))
       Array.Copy(Text, i, BText, 0, FetchCount)
       Array.Copy(ToPhoneNo, i, BTarget, 0, FetchCount)
-      Dim Ret_id() As Long = SmsService.SendSms(UserName, Password, ServiceDomain, BTarget, BText, SenderNumber, WS_Sepahan.SendType.DynamicText, WS_Sepahan.SmsMode.SaveInPhone)
+      Dim Ret_id() As Long = SmsService.SendSms(UserName, Password, ServiceDomain, BText, BTarget, SenderNumber, WS_Sepahan.SendType.DynamicText, WS_Sepahan.SmsMode.SaveInPhone)
 
       ' The first returned id decides for the whole batch. A non-positive value stops the loop and
       ' is returned negated, so Ids is left unchanged.
@@ -98,7 +98,7 @@ Catch_:
   Public Function SMS_SendMulti(ByRef Text() As String, ByRef ToPhoneNo() As String, ByRef Ids() As Double) As Integer
     On Error GoTo Catch_
     Dim Ret_id() As Long = Nothing
-    Ret_id = SmsService.SendSms(UserName, Password, ServiceDomain, ToPhoneNo, Text, SenderNumber, WS_Sepahan.SendType.DynamicText, WS_Sepahan.SmsMode.SaveInPhone)
+    Ret_id = SmsService.SendSms(UserName, Password, ServiceDomain, Text, ToPhoneNo, SenderNumber, WS_Sepahan.SendType.DynamicText, WS_Sepahan.SmsMode.SaveInPhone)
     If Ret_id(0) > 0 Then
       ReDim Preserve Ids(Ret_id.Length() - 1)
       Array.Copy(Ret_id, 0, Ids, 0, Ret_id.Length)
@@ -156,7 +156,7 @@ Catch_:
     Dim ret1() As String = Nothing
     Dim ret2() As String = Nothing
     Dim i2 As Integer = 0
-    Dim userTmp() As WS_Sepahan.ReceiveSMS = SmsService.GetReceiveSMS(UserName, Password, ServiceDomain, WS_Sepahan.ReceiveType.UnRead, 0, "", "en")
+    Dim userTmp() As WS_Sepahan.ReceiveSMS = SmsService.GetReceiveSMS(UserName, Password, ServiceDomain, WS_Sepahan.ReceiveType.UnRead, 0, "", "")
     ' The caller's arrays must already hold at least as many elements as there are unread
     ' messages.
     For i2 = 0 To userTmp.Length - 1

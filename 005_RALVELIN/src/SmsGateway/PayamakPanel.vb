@@ -174,7 +174,7 @@ L0:
         ''' </summary>
         Public Function ReceiveMessages(ByRef indexes() As Double, ByRef senders() As String, ByRef texts() As String, ByRef dates() As Date, ByVal fromDate As Date) As Integer
             On Error GoTo L0
-            Dim messages() As RALVELIN.SMS.WS_PayamKotah.IncomingMessage = Nothing
+            Dim messages() As Object = Nothing
             SmsService.Get100MessagesFromDate(UserName, Password, SenderNumber, fromDate, messages)
             If messages Is Nothing Then
                 Return 0

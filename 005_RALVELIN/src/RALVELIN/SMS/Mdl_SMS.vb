@@ -86,7 +86,7 @@ Module Mdl_SMS
 
     Public Function Get_Panel_Name(frm As Form, Code As Long) As String
         Dim CR As New EMVC.Subs.Cls_SMS_Panel
-        If Load_Record(frm, CR, Code, Nothing) = False Then Return False
+        If Load_Record(frm, CR, Code, Nothing) = False Then Return Nothing
         Return CR.Name_IPn.Value
     End Function
 
@@ -111,7 +111,8 @@ Module Mdl_SMS
         End If
 
         Dim prm As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
-        prm.Add("Main", SqlDbType.Int, Mobile_Admin)
+        ' The update statement is keyed on @STID.
+        prm.Add("STID", SqlDbType.Int, Mobile_Admin)
 
         ' This must run before BGN is set below: a Refrence of 27 always stores the send as
         ' Black_List, whatever status the caller passed.

@@ -72,6 +72,21 @@ Namespace RALVELIN.SMS.WS_Trez
         Public Event GetUnderOperatorPhoneNumberCompleted As GetUnderOperatorPhoneNumberCompletedEventHandler
         
         '''<remarks/>
+        Public Event SendOneMessageCompleted As SendOneMessageCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event SendMultiMessageCompleted As SendMultiMessageCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event GetMessageStatusCompleted As GetMessageStatusCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event GetCreditCompleted As GetCreditCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event GetReciveMessageCompleted As GetReciveMessageCompletedEventHandler
+        
+        '''<remarks/>
         <System.Web.Services.Protocols.SoapRpcMethodAttribute("http://ws.trez.net/DLRMessage", RequestNamespace:="http://ws.trez.net/", ResponseNamespace:="http://ws.trez.net/")>  _
         Public Function DLRMessage(  _
                     ByVal username As String,  _

@@ -1,0 +1,16 @@
+Namespace WebService_Check_Server
+    ' The constructors of the service's event-args classes (the generated piece beside Check_Server_Web.vb).
+    Partial Public Class WS_Check_ServerCompletedEventArgs
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+    End Class
+
+    Partial Public Class WS_Dir_WebServiceCompletedEventArgs
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+    End Class
+End Namespace
