@@ -1036,7 +1036,9 @@ CREATE TABLE [Email_Recive] (
     [Name_Mail] NVARCHAR(100) NULL,
     [To_Mail] NVARCHAR(250) NULL,
     [Subject_Mail] NVARCHAR(250) NULL,
-    [Mail_Copy] NVARCHAR(50) NULL
+    [Mail_Copy] NVARCHAR(50) NULL,
+    [Date_Mail] DATETIME NULL,
+    [Mail_Data] VARBINARY(MAX) NULL
 )
 GO
 -- 014 Cls_Email_Server (columns named as its properties and as Cls_Email_User names them).

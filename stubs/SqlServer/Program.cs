@@ -12,7 +12,7 @@ using SqlServerStandIn;
 Encoding.RegisterProvider(CodePagesEncodingProvider.Instance);
 int port = int.TryParse(Environment.GetEnvironmentVariable("STANDIN_PORT"), out var ep) ? ep : 1433;
 Session.MySqlConnString = Environment.GetEnvironmentVariable("STANDIN_MYSQL")
-    ?? "Server=/var/tmp/sqlserver-standin/mysqld.sock;Protocol=Unix;User ID=standin;Password=standin";
+    ?? "Server=/var/tmp/sqlserver-standin/mysqld.sock;Protocol=Unix;User ID=standin;Password=standin;NoBackslashEscapes=true";
 Session.BackupDir = Environment.GetEnvironmentVariable("STANDIN_BACKUP_DIR") ?? "/var/tmp/sqlserver-standin/Data";
 var load = new List<string>();
 bool verbose = false;

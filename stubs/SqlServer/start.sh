@@ -50,7 +50,7 @@ if [ ! -f "$DLL" ] || [ -n "$(find "$HERE" -name '*.cs' -newer "$DLL" -not -path
   dotnet build "$HERE/SqlServer.csproj" -c Release -nologo -v q >"$DIR/build.log" 2>&1 || { cat "$DIR/build.log" >&2; exit 1; }
 fi
 
-export STANDIN_MYSQL="Server=$SOCK;Protocol=Unix;User ID=$USER_NAME;Password=$USER_PASS"
+export STANDIN_MYSQL="Server=$SOCK;Protocol=Unix;User ID=$USER_NAME;Password=$USER_PASS;NoBackslashEscapes=true"
 export STANDIN_BACKUP_DIR="$DIR/Data"
 mkdir -p "$STANDIN_BACKUP_DIR"
 
