@@ -7,7 +7,8 @@
 -- them after its last step (1399/05/10); the base tables it never creates follow the forms' SQL.
 -- Bodies that lived only in frm_ST_Load.resx (Get_Vaziat, Get_Estehlak, Get_Price_END,
 -- Get_Price_Z, Check_Amval, V_Jamdar, V_Ghardesh, AT_Groh, AT_Makan) are written from their callers.
--- Seed values marked '<<ENC:plain|key>>' must be replaced with Poblic.Mdl_EncryptStr(plain, key).
+-- Encrypted seed values are Poblic.Mdl_EncryptStr(plain, key) with the keys of Amval's MdlsLock
+-- (Encript_Pass, Encript_Level) and Mdls_Update (Update_Enc).
 -- =====================================================================================
 CREATE DATABASE [RALVELIN_Amval]
 GO
@@ -389,7 +390,7 @@ CREATE TABLE [A_Tahvil] (
     [Code_S] INT NULL
 )
 GO
--- The 1391/10/21 key cascades updates only.
+-- Lines go with their handover (deleting a handover from its list removes them).
 CREATE TABLE [A_Tahvil_Dtl] (
     [ID_TH] INT IDENTITY(1,1) PRIMARY KEY,
     [Code_Tahvil] INT NOT NULL,
@@ -397,7 +398,7 @@ CREATE TABLE [A_Tahvil_Dtl] (
     [Price] BIGINT NOT NULL DEFAULT 0,
     [SN1] NVARCHAR(15) NULL,
     [SN2] NVARCHAR(50) NULL,
-    CONSTRAINT [FK_A_Tahvil_Dtl_A_Tahvil] FOREIGN KEY ([Code_Tahvil]) REFERENCES [A_Tahvil] ([Code_Tahvil]) ON UPDATE CASCADE
+    CONSTRAINT [FK_A_Tahvil_Dtl_A_Tahvil] FOREIGN KEY ([Code_Tahvil]) REFERENCES [A_Tahvil] ([Code_Tahvil]) ON UPDATE CASCADE ON DELETE CASCADE
 )
 GO
 -- Transfers (1391/08/20, Code_AT_Hazine int since 1392/11/21, + Code_S, Code_Anbar_V/_S, custodians nullable).
@@ -582,11 +583,12 @@ Create Function [dbo].[Get_Last_Person_Code](@Code_Amval int) returns smallint b
 GO
 Create Function dbo.Get_Estehlak_A(@Code_Amval int ,@Date_Tahvil varchar(10),@I int) returns smallint begin return ''  end
 GO
--- Account name from the accounting database (1393/02/01 form; Mdls_Amval.Dore_Select rewrites
--- it and Max_Sanad for the chosen company and period). RENBEBEX_Maly_* is outside this product.
-CREATE FUNCTION [dbo].[H_Name_Hesab](@ACC_CODE varchar(50))  RETURNS varchar(100) AS BEGIN Declare @Ret varchar(100) ,@Dore varchar(4) = '1393' Set @Ret = @ACC_CODE if @Dore = '1393' begin	Set @Ret = RENBEBEX_Maly_1_93.dbo.H_Name_Hesab(@ACC_CODE,'/') end Return (@Ret) END
+-- Account name and next voucher number from the accounting database of company 1, period 1405
+-- (Mdls_Amval.Dore_Select rewrites both for the company and period chosen in frm_Sanad).
+-- RENBEBEX_Setting and RENBEBEX_Maly_* belong to the accounting program: stubs/Accounting.
+CREATE FUNCTION [dbo].[H_Name_Hesab](@ACC_CODE varchar(50)) RETURNS varchar(100) AS BEGIN Declare @Ret varchar(100) Set @Ret = RENBEBEX_Maly_1_1405.dbo.H_Name_Hesab(@ACC_CODE,'/') Return (@Ret) END
 GO
-Create Function dbo.Max_Sanad() RETURNS int AS BEGIN declare @Code int Select @Code = isnull(MAX(Code_S)+1,1) From RENBEBEX_Maly_1_93.dbo.HS_Sanad return @Code end
+Create Function dbo.Max_Sanad() RETURNS int AS BEGIN declare @Code int Select @Code = isnull(MAX(Code_S)+1,1) From RENBEBEX_Maly_1_1405.dbo.HS_Sanad return @Code end
 GO
 -- Name of a physical place (Mdls_Report; never created by the upgrade).
 CREATE FUNCTION [Get_AT_Makan] (@Code_AT_Makan INT) RETURNS NVARCHAR(150) AS
@@ -703,36 +705,52 @@ BEGIN
     RETURN ISNULL(@Z, 0)
 END
 GO
--- Book value: purchase price, plus value increases (Noe_Afzayesh 1 = decrease), plus the
--- (negative) depreciation so far (script txt_Get_Price_END).
+-- Book value (script txt_Get_Price_END): purchase price, plus value changes (frm_A_Afzayesh stores
+-- a decrease negative and a write-down to scrap value, Noe_Afzayesh 2, positive), plus major
+-- repairs, less a write-off (its amount is book value less scrap value), plus the (negative)
+-- depreciation so far.
 CREATE FUNCTION [Get_Price_END] (@Code_Amval INT) RETURNS BIGINT AS
 BEGIN
-    DECLARE @Price BIGINT, @Afzayesh BIGINT
+    DECLARE @Price BIGINT, @Afzayesh BIGINT, @Tamir BIGINT, @Zayeat BIGINT
     SELECT @Price = [Price_First] FROM [AT_Amval] WHERE [Code_Amval] = @Code_Amval
-    SELECT @Afzayesh = SUM(CASE [Noe_Afzayesh] WHEN 1 THEN -[Price_Afzayesh] ELSE [Price_Afzayesh] END) FROM [A_Afzayesh] WHERE [Code_Amval] = @Code_Amval
-    RETURN ISNULL(@Price, 0) + ISNULL(@Afzayesh, 0) + [dbo].[Get_Price_Z](@Code_Amval)
+    SELECT @Afzayesh = SUM(CASE [Noe_Afzayesh] WHEN 2 THEN -[Price_Afzayesh] ELSE [Price_Afzayesh] END) FROM [A_Afzayesh] WHERE [Code_Amval] = @Code_Amval
+    SELECT @Tamir = SUM([Price_Tamir]) FROM [A_Tamir] WHERE [Code_Amval] = @Code_Amval
+    SELECT @Zayeat = SUM([Price_Zayeat]) FROM [A_Zayeat] WHERE [Code_Amval] = @Code_Amval
+    RETURN ISNULL(@Price, 0) + ISNULL(@Afzayesh, 0) + ISNULL(@Tamir, 0) - ISNULL(@Zayeat, 0) + [dbo].[Get_Price_Z](@Code_Amval)
 END
 GO
--- Straight-line depreciation of an asset up to @Date (script txt_Estehlak): the part of
--- (Price_First - Price_ES) for the months since the last entry (or since Date_B) over the useful
--- life Omr_Amval years + Omr_Mah months, times @Percent (100, or 30 from a warehouse), never
--- below the scrap value Price_ES. Returned negative. Entries of transfer @Code_Enteghal itself
--- are left out, as the transfer replaces them.
+-- Depreciation of an asset up to @Date (script txt_Estehlak), by the method of its goods
+-- (AT_Kala.Code_Ravesh -> AT_Ravesh: Noe_Ravesh 1 straight-line over the useful life Omr_Amval years
+-- + Omr_Mah months, 2 declining at Vahed_Ravesh percent a year of the book value, 3 Vahed_Ravesh
+-- percent a year of the purchase price, 4 a fixed Vahed_Ravesh rials a year, 0 none), for the months
+-- of use: from the month of Date_B, or after the month of the last entry, through the month of @Date.
+-- Times @Percent (100, or 30 for an asset in a warehouse), never below the scrap value Price_ES, and
+-- returned negative as the entries are stored. Entries of transfer @Code_Enteghal itself are left
+-- out, as the transfer replaces them.
 CREATE FUNCTION [Get_Estehlak] (@Code_Amval INT, @Date NVARCHAR(10), @Percent INT, @Code_Enteghal INT) RETURNS INT AS
 BEGIN
-    DECLARE @First BIGINT, @ES BIGINT, @Life INT, @Start NVARCHAR(10), @Months INT, @Amount BIGINT, @Book BIGINT
-    SELECT @First = [Price_First], @ES = [Price_ES], @Life = ISNULL([Omr_Amval], 0) * 12 + [Omr_Mah], @Start = [Date_B]
-    FROM [AT_Amval] WHERE [Code_Amval] = @Code_Amval
-    IF @First IS NULL OR @Life = 0 OR @Date IS NULL RETURN 0
-    SELECT @Start = ISNULL(MAX([Date_Estehlak]), @Start) FROM [A_Estehlak]
-    WHERE [Code_Amval] = @Code_Amval AND ([Code_Enteghal] IS NULL OR [Code_Enteghal] <> @Code_Enteghal)
-    IF @Start IS NULL OR LEN(@Start) < 7 RETURN 0
-    SET @Months = (CAST(LEFT(@Date, 4) AS INT) - CAST(LEFT(@Start, 4) AS INT)) * 12
-                + CAST(SUBSTRING(@Date, 6, 2) AS INT) - CAST(SUBSTRING(@Start, 6, 2) AS INT)
+    DECLARE @First BIGINT, @ES BIGINT, @Life INT, @Start NVARCHAR(10), @Last NVARCHAR(10), @Noe INT, @Vahed BIGINT, @Months INT, @Amount BIGINT, @Book BIGINT
+    SELECT @First = A.[Price_First], @ES = A.[Price_ES], @Life = ISNULL(A.[Omr_Amval], 0) * 12 + A.[Omr_Mah], @Start = A.[Date_B], @Noe = R.[Noe_Ravesh], @Vahed = R.[Vahed_Ravesh]
+    FROM [AT_Amval] A INNER JOIN [AT_Kala] K ON K.[Code_Kala] = A.[Code_Kala] INNER JOIN [AT_Ravesh] R ON R.[Code_Ravesh] = K.[Code_Ravesh]
+    WHERE A.[Code_Amval] = @Code_Amval
+    IF @First IS NULL OR ISNULL(@Noe, 0) = 0 OR LEN(ISNULL(@Date, '')) < 7 RETURN 0
+    SELECT @Last = MAX([Date_Estehlak]) FROM [A_Estehlak] WHERE [Code_Amval] = @Code_Amval AND ([Code_Enteghal] IS NULL OR [Code_Enteghal] <> @Code_Enteghal)
+    SET @Months = CAST(LEFT(@Date, 4) AS INT) * 12 + CAST(SUBSTRING(@Date, 6, 2) AS INT)
+    IF @Last IS NOT NULL
+        SET @Months = @Months - (CAST(LEFT(@Last, 4) AS INT) * 12 + CAST(SUBSTRING(@Last, 6, 2) AS INT))
+    ELSE IF LEN(ISNULL(@Start, '')) >= 7
+        SET @Months = @Months - (CAST(LEFT(@Start, 4) AS INT) * 12 + CAST(SUBSTRING(@Start, 6, 2) AS INT)) + 1
+    ELSE
+        RETURN 0
     IF @Months <= 0 RETURN 0
-    SET @Amount = (@First - @ES) * @Months / @Life * @Percent / 100
-    SELECT @Book = @First + ISNULL(SUM([Price_Estehlak]), 0) FROM [A_Estehlak]
-    WHERE [Code_Amval] = @Code_Amval AND ([Code_Enteghal] IS NULL OR [Code_Enteghal] <> @Code_Enteghal)
+    SELECT @Book = [dbo].[Get_Price_END](@Code_Amval) - ISNULL(SUM([Price_Estehlak]), 0) FROM [A_Estehlak] WHERE [Code_Amval] = @Code_Amval AND [Code_Enteghal] = @Code_Enteghal
+    SET @Amount = CASE @Noe
+        WHEN 1 THEN CASE WHEN @Life > 0 THEN FLOOR((@First - @ES) * @Months / @Life) ELSE 0 END
+        WHEN 2 THEN FLOOR(@Book * @Vahed * @Months / 1200)
+        WHEN 3 THEN FLOOR(@First * @Vahed * @Months / 1200)
+        WHEN 4 THEN FLOOR(@Vahed * @Months / 12)
+        ELSE 0 END
+    SET @Amount = FLOOR(@Amount * @Percent / 100)
     IF @Book - @Amount < @ES SET @Amount = @Book - @ES
     IF @Amount < 0 SET @Amount = 0
     RETURN -@Amount
@@ -772,6 +790,94 @@ BEGIN
     IF ISNULL(@Omr, 0) = 0 RETURN N'1 عمر مفید صفر است؛ استهلاکی محاسبه نمی شود. ادامه می دهید؟'
     RETURN NULL
 END
+GO
+
+-- ------------------------------------------------------------------ voucher lines
+-- The accounting voucher of each kind of document (Code_A = the document's code); PR_View_<kind>
+-- turns the lines of one document into the view frm_Sanad shows and PR_Sanad posts: Code_H account,
+-- Code_SF heading, Name_H account name, Sharh, Bed debit, Bes credit, Code_PR project (the custodian's
+-- account), Code_Hz cost centre. Accounts come from the asset's accounting link (AT_Hesab: ACC_M
+-- warehouse stock, ACC_E scrap expense, ACC_A accumulated depreciation, ACC_T repairs, ACC_F asset
+-- heading, ACC_D sale income, ACC_H depreciation expense, ACC_Z loss on sale), the seller or buyer
+-- (AT_Forosh.ACC_M) and the period (AT_Dore: tax, duty, discount).
+CREATE VIEW [V_Sanad_Faktor] AS
+SELECT D.[Code_F] AS [Code_A], H.[ACC_M] AS [Code_H], N'' AS [Code_SF], [dbo].[H_Name_Hesab](H.[ACC_M]) AS [Name_H], N'خرید ' + A.[Name_Amval] AS [Sharh], D.[Price] - D.[Takhfif] AS [Bed], 0 AS [Bes], N'' AS [Code_PR], 0 AS [Code_Hz]
+FROM [AT_Faktor_DTL] D INNER JOIN [AT_Amval] A ON A.[Code_Amval] = D.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab]
+UNION ALL
+SELECT F.[Code_F], R.[ACC_Mal], N'', [dbo].[H_Name_Hesab](R.[ACC_Mal]), N'مالیات', F.[Price_Mal], 0, N'', 0 FROM [AT_Faktor] F INNER JOIN [AT_Dore] R ON R.[Code_Dore] = F.[Dore] WHERE F.[Price_Mal] <> 0
+UNION ALL
+SELECT F.[Code_F], R.[ACC_Avarez], N'', [dbo].[H_Name_Hesab](R.[ACC_Avarez]), N'عوارض', F.[Price_Avarez], 0, N'', 0 FROM [AT_Faktor] F INNER JOIN [AT_Dore] R ON R.[Code_Dore] = F.[Dore] WHERE F.[Price_Avarez] <> 0
+UNION ALL
+SELECT F.[Code_F], R.[ACC_Takhfif], N'', [dbo].[H_Name_Hesab](R.[ACC_Takhfif]), N'تخفیف', 0, F.[Takhfif_F], N'', 0 FROM [AT_Faktor] F INNER JOIN [AT_Dore] R ON R.[Code_Dore] = F.[Dore] WHERE F.[Takhfif_F] <> 0
+UNION ALL
+SELECT F.[Code_F], S.[ACC_M], N'', [dbo].[H_Name_Hesab](S.[ACC_M]), N'فاکتور ' + F.[SN_F] + N' ' + S.[Name_Forosh], 0,
+    (SELECT SUM(D.[Price] - D.[Takhfif]) FROM [AT_Faktor_DTL] D WHERE D.[Code_F] = F.[Code_F]) + F.[Price_Mal] + F.[Price_Avarez] - F.[Takhfif_F], N'', 0
+FROM [AT_Faktor] F INNER JOIN [AT_Forosh] S ON S.[Code_Forosh] = F.[Code_Forosh]
+GO
+CREATE VIEW [V_Sanad_Tahvil] AS
+SELECT T.[Code_Tahvil] AS [Code_A], H.[ACC_F] AS [Code_H], N'' AS [Code_SF], [dbo].[H_Name_Hesab](H.[ACC_F]) AS [Name_H], N'تحویل ' + A.[Name_Amval] + N' به ' + P.[Name_Personel] AS [Sharh], D.[Price] AS [Bed], 0 AS [Bes], ISNULL(P.[Code_ACC], N'') AS [Code_PR], T.[Code_AT_Hazine] AS [Code_Hz]
+FROM [A_Tahvil] T INNER JOIN [A_Tahvil_Dtl] D ON D.[Code_Tahvil] = T.[Code_Tahvil] INNER JOIN [AT_Amval] A ON A.[Code_Amval] = D.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab] INNER JOIN [AT_Personel] P ON P.[Code_Personel] = T.[Code_Personel]
+UNION ALL
+SELECT T.[Code_Tahvil], H.[ACC_M], N'', [dbo].[H_Name_Hesab](H.[ACC_M]), N'خروج ' + A.[Name_Amval] + N' از انبار', 0, D.[Price], N'', 0
+FROM [A_Tahvil] T INNER JOIN [A_Tahvil_Dtl] D ON D.[Code_Tahvil] = T.[Code_Tahvil] INNER JOIN [AT_Amval] A ON A.[Code_Amval] = D.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab]
+GO
+CREATE VIEW [V_Sanad_Enteghal] AS
+SELECT E.[Code_Enteghal] AS [Code_A], H.[ACC_F] AS [Code_H], N'' AS [Code_SF], [dbo].[H_Name_Hesab](H.[ACC_F]) AS [Name_H], N'انتقال ' + A.[Name_Amval] AS [Sharh], [dbo].[Get_Price_END](A.[Code_Amval]) AS [Bed], 0 AS [Bes], ISNULL(P.[Code_ACC], N'') AS [Code_PR], E.[Code_AT_Hazine] AS [Code_Hz]
+FROM [A_Enteghal] E INNER JOIN [A_Enteghal_Dtl] D ON D.[Code_Enteghal] = E.[Code_Enteghal] INNER JOIN [AT_Amval] A ON A.[Code_Amval] = D.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab] LEFT JOIN [AT_Personel] P ON P.[Code_Personel] = E.[Code_Personel]
+UNION ALL
+SELECT E.[Code_Enteghal], H.[ACC_F], N'', [dbo].[H_Name_Hesab](H.[ACC_F]), N'انتقال ' + A.[Name_Amval], 0, [dbo].[Get_Price_END](A.[Code_Amval]), ISNULL(P.[Code_ACC], N''), 0
+FROM [A_Enteghal] E INNER JOIN [A_Enteghal_Dtl] D ON D.[Code_Enteghal] = E.[Code_Enteghal] INNER JOIN [AT_Amval] A ON A.[Code_Amval] = D.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab] LEFT JOIN [AT_Personel] P ON P.[Code_Personel] = E.[Code_Personel_V]
+GO
+CREATE VIEW [V_Sanad_Tamir] AS
+SELECT T.[Code_Tamir] AS [Code_A], H.[ACC_F] AS [Code_H], N'' AS [Code_SF], [dbo].[H_Name_Hesab](H.[ACC_F]) AS [Name_H], N'تعمیر اساسی ' + A.[Name_Amval] AS [Sharh], T.[Price_Tamir] AS [Bed], 0 AS [Bes], N'' AS [Code_PR], 0 AS [Code_Hz]
+FROM [A_Tamir] T INNER JOIN [AT_Amval] A ON A.[Code_Amval] = T.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab]
+UNION ALL
+SELECT T.[Code_Tamir], H.[ACC_T], N'', [dbo].[H_Name_Hesab](H.[ACC_T]), N'تعمیر اساسی ' + A.[Name_Amval], 0, T.[Price_Tamir], N'', 0
+FROM [A_Tamir] T INNER JOIN [AT_Amval] A ON A.[Code_Amval] = T.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab]
+GO
+-- Increase: asset against income; decrease (stored negative): loss against the asset; write-down to
+-- scrap value (Noe_Afzayesh 2): depreciation expense against accumulated depreciation.
+CREATE VIEW [V_Sanad_Afzayesh] AS
+SELECT T.[Code_Afzayesh] AS [Code_A], CASE T.[Noe_Afzayesh] WHEN 0 THEN H.[ACC_F] WHEN 1 THEN H.[ACC_Z] ELSE H.[ACC_H] END AS [Code_H], N'' AS [Code_SF],
+    [dbo].[H_Name_Hesab](CASE T.[Noe_Afzayesh] WHEN 0 THEN H.[ACC_F] WHEN 1 THEN H.[ACC_Z] ELSE H.[ACC_H] END) AS [Name_H], N'تغییر ارزش ' + A.[Name_Amval] AS [Sharh], ABS(T.[Price_Afzayesh]) AS [Bed], 0 AS [Bes], N'' AS [Code_PR], 0 AS [Code_Hz]
+FROM [A_Afzayesh] T INNER JOIN [AT_Amval] A ON A.[Code_Amval] = T.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab]
+UNION ALL
+SELECT T.[Code_Afzayesh], CASE T.[Noe_Afzayesh] WHEN 0 THEN H.[ACC_D] WHEN 1 THEN H.[ACC_F] ELSE H.[ACC_A] END, N'',
+    [dbo].[H_Name_Hesab](CASE T.[Noe_Afzayesh] WHEN 0 THEN H.[ACC_D] WHEN 1 THEN H.[ACC_F] ELSE H.[ACC_A] END), N'تغییر ارزش ' + A.[Name_Amval], 0, ABS(T.[Price_Afzayesh]), N'', 0
+FROM [A_Afzayesh] T INNER JOIN [AT_Amval] A ON A.[Code_Amval] = T.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab]
+GO
+-- The buyer pays the price; the accumulated depreciation and the asset's cost close; the difference
+-- from the book value is income or loss on sale.
+CREATE VIEW [V_Sanad_Forosh] AS
+SELECT T.[Code_Forosh] AS [Code_A], S.[ACC_M] AS [Code_H], N'' AS [Code_SF], [dbo].[H_Name_Hesab](S.[ACC_M]) AS [Name_H], N'فروش ' + A.[Name_Amval] + N' به ' + S.[Name_Forosh] AS [Sharh], T.[Price_Forosh] AS [Bed], 0 AS [Bes], N'' AS [Code_PR], 0 AS [Code_Hz]
+FROM [A_Forosh] T INNER JOIN [AT_Amval] A ON A.[Code_Amval] = T.[Code_Amval] INNER JOIN [AT_Forosh] S ON S.[Code_Forosh] = T.[Code_T_Forosh]
+UNION ALL
+SELECT T.[Code_Forosh], H.[ACC_A], N'', [dbo].[H_Name_Hesab](H.[ACC_A]), N'استهلاک انباشته ' + A.[Name_Amval], -[dbo].[Get_Price_Z](A.[Code_Amval]), 0, N'', 0
+FROM [A_Forosh] T INNER JOIN [AT_Amval] A ON A.[Code_Amval] = T.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab]
+UNION ALL
+SELECT T.[Code_Forosh], H.[ACC_F], N'', [dbo].[H_Name_Hesab](H.[ACC_F]), N'بهای تمام شده ' + A.[Name_Amval], 0, [dbo].[Get_Price_END](A.[Code_Amval]) - [dbo].[Get_Price_Z](A.[Code_Amval]), N'', 0
+FROM [A_Forosh] T INNER JOIN [AT_Amval] A ON A.[Code_Amval] = T.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab]
+UNION ALL
+SELECT T.[Code_Forosh], CASE WHEN T.[Price_Forosh] > [dbo].[Get_Price_END](A.[Code_Amval]) THEN H.[ACC_D] ELSE H.[ACC_Z] END, N'',
+    [dbo].[H_Name_Hesab](CASE WHEN T.[Price_Forosh] > [dbo].[Get_Price_END](A.[Code_Amval]) THEN H.[ACC_D] ELSE H.[ACC_Z] END), N'سود و زیان فروش ' + A.[Name_Amval],
+    CASE WHEN T.[Price_Forosh] < [dbo].[Get_Price_END](A.[Code_Amval]) THEN [dbo].[Get_Price_END](A.[Code_Amval]) - T.[Price_Forosh] ELSE 0 END,
+    CASE WHEN T.[Price_Forosh] > [dbo].[Get_Price_END](A.[Code_Amval]) THEN T.[Price_Forosh] - [dbo].[Get_Price_END](A.[Code_Amval]) ELSE 0 END, N'', 0
+FROM [A_Forosh] T INNER JOIN [AT_Amval] A ON A.[Code_Amval] = T.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab]
+WHERE T.[Price_Forosh] <> [dbo].[Get_Price_END](A.[Code_Amval])
+GO
+CREATE VIEW [V_Sanad_Zayeat] AS
+SELECT T.[Code_Zayeat] AS [Code_A], H.[ACC_E] AS [Code_H], N'' AS [Code_SF], [dbo].[H_Name_Hesab](H.[ACC_E]) AS [Name_H], N'اسقاط ' + A.[Name_Amval] AS [Sharh], T.[Price_Zayeat] AS [Bed], 0 AS [Bes], N'' AS [Code_PR], 0 AS [Code_Hz]
+FROM [A_Zayeat] T INNER JOIN [AT_Amval] A ON A.[Code_Amval] = T.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab]
+UNION ALL
+SELECT T.[Code_Zayeat], H.[ACC_F], N'', [dbo].[H_Name_Hesab](H.[ACC_F]), N'اسقاط ' + A.[Name_Amval], 0, T.[Price_Zayeat], N'', 0
+FROM [A_Zayeat] T INNER JOIN [AT_Amval] A ON A.[Code_Amval] = T.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab]
+GO
+CREATE VIEW [V_Sanad_Estehlak] AS
+SELECT T.[Code_Estehlak] AS [Code_A], H.[ACC_H] AS [Code_H], N'' AS [Code_SF], [dbo].[H_Name_Hesab](H.[ACC_H]) AS [Name_H], N'استهلاک ' + A.[Name_Amval] AS [Sharh], -T.[Price_Estehlak] AS [Bed], 0 AS [Bes], N'' AS [Code_PR], 0 AS [Code_Hz]
+FROM [A_Estehlak] T INNER JOIN [AT_Amval] A ON A.[Code_Amval] = T.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab]
+UNION ALL
+SELECT T.[Code_Estehlak], H.[ACC_A], N'', [dbo].[H_Name_Hesab](H.[ACC_A]), N'استهلاک ' + A.[Name_Amval], 0, -T.[Price_Estehlak], N'', 0
+FROM [A_Estehlak] T INNER JOIN [AT_Amval] A ON A.[Code_Amval] = T.[Code_Amval] INNER JOIN [AT_Hesab] H ON H.[Code_Hesab] = A.[Code_Hesab]
 GO
 
 -- ------------------------------------------------------------------ procedures
@@ -824,20 +930,53 @@ BEGIN
 END
 GO
 
+-- frm_Sanad's view of the voucher lines of one document: the scripts txt_PR_View_<kind> (called as
+-- "dbo.PR_View_<kind> code,'view'"; the handover one is spelt PR_View_Tavhvil where it is called).
+CREATE PROCEDURE [PR_View_Sanad] @Kind NVARCHAR(20), @Code INT, @Name_View NVARCHAR(128) AS
+BEGIN
+    EXEC [Del_Filde] @Name_View
+    EXEC (N'CREATE VIEW [' + @Name_View + N'] AS SELECT [Code_H], [Code_SF], [Name_H], [Sharh], [Bed], [Bes], [Code_PR], [Code_Hz] FROM [V_Sanad_' + @Kind + N'] WHERE [Code_A] = ' + CAST(@Code AS NVARCHAR(12)))
+END
+GO
+CREATE PROCEDURE [PR_View_Faktor] @Code INT, @Name_View NVARCHAR(128) AS EXEC [PR_View_Sanad] N'Faktor', @Code, @Name_View
+GO
+CREATE PROCEDURE [PR_View_Tavhvil] @Code INT, @Name_View NVARCHAR(128) AS EXEC [PR_View_Sanad] N'Tahvil', @Code, @Name_View
+GO
+CREATE PROCEDURE [PR_View_Enteghal] @Code INT, @Name_View NVARCHAR(128) AS EXEC [PR_View_Sanad] N'Enteghal', @Code, @Name_View
+GO
+CREATE PROCEDURE [PR_View_Tamir] @Code INT, @Name_View NVARCHAR(128) AS EXEC [PR_View_Sanad] N'Tamir', @Code, @Name_View
+GO
+CREATE PROCEDURE [PR_View_Afzayesh] @Code INT, @Name_View NVARCHAR(128) AS EXEC [PR_View_Sanad] N'Afzayesh', @Code, @Name_View
+GO
+CREATE PROCEDURE [PR_View_Forosh] @Code INT, @Name_View NVARCHAR(128) AS EXEC [PR_View_Sanad] N'Forosh', @Code, @Name_View
+GO
+CREATE PROCEDURE [PR_View_Zayeat] @Code INT, @Name_View NVARCHAR(128) AS EXEC [PR_View_Sanad] N'Zayeat', @Code, @Name_View
+GO
+CREATE PROCEDURE [PR_View_Estehlak] @Code INT, @Name_View NVARCHAR(128) AS EXEC [PR_View_Sanad] N'Estehlak', @Code, @Name_View
+GO
+-- Posts the lines of frm_Sanad's view as voucher @Code_S in accounting database @Name_DB (script
+-- txt_PR_Sanad; called as "dbo.PR_Sanad 'view', code, 'date', 'description', user, 'database'").
+CREATE PROCEDURE [PR_Sanad] @Name_View NVARCHAR(128), @Code_S INT, @Date_S NVARCHAR(10), @Sharh NVARCHAR(250), @Code_User INT, @Name_DB NVARCHAR(128) AS
+BEGIN
+    EXEC (N'INSERT INTO [' + @Name_DB + N'].[dbo].[HS_Sanad] ([Code_S], [Date_S], [Sharh_S], [Code_User]) VALUES (' + CAST(@Code_S AS NVARCHAR(12)) + N', N''' + REPLACE(@Date_S, N'''', N'''''') + N''', N''' + REPLACE(@Sharh, N'''', N'''''') + N''', ' + CAST(@Code_User AS NVARCHAR(12)) + N')')
+    EXEC (N'INSERT INTO [' + @Name_DB + N'].[dbo].[HS_Sanad_Dtl] ([Code_S], [Code_H], [Code_SF], [Sharh], [Bed], [Bes], [Code_PR], [Code_Hz]) SELECT ' + CAST(@Code_S AS NVARCHAR(12)) + N', [Code_H], [Code_SF], [Sharh], [Bed], [Bes], [Code_PR], [Code_Hz] FROM [' + @Name_View + N']')
+END
+GO
+
 -- ------------------------------------------------------------------ seed rows
 -- UPD11/UPV12 are Mdl_EncryptStr(value, Update_Enc = "UPDATE_ENCRYPTION_KEY") (Amval Mdls_Update.vb):
 -- UPD11 = the last upgrade step (1399/05/10), so no step runs; UPV12 = "0", so the first start
 -- stamps the program's version.
 INSERT INTO [Setting] ([Code_Set], [Titr_Report], [Company_Desc], [Company_ADD], [Date_Set], [Back_Dir], [Back_Auto], [Back_Sub], [Back_Client], [Back_Enc], [Back_Pass], [Back_Noe], [UPD11], [UPV12], [Company_Logo], [Dore])
-VALUES (1, N'', N'', N'', GETDATE(), N'', 0, 0, 0, 0, N'', 0, N'<<ENC:1399/05/10|UPDATE_ENCRYPTION_KEY>>', N'<<ENC:0|UPDATE_ENCRYPTION_KEY>>', NULL, 1405)
+VALUES (1, N'', N'', N'', GETDATE(), N'', 0, 0, 0, 0, N'', 0, N'yXecmqW0lHFSwQxp5WuqAg==', N'6kmKvQhI8n8=', NULL, 1405)
 GO
 -- First user: code 1, password 1234 (Mdl_UserCheck compares ID_S with
 -- Mdl_EncryptStr(password, MdlsLock.Encript_Pass)); every right of MDL_Short_Load ticked and level 1.
 INSERT INTO [User_Setting] ([Code_User], [Name_User], [Pass], [ID_S], [LVU], [EN_H], [EN_M], [PLW], [Tel_User], [Mobile_User], [Email_User], [Date_User], [BGN])
-VALUES (1, N'مدیر سیستم', N'', N'<<ENC:1234|Encript_Pass>>', N'<<ENC:1|Encript_Level>>',
-    N'<<ENC:1 2 3 4 5 6 7 8 9 15 20 21 22 23 24 25 50 80 81 82 83 84 85 86 87 |Encript_Level>>',
-    N'<<ENC:95 96 97 98 100 101 102 103 104 105 106 |Encript_Level>>',
-    N'<<ENC:200 201 202 203 205 206 207 208 209 210 211 |Encript_Level>>',
+VALUES (1, N'مدیر سیستم', N'', N'z8VKtZjI6OQ=', N'MQO9jc+4O4c=',
+    N'MkQAQVJ8UHg8tGg+rDjOHalMpUFwNHsmQRbKwugHx1y+Cpw7q69EgeiKWyBfxYvRPU1U/k8o2RGIpgM+o9AxzSlK6ETpGqV5',
+    N'A5E+1HXsCeQgk2ZDHF6s1abktiErn5kwJ5EB31CRTLJZye/MWE4RNwhu525S2Alk',
+    N'2wMlHr1BtW4RlSFfE6OsfF3FJ+bwGGViQWGw4bgWPcFyklYrNyXDNe5d9r0DsO8C',
     N'', N'', N'', N'', 1)
 GO
 -- Rows the upgrade seeds: statuses (1391/07/10, copied into SUB_Child 1392/11/21), the head
@@ -859,4 +998,22 @@ GO
 INSERT INTO [AT_Dore] ([Code_Dore], [Darsad_Mal], [Darsad_Avarez], [ACC_Mal], [ACC_Avarez], [ACC_Takhfif], [BGN], [Date_Update]) VALUES (1392, 3.2, 2.8, N'', N'', N'', 1, GETDATE())
 GO
 INSERT INTO [AT_Dore] ([Code_Dore], [Darsad_Mal], [Darsad_Avarez], [ACC_Mal], [ACC_Avarez], [ACC_Takhfif], [BGN], [Date_Update]) VALUES (1405, 3.2, 2.8, N'', N'', N'', 1, GETDATE())
+GO
+-- Lists that have no editor in the program: units and cost centres (SUB_Child), asset groups
+-- (AT_Groh, whose code less one is the group digit of a plate) and physical places (AT_Makan).
+INSERT INTO [SUB_Child] ([ID_SC], [Code_SC], [Noe_SC], [Name_SC]) VALUES (1001, 1, 100, N'عدد')
+GO
+INSERT INTO [SUB_Child] ([ID_SC], [Code_SC], [Noe_SC], [Name_SC]) VALUES (1002, 2, 100, N'دستگاه')
+GO
+INSERT INTO [SUB_Child] ([ID_SC], [Code_SC], [Noe_SC], [Name_SC]) VALUES (1021, 1, 102, N'اداری')
+GO
+INSERT INTO [SUB_Child] ([ID_SC], [Code_SC], [Noe_SC], [Name_SC]) VALUES (1022, 2, 102, N'فروش')
+GO
+INSERT INTO [AT_Groh] ([Code_AT_Groh], [Name_AT_Groh], [Code_C_GH]) VALUES (1, N'اثاثیه و منصوبات', 0)
+GO
+INSERT INTO [AT_Groh] ([Code_AT_Groh], [Name_AT_Groh], [Code_C_GH]) VALUES (2, N'ماشین آلات و تجهیزات', 0)
+GO
+INSERT INTO [AT_Groh] ([Code_AT_Groh], [Name_AT_Groh], [Code_C_GH]) VALUES (3, N'وسایط نقلیه', 0)
+GO
+INSERT INTO [AT_Makan] ([Code_AT_Makan], [Name_AT_Makan], [Code_C_GH], [NG]) VALUES (1, N'ساختمان مرکزی', 0, N'01')
 GO

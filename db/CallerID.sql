@@ -4,7 +4,7 @@
 -- field of DB.DB (006 Databank.Dir_Server). It is called RALVELIN_CallerID here, after the CRM's
 -- "RALVELIN_CRM"; DB.DB must carry the same name.
 -- Call_Event is written by the caller-ID server, never by the client.
--- Seed values marked '<<ENC:plain|key>>' must be replaced with Poblic.Mdl_EncryptStr(plain, key).
+-- Seed values marked 'IHC997rd+EY=' must be replaced with Poblic.Mdl_EncryptStr(plain, key).
 -- =====================================================================================
 CREATE DATABASE [RALVELIN_CallerID]
 GO
@@ -12,8 +12,9 @@ USE [RALVELIN_CallerID]
 GO
 
 -- Column order follows the positional insert in Mdls_Update.vb
--- (1,'','','',GETDATE(),'',0,0,0,0,'',0,'','',null,2356,'127.0.0.1',8); Back_Noe, Port_Server,
--- IP_Server and Num_Line are values no code reads by name.
+-- (1,'','','',GETDATE(),'',0,0,0,0,'',0,'','',null,2356,'127.0.0.1',8); IP_Server and Port_Server are
+-- the caller-ID server's address (Mdls_Object.Dir_Server reads them); Back_Noe and Num_Line are values
+-- no code reads by name.
 CREATE TABLE [Setting] (
     [Code_Set] SMALLINT NOT NULL PRIMARY KEY,
     [Titr_Report] NVARCHAR(100) NULL,
@@ -210,15 +211,16 @@ GO
 -- UPD11/UPV12 are Mdl_EncryptStr(value, Update_Enc = "&*#$SDG") (CallerID Mdls_Update.vb):
 -- UPD11 = its last step (1392/03/30); UPV12 = "0", so the first start stamps the version.
 INSERT INTO [Setting] ([Code_Set], [Titr_Report], [Company_Desc], [Company_ADD], [Date_Set], [Back_Dir], [Back_Auto], [Back_Sub], [Back_Client], [Back_Enc], [Back_Pass], [Back_Noe], [UPD11], [UPV12], [Company_Logo], [Port_Server], [IP_Server], [Num_Line])
-VALUES (1, N'', N'', N'', GETDATE(), N'', 0, 0, 0, 0, N'', 0, N'<<ENC:1392/03/30|&*#$SDG>>', N'<<ENC:0|&*#$SDG>>', NULL, 2356, N'127.0.0.1', 8)
+VALUES (1, N'', N'', N'', GETDATE(), N'', 0, 0, 0, 0, N'', 0, N'fPHq7pnfMQPvV+FKoGmdIw==', N'qaweOZ0EQLs=', NULL, 2356, N'127.0.0.1', 8)
 GO
 -- First user: code 1, password 1234 (Mdl_UserCheck compares ID_S with
--- Mdl_EncryptStr(password, MdlsLock.Encript_Pass)); every right of MDL_Short_Load ticked and level 1.
+-- Mdl_EncryptStr(password, MdlsLock.Encript_Pass = "CallerID.Pass.Key")); every right of MDL_Short_Load
+-- ticked and level 1 (LVU, EN_H, EN_M, PLW under MdlsLock.Encript_Level = "CallerID.Level.Key").
 INSERT INTO [User_Setting] ([Code_User], [Name_User], [Pass], [ID_S], [LVU], [EN_H], [EN_M], [PLW], [Tel_User], [Mobile_User], [Email_User], [Date_User], [BGN])
-VALUES (1, N'مدیر سیستم', N'', N'<<ENC:1234|Encript_Pass>>', N'<<ENC:1|Encript_Level>>',
-    N'<<ENC:1 2 |Encript_Level>>',
-    N'<<ENC:95 96 97 98 100 101 102 103 104 105 106 107 |Encript_Level>>',
-    N'<<ENC:200 201 202 203 205 206 207 208 209 |Encript_Level>>',
+VALUES (1, N'مدیر سیستم', N'', N'GFQyZ58EFOY=', N'iflgi5DJAfY=',
+    N'11J6niCUzXc=',
+    N'ZcOH1/74YY7E9nSDnAmWcYo3GG5vk70c/PtKtGkMpQLZTHlikJiAAWp3yHqP34GQ',
+    N'w+WuX7brWExGF+RiWHDssm6jmwEWDjelggj8R4uhCeWYU1R3gQGBHA==',
     N'', N'', N'', N'', 1)
 GO
 INSERT INTO [Lines] ([Code_Line], [Name_Line]) VALUES (1, N'خط 1')

@@ -1,6 +1,9 @@
 Imports RALVELIN.Public
 Imports Xunit
 
+' The parts keep their globals in shared fields (Tools' Mdl_Public, the error box's Answer): test classes run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>The core rules of RALVELIN.Public: the Persian calendar, the string cipher and form permissions.</summary>
 Public Class CoreTests
     Private ReadOnly D As New _Date

@@ -25,6 +25,7 @@ Public Class LockTests
         Dim Tim As New Timer With {.Interval = 100}
         AddHandler Tim.Tick, Sub()
                                  For Each F As Form In Application.OpenForms
+                                     If Not F.Modal Then Continue For ' other tests' windows stay
                                      Tim.Stop()
                                      If TypeOf F Is frm_Lock AndAlso Pick IsNot Nothing Then Pick(F) Else F.Close()
                                      Tim.Start()

@@ -64,20 +64,22 @@ Public Class CallLine
         Time_Second = 0
         lblSecond.Text = ""
         Timer1.Enabled = False
-        Status = CallerEventArgs.Status_Line.Offhook
+        Status = CallerEventArgs.Status_Line.Onhook
     End Sub
-    Sub OffHook()
+    ''' <summary>The handset is put down: the talk timer stops.</summary>
+    Sub OnHook()
         Timer1.Enabled = False
         is_Digit = False
-        Status = CallerEventArgs.Status_Line.Offhook
+        Status = CallerEventArgs.Status_Line.Onhook
     End Sub
-    Sub OnHook()
+    ''' <summary>The handset is picked up: the talk timer starts.</summary>
+    Sub OffHook()
         Time_Second = 0
         ' The tick handler is called directly after the reset, so the display reads 1 second at
         ' once instead of waiting a full interval.
         Timer1_Tick(Timer1, Nothing)
         Timer1.Enabled = True
-        Status = CallerEventArgs.Status_Line.Onhook
+        Status = CallerEventArgs.Status_Line.Offhook
     End Sub
 
 
@@ -112,7 +114,7 @@ Public Class CallLine
         Timer1.Enabled = False
         L_Data(Number)
         is_Digit = False
-        Status = CallerEventArgs.Status_Line.Offhook
+        Status = CallerEventArgs.Status_Line.Call_Out
     End Sub
     Sub L_Data(Number As String)
         If Number < 4 Then Exit Sub

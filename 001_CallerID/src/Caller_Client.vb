@@ -117,8 +117,7 @@ Public Class Caller_Client
     End Property
     Private WithEvents BE_Reconnect As System.ComponentModel.BackgroundWorker
     Public Sub ReConnect()
-        ' Start runs on a worker thread so the blocking connect does not hold up the caller. It
-        ' bypasses the Enabled setter, so no EnabledChange is raised.
+        ' Start runs on a worker thread so the blocking connect does not hold up the caller.
         BE_Reconnect = New System.ComponentModel.BackgroundWorker
         AddHandler BE_Reconnect.DoWork, AddressOf Start_Reconnect
         BE_Reconnect.RunWorkerAsync()
@@ -126,6 +125,9 @@ Public Class Caller_Client
     Private Sub Start_Reconnect(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
         If Not Enabled Then
             Start()
+            ' A link that came back is reported and asks the server for the device state again,
+            ' as the first connect does (frm_Main_Load).
+            If Enabled Then RaiseEvent EnabledChange(Me, True) : Send("CI" & vbTab & "CON")
         End If
     End Sub
     ''' <summary>

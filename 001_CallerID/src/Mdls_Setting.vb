@@ -264,7 +264,7 @@ Module Mdls_Object
     Private ErrorDir As String = "Error.log"
     Public LogDir As String = "Log.log"
     ''' <summary>
-    ''' These defaults stay in effect when Setting.inf cannot be read.
+    ''' These defaults stay in effect when the Setting row cannot be read.
     ''' </summary>
     Public IP_Name As String = "127.0.0.1"
     Public IP_PORT As Integer = 2356
@@ -279,16 +279,10 @@ Module Mdls_Object
     End Sub
 
     Function Dir_Server() As Boolean
-        Dim MySR() As String
         Try
-            ' The file must hold the address on the first line and the port on the second,
-            ' separated by CRLF. A file with one line throws, and so does a port that is not
-            ' numeric. Both cases are logged and return False, but IP_Name may already be
-            ' overwritten.
-            MySR = Split(My.Computer.FileSystem.ReadAllText(My.Application.Info.DirectoryPath & "\Setting.inf"), vbNewLine)
-            IP_Name = MySR(0)
-            ' Implicit string-to-Integer conversion. For example, "2356" becomes 2356.
-            IP_PORT = MySR(1)
+            ' The address and port are kept in the Setting row, where Mdl_Setting_Update_Master
+            ' stores them (2356, '127.0.0.1'); without the row the defaults stay.
+            IP_Name = If(RALVELIN_Data.Find_Dual_Data(Nothing, "Select IP_Server, Port_Server From Setting Where Code_Set = 1", IP_PORT), IP_Name)
             Return True
         Catch ex As Exception
             Error_Save(ex, "Dir_Server")

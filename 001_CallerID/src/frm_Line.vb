@@ -57,11 +57,13 @@ Public Class frm_Line
         CallLine7.Visible = False
         CallLine8.Visible = False
         ' Each line takes its control height plus 1 pixel, and 60 is added for the frame and
-        ' checkbox. With 3 rows: 66*3 + 67 + 60 = 325.
-        Me.Height = (CallLine8.Height + 1) * DT.Rows.Count + txt_Revice.Height + 60
-        ' The case value is the row count minus 2. Two rows give case 0 and eight rows give case
-        ' 6. Fewer than 2 or more than 8 rows match no case, so no line is loaded.
+        ' checkbox. With 3 rows: 66*3 + 67 + 60 = 325. There are 8 line panels at most.
+        Me.Height = (CallLine8.Height + 1) * Math.Min(DT.Rows.Count, 8) + txt_Revice.Height + 60
+        ' The case value is the row count minus 2: one row gives case -1, two rows case 0, and
+        ' eight or more rows case 6 (the first eight lines).
         Select Case DT.Rows.Count - 2
+            Case -1
+                CallLine1.Load_Line(DT.Rows(0).Item(1))
             Case 0
                 ' Column 1 of each row, not the key column, is passed to the line control.
                 CallLine1.Load_Line(DT.Rows(0).Item(1))
@@ -96,7 +98,7 @@ Public Class frm_Line
                 CallLine5.Load_Line(DT.Rows(4).Item(1))
                 CallLine6.Load_Line(DT.Rows(5).Item(1))
                 CallLine7.Load_Line(DT.Rows(6).Item(1))
-            Case 6
+            Case Is >= 6
                 CallLine1.Load_Line(DT.Rows(0).Item(1))
                 CallLine2.Load_Line(DT.Rows(1).Item(1))
                 CallLine3.Load_Line(DT.Rows(2).Item(1))
@@ -166,9 +168,9 @@ Public Class frm_Line
             Case CallerEventArgs.Status_Line.Digit
                 CallObject.Digit(CallerEvent.Number)
             Case CallerEventArgs.Status_Line.Offhook
-                CallObject.OnHook()
-            Case CallerEventArgs.Status_Line.Onhook
                 CallObject.OffHook()
+            Case CallerEventArgs.Status_Line.Onhook
+                CallObject.OnHook()
             Case CallerEventArgs.Status_Line.Call_IN
                 CallObject.CallIN(CallerEvent.Number)
                 ' The caller's name is returned only for call events. Every other status returns

@@ -3,7 +3,7 @@ Imports RALVELIN.Public
 Imports RALVELIN.Data
 Imports RALVELIN.Chat
 Imports RALVELIN.Tools
-Imports Z_SH
+Imports CallerID.Z_SH
 
 Imports CallerID.MdlsPoblic
 
@@ -242,10 +242,12 @@ Public Class frm_MSH
         Dim frm_New As Object = Nothing
 
         Select Case Noe_form
-            Case Noe_RENMENO.ST_User
+            Case Noe_RENMENO.User_Setting
                 frm_New = New frm_ST_User(Edit_Code)
             Case Noe_RENMENO.CI_Line
                 frm_New = New frm_T_Lines(Edit_Code)
+            Case Noe_RENMENO.ST_Taghvim
+                frm_New = New frm_ST_Taghvim(Edit_Code)
         End Select
 
         ' Edit_Code 0 opens an empty entry form. The list is refreshed only when the entry form
@@ -261,9 +263,9 @@ Public Class frm_MSH
         ' the Find list refill below is then skipped.
         On Error GoTo Err_RENMENO
         Select Case Noe_form
-            Case Noe_RENMENO.ST_Monasebat
+            Case Noe_RENMENO.ST_Taghvim
                 Call RENMENO_ST_Monasebat()
-            Case Noe_RENMENO.ST_User
+            Case Noe_RENMENO.User_Setting
                 Call RENMENO_S_User()
             Case Noe_RENMENO.CI_Line
                 Call RENMENO_T_Lines()

@@ -130,6 +130,8 @@ Public Class frm_Main
     Private Sub cmdUser_Click(ByVal sender As Object, ByVal e As EventArgs) _
         Handles cmdUser.Click
         Dim xRez As Boolean = True
+        ' A chat window the user closed is gone; the button opens a new one.
+        If xFrm_Chat.IsDisposed Then xFrm_Chat = New frm_Chat
         Select Case xFrm_Chat.Visible
             Case False
                 xFrm_Chat.Show()

@@ -66,11 +66,11 @@ Public Class frm_Prv
         On Error GoTo Line_Error
         Select Case Noe_Report
             Case Zen_Noe_Prv.zn_P_Users : Call RENMENO_Users(Sql_str)
-            Case Zen_Noe_Prv.zn_P_Call : Call RENMENO_Call(Sql_str)
-            Case Zen_Noe_Prv.zn_P_Call_Input : Call RENMENO_Call(Sql_str)
-            Case Zen_Noe_Prv.zn_P_Call_Output : Call RENMENO_Call(Sql_str)
+            Case Zen_Noe_Prv.zn_C_Out : Call RENMENO_Call(Sql_str)
+            Case Zen_Noe_Prv.zn_C_IN : Call RENMENO_Call(Sql_str)
+            Case Zen_Noe_Prv.zn_C_Mis : Call RENMENO_Call(Sql_str)
 
-            Case Zen_Noe_Prv.zn_P_Call_Dtl : Call RENMENO_Call_Dtl(Sql_str)
+            Case Zen_Noe_Prv.Call_Dtl : Call RENMENO_Call_Dtl(Sql_str)
 
         End Select
         ' Keeps the normal path from falling into the handler.
@@ -120,10 +120,10 @@ Line_Error:
                                                       "FROM " & _
                                                       Name_tmp_G_Report, , "عمليات كاربران") Then Exit Sub
                 Rpt_Name = "C_User_OP"
-            Case Zen_Noe_Prv.zn_P_Call, _
-                Zen_Noe_Prv.zn_P_Call_Input, _
-                Zen_Noe_Prv.zn_P_Call_Dtl, _
-                Zen_Noe_Prv.zn_P_Call_Output
+            Case Zen_Noe_Prv.zn_C_Out, _
+                Zen_Noe_Prv.zn_C_IN, _
+                Zen_Noe_Prv.Call_Dtl, _
+                Zen_Noe_Prv.zn_C_Mis
 
                 ' Here Name_tmp_G_Report is text placed directly after Call_Event, not a table
                 ' name, so together with SQL_Report it must form valid SQL.

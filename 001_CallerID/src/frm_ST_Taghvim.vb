@@ -119,10 +119,10 @@ L0:
         End Select
     End Sub
     Private Sub TextBox_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMatn.GotFocus
-        Mdl_GotFocus(SetFoucos, sender)
+        Mdl_GotFocus(sender, SetFoucos)
     End Sub
     Private Sub TextBox_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMatn.LostFocus
-        Mdl_LostFocus(SetFoucos, sender)
+        Mdl_LostFocus(sender, SetFoucos)
     End Sub
 
 End Class

@@ -84,8 +84,8 @@ L0:
             ' Matching on the loaded TableCode lets an edit change the line's own code.
             SS = SS & " Where Code_Line =" & TableCode
         Else
-            ' Values are positional, code then name, the same column order L_data reads.
-            SS = "Insert into Lines values(" & Val(txtCode.Text) & ",'" & txtName.Text.Trim.Replace("'", "''") & "')"
+            ' Code then name; the line starts active (BGN's default).
+            SS = "Insert into Lines (Code_Line, Name_Line) values(" & Val(txtCode.Text) & ",'" & txtName.Text.Trim.Replace("'", "''") & "')"
         End If
         Return RALVELIN_Data.Sql_Command(Me, SS, True, "", Nothing)
     End Function

@@ -472,7 +472,7 @@ Module Mdls_Amval
             Return False
         End If
 
-        If Val(RALVELIN_Data.Find_Data(Meform, "Select BGN From AT_Faktor Where Code_F = " & Code_F)) <> 1 Then
+        If Val(RALVELIN_Data.Find_Data(Meform, "Select isnull(Code_S,0) From AT_Faktor Where Code_F = " & Code_F)) <> 0 Then
             RALVELIN_Error.MDL_MsgBox("برای این فاکتور سند حسابداری صادر شده است", RALVELIN.Error.RALVELIN_Error.Noe_Msgbox.Exclamation, Meform.Text, RALVELIN.Error.RALVELIN_Error.Noe_Button.OKOnly)
             Return False
         End If
@@ -488,7 +488,7 @@ Module Mdls_Amval
             Return False
         End If
 
-        If Val(RALVELIN_Data.Find_Data(Meform, "Select BGN From A_Tahvil Where Code_Tahvil = " & Code_Tahvil)) <> 1 Then
+        If Val(RALVELIN_Data.Find_Data(Meform, "Select isnull(Code_S,0) From A_Tahvil Where Code_Tahvil = " & Code_Tahvil)) <> 0 Then
             RALVELIN_Error.MDL_MsgBox("برای این حواله سند حسابداری صادر شده است", RALVELIN.Error.RALVELIN_Error.Noe_Msgbox.Exclamation, Meform.Text, RALVELIN.Error.RALVELIN_Error.Noe_Button.OKOnly)
             Return False
         End If
@@ -501,7 +501,7 @@ Module Mdls_Amval
 
         If Mdl_Level_Enable(Meform, "Select Level_U From A_Enteghal Where Code_Enteghal = " & Code_Enteghal) = False Then Return False
 
-        If Val(RALVELIN_Data.Find_Data(Meform, "Select BGN From A_Enteghal Where Code_Enteghal = " & Code_Enteghal)) <> 1 Then
+        If Val(RALVELIN_Data.Find_Data(Meform, "Select isnull(Code_S,0) From A_Enteghal Where Code_Enteghal = " & Code_Enteghal)) <> 0 Then
             RALVELIN_Error.MDL_MsgBox("برای این حواله سند حسابداری صادر شده است", RALVELIN.Error.RALVELIN_Error.Noe_Msgbox.Exclamation, Meform.Text, RALVELIN.Error.RALVELIN_Error.Noe_Button.OKOnly)
             Return False
         End If
@@ -565,7 +565,7 @@ L0:
         Dim xCompany As Long = RALVELIN_Public.Null_Load(RALVELIN_Data.Find_Data(frm_ST_Load, "Select xCompany From Setting"))
 
         If xCompany > 0 Then Code_Comp = xCompany
-        RALVELIN_Data.Sql_Command(frm_ST_Load, frm_ST_Load.txt_H_Name_Hesab.Text.Replace("_1_", "_" & Code_Comp & "_").Replace("varchar(4) = '1393'", "varchar(4) = '13" & Code_Dore & "'"), True, "", Nothing)
+        RALVELIN_Data.Sql_Command(frm_ST_Load, frm_ST_Load.txt_H_Name_Hesab.Text.Replace("_1_93", "_" & Code_Comp & "_" & Code_Dore), True, "", Nothing)
 
 
         If Code_Dore > 0 Then
@@ -575,7 +575,7 @@ L0:
         Return Code_Comp
     End Function
     Public Sub Gardesh_Amval(ByVal meform As Form, ByVal Code_Amval As Long)
-        MDL_Form_Load(meform, New frm_Prv("V_Gardesh", frm_Prv.Noe_Prv.Gardesh, "گردش امول " & Code_Amval, " AND Code_Amval =" & Code_Amval), False, True)
+        MDL_Form_Load(meform, New frm_Prv("V_Ghardesh", frm_Prv.Noe_Prv.Gardesh, "گردش امول " & Code_Amval, " AND Code_Amval =" & Code_Amval), False, True)
     End Sub
     Public Sub List_Pelak_Amval(ByVal Meform As Form, ByVal Code_Amval As Long)
         MDL_Form_Load(Meform, New frm_Prv("V_Pelak_All", frm_Prv.Noe_Prv.Pelak, "پلاک امول " & Code_Amval, " AND Code_Amval =" & Code_Amval), False, True)

@@ -18,7 +18,7 @@ Module Mdls_Update
     ''' تاریخی که آخرین تغییرات در نرم افزار یا ساختار اطلاعاتی داده شده باشد
     ''' </summary>
     ''' <remarks></remarks>
-    Public Update_Date As String
+    Public Update_Date As String = "1399/05/10"
     ''' <summary>
     ''' Brings the database up to the newest schema step, then reconciles the program version stored
     ''' in Setting with the running one. If the user declines the version warning, the process ends

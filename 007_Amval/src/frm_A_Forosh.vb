@@ -54,10 +54,10 @@ Public Class frm_A_Forosh
             Z_S_Hesab.ID = .Rows(0)("Code_T_Forosh")
             Price_Vahed.z_Price = .Rows(0)("Price_Forosh").ToString
 
-            If .Rows(0)("Level_U") < z_User.Level_User Then
+            If .Rows(0)("Level_U") < RALVELIN_User.z_User.Level_User Then
                 cmbUser.SelectedIndex = 0
             Else
-                cmbUser.SelectedIndex = .Rows(0)("Level_U") - z_User.Level_User
+                cmbUser.SelectedIndex = .Rows(0)("Level_U") - RALVELIN_User.z_User.Level_User
             End If
 
             User_Info1.Z_Load(.Rows(0)("Code_User"))
@@ -89,8 +89,8 @@ ErrLoop:
             Sql1 = Sql1 & ", " & Price_Vahed.z_Price
             Sql1 = Sql1 & ", " & Z_S_Hesab.ID & " "
             Sql1 = Sql1 & ",'" & Replace(txtSharh.Text, "'", "''") & "' "
-            Sql1 = Sql1 & ", " & (z_User.Level_User + cmbUser.SelectedIndex) & " "
-            Sql1 = Sql1 & ", " & z_User.Code_User & " "
+            Sql1 = Sql1 & ", " & (RALVELIN_User.z_User.Level_User + cmbUser.SelectedIndex) & " "
+            Sql1 = Sql1 & ", " & RALVELIN_User.z_User.Code_User & " "
             Sql1 = Sql1 & ",Getdate(),1)"
         Else
             Sql1 = "Update A_Forosh Set "
@@ -101,8 +101,8 @@ ErrLoop:
             Sql1 = Sql1 & ", Price_Forosh=" & Price_Vahed.z_Price
             Sql1 = Sql1 & ", Code_T_Forosh= " & Z_S_Hesab.ID & " "
             Sql1 = Sql1 & ", Matn_Forosh='" & Replace(txtSharh.Text, "'", "''") & "' "
-            Sql1 = Sql1 & ", Level_U= " & (z_User.Level_User + cmbUser.SelectedIndex) & " "
-            Sql1 = Sql1 & ", Code_User= " & z_User.Code_User & " "
+            Sql1 = Sql1 & ", Level_U= " & (RALVELIN_User.z_User.Level_User + cmbUser.SelectedIndex) & " "
+            Sql1 = Sql1 & ", Code_User= " & RALVELIN_User.z_User.Code_User & " "
             Sql1 = Sql1 & " Where Code_Forosh = " & TableCode
         End If
 

@@ -44,7 +44,7 @@ Public Class frm_A_Tahvil_Dtl
     Private Sub Z_S_Kala_Z_Change(ByVal sender As Object) Handles Z_KH_DTL.Z_Change
         Get_Pelak(Me, TableCode, TableName, Code_Shobe, Z_KH_DTL.Val_ID(), txtPelak.Text, txtPelak_Old.Text)
         ' Price is taken from the asset's purchase line, not from the handover row.
-        Z_Price1.z_Price = RALVELIN_Data.Find_Dual_Data(Me, "Select Price From AT_Faktor_DTL Where Code_Amval = " & Z_KH_DTL.ID)
+        Z_Price1.z_Price = RALVELIN_Data.Find_Dual_Data(Me, "Select Price From AT_Faktor_DTL Where Code_Amval = " & Z_KH_DTL.Val_ID)
     End Sub
 #End Region
 

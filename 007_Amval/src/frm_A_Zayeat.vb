@@ -27,7 +27,7 @@ Public Class frm_A_Zayeat
         If TableCode > 0 Then
             ' In edit mode the asset already on this record stays selectable even if it no longer
             ' appears in V_Jamdar.
-            Z_KH_DTL.SQL = "AND Code_Amval in (Select Code_Amval From V_Jamdar) OR Code_Amval in (Select Code_Amval From A_Zayeat Where Code_Zayeat =" & TableCode & ") "
+            Z_KH_DTL.SQL = "AND (Code_Amval in (Select Code_Amval From V_Jamdar) OR Code_Amval in (Select Code_Amval From A_Zayeat Where Code_Zayeat =" & TableCode & ")) "
             L_Data()
         Else
             Z_KH_DTL.SQL = "AND Code_Amval in (Select Code_Amval From V_Jamdar) "

@@ -112,7 +112,7 @@ Public Class frm_G_Tahvil
         If sender.name = CmdReport.Name Then
             MDL_Form_Load(Me, New frm_Prv(TMP_Name, frm_Prv.Noe_Prv.Tahvil, Me.Text, Nothing), False, True)
         Else
-            MDL_Form_Load(Me, New frm_Sanad(TMP_Name, Z_Sanad.Noe_C_Sanad.SND_Tahvil, Me.Text, "", "سند تحویل اموال مورخه " & MeDate), True, True)
+            MDL_Form_Load(Me, New frm_Sanad(TMP_Name, Z_SH.Noe_RENMENO.A_Tahvil, Me.Text, "", "سند تحویل اموال مورخه " & MeDate), True, True)
         End If
 
         ' The result of this call on the temporary view is not checked.

@@ -30,7 +30,7 @@ Public Class frm_K_Faktor_Dtl_G
     End Sub
 
     Private Sub Price_Vahed_Z_Change(ByVal Sender As Object, ByVal e As System.EventArgs) Handles Price_Vahed.Z_Change, Price_Takhfif.Z_Change
-        If Sender.name = Price_Vahed.Name Then lblHorof.Text = Price_Vahed.get_z_Horof
+        If Sender.name = Price_Vahed.Name Then lblHorof.Text = Price_Vahed.z_Horof()
 
         ' The total is one unit less its discount, e.g. 1000 - 100 = 900.
         Price_Jame.z_Price = Price_Vahed.z_Price - Price_Takhfif.z_Price

@@ -187,7 +187,7 @@ Public Class frm_MSH
         ' Only positive codes are edited or deleted, matching the "> 0" condition of every list
         ' query.
         If MSH.CurrentValue(0) > 0 Then
-            If Mdl_User_Delete() = False Then Exit Sub
+            If RALVELIN_User.Mdl_User_Delete() = False Then Exit Sub
             Select Case Noe_form
                 Case Z_SH.Noe_RENMENO.A_Faktor
                     ' A_Faktor, A_Tahvil and A_Enteghal records pass a type-specific check first.
@@ -238,18 +238,18 @@ Public Class frm_MSH
         End If
     End Sub
     Public Sub CmdNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdNew.Click
-        If Mdl_User_New() = False Then Exit Sub
+        If RALVELIN_User.Mdl_User_New() = False Then Exit Sub
         ' Two permission checks: the general right to add, then the right to the form named by
         ' Noe_form.
-        If Mdl_User_FormS(Noe_form.ToString, True) = False Then Exit Sub
+        If RALVELIN_User.Mdl_User_FormS(Noe_form.ToString, True) = False Then Exit Sub
 
         SMN()
     End Sub
     Public Sub CmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEdit.Click
         If MSH.RowCount < 1 Then Exit Sub
         If MSH.CurrentValue(0) > 0 Then
-            If Mdl_User_Edit() = False Then Exit Sub
-            If Mdl_User_FormS(Noe_form.ToString, True) = False Then Exit Sub
+            If RALVELIN_User.Mdl_User_Edit() = False Then Exit Sub
+            If RALVELIN_User.Mdl_User_FormS(Noe_form.ToString, True) = False Then Exit Sub
             SMN(Val(MSH.CurrentDataRow(0).ToString))
         End If
     End Sub
@@ -678,7 +678,7 @@ eRR:
         cmdPrint.Visible = True
         ' The archive button is reused for item handover only when the user has the A_Tahvil form
         ' right.
-        If Mdl_User_FormS(Z_SH.Noe_RENMENO.A_Tahvil.ToString, False) = True Then
+        If RALVELIN_User.Mdl_User_FormS(Z_SH.Noe_RENMENO.A_Tahvil.ToString, False) = True Then
             CmdBGN.Visible = True
             CmdBGN.Text = "تحویل اقلام"
         End If
@@ -812,10 +812,7 @@ eRR:
                 MDL_Print_Forosh(Me, Active_ID, "A_Forosh")
             Case Z_SH.Noe_RENMENO.A_Zayeat
                 MDL_Print_Zayeat(Me, Active_ID, "A_Zayeat")
-            ' These types print nothing.
-            Case Z_SH.Noe_RENMENO.U_VR_TInvoice
-            Case Z_SH.Noe_RENMENO.U_VR_PInvoice
-            Case Z_SH.Noe_RENMENO.U_VR_Bank
+            ' A_Tamir prints nothing.
             Case Z_SH.Noe_RENMENO.A_Tamir
 
         End Select
@@ -854,7 +851,7 @@ eRR:
                     Case Z_SH.Noe_RENMENO.A_Zayeat
                         Sharh_Sanad = RALVELIN_Data.Find_Data(Me, "Select 'اسقاط اموال طي سند شماره' + ' ' + LTRIM(Code_Zayeat) + ' قبض ' + ltrim(SN_Zayeat) + ' مورخه ' + Date_Zayeat +' ' + Matn_Zayeat from A_Zayeat Where Code_Zayeat = " & Active_ID)
                 End Select
-                MDL_Form_Load(Me, New frm_Sanad(Active_ID, Noe_form, Me.Text, , Sharh_Sanad), True, True)
+                MDL_Form_Load(Me, New frm_Sanad(Active_ID, Noe_form, Me.Text, "", Sharh_Sanad), True, True)
                 ' Reloads whatever frm_Sanad returns, so a voucher created there shows up at once.
                 RENMENO()
 

@@ -12,9 +12,8 @@ Public Class frm_S_Estehlak
 
     Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         RALVELIN_Data.FillComboBox(Me, cmbDore, "Select Code_Dore from AT_Dore", False, -1)
-        ' Setting index 1 raises SelectedIndexChanged, which loads the grid on open; the list must
-        ' hold at least two years or this throws.
-        cmbDore.SelectedIndex = 1
+        ' Selecting the last period raises SelectedIndexChanged, which loads the grid on open.
+        cmbDore.SelectedIndex = cmbDore.Items.Count - 1
     End Sub
 
     Private Function Get_Date_Estehlak() As String
@@ -59,8 +58,9 @@ Public Class frm_S_Estehlak
         If RALVELIN_Error.MDL_MsgBox("استهلاک محاسبه و ذخیره شود؟", RALVELIN.Error.RALVELIN_Error.Noe_Msgbox.Question, Me.Text, RALVELIN.Error.RALVELIN_Error.Noe_Button.Normal) <> MsgBoxResult.Yes Then Exit Sub
 
         Dim Sql_Estehlak = " insert into A_Estehlak (Date_Estehlak ,Code_Dore ,Code_Amval ,Price_Estehlak ,Code_User ,Date_Update ,BGN ,Code_S) "
-        ' The amount uses the same date and percent as the grid.
-        Sql_Estehlak = Sql_Estehlak & " Select '" & MeDate & "'," & Val(cmbDore.Text) & ",Code_Amval,dbo.Get_Estehlak(Code_Amval,'" & Get_Date_Estehlak() & "'," & xPercent & ",0)," & RALVELIN_User.z_User.Code_User & ",getdate(),1,null" & _
+        ' The amount uses the same date and percent as the grid; the entry carries that date, from
+        ' which the next period's depreciation is counted.
+        Sql_Estehlak = Sql_Estehlak & " Select '" & Get_Date_Estehlak() & "'," & Val(cmbDore.Text) & ",Code_Amval,dbo.Get_Estehlak(Code_Amval,'" & Get_Date_Estehlak() & "'," & xPercent & ",0)," & RALVELIN_User.z_User.Code_User & ",getdate(),1,null" & _
                     " From AT_Amval " & _
                     " Where Price_First > 0 " & _
                     " AND Code_Amval in (" & xCheck & ")"

@@ -19,6 +19,7 @@ Public Class frm_Sanad
         Me.SQL_Report = SQL_Report
         MSH.xCon = RALVELIN_Data.Con
         Z_Date1.Text = MeDate
+        txtSharh.Text = Sharh
     End Sub
 
     Private Sub frm_Sanad_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
@@ -96,15 +97,16 @@ ErrorHandler:
         ' a voucher.
         If sender.name = cmdSelect.Name Then
             If RALVELIN_Error.MDL_MsgBox("سند حسابداری صادر شود؟", 4, "", 0) <> MsgBoxResult.Yes Then Exit Sub
-            ' This number is read before PR_Sanad runs and is the one shown in the success
-            ' message.
-            Code_Sanad = RALVELIN_Data.Find_Data(Me, "Select dbo.Max_Sanad()")
-            ' The last argument joins the fiscal period and year: if Dore_Select returns 5 for
-            ' year 1402, it passes 'EHS_Maly_5_1402'. Quotes in the date and description are
+            ' The number in the box (proposed from Max_Sanad, maybe edited) is the one the voucher
+            ' is issued under, shown in the success message and stored on the record.
+            Code_Sanad = txtCode.Z_Val()
+            ' The last argument is the accounting database of the company and period, the one
+            ' Dore_Select points Max_Sanad and H_Name_Hesab at: company 5 and period 1402 give
+            ' 'RENBEBEX_Maly_5_1402'. Quotes in the date and description are
             ' doubled so they stay inside the SQL string literals.
             If RALVELIN_Data.Sql_Command(Me, "dbo.PR_Sanad '" & tmp_View & "'," & _
                                      txtCode.Z_Val() & ",'" & Z_Date1.Text.Replace("'", "''") & "','" & txtSharh.Text.Replace("'", "''") & "'," _
-                                     & RALVELIN_User.z_User.Code_User & ",'EHS_Maly_" _
+                                     & RALVELIN_User.z_User.Code_User & ",'RENBEBEX_Maly_" _
                                      & Dore_Select(Val(cmbDore.Text)) _
                                      & "_" & Val(cmbDore.Text) & "'", True, "", Nothing) = False Then
                 Exit Sub
@@ -143,8 +145,9 @@ ErrorHandler:
         ' aliases; eight columns need eight widths.
         MSH.Initialize(CMD, True, "4", "5", "", -1, Nothing, "")
         MSH.Resize_Grid("100,50,150,200,100,100,50,50", "")
-        If MSH.RowCount > 0 Then
-            ' The cell is looked up by its Persian alias, which must match the SELECT above.
+        If MSH.RowCount > 0 AndAlso txtSharh.Text = "" Then
+            ' Without a description from the caller the first line's is used; the cell is looked up
+            ' by its Persian alias, which must match the SELECT above.
             txtSharh.Text = MSH.Rows(0).Cells("شرح").Value
         End If
     End Sub

@@ -178,6 +178,7 @@ L0:
     Private Function S_Data(ByVal xNum As Integer) As Boolean
         RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "AT_Amval", "Code_Amval", TableCode)
         RALVELIN_Data.Begin_Transaction("BT")
+        On Error GoTo L0
         For n As Integer = 0 To xNum - 1
             Dim tSQL As String = ""
             ' Edit mode always runs once, because L_data hides Button1 and only Button1 asks for a
@@ -225,8 +226,8 @@ L0:
                 tSQL = tSQL & "," & Z_Kala.ID
                 tSQL = tSQL & ",'" & SqlText(txtName.Text.Trim) & "'"
                 tSQL = tSQL & "," & Z_Hesab.ID
-                ' In insert mode the plate must be numeric, since CDbl throws on other text. Each
-                ' copy gets plate + n, e.g. plate 500 gives 500, 501 and 502.
+                ' In insert mode the plate must be numeric: CDbl throws on other text and the save
+                ' rolls back. Each copy gets plate + n, e.g. plate 500 gives 500, 501 and 502.
                 tSQL = tSQL & ",'" & CDbl(txtPelak.Text.Trim) + n & "'"
                 tSQL = tSQL & ",'" & SqlText(Z_Date2.Text) & "'"
                 tSQL = tSQL & ",'" & SqlText(txtMatn.Text.Trim) & "'"
@@ -263,10 +264,10 @@ L0:
             tSQL = tSQL & " INSERT INTO AT_Amval_Dtl (Code_Amval,Sharh_AJ,Num_AJ,Code_AT_Vahed,Date_AJ,Mant_AJ) Select " & txtCode.Z_Val + n & ",Sharh_AJ,Num_AJ,Code_AT_Vahed,Date_AJ,Mant_AJ From " & Name_TMP_Data
 
             If RALVELIN_Data.Sql_Command(Me, tSQL, True, "", Nothing) = False Then GoTo L0
-            RALVELIN_Data.Sql_Command(Me, "Del_Filde '" & Name_TMP_Data & "'", True, "", Nothing)
         Next n
 
         RALVELIN_Data.Commit_Transaction("BT")
+        RALVELIN_Data.Sql_Command(Me, "Del_Filde '" & Name_TMP_Data & "'", True, "", Nothing)
         Return True
 L0:
         RALVELIN_Data.RollBack_Transaction(Me, "BT")

@@ -30,7 +30,7 @@ Partial Class Notification
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.lbl_Desc = New System.Windows.Forms.Label()
-        Me.Z_Star1 = New RALVELIN.Public.Z_Star()
+        Me.Z_Star1 = New RALVELIN.Tools.Z_Star()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.lbl_Soft = New System.Windows.Forms.Label()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
@@ -260,7 +260,7 @@ Partial Class Notification
 
     End Sub
     Private WithEvents lifeTimer As System.Windows.Forms.Timer
-    Friend WithEvents Z_Star1 As RALVELIN.Public.Z_Star
+    Friend WithEvents Z_Star1 As RALVELIN.Tools.Z_Star
     Friend WithEvents lbl_Tavalod As System.Windows.Forms.Label
     Friend WithEvents lbl_Name As System.Windows.Forms.Label
     Friend WithEvents lbl_Tel As System.Windows.Forms.Label

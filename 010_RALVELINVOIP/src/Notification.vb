@@ -42,7 +42,11 @@ Public Class Notification
     ''' Notification reference.
     ''' </summary>
     Public Overloads Sub Show()
-        LastHandle = GetForegroundWindow()
+        Try
+            ' user32 is only on Windows; elsewhere the focus is simply not handed back.
+            LastHandle = GetForegroundWindow()
+        Catch ex As Exception
+        End Try
         MyBase.Show()
     End Sub
     Private Sub frmNotification_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -63,7 +67,10 @@ Public Class Notification
     Private Sub frmNotification_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' Before Shown, focus goes back to the previously active window so a new pop-up does not
         ' take input.
-        If IsLoad = False Then SetForegroundWindow(LastHandle)
+        Try
+            If IsLoad = False Then SetForegroundWindow(LastHandle)
+        Catch ex As Exception
+        End Try
     End Sub
     Private Sub frmNotification_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         IsLoad = True

@@ -13,6 +13,19 @@ Public Class Z_Contact
     Public Property Color_Soft As Color
     Public Property Price_Mande As Double
     Public Property Picture As Image
+    Public Property Noe_CRM As Integer
+
+    ''' <summary>
+    ''' The contact's picture under the name the CRM sets it by; the same value as Picture.
+    ''' </summary>
+    Public Property Pic_My As Image
+        Get
+            Return Picture
+        End Get
+        Set(ByVal value As Image)
+            Picture = value
+        End Set
+    End Property
 
     Public Sub New(ByVal TelNumber As String)
         Me.TelNumber = TelNumber
@@ -28,6 +41,7 @@ Public Class Z_Contact
         Color_Soft = Color.White
         Price_Mande = 0
         Picture = Nothing
+        Noe_CRM = 0
     End Sub
 
     Public ReadOnly Property Name_Onvan As String

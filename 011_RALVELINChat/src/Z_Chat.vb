@@ -102,7 +102,7 @@ Public Class Z_Chat
 
     Private Sub TSB_CSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TS_Setting.Click
         Dim F_Login As New frmLogin(True)
-        If F_Login.ShowDialog(Me) = System.Windows.Forms.DialogResult.Yes Then
+        If F_Login.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
             TSB_Login_Click(TS_Login, e)
         End If
     End Sub

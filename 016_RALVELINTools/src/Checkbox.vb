@@ -2,7 +2,7 @@
 Public Class Checkbox
     Inherits System.Windows.Forms.CheckBox
 
-    Public Property IS_NextFocus As Boolean = True
+    Public Property IS_NextFocus As Boolean
 
     Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
         MyBase.OnKeyPress(e)

@@ -8,7 +8,7 @@ Public Class ComboBox
 
     Public Event Z_Keylost(ByVal sender As Object, ByVal e As KeyPressEventArgs)
 
-    Public Property IS_NextFocus As Boolean = True
+    Public Property IS_NextFocus As Boolean
 
     ''' <summary>
     ''' The chosen index, -1 for none. Setting a number out of the list's range, Nothing or DBNull

@@ -29,7 +29,7 @@ Public Class Textbox
 
     Public Event Z_KeyLost(ByVal sender As Object, ByVal e As KeyPressEventArgs)
 
-    Public Property IS_NextFocus As Boolean = True
+    Public Property IS_NextFocus As Boolean
     Public Property IS_Validate As Boolean
     ''' <summary>Clear leaves the text of a box with IS_No_Clear (settings and texts the program keeps).</summary>
     Public Property IS_No_Clear As Boolean

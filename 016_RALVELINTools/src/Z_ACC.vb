@@ -41,7 +41,7 @@ Public Class Z_ACC
 
     Private Sub Find_Name()
         Parts.txt_Name.Text = ""
-        If Parts.txt_Code.Text.Trim = "" OrElse Name_Function = Nothing OrElse Not Me.Created Then Return
+        If Parts.txt_Code.Text.Trim = "" OrElse Name_Function = Nothing Then Return
         Dim Params As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
         Params.Add("@Code", SqlDbType.VarChar, Parts.txt_Code.Text.Trim)
         Dim Dt As DataTable = Open_Table(Me, "Select " & Name_Function & "(@Code)", Params)

@@ -89,7 +89,7 @@ Public Class Z_Groh
         Parts.txt_Name.Text = ""
         xLoad_Pending = False
         If xID = "" OrElse Val(xID) = 0 Then Return
-        If zName_Table = Nothing OrElse Not Me.Created Then xLoad_Pending = True : Return
+        If zName_Table = Nothing Then xLoad_Pending = True : Return
         Dim Params As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
         Params.Add("@Code", SqlDbType.Int, CInt(Val(xID)))
         Dim SQL As String

@@ -115,14 +115,14 @@ Public Class Z_SH
     End Function
 
     ''' <summary>
-    ''' Reads the name; False while it waits. Until the control is made and the table named (the
-    ''' designer sets the code before the table), the lookup and Z_Change wait for Load.
+    ''' Reads the name; False while it waits. Until the table and its columns are named (the
+    ''' designer sets the code before them), the lookup and Z_Change wait for Load.
     ''' </summary>
     Private Function Find_Name() As Boolean
         Parts.txt_Name.Text = ""
         xLoad_Pending = False
         If xID = "" OrElse (NoeCode = Noe_Code.IS_Number AndAlso Val_ID = 0) Then Return True
-        If Name_Table = Nothing OrElse Not Me.Created Then xLoad_Pending = True : Return False
+        If Name_Table = Nothing OrElse Name_Code = Nothing OrElse Name_Name = Nothing Then xLoad_Pending = True : Return False
         Dim Params As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
         Dim Str As String = "Select " & Name_Name & " From " & Name_Table & " Where " & Name_Code & " = " & Code_Param(Params) & " " & SQL & " " & SQL_Shobe
         Dim Dt As DataTable = Open_Table(Me, Str, Params)

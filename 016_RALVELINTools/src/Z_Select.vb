@@ -123,13 +123,13 @@ Public Class Z_Select
 
     ''' <summary>
     ''' Finds the row of the code. The designer sets the code before the table and columns, so until
-    ''' the control is made the search waits for Load.
+    ''' they are named the search waits for Load.
     ''' </summary>
     Private Sub Find_Row()
         Parts.txt_Name.Text = ""
         xLoad_Pending = False
         If xID Is Nothing Then Return
-        If Name_Table = Nothing OrElse SQL_Select = Nothing OrElse Not Me.Created Then xLoad_Pending = True : Return
+        If Name_Table = Nothing OrElse SQL_Select = Nothing Then xLoad_Pending = True : Return
         Dim Params As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
         Params.Add("@Code", SqlDbType.NVarChar, CStr(xID))
         Dim Dt As DataTable = Open_Table(Me, "Select " & SQL_Select & From_Where() & " AND " & Code_Column() & " = @Code", Params)

@@ -103,7 +103,7 @@ Public Class Z_Sub_Select
     End Function
 
     Private Sub Load_Rows()
-        If xTable.Table_Name = Nothing OrElse Not Me.Created Then Return
+        If xTable.Table_Name = Nothing Then Return
         Dim Params As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
         Dim Dt As DataTable = Open_Table(Me, xTable.Rows_SQL(Params, ""), Params)
         If Dt Is Nothing Then Return

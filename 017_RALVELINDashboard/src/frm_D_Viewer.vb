@@ -56,7 +56,7 @@ Public Class frm_D_Viewer : Inherits RALVELIN.Tools.Form
         Dim dashboard1 As New DevExpress.DashboardCommon.Dashboard()
 
         ' Create a SQL data source with the connection parameters.
-        Dim dataSource1 As New DashboardSqlDataSource("SQL Data Source", sqlParams)
+        Dim dataSource1 As New DashboardSqlDataSource("Connected SQL Data source", sqlParams)
 
         dashboard1.DataSources.Add(dataSource1)
         Z_Dashboard.Dashboard = dashboard1
@@ -67,9 +67,10 @@ Public Class frm_D_Viewer : Inherits RALVELIN.Tools.Form
     Private Sub Z_Dashboard_ConfigureDataConnection(sender As Object, e As DashboardConfigureDataConnectionEventArgs) Handles Z_Dashboard.ConfigureDataConnection
         'Copy SQLSRV Parameters.
         Dim sqlParams As MsSqlConnectionParameters = CType(e.ConnectionParameters, MsSqlConnectionParameters)
-        ' This name must match the one given to the data source in Connection_Set_SQL, so layouts
-        ' loaded from file get the current server, database and login.
-        If e.DataSourceName = "SQL Data Source" Then
+        ' This name must match the one given to the data source in Connection_Set_SQL and in
+        ' frm_D_Designer, which saves the layouts without login, so layouts loaded from file get the
+        ' current server, database and login.
+        If e.DataSourceName = "Connected SQL Data source" Then
             ' Set connection parameters.
             sqlParams.ServerName = myConn.db_Server
             sqlParams.DatabaseName = myConn.db_Database
@@ -101,9 +102,10 @@ Public Class frm_D_Viewer : Inherits RALVELIN.Tools.Form
                     ' listed.
                     If My.Computer.FileSystem.GetFileInfo(foundFile).Extension.ToUpper = ".XML" Then
                         FileName = My.Computer.FileSystem.GetFileInfo(foundFile).Name
-                        ReportSelector.Items.Add(FileName.Replace(".xml", ""))
+                        ReportSelector.Items.Add(IO.Path.GetFileNameWithoutExtension(FileName))
                         ' Combo item n and Map_Dir_RPT(n) must stay in step, because the selected
-                        ' index is used to look up the file path. The array has slots 0 to 20.
+                        ' index is used to look up the file path. The array grows with the list.
+                        ReDim Preserve Map_Dir_RPT(n_File)
                         Map_Dir_RPT(n_File) = foundFile
                         n_File = n_File + 1
                     End If
@@ -131,7 +133,8 @@ Public Class frm_D_Viewer : Inherits RALVELIN.Tools.Form
     End Sub
 
     Sub cmdEdit_Click(sender As System.Object, e As System.EventArgs) Handles cmdEdit.Click
-        Dim DashDesigner As New frm_D_Designer(Map_Dir_RPT(ReportSelector.SelectedIndex), myConn)
+        ' With no dashboard listed yet the designer opens empty, for a new one.
+        Dim DashDesigner As New frm_D_Designer(If(ReportSelector.SelectedIndex < 0, Nothing, Map_Dir_RPT(ReportSelector.SelectedIndex)), myConn)
         ' The list is reloaded only when the designer returns Yes.
         If DashDesigner.ShowDialog = DialogResult.Yes Then
             ' L_Data appends items and refills Map_Dir_RPT from index 0, so the list is cleared

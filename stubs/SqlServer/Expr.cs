@@ -33,6 +33,8 @@ public sealed class Ctx
     public Func<string, bool> FuncReturnsString = _ => false;
     /// <summary>Inline table-valued function: parameter names and the SELECT it returns, or null.</summary>
     public Func<string, (string[] Params, List<Tok> Body)?> Tvf = _ => null;
+    /// <summary>A table or view (through the views to their base table): the base table's MariaDB name and its one primary key column, or null.</summary>
+    public Func<string, (string Table, string Key)?> BaseKey = _ => null;
     public string BackupDir = "/var/tmp/sqlserver-standin/Data";
 }
 

@@ -26,6 +26,8 @@ public static class Parser
     {
         int p = 0;
         var list = new List<Stmt>();
+        // A batch that starts with a bare procedure name runs it, as EXEC does.
+        if (t.Count > 0 && t[0].Kind == TK.Word && !Starts.Contains(t[0].Text)) t.Insert(0, new Tok(TK.Word, "EXEC"));
         while (true)
         {
             while (p < t.Count && t[p].Kind == TK.Semi) p++;

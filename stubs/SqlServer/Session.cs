@@ -1,5 +1,5 @@
 // Stand-in for SQL Server used to run the product here: one client connection. Answers PRELOGIN
-// and LOGIN7, runs SQL batches and RPC calls (sp_executesql, procedures by name) on MariaDB after
+// and LOGIN7, runs SQL batches, RPC calls (sp_executesql, procedures by name) and SqlBulkCopy loads on MariaDB after
 // translating them, and sends the results back as TDS tokens.
 using System.Net.Sockets;
 using System.Text;
@@ -27,6 +27,8 @@ public sealed class Session : IDisposable
     int lastErrNum;
     string lastErrMsg;
     bool inRpc;
+    bool fmtOnly;                 // SET FMTONLY ON: result sets carry their columns only
+    string bulkTable;             // INSERT BULK t: the table the next BULK LOAD message fills
     List<MySqlParameter> curParams = new();
     readonly Ctx ctx;
     readonly Dictionary<string, bool> funcStringCache = new(StringComparer.OrdinalIgnoreCase);
@@ -59,7 +61,27 @@ public sealed class Session : IDisposable
         ErrorMessage = () => lastErrMsg == null ? "NULL" : Expr.Lit(lastErrMsg),
         FuncReturnsString = FuncReturnsString,
         Tvf = Tvf,
+        BaseKey = BaseKey,
     };
+
+    (string Table, string Key)? BaseKey(string name)
+    {
+        // a view (CREATE VIEW v AS SELECT .. FROM t) stands for the table it reads
+        for (int depth = 0; depth < 8; depth++)
+        {
+            using var v = new MySqlCommand("SELECT VIEW_DEFINITION FROM information_schema.VIEWS WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @n", My);
+            v.Parameters.AddWithValue("@n", name);
+            if (v.ExecuteScalar() is not string def) break;
+            var m = System.Text.RegularExpressions.Regex.Match(def, @" from `[^`]*`\.`([^`]*)`");
+            if (!m.Success) return null;
+            name = m.Groups[1].Value;
+        }
+        using var k = new MySqlCommand("SELECT COLUMN_NAME FROM information_schema.KEY_COLUMN_USAGE WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @n AND CONSTRAINT_NAME = 'PRIMARY'", My);
+        k.Parameters.AddWithValue("@n", name);
+        var keys = new List<string>();
+        using (var rd = k.ExecuteReader()) while (rd.Read()) keys.Add(rd.GetString(0));
+        return keys.Count == 1 ? (Expr.Q(name), keys[0]) : null;
+    }
 
     readonly Dictionary<string, (string[], List<Tok>)?> tvfCache = new(StringComparer.OrdinalIgnoreCase);
 
@@ -164,11 +186,7 @@ public sealed class Session : IDisposable
                         Flush();
                         break;
                     case 0x0E: TransactionManager(data); break;
-                    case 0x07:
-                        w.Error(4860, "Bulk load (SqlBulkCopy) is not supported by this stand-in.");
-                        w.Done(0xFD, TdsWriter.DoneError, 0, 0);
-                        Flush();
-                        break;
+                    case 0x07: BulkLoad(data); break;
                     default:
                         w.Error(50000, "TDS packet type " + type + " is not supported by this stand-in.");
                         w.Done(0xFD, TdsWriter.DoneError, 0, 0);
@@ -263,6 +281,79 @@ public sealed class Session : IDisposable
             if (!string.Equals(My.Database, loginDb, StringComparison.OrdinalIgnoreCase)) My.ChangeDatabase(loginDb);
         }
         catch { }
+    }
+
+    /// <summary>BULK LOAD (SqlBulkCopy, after INSERT BULK t): COLMETADATA, ROW tokens and DONE; the rows go into t
+    /// as one statement does, all or none.</summary>
+    void BulkLoad(byte[] data)
+    {
+        var r = new TdsReader(data);
+        long rows = 0;
+        bool ok = false;
+        RunGuarded(() =>
+        {
+            if (bulkTable == null) throw new TsqlError(4804, "While reading current row from host, a premature end-of-message was encountered (no INSERT BULK before the bulk data).");
+            var cols = new List<TdsCol>();
+            MySqlCommand cmd = null;
+            bool own = tranCount == 0;
+            if (own) Exec("START TRANSACTION");
+            try
+            {
+                while (r.More)
+                {
+                    byte tok = r.B();
+                    if (tok == 0x81)
+                    {
+                        int n = r.U16();
+                        for (int i = 0; i < n; i++) { r.U32(); r.U16(); var c = r.ColInfo(); c.Name = r.BVarChar(); cols.Add(c); }
+                        cmd = new MySqlCommand("INSERT INTO " + bulkTable + " (" + string.Join(", ", cols.Select(c => Expr.Q(c.Name))) + ") VALUES ("
+                                               + string.Join(", ", cols.Select((c, i) => "@p" + i)) + ")", My);
+                    }
+                    else if (tok == 0xD1 && cmd != null)
+                    {
+                        cmd.Parameters.Clear();
+                        for (int i = 0; i < cols.Count; i++) cmd.Parameters.AddWithValue("@p" + i, r.ColValue(cols[i]) ?? DBNull.Value);
+                        cmd.ExecuteNonQuery();
+                        rows++;
+                    }
+                    else break;   // DONE
+                }
+                if (own) Exec("COMMIT");
+                ok = true;
+            }
+            finally
+            {
+                cmd?.Dispose();
+                if (own && !ok) Exec("ROLLBACK");
+            }
+        });
+        bulkTable = null;
+        lastRowCount = rows;
+        if (ok) w.Done(0xFD, TdsWriter.DoneCount, 0, rows);
+        else w.Done(0xFD, TdsWriter.DoneError, 0, 0);
+        Flush();
+    }
+
+    /// <summary>sp_tablecollations_100 (SqlBulkCopy asks it before INSERT BULK): a row per column of the table,
+    /// with the collation of its text columns.</summary>
+    void TableCollations(string table)
+    {
+        var cols = new List<TdsCol>
+        {
+            new() { Name = "colid", Type = TdsType.IntN, Len = 4 }, new() { Name = "name", Type = TdsType.NVarChar, Len = 256 },
+            new() { Name = "tds_collation_100", Type = TdsType.BigVarBin, Len = 5 }, new() { Name = "collation_name", Type = TdsType.NVarChar, Len = 256 },
+        };
+        System.Collections.ObjectModel.ReadOnlyCollection<System.Data.Common.DbColumn> schema;
+        using (var cmd = new MySqlCommand("SELECT * FROM " + table + " LIMIT 0", My))
+        using (var rd = cmd.ExecuteReader()) schema = rd.GetColumnSchema();
+        SendColumns(cols);
+        int id = 0;
+        foreach (var dc in schema)
+        {
+            bool text = dc.DataType == typeof(string);
+            SendRow(cols, new object[] { ++id, dc.ColumnName, text ? TdsWriter.Collation : null, text ? "Persian_100_CI_AI" : null });
+        }
+        SendDone(id);
     }
 
     void Final()
@@ -505,6 +596,9 @@ public sealed class Session : IDisposable
                 RunSql(a.Sql, !a.Discard);
                 return;
             case "noop": return;
+            case "fmtonly": fmtOnly = a.A1 == "ON"; return;
+            case "bulk": bulkTable = a.A1; return;
+            case "collations": TableCollations(a.A1); return;
             case "tvf": tvfCache.Clear(); return;
             case "return": throw new ReturnSignal();
             case "error": throw new TsqlError(a.Num, a.Sql);
@@ -682,7 +776,7 @@ public sealed class Session : IDisposable
         w.ColMetadata(cols);
         long rows = 0;
         var vals = new object[cols.Count];
-        while (rd.Read())
+        while (!fmtOnly && rd.Read())
         {
             for (int i = 0; i < cols.Count; i++)
             {

@@ -397,6 +397,46 @@ public sealed class TdsReader
         throw new TsqlError(8016, "The incoming RPC parameter type 0x" + t.ToString("X2") + " is not supported by this stand-in.");
     }
 
+    /// <summary>BULK LOAD (SqlBulkCopy): a COLMETADATA column's TYPE_INFO. The client sends back the types the
+    /// stand-in described the target's columns with (see TdsWriter.TypeInfo).</summary>
+    public TdsCol ColInfo()
+    {
+        var c = new TdsCol { Type = B() };
+        switch (c.Type)
+        {
+            case TdsType.IntN: case TdsType.BitN: case TdsType.FltN: case TdsType.DateTimeN: c.Len = B(); break;
+            case TdsType.DecimalN: case TdsType.NumericN: c.Len = B(); c.Prec = B(); c.Scale = B(); break;
+            case TdsType.NVarChar: c.Len = U16(); Bytes(5); break;
+            case TdsType.BigVarBin: c.Len = U16(); break;
+            default: throw new TsqlError(4816, "Invalid column type 0x" + c.Type.ToString("X2") + " in the bulk data (not supported by this stand-in).");
+        }
+        return c;
+    }
+
+    /// <summary>BULK LOAD: one ROW value of a column read by ColInfo.</summary>
+    public object ColValue(TdsCol c)
+    {
+        if (c.Type is TdsType.NVarChar or TdsType.BigVarBin)
+        {
+            byte[] b;
+            if (c.Len == 0xFFFF) b = ReadPlp();
+            else { int n = U16(); b = n == 0xFFFF ? null : Bytes(n); }
+            return b == null ? null : c.Type == TdsType.NVarChar ? Encoding.Unicode.GetString(b) : b;
+        }
+        byte len = B();
+        if (len == 0) return null;
+        switch (c.Type)
+        {
+            case TdsType.IntN: return len switch { 1 => (long)B(), 2 => (long)(short)U16(), 4 => (long)I32(), _ => I64() };
+            case TdsType.BitN: return B() != 0;
+            case TdsType.FltN: return len == 4 ? (double)BitConverter.ToSingle(Bytes(4)) : BitConverter.ToDouble(Bytes(8));
+            case TdsType.DateTimeN: return len == 4 ? DateTime4() : DateTime8();
+        }
+        byte sign = B();
+        var dec = (decimal)new BigInteger(Bytes(len - 1), isUnsigned: true, isBigEndian: false) / (decimal)Math.Pow(10, c.Scale);
+        return sign == 0 ? -dec : dec;
+    }
+
     byte[] ReadPlp()
     {
         long total = I64();

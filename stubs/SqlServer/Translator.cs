@@ -146,6 +146,7 @@ public static class Translator
                     bool sel = true;
                     for (int i = 1; i < l.Count; i++)
                         if (l[i].IsWord("DELETE") || l[i].IsWord("UPDATE") || l[i].IsWord("INSERT") || l[i].IsWord("MERGE")) sel = false;
+                    if (!sel && CteDelete(l, c) is { } del) { acts.Add(del); return acts; }
                     if (!sel) { acts.Add(new Act { Kind = "error", Num = 102, Sql = "A common table expression followed by INSERT/UPDATE/DELETE is not supported by this stand-in." }); return acts; }
                     acts.Add(new Act { Sql = Expr.Emit(l, c) });
                     return acts;
@@ -160,6 +161,13 @@ public static class Translator
                 {
                     var l = Expr.Tx(Expr.Build(toks), c);
                     int i = 1;
+                    if (W(l, 1, "BULK"))
+                    {
+                        // INSERT BULK t (cols) [WITH (..)]: SqlBulkCopy names the table its BULK LOAD rows go to
+                        i = 2;
+                        acts.Add(new Act { Kind = "bulk", A1 = ReadName(l, ref i, c, out _) });
+                        return acts;
+                    }
                     if (W(l, i, "INTO")) i++;
                     for (int k = i; k < l.Count; k++)
                         if (l[k].IsWord("DEFAULT") && W(l, k + 1, "VALUES")) { l.RemoveRange(k, 2); l.Insert(k, Node.R("() VALUES ()")); break; }
@@ -236,6 +244,27 @@ public static class Translator
         }
         if (from1 < 0) l.Insert(1, Node.R("FROM"));
         return new List<Act> { new Act { Sql = Expr.Emit(l, c) + (limit != null ? " LIMIT " + limit : "") } };
+    }
+
+    /// <summary>WITH x AS (SELECT .. FROM t ..) DELETE FROM x WHERE ..: MariaDB deletes through no CTE, so the rows of
+    /// t's base table are deleted by primary key, chosen by the same query. Null when the statement has another form.</summary>
+    static Act CteDelete(List<Node> l, Ctx c)
+    {
+        if (l.Count < 7 || !Nm(l[1]) || !W(l, 2, "AS") || !l[3].IsGroup || !W(l, 4, "DELETE")) return null;
+        int i = W(l, 5, "FROM") ? 6 : 5;
+        if (i >= l.Count || !Nm(l[i]) || !l[i].T.Text.Equals(l[1].T.Text, StringComparison.OrdinalIgnoreCase)) return null;
+        var body = l[3].G;
+        int from = body.FindIndex(n => n.IsWord("FROM"));
+        if (!W(body, 0, "SELECT") || from < 0) return null;
+        int k = from + 1;
+        ReadName(body, ref k, c, out var table);
+        if (table == null || c.BaseKey(table) is not { } key) return null;
+        string pk = Expr.Q(key.Key);
+        return new Act
+        {
+            Sql = "DELETE FROM " + key.Table + " WHERE " + pk + " IN (SELECT standin_key FROM (SELECT " + pk + " AS standin_key, " + Expr.Emit(body.GetRange(1, body.Count - 1), c)
+                  + ") AS " + Expr.Q(l[1].T.Text) + " " + Expr.Emit(l.GetRange(i + 1, l.Count - i - 1), c) + ")"
+        };
     }
 
     // ------------------------------------------------------------------ MERGE
@@ -346,6 +375,7 @@ public static class Translator
 
     static List<Act> Set(List<Tok> toks, Ctx c)
     {
+        if (toks.Count > 2 && toks[1].Is("FMTONLY")) return new List<Act> { new Act { Kind = "fmtonly", A1 = toks[2].Up } };
         if (toks.Count > 1 && toks[1].Kind == TK.Word && SetOptions.Contains(toks[1].Text)) return new List<Act> { new Act { Kind = "noop" } };
         if (toks.Count > 2 && toks[1].Kind == TK.Var && toks[2].Kind == TK.Op && toks[2].Text.Length == 2 && toks[2].Text[1] == '=')
         {
@@ -412,6 +442,15 @@ public static class Translator
         }
         string lp = proc.ToLowerInvariant();
         if (NoOpProcs.Contains(proc) || lp.StartsWith("xp_")) { acts.Add(new Act { Kind = "noop" }); return acts; }
+        if (lp.StartsWith("sp_tablecollations"))
+        {
+            // SqlBulkCopy asks for its target's collations: N'schema.[table]' (schema may be empty)
+            string t = toks.FirstOrDefault(x => x.Kind == TK.Str)?.Text ?? "";
+            t = t.Substring(t.IndexOf('.') + 1).Trim('[', ']').Replace("]]", "]");
+            bool db = dbPart != null && !dbPart.Equals("tempdb", StringComparison.OrdinalIgnoreCase);
+            acts.Add(new Act { Kind = "collations", A1 = (db ? Expr.Q(dbPart) + "." : "") + Expr.Q(t) });
+            return acts;
+        }
         if (lp == "sp_attach_db" || lp == "sp_attach_single_file_db")
         {
             acts.Add(new Act { Kind = "error", Num = 1813, Sql = "Could not open new database. Attaching .MDF files is not supported here." });

@@ -93,11 +93,11 @@ Public Class GIS_MAP
             Shape_Points.StartEditingShapes(True)
 
             Shape_field = New Field
-            Shape_field.Name = "ID"
+            Shape_field.Name = "Lat"
             Shape_field.Type = FieldType.DOUBLE_FIELD
             Shape_field.Width = 15
-            ' Each field goes in at index 0, so the final order is reversed: Description, Name,
-            ' Caption, Lon, ID.
+            ' Each field goes in at index 0, so the final order is reversed: Description, Code,
+            ' Caption, Lon, Lat.
             Shape_Points.EditInsertField(Shape_field, 0)
 
             Shape_field = New Field
@@ -113,9 +113,9 @@ Public Class GIS_MAP
             Shape_Points.EditInsertField(Shape_field, 0)
 
             Shape_field = New Field
-            Shape_field.Name = "Name"
+            Shape_field.Name = "Code"
             Shape_field.Type = FieldType.STRING_FIELD
-            Shape_field.Width = 10
+            Shape_field.Width = 25
             Shape_Points.EditInsertField(Shape_field, 0)
 
             Shape_field = New Field
@@ -146,8 +146,8 @@ Public Class GIS_MAP
                 b = Shape_Points.EditCellValue(Shape_Points.FieldIndexByName("Code"), 0, "SLDC." & CType(DataTable.Item(i).Code, String))
                 b = Shape_Points.EditCellValue(Shape_Points.FieldIndexByName("Caption"), 0, DataTable.Item(i).Caption)
                 b = Shape_Points.EditCellValue(Shape_Points.FieldIndexByName("Description"), 0, DataTable.Item(i).Description)
-                b = Shape_Points.EditCellValue(Shape_Points.FieldIndexByName("Lon"), 0, Point_GIS.y)
-                b = Shape_Points.EditCellValue(Shape_Points.FieldIndexByName("Lat"), 0, Point_GIS.x)
+                b = Shape_Points.EditCellValue(Shape_Points.FieldIndexByName("Lon"), 0, Point_GIS.x)
+                b = Shape_Points.EditCellValue(Shape_Points.FieldIndexByName("Lat"), 0, Point_GIS.y)
             Next
 
             Return Shape_Points

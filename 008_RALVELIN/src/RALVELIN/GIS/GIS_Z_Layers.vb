@@ -18,8 +18,9 @@ Public Class GIS_Z_Layers
         Me.Name_Layer = Name_Layer
         Z_Points.Clear()
         For i As Integer = 0 To DBL.Rows.Count - 1
-            ' Columns 2 to 6 map to Code, Caption, Description, X, Y; columns 0 and 1 are skipped.
-            Z_Points.Add(New GIS_Z_Point(DBL.Rows(i).Item(2), DBL.Rows(i).Item(3), DBL.Rows(i).Item(4), DBL.Rows(i).Item(5), DBL.Rows(i).Item(6)))
+            ' Only this layer's rows (column 1) are taken; columns 2 to 6 map to Code, Caption,
+            ' Description, X, Y.
+            If DBL.Rows(i).Item(1) = Name_Layer Then Z_Points.Add(New GIS_Z_Point(DBL.Rows(i).Item(2), DBL.Rows(i).Item(3), DBL.Rows(i).Item(4), DBL.Rows(i).Item(5), DBL.Rows(i).Item(6)))
         Next
     End Sub
 

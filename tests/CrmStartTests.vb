@@ -1,0 +1,146 @@
+Imports System.IO
+Imports CRM
+Imports Xunit
+
+''' <summary>
+''' The CRM behind its licence check (CrmHarness): the main window's menus open the lists, users are
+''' made and checked, visitors are saved and listed, and the database is backed up and restored, all
+''' on the SQL Server stand-in.
+''' </summary>
+<Collection("CRM")>
+Public Class CrmStartTests
+    Public Sub New()
+        CrmHarness.Start()
+    End Sub
+
+    ''' <summary>The list a menu item opened in the main window, once its grid holds rows.</summary>
+    Private Shared Function Opened_List(ByVal Item As ToolStripMenuItem) As frm_MSH
+        Dim Main As MdiMainForm = CrmHarness.Main_Form()
+        CrmHarness.UI(Sub() Item.PerformClick())
+        Dim List As frm_MSH = Nothing
+        Assert.True(CrmHarness.Wait(Function()
+                                        List = Main.Controls.OfType(Of frm_MSH).FirstOrDefault()
+                                        Return List IsNot Nothing AndAlso List.MSH.RowCount > 0
+                                    End Function), "the list did not open with rows")
+        Return List
+    End Function
+    Private Shared Function Column_Values(ByVal List As frm_MSH, ByVal Column As Integer) As String()
+        Return CrmHarness.UI(Function() CType(List.MSH.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R(Column).ToString).ToArray)
+    End Function
+
+    <Fact>
+    Public Sub Users_menu_opens_the_user_list_with_the_users_of_the_database()
+        Dim List As frm_MSH = Opened_List(CrmHarness.Main_Form().Mt_ST_U_Tarif)
+        Try
+            Assert.Contains("1", Column_Values(List, 0))
+            Assert.Contains("مدیر سیستم", Column_Values(List, 1))
+        Finally
+            CrmHarness.UI(Sub() List.CmdExit.PerformClick())
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub A_user_made_in_the_user_form_passes_the_user_check()
+        Dim Code As Long = 0
+        Try
+            Dim Saved As DialogResult = CrmHarness.UI(Function()
+                                                          Dim Frm As New frm_S_User(0)
+                                                          Frm.Show()
+                                                          Code = Frm.txtCode.Value
+                                                          Frm.Name_User.Text = "کاربر آزمون"
+                                                          Frm.Code_G_Vahed.ID = 1
+                                                          Frm.txtPass1.Text = "Secret9"
+                                                          Frm.txtPass2.Text = "Secret9"
+                                                          Frm.CmdSave.PerformClick()
+                                                          Dim R As DialogResult = Frm.DialogResult
+                                                          Frm.Dispose()
+                                                          Return R
+                                                      End Function)
+            Assert.Equal(DialogResult.Yes, Saved)
+            Assert.True(CrmHarness.UI(Function() MdlUser.Mdl_UserCheck(Nothing, Code, "Secret9")))
+            Assert.Equal("کاربر آزمون", CrmHarness.UI(Function() E_User.z_User.Name_User))
+        Finally
+            CrmHarness.UI(Sub() CrmHarness.Login_1())
+            If Code > 1 Then CrmHarness.Exec("Delete From User_Setting Where Code_User = " & Code)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub A_wrong_password_is_refused_and_the_user_stays_logged_in()
+        Assert.False(CrmHarness.UI(Function() MdlUser.Mdl_UserCheck(Nothing, 1, "4321")))
+        Assert.Equal(1L, CrmHarness.UI(Function() E_User.z_User.Code_User))
+    End Sub
+
+    <Fact>
+    Public Sub A_visitor_saved_in_its_form_is_listed_by_the_menu()
+        ' Branches (frm_S_Shobe) would take the same path, but their record class stays out of the
+        ' build (its names are hidden), so the sales agents stand for them.
+        CrmHarness.Exec("Delete From SUB_Child Where ID_SC = 1019001")
+        CrmHarness.Exec("Insert Into SUB_Child (ID_SC, Code_SC, Noe_SC, Name_SC) Values (1019001, 1, 1019, N'فروشگاه')")
+        Dim Code As Long = 0
+        Try
+            Dim Saved As DialogResult = CrmHarness.UI(Function()
+                                                          Dim Frm As New frm_S_Visitor(0)
+                                                          Frm.Show()
+                                                          Code = Val(Frm.Code_Visitor.Text)
+                                                          Frm.Name_Visitor.Text = "فروشگاه آزمون"
+                                                          Frm.Fame_Visitor.Text = "رضایی"
+                                                          Frm.Code_SL_Noe.ID = 1019001
+                                                          Frm.CmdSave.PerformClick()
+                                                          Dim R As DialogResult = Frm.DialogResult
+                                                          Frm.Dispose()
+                                                          Return R
+                                                      End Function)
+            Assert.Equal(DialogResult.Yes, Saved)
+            Dim List As frm_MSH = Opened_List(CrmHarness.Main_Form().Mt_S_Tahsildar)
+            Try
+                Assert.Contains("فروشگاه آزمون", Column_Values(List, 1))
+            Finally
+                CrmHarness.UI(Sub() List.CmdExit.PerformClick())
+            End Try
+        Finally
+            If Code > 0 Then CrmHarness.Exec("Delete From Inf_Visitor Where Code_Visitor = " & Code)
+            CrmHarness.Exec("Delete From SUB_Child Where ID_SC = 1019001")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub A_backup_is_written_and_restored()
+        Dim Dir As String = Path.Combine(Path.GetTempPath(), "crm_back_" & Path.GetRandomFileName())
+        Directory.CreateDirectory(Dir)
+        Dim Bak As String = Path.Combine(Dir, "RALVELIN_CRM")
+        CrmHarness.Exec("Delete From G_Vahed Where Code_G_Vahed = 99")
+        CrmHarness.Exec("Insert Into G_Vahed (Code_G_Vahed, Name_G_Vahed) Values (99, N'واحد پشتیبان')")
+        Try
+            CrmHarness.UI(Sub()
+                              Dim Frm As New frm_ST_Back_Up
+                              Frm.Show()
+                              Frm.txtDir.Text = Bak
+                              Frm.CmdSave.PerformClick()
+                              Frm.Dispose()
+                          End Sub)
+            Assert.True(File.Exists(Bak & ".bak"), "no backup file")
+            CrmHarness.Exec("Delete From G_Vahed Where Code_G_Vahed = 99")
+
+            Dim Restored As DialogResult = CrmHarness.UI(Function()
+                                                             Dim Frm As New RALVELIN.Data.frm_ST_Restore(E_Data)
+                                                             Frm.Show()
+                                                             Frm.Controls.Find("txt_DIR", True)(0).Text = Bak & ".bak"
+                                                             CType(Frm.Controls.Find("CHB_Replace", True)(0), CheckBox).Checked = True
+                                                             CType(Frm.Controls.Find("CmdSave", True)(0), System.Windows.Forms.Button).PerformClick()
+                                                             Return Frm.DialogResult
+                                                         End Function)
+            Assert.Equal(DialogResult.OK, Restored)
+            ' A restore ends the program; here the session opens the restored database again.
+            CrmHarness.UI(Sub()
+                              E_Data.Database_Open("RALVELIN_CRM", "RALVELIN_CRM", "\", True)
+                              E_Back = New RALVELIN.Data.BackUP(E_Data.Con, E_Data.IS_Server)
+                              MdlsBackUP.MDL_Back_UP_Setting()
+                          End Sub)
+            Assert.Equal("واحد پشتیبان", CStr(CrmHarness.Scalar("Select Name_G_Vahed From G_Vahed Where Code_G_Vahed = 99")))
+        Finally
+            CrmHarness.Exec("Delete From G_Vahed Where Code_G_Vahed = 99")
+            Directory.Delete(Dir, True)
+        End Try
+    End Sub
+End Class
