@@ -290,8 +290,9 @@ public static class Routines
                     case "return": sb.Append(IsFunc ? "  RETURN NULL;\n" : "  LEAVE proc_body;\n"); break;
                     case "dynamic":
                         if (IsFunc) throw new TsqlError(557, "Only functions and some extended stored procedures can be executed from within a function.");
-                        // the text is T-SQL: MariaDB parses it with its MSSQL mode ([names])
-                        sb.Append("  SET @_standin_sql = ").Append(a.Sql).Append(";\n");
+                        // the text is T-SQL: MariaDB parses it with its MSSQL mode ([names]); the dbo schema goes
+                        // ([db].[dbo].[t] -> [db].[t], db.dbo.t -> db.t, [dbo].[t] -> [t])
+                        sb.Append("  SET @_standin_sql = REPLACE(REPLACE(").Append(a.Sql).Append(", '[dbo].', ''), '.dbo.', '.');\n");
                         sb.Append("  SET @_standin_mode = @@SESSION.sql_mode;\n  SET SESSION sql_mode = CONCAT(@@SESSION.sql_mode, ',MSSQL');\n");
                         sb.Append("  PREPARE _standin_st FROM @_standin_sql;\n  SET SESSION sql_mode = @_standin_mode;\n  EXECUTE _standin_st;\n  DEALLOCATE PREPARE _standin_st;\n");
                         break;

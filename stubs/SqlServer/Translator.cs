@@ -222,7 +222,10 @@ public static class Translator
                 if (a.Count > 1 && Nm(a[0]) && a[1].T != null && a[1].T.Kind == TK.Op) return target + "." + Expr.Emit(a, c);
                 return Expr.Emit(a, c);
             });
-            string sql = "UPDATE " + Expr.Emit(fromList, c) + " SET " + string.Join(", ", sets) + (where < 0 ? "" : " " + Expr.Emit(l.GetRange(where, l.Count - where), c));
+            // UPDATE t SET .. FROM x WHERE t.c = x.c: a target the FROM list does not name joins it
+            var tname = l.GetRange(1, set - 1).LastOrDefault(Nm)?.T.Text;
+            bool named = tname == null || fromList.Any(n => Nm(n) && n.T.Text.Equals(tname, StringComparison.OrdinalIgnoreCase));
+            string sql = "UPDATE " + (named ? "" : target + ", ") + Expr.Emit(fromList, c) + " SET " + string.Join(", ", sets) + (where < 0 ? "" : " " + Expr.Emit(l.GetRange(where, l.Count - where), c));
             return new List<Act> { new Act { Sql = sql } };
         }
         return new List<Act> { new Act { Sql = Expr.Emit(l, c) + (limit != null ? " LIMIT " + limit : "") } };
