@@ -1103,6 +1103,8 @@ GO
 
 -- ------------------------------------------------------------------ form maker (016)
 -- FM_View_List reads FM_Object at start (IS_Tree=1 And IS_DELETE=0; Name_Table_Parent; Name_Tree; Name).
+-- A designed table's fields are its IS_Tree=0 rows: Name, JSON_Object (a JSON FM_Object), View_Index
+-- (frm_FM_Filde.Save_Column writes them; frm_FM_Table, frm_FM_New and FM_View_List read them).
 CREATE TABLE [FM_Object] (
     [ID] INT IDENTITY(1,1) PRIMARY KEY,
     [Name_Table] NVARCHAR(100) NOT NULL,
@@ -1156,19 +1158,6 @@ CREATE TABLE [FM_Tab] (
 GO
 CREATE TABLE [Cl__Tables] (
     [Name_Table] NVARCHAR(100) NOT NULL PRIMARY KEY
-)
-GO
--- frm_FM_New: tab names come from column 0, filtered by Code_Table = table name.
-CREATE TABLE [RALVELIN_FM_Object_Group] (
-    [Name_Group] NVARCHAR(100) NOT NULL,
-    [Code_Table] NVARCHAR(100) NOT NULL
-)
-GO
--- frm_FM_New: objects of a table in ID_Sort order; Type_Param holds a JSON FM_Object.
-CREATE TABLE [RALVELIN_FM_Object] (
-    [Code_Table] NVARCHAR(100) NOT NULL,
-    [Type_Param] NVARCHAR(MAX) NULL,
-    [ID_Sort] INT NOT NULL DEFAULT 0
 )
 GO
 -- Attachments of form-maker records (FM_Create_Object default E_AtachDBName "E_Atachment":

@@ -106,9 +106,10 @@ Public Class FM_View_List
         MyStrSQL = MyStrSQL & "Order By View_Index"
         If Not Mdl_Public.E_Data.Open_Data(Me.MeForm, xTable, MyStrSQL, True) Then Exit Sub
         If xTable.Rows.Count = 0 Then Exit Sub
-        ' Slot 0 is always the Int key Code_Data. Fields from the JSON follow in View_Index order.
+        ' Slot 0 is always the Int key ID_Code (the key frm_FM_New saves under). Fields from the JSON
+        ' follow in View_Index order.
         ReDim Preserve xFilde(0)
-        xFilde(xFilde.Length - 1) = New FM_Filde(Enum_Fild_Type.T_Text, "Code_Data", "ສະເພາະລະຫັດ", Nothing, Nothing, False, False, True, True, New FM_SQL_Type(SqlDbType.Int, 0, True, True), Nothing, 0)
+        xFilde(xFilde.Length - 1) = New FM_Filde(Enum_Fild_Type.T_Text, "ID_Code", "ສະເພາະລະຫັດ", Nothing, Nothing, False, False, True, True, New FM_SQL_Type(SqlDbType.Int, 0, True, True), Nothing, 0)
         For I = 0 To xTable.Rows.Count - 1
             Dim Val_Str As String = Mdl_Public.E_Public.Null_Load(xTable.Rows(I)("JSON_Object"))
             ' Rows with no JSON_Object are skipped, so they add no field.
@@ -150,7 +151,10 @@ Public Class FM_View_List
         Next
         xFind.New_List_Custome(CStr(Mdl_Public.E_Data.Find_Data(Me.MeForm, "Select * From [FM_Object] Where Name_Table='FM_" & Replace(Name_Table, "'", "''") & "' ")))
         Dim MyStrSQL = "Select " & xFind.Select_SQL()
-        MyStrSQL = MyStrSQL & " Into [" & Tmp_Table_Name & "] From [FM_" & Name_Table & "] "
+        ' The list itself (Tmp_Table_Name = Name_Table) is read as it is; a report goes into its
+        ' temporary table. Name_Table is the table's own name, as frm_FM_New saves into it.
+        If Tmp_Table_Name <> Name_Table Then MyStrSQL = MyStrSQL & " Into [" & Tmp_Table_Name & "]"
+        MyStrSQL = MyStrSQL & " From [" & Name_Table & "] Where 1=1 "
         MyStrSQL = MyStrSQL & xFind.Find_SQL(Find_text)
         ' SQL_Filter is appended exactly as given, straight after the find clause.
         MyStrSQL = MyStrSQL & SQL_Filter

@@ -263,7 +263,8 @@ Public Class FM_Create_Object
             ' radio button.
             DirectCast(GRP.Controls(1), RadioButton).Checked = True
         End If
-
+        ' The group holds the buttons; the checked one's text is the value.
+        xFilde(xFilde.Length - 1).xObj = GRP
     End Sub
 
     Public Sub Create_Date(ByVal xTab As TabPage, ByVal Fild_JSon As String)
@@ -494,6 +495,7 @@ Public Class FM_Create_Object
                 Return DirectCast(MyFilde.xObj, ComboBox).Text
 
             Case Enum_Fild_Type.T_Radio
+                Return DirectCast(MyFilde.xObj, GroupBox).Controls.OfType(Of RadioButton).Where(Function(R) R.Checked).Select(Function(R) R.Text).FirstOrDefault
 
             Case Enum_Fild_Type.T_Date
                 Return DirectCast(MyFilde.xObj, Z_Date).Text
@@ -547,6 +549,8 @@ Public Class FM_Create_Object
     Public Sub Value_Load(ByVal MyFilde As FM_Filde, ByVal value As Object)
         ' Database nulls pass through Null_Load before they reach any control.
         value = E_Public.Null_Load(value)
+        ' A field with no control (T_SH, T_List) has nothing to show it in.
+        If MyFilde.xObj Is Nothing Then Exit Sub
 
         Select Case MyFilde.Type
             Case Enum_Fild_Type.T_Text
@@ -559,6 +563,7 @@ Public Class FM_Create_Object
                 DirectCast(MyFilde.xObj, ComboBox).Text = value
 
             Case Enum_Fild_Type.T_Radio
+                For Each R As RadioButton In DirectCast(MyFilde.xObj, GroupBox).Controls.OfType(Of RadioButton) : R.Checked = (R.Text = value) : Next
 
             Case Enum_Fild_Type.T_Date
                 DirectCast(MyFilde.xObj, Z_Date).Text = value
@@ -671,44 +676,45 @@ Public Class FM_Create_Object
     Public Function Check_Validate() As Boolean
         Dim IS_Check As Boolean = True
         For i As Integer = 0 To xFilde.Length - 1
-            If xFilde(i).xObj Is Nothing Then Return True
-            If Not xFilde(i).IS_Required Then Return True
+            ' Every required field is checked; the first one refused stops the save.
+            If xFilde(i).xObj Is Nothing Then Continue For
+            If Not xFilde(i).IS_Required Then Continue For
 
             Select Case xFilde(i).Type
 
                 Case Enum_Fild_Type.T_Text
-                    Return DirectCast(xFilde(i).xObj, Textbox).Check_Validate()
+                    If Not DirectCast(xFilde(i).xObj, Textbox).Check_Validate() Then Return False
 
                 Case Enum_Fild_Type.T_Price
-                    Return DirectCast(xFilde(i).xObj, Z_Price).Check_Validate()
+                    If Not DirectCast(xFilde(i).xObj, Z_Price).Check_Validate() Then Return False
 
                 Case Enum_Fild_Type.T_Combo
-                    Return DirectCast(xFilde(i).xObj, ComboBox).Check_Validate()
+                    If Not DirectCast(xFilde(i).xObj, ComboBox).Check_Validate() Then Return False
 
                 Case Enum_Fild_Type.T_Radio
-                    Return True
+                    Continue For
                 Case Enum_Fild_Type.T_Date
-                    Return True
+                    Continue For
                 Case Enum_Fild_Type.T_Time
-                    Return DirectCast(xFilde(i).xObj, Z_Time).Check_Validate()
+                    If Not DirectCast(xFilde(i).xObj, Z_Time).Check_Validate() Then Return False
                 Case Enum_Fild_Type.T_Pic
-                    Return DirectCast(xFilde(i).xObj, Z_Pic).Check_Validate()
+                    If Not DirectCast(xFilde(i).xObj, Z_Pic).Check_Validate() Then Return False
                 Case Enum_Fild_Type.T_Atach
-                    Return DirectCast(xFilde(i).xObj, Z_Atach).Check_Validate()
+                    If Not DirectCast(xFilde(i).xObj, Z_Atach).Check_Validate() Then Return False
                 Case Enum_Fild_Type.T_Select
-                    Return DirectCast(xFilde(i).xObj, Z_Sub_Select).Check_Validate()
+                    If Not DirectCast(xFilde(i).xObj, Z_Sub_Select).Check_Validate() Then Return False
                 Case Enum_Fild_Type.T_Report_Select
-                    Return DirectCast(xFilde(i).xObj, Z_Select_Report).Check_Validate()
+                    If Not DirectCast(xFilde(i).xObj, Z_Select_Report).Check_Validate() Then Return False
                 Case Enum_Fild_Type.T_Check
-                    Return True
+                    Continue For
 
 
                 Case Enum_Fild_Type.T_DateTime
-                    Return True
+                    Continue For
                 Case Enum_Fild_Type.T_SH, Enum_Fild_Type.T_SH_T
-                    Return DirectCast(xFilde(i).xObj, Z_SH).Check_Validate()
+                    If Not DirectCast(xFilde(i).xObj, Z_SH).Check_Validate() Then Return False
                 Case Else
-                    Return True
+                    Continue For
 
             End Select
         Next

@@ -32,8 +32,8 @@ Public Class frm_FM_Filde
         CB_Type.Items.AddRange(New Object() {"انتخابی:", "گزارش انتخابی:", "کلید دار", "گزارشی"})
         CB_Type.Items.AddRange(New Object() {"چک باکس:", "تاریخ زمان:", "لیست"})
         ' The item order must match Enum_Text_Type for the same reason.
-        CB_TXT_Type.Items.AddRange(New Object() {"رشته", "متن چند خطی", "رمز عبور", "عدد کوچک", "عدد بزرگ"})
-        CB_TXT_Type.Items.AddRange(New Object() {"عدد اشار", "عدد", "کد ملی", "تلفن همراه", "شماره همراه"})
+        CB_TXT_Type.Items.AddRange(New Object() {"رشته", "متن چند خطی", "عدد کوچک", "عدد", "عدد بزرگ"})
+        CB_TXT_Type.Items.AddRange(New Object() {"عدد اشار", "کد ملی", "تلفن همراه", "شماره همراه", "رمز عبور"})
         ' Setting the indexes fires both SelectedIndexChanged handlers. This hides every group the
         ' designer left visible except the text group, and sets the text defaults, such as length
         ' 50.
@@ -240,7 +240,7 @@ Public Class frm_FM_Filde
                 GRP_SELECT.Visible = True
                 GRP_SELECT.Left = 15
                 GRP_SELECT.Top = 15
-                GRP_COMBO.Text = "گزارش انتخابی:"
+                GRP_SELECT.Text = "گزارش انتخابی:"
 
             Case Enum_Fild_Type.T_SH
                 GRP_SH.Visible = True
@@ -255,7 +255,7 @@ Public Class frm_FM_Filde
                 GRP_SELECT.Visible = True
                 GRP_SELECT.Left = 15
                 GRP_SELECT.Top = 15
-                GRP_COMBO.Text = "گزارشی"
+                GRP_SELECT.Text = "گزارشی"
             Case Enum_Fild_Type.T_Check
                 GRP_Check.Visible = True
                 GRP_Check.Left = 15
@@ -456,7 +456,6 @@ Public Class frm_FM_Filde
 
         Dim O As FM_Object = JsonConvert.DeserializeObject(Of FM_Object)(MS_Description)
         Dim sql As String = Nothing
-        Dim Show_col_Name As String = "Columns"
         ' The index name is "IND" plus the table name plus the field name. For example, table
         ' Orders and field Code give INDOrdersCode.
         Dim Index_Name As String = "IND" & Main_Table & O.xFile.Name
@@ -468,11 +467,10 @@ Public Class frm_FM_Filde
             If Not E_Data.ExecuteNonquery(Me, sql, True) Then Return False
             sql = "alter table " & Quote_Name(Main_Table) & " alter column " & O.xFile.SQL_Return
             If Not E_Data.ExecuteNonquery(Me, sql, True) Then Return False
-            ' An edit stores the JSON in Columns1, while a new field stores it in Columns. Both
-            ' paths clear Columns2.
-            Show_col_Name = "Columns1"
         Else
-            sql = "alter table " & Quote_Name(Main_Table) & " add " & O.xFile.SQL_Return
+            ' The table's first field makes the table, keyed by ID_Code as frm_FM_New saves it.
+            sql = "if object_id(N'" & Replace(Main_Table, "'", "''") & "') is null create table " & Quote_Name(Main_Table) & " ([ID_Code] [int] identity(1,1) not null primary key) "
+            sql &= "alter table " & Quote_Name(Main_Table) & " add " & O.xFile.SQL_Return
             If Not E_Data.ExecuteNonquery(Me, sql, True) Then Return False
         End If
         ' The unique index is created only after the column exists or has been altered.
@@ -480,13 +478,15 @@ Public Class frm_FM_Filde
             sql = "create unique nonclustered index " & Quote_Name(Index_Name) & " on " & Quote_Name(Main_Table) & "(" & Quote_Name(O.xFile.Name) & ")"
             If Not E_Data.ExecuteNonquery(Me, sql, True) Then Return False
         End If
-        ' Show_col_Name is concatenated into the SQL, but it only ever holds one of the two
-        ' literals set above.
-        sql = "update FM_Files set " & Show_col_Name & "=@Show_col_Name , [Columns2]=NULL where [Name_Table]=@Name_Table"
+        ' The field's definition is kept as one FM_Object row (Name_Table, Name, JSON_Object,
+        ' View_Index), where FM_View_List and frm_FM_New read it; an edit replaces the row.
+        sql = "delete FM_Object where [Name_Table]=@Name_Table and [Name]=@Name and IS_Tree=0 "
+        sql &= "insert into FM_Object ([Name_Table],[Name],[JSON_Object],[View_Index]) values (@Name_Table,@Name,@Show_col_Name,@View_Index)"
         Dim Pr As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
         Pr.Add("Show_col_Name", SqlDbType.VarChar, MS_Description, False, 0)
         Pr.Add("Name_Table", SqlDbType.VarChar, Main_Table, False, 0)
         Pr.Add("Name", SqlDbType.VarChar, O.xFile.Name, False, 0)
+        Pr.Add("View_Index", SqlDbType.Int, O.xFile.Sort_ID, False, 0)
         If Not E_Data.ExecuteNonquery(Me, sql, CommandType.Text, Pr.Params, True, 0) Then Return False
         Return True
     End Function

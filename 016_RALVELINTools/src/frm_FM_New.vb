@@ -19,7 +19,7 @@ Public Class frm_FM_New
         If FM_Info.LoadJSon(Me, Name_Table) = True Then
             Me.Text = FM_Info.Caption
         End If
-        FM_Creator = New FM_Create_Object(Me, TBC.Width - 20, Encript_Pass, Pass_Atach, Name_Table, ID_Code, "All")
+        FM_Creator = New FM_Create_Object(Me, TBC.Width - 20, Encript_Pass, Pass_Atach, Name_Table, ID_Code)
         Load_Form()
     End Sub
 #Region "Form Method"
@@ -38,8 +38,9 @@ Public Class frm_FM_New
     Private Sub Load_Form()
         Dim DT As New DataTable
         Dim SQL As String = ""
-        SQL = "SELECT * FROM dbo.RALVELIN_FM_Object_Group"
-        SQL += vbCrLf + "WHERE Code_Table = '" & Replace(Name_Table, "'", "''") & "'"
+        ' The tabs are the ones frm_FM_Filde offers for a field's group (FM_Tab).
+        SQL = "SELECT [Tab] FROM dbo.FM_Tab"
+        SQL += vbCrLf + "WHERE Name_Table = '" & Replace(Name_Table, "'", "''") & "'"
         If Not E_Data.Open_Data(Me, DT, SQL, True) Then Exit Sub
         ' With zero or one group row, a single tab named after the table caption is used, so a
         ' lone group's name never becomes a tab.
@@ -56,15 +57,16 @@ Public Class frm_FM_New
         Dim DT_Obj As New DataTable
         Dim Buffer As String
         Dim mPage As TabPage = Nothing
-        ' Only the first 100 objects in ID_Sort order get controls.
+        ' Only the first 100 fields in View_Index order get controls. The fields are the FM_Object
+        ' rows frm_FM_Filde.Save_Column keeps, as FM_View_List reads them.
         SQL = "SELECT TOP 100 *"
-        SQL += vbCrLf + "FROM dbo.RALVELIN_FM_Object"
-        SQL += vbCrLf + "WHERE Code_Table = '" & Replace(Name_Table, "'", "''") & "'"
-        SQL += vbCrLf + "ORDER BY ID_Sort ASC"
+        SQL += vbCrLf + "FROM dbo.FM_Object"
+        SQL += vbCrLf + "WHERE IS_DELETE = 0 AND Name_Table = '" & Replace(Name_Table, "'", "''") & "'"
+        SQL += vbCrLf + "ORDER BY View_Index ASC"
         If Not E_Data.Open_Data(Me, DT_Obj, SQL, True) Then Exit Sub
         If DT_Obj.Rows.Count = 0 Then Exit Sub
         For i As Integer = 0 To DT_Obj.Rows.Count - 1
-            Buffer = CStr(E_Public.Null_Load(DT_Obj.Rows(i).Item("Type_Param")))
+            Buffer = CStr(E_Public.Null_Load(DT_Obj.Rows(i).Item("JSON_Object")))
             ' Comparing with Nothing also treats an empty string as missing, so objects without
             ' parameters are skipped.
             If Buffer <> Nothing Then

@@ -87,10 +87,10 @@ Public Class frm_FM_Table
 
     Public Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         If MSH.RowCount < 1 Then Exit Sub
-        ' Column 0 is ID, since Load_MSH selects it first. Rows with ID 0 or 1 cannot be deleted.
-        If MSH.CurrentValue(0) > 1 Then
-            If E_Error.MDL_MsgBox("آیا از حذف فیلد  " + MSH.CurrentValue("Filde_Caption") + "- " + MSH.CurrentValue("Name") + " از جدول مطمئن هستید؟", RALVELIN_Error.Noe_Msgbox.YesNO) <> MsgBoxResult.Yes Then Exit Sub
-            Dim SQL As String = "DELETE FM_Filde WHERE TABLE_Name=@Table_Name AND ID=@ID"
+        ' Column 0 is ID, since Load_MSH selects it first.
+        If MSH.CurrentValue(0) > 0 Then
+            If E_Error.MDL_MsgBox("آیا از حذف فیلد  " + MSH.CurrentValue("کد") + " از جدول مطمئن هستید؟", RALVELIN_Error.Noe_Msgbox.YesNO) <> MsgBoxResult.Yes Then Exit Sub
+            Dim SQL As String = "DELETE FM_Object WHERE Name_Table=@Table_Name AND ID=@ID"
             Dim xParams As New RALVELIN_ParametrCollection
             xParams.Add("@Table_Name", SqlDbType.VarChar, Me.Name_Table, False, 0)
             xParams.Add("@ID", SqlDbType.VarChar, MSH.CurrentValue("ID"), False, 0)
@@ -112,9 +112,9 @@ Public Class frm_FM_Table
     End Sub
     Public Sub CmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEdit.Click
         If MSH.RowCount < 1 Then Exit Sub
-        ' Column 0 is ID. Rows with ID 0 or 1 cannot be edited.
-        If MSH.CurrentValue(0) > 1 Then
-            Dim ID As String = MSH.CurrentValue("ID")
+        ' Column 0 is ID; the field editor takes the field's JSON.
+        If MSH.CurrentValue(0) > 0 Then
+            Dim ID As String = MSH.CurrentValue("JSON_Object")
             Dim spent As New frm_FM_Filde(Name_Table, ID)
             If ID = Nothing Then Exit Sub
             Load_MSH()
@@ -122,21 +122,17 @@ Public Class frm_FM_Table
     End Sub
     Private Sub Load_MSH()
         ' The aliases are the grid headers. ID must stay the first column, because edit and delete
-        ' read it by position.
-        Dim SQL As String = "SELECT ID,Name as 'کد',Filde_Caption as 'عنوان'"
-        SQL += ",Filde_Type as 'نوع',Filde_Long as 'طول'"
-        SQL += ",Filde_Def as 'پیش فرض',Filde_TYPE_ID as 'نوع جستجو',Filde_No_NULL as 'اجباری'"
-        SQL += ",Filde_IS_HIDE as 'مخفی',Filde_IS_Lock as 'قفل',Filde_IS_Index as 'ایندکس'"
-        SQL += ",Filde_Table_Name as 'نام Linkedجدول'"
-        SQL += ",Filde_Control_Name as 'نام کنترل',Filde_Title as 'تیتر',Filde_Order as 'ترتیب'"
-        SQL += " FROM FM_Filde"
+        ' read it by position. The fields are the FM_Object rows frm_FM_Filde.Save_Column keeps.
+        Dim SQL As String = "SELECT ID,Name as 'کد',View_Index as 'ترتیب',JSON_Object"
+        SQL += " FROM FM_Object"
         ' Single quotes in the name are doubled because the value is inlined; "A'B" becomes
         ' 'A''B'.
-        SQL += " WHERE FM_Filde.Table_Name='" + Name_Table.Replace("'", "''") + "'"
+        SQL += " WHERE IS_Tree=0 AND Name_Table='" + Name_Table.Replace("'", "''") + "'"
         Dim TMP As New DataTable
         E_Data.Open_Data(Me, TMP, SQL, True)
         MSH.Initialize_DB(TMP, False, "", "", "")
         MSH.Columns("ID").Visible = False
+        MSH.Columns("JSON_Object").Visible = False
     End Sub
     Private Sub CmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSave.Click
         If TXT_Onvan.Check_Validate(Nothing) = False Then Exit Sub
@@ -150,18 +146,20 @@ Public Class frm_FM_Table
         Dim OBJ As New FM_Table(TXT_Name.Text, TXT_Onvan.Text, TXT_SH_Code.Text, TXT_SH_Name.Text, TXT_Menu.Text)
         ' The setting is stored as FM_Table's JSON, which L_Data reads back through LoadJSon.
         Dim DT As String = Newtonsoft.Json.JsonConvert.SerializeObject(OBJ)
-        Dim _Table As String = "INSERT INTO"
-        If IS_NEW = False Then _Table = "UPDATE"
-        Dim SQL As String = _Table + " FM_Table SET  Setting=@Setting WHERE [Name]=@Name"
+        ' The row is written anew, so a table saved for the first time is registered as well.
+        Dim SQL As String = "DELETE FM_Table WHERE [Name]=@Name INSERT INTO FM_Table([Name],Setting) VALUES(@Name,@Setting)"
         Dim xParams As New RALVELIN_ParametrCollection
         xParams.Add("@Setting", SqlDbType.VarChar, DT, False, 0)
         xParams.Add("@Name", SqlDbType.VarChar, Name_Table, False, 0)
         If E_Data.ExecuteNonquery(Me, SQL, CommandType.Text, xParams.Params, True) = False Then Return False
+        ' A saved table is no longer a placeholder for closing to delete.
+        IS_NEW = False
         Return True
     End Function
 
     Private Sub cmd_Perview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd_Perview.Click
-        Dim xFm As New frm_FM_New(Me.Name_Table, 1, "", "", False)
+        ' ID_Code -1: the form is shown without loading or saving a record.
+        Dim xFm As New frm_FM_New(Me.Name_Table, -1, "", "", False)
         xFm.ShowDialog()
 
 

@@ -12,6 +12,8 @@ Public Class frm_Import_Excell
     Private XLS_Connection As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source={0};Extended Properties=Excel 8.0"
     Private XLSX_Connection As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source={0};Extended Properties=Excel 12.0"
     Private Sql_Table_To_Source As String = "Select * From {0}"
+    ''' <summary>The table the sheet is copied into (one per computer, made anew at each sheet); the template reads it as @Table_Name.</summary>
+    Private Table_Source As String
     Private FileName As String
     Private Ext_File As String
     Private Code_Sarfasl As Long, Me_Date As String
@@ -33,6 +35,12 @@ Public Class frm_Import_Excell
 #Region "Form Events"
 
     Private Sub frm_List_Program_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Table_Source = E_Public.Get_TMP_Name("TMP_Excell", False)
+        ' The templates' view is made when the database has none, before the list is read from it:
+        ' the custom entry alone, with the columns S_Data reads (the statement put before the
+        ' template's select, the prompt for a key, the select). A site's templates replace it.
+        E_Data.ExecuteNonquery(Me, "if object_id(N'View_Export_ExcellTo_Sql') is null exec(N'Create View View_Export_ExcellTo_Sql As
+Select 0 as Code,N''--- سفارشی ---'' as Name_Code,Cast(Null as nvarchar(max)) as Connection,Cast(Null as nvarchar(max)) as Name_Connection,Cast(Null as nvarchar(max)) as NameDelete')", True)
         E_Data.FillComboBox(Me, CMB_Olgo, " Select Code,Name_Code From View_Export_ExcellTo_Sql", True, 0)
         ' With no templates to choose, there is nothing to preview or save, so both buttons are
         ' hidden.
@@ -40,15 +48,9 @@ Public Class frm_Import_Excell
             CmdSave.Visible = False
             CMD_Test.Visible = False
         End If
-
-        E_Data.ExecuteNonquery(Me, "Create View View_Export_ExcellTo_Sql As 
-Select 0 as Code,'Select 0 as Code,''--- سفارشی ---'' as Name_Code' as Name_Code
-Union ALL
-SELECT ROW_NUMBER() OVER(ORDER BY name ASC) Code , 'Select ' +  ROW_NUMBER() OVER(ORDER BY name ASC) + ' as Code,''' +
- name + ''' as Name_Code' +  ' as Name_Code' as Name_Code FROM RALVELIN_SQL_Program..systypes WHERE ROW_NUMBER() OVER(ORDER BY name ASC)<=20 AND name IN ('sysname','int')", True)
     End Sub
 
-    Public Sub CmdExit_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub CmdExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdExit.Click
         MyBase.Dispose()
     End Sub
 
@@ -93,12 +95,12 @@ SELECT ROW_NUMBER() OVER(ORDER BY name ASC) Code , 'Select ' +  ROW_NUMBER() OVE
         Dim Parameters As New RALVELIN_ParametrCollection
         Parameters.Add("@Code_User", SqlDbType.Int, Code_Sarfasl, False, 0)
         Parameters.Add("@MEDate", SqlDbType.VarChar, Me_Date, False, 0)
-        Parameters.Add("@Table_Name", SqlDbType.VarChar, Sql_Table_To_Source, False, 0)
+        Parameters.Add("@Table_Name", SqlDbType.VarChar, String.Format(Sql_Table_To_Source, "[" & Table_Source & "]"), False, 0)
         Parameters.Add("@Sql_Name_Key", SqlDbType.VarChar, NameKey, True, 0)
 
         ' A parameter cannot stand for a table name in SQL, so the placeholder is replaced in the
         ' text itself.
-        Sql_Select = Sql_Select.Replace("@Table_Name", Sql_Table_To_Source)
+        Sql_Select = Sql_Select.Replace("@Table_Name", String.Format(Sql_Table_To_Source, "[" & Table_Source & "]"))
 
         If IS_Save Then
             ' The insert runs only after the connection prefix and select have succeeded; a failed
@@ -146,50 +148,27 @@ SELECT ROW_NUMBER() OVER(ORDER BY name ASC) Code , 'Select ' +  ROW_NUMBER() OVE
 
     Private Sub Open_Excell(ByVal Table As String)
         Try
-            Dim strSql As String = ""
-            ' The match is case-sensitive, and any other extension leaves the connection string
-            ' empty, so opening fails into the Catch below.
-            Select Case FileName
-                Case ".xls"
-                    strSql = XLS_Connection
-                Case ".xlsx"
-                    strSql = XLSX_Connection
-            End Select
-
-            strSql = String.Format(strSql, Ext_File)
-
-            Dim ConnExcel As New OleDb.OleDbConnection(strSql)
-            Dim ComExcel As New OleDb.OleDbCommand
-            Dim Adpt As New OleDb.OleDbDataAdapter
-            Dim dtList As New DataTable
-
-            ComExcel.Connection = ConnExcel
+            ' The Jet/ACE OLE DB providers (XLS_Connection, XLSX_Connection) are Windows-only: the
+            ' sheets are read with ExcelDataReader, the first row giving the column names as the
+            ' providers' HDR=Yes does.
+            Dim Sheets As DataSet = Read_Excell(Ext_File)
             ' Table Nothing means list the sheets only.
             If Table Is Nothing Then
                 CMB_Tables.Items.Clear()
-                ConnExcel.Open()
-                Dim schemaTable As DataTable = ConnExcel.GetOleDbSchemaTable(OleDb.OleDbSchemaGuid.Tables, Nothing)
-                For i As Integer = 0 To schemaTable.Rows.Count - 1
-                    CMB_Tables.Items.Add(schemaTable.Rows(i).Item("TABLE_NAME").ToString)
+                For Each Sheet As DataTable In Sheets.Tables
+                    CMB_Tables.Items.Add(Sheet.TableName)
                 Next
-                ConnExcel.Close()
                 ' After Clear the index is -1, so setting 0 raises SelectedIndexChanged and loads
                 ' the first sheet; a file with no sheets throws here and lands in the Catch.
                 CMB_Tables.SelectedIndex = 0
             Else
-                ConnExcel.Open()
-                ' The brackets allow sheet names with spaces.
-                ComExcel.CommandText = "Select * From [" & Table & "$]"
-                Adpt.SelectCommand = ComExcel
-                Adpt.SelectCommand.CommandTimeout = 600
-                Adpt.Fill(dtList)
+                Dim dtList As DataTable = Sheets.Tables(Table)
 
                 Me.MSH.Initialize_DB(dtList, False, "", "", "")
-                ConnExcel.Close()
 
                 ' Save and preview are enabled only when the rows were copied to the database
                 ' table.
-                CmdSave.Enabled = E_Data.Table_To_SQL(Me, Sql_Table_To_Source, dtList, Nothing)
+                CmdSave.Enabled = E_Data.Table_To_SQL(Me, Table_Source, dtList, Nothing)
                 CMD_Test.Enabled = CmdSave.Enabled
             End If
 
@@ -198,6 +177,30 @@ SELECT ROW_NUMBER() OVER(ORDER BY name ASC) Code , 'Select ' +  ROW_NUMBER() OVE
 
         End Try
     End Sub
+
+    ''' <summary>Each sheet of the workbook (.xls or .xlsx) as a table named as the sheet.</summary>
+    Private Shared Function Read_Excell(ByVal Path As String) As DataSet
+        Dim Sheets As New DataSet
+        Using Stream As IO.Stream = File.OpenRead(Path), Reader As ExcelDataReader.IExcelDataReader = ExcelDataReader.ExcelReaderFactory.CreateReader(Stream)
+            Do
+                Dim Sheet As DataTable = Sheets.Tables.Add(Reader.Name)
+                Dim Row As Integer = 0
+                While Reader.Read()
+                    Dim Values(Reader.FieldCount - 1) As Object
+                    Reader.GetValues(Values)
+                    If Row = 0 Then
+                        For C As Integer = 0 To Values.Length - 1
+                            Sheet.Columns.Add(If(Values(C) Is Nothing, "F" & (C + 1), Values(C).ToString))
+                        Next
+                    Else
+                        Sheet.Rows.Add(Values.Take(Sheet.Columns.Count).ToArray)
+                    End If
+                    Row += 1
+                End While
+            Loop While Reader.NextResult()
+        End Using
+        Return Sheets
+    End Function
 
 #End Region
 

@@ -237,7 +237,8 @@ Partial Public Class frm_MSH
     ' confirmation, and the log and reload run only when MsgBox_Delete reports success.
     If MSH.CurrentValue(0) > 0 Then
       If Not Mdl_Public.RALVELIN_User.Mdl_User_Delete Then Exit Sub
-      If Mdl_Public.E_Data.MsgBox_Delete(Me, Me.Name_Table, 0, Val(MSH.CurrentDataRow(0)), "", "", True, False) Then
+      ' The row's key column is ID_Code, as frm_FM_New saves it.
+      If Mdl_Public.E_Data.MsgBox_Delete(Me, Me.Name_Table, "ID_Code", Val(MSH.CurrentDataRow(0)), "", "", True, False) Then
         Mdl_Public.E_Public.User_Log(RALVELIN.Public.User.ZS_User_Log.Delete, Val(MSH.CurrentDataRow(0)), Me.Text)
         RENMENO()
       End If

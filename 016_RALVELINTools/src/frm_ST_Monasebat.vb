@@ -34,7 +34,8 @@ Public Class frm_ST_Monasebat
 
         Dim Parametrs As New RALVELIN_ParametrCollection
         cls.ID_S_Monasebat.Set_Param(Parametrs, _TableCode, False)
-        cls.Date_S_Monasebat.Set_Param(Parametrs, Date_S_Monasebat.Value, False)
+        ' Compared as it is saved: month and day only.
+        cls.Date_S_Monasebat.Set_Param(Parametrs, Strings.Right(Date_S_Monasebat.Value, 5), False)
 
         Dim My_Code_Tekrari As String = CStr(E_Data.Find_Data(Me, cls.Get_Tekrar(), Parametrs.Params))
         ' In VB both Nothing and an empty string equal Nothing here, so only a non-empty result
@@ -78,7 +79,8 @@ Public Class frm_ST_Monasebat
     End Function
     Public Function E_Data_Select(ByVal MeForm As Form, ByRef xCls_Object As EMVC.Subs.MVC_Classes, ByVal Code_Data As Long, Optional ByVal SQL_Extra As String = Nothing) As Boolean
         Dim Dt As New DataTable
-        Dim Select_SQL As String = xCls_Object.Select_SQL() & SQL_Extra
+        ' The row of this occasion (Select_SQL itself has no WHERE).
+        Dim Select_SQL As String = xCls_Object.Select_SQL() & " WHERE " & xCls_Object.Z_Name_PK & " = @ID_S_Monasebat" & SQL_Extra
         Dim Parameters As New RALVELIN_ParametrCollection
         Parameters.Add("ID_S_Monasebat", SqlDbType.Int, Code_Data, False, 0)
         If Not E_Data.Open_Data(MeForm, Dt, Select_SQL, Parameters.Params, True) Then

@@ -68,9 +68,10 @@ Public Class FM_Table
 
     Public Function LoadJSon(ByVal MeForm As Object, ByVal Name_Table As String) As Boolean
         ' Single quotes in Name_Table are doubled so the name stays inside the SQL string literal.
-        Dim xResukt As String = E_Data.Find_Data(MeForm, " SexSelect [Name]='" + Replace(Name_Table, "'", "''") + "'")
-        ' A reply not starting with "[" returns False and leaves every field unchanged.
-        If Mid(xResukt, 1, 1) = "[" Then
+        Dim xResukt As String = E_Data.Find_Data(MeForm, "Select Setting From FM_Table Where [Name]='" + Replace(Name_Table, "'", "''") + "'")
+        ' The setting is one FM_Table object as frm_FM_Table.S_Data stores it. A reply not starting
+        ' with "{" returns False and leaves every field unchanged.
+        If Mid(xResukt, 1, 1) = "{" Then
             Dim xTable As FM_Table = Newtonsoft.Json.JsonConvert.DeserializeObject(Of FM_Table)(xResukt)
             Me.Name = xTable.Name
             Me.Caption = xTable.Caption
