@@ -38,7 +38,7 @@ Partial Class frm_C_Contacts_Cardex
         Me.Z_Price_Bedehi = New RALVELIN.Tools.Z_Price()
         Me.Z_Label11 = New CRM.Z_Label()
         Me.Z_Label10 = New CRM.Z_Label()
-        Me.Z_Star1 = New RALVELIN.Public.Z_Star()
+        Me.Z_Star1 = New RALVELIN.Tools.Z_Star()
         Me.PNL_Kala = New System.Windows.Forms.Panel()
         Me.Chart_Kala = New DevExpress.XtraCharts.ChartControl()
         Me.PNL_VISitor = New System.Windows.Forms.Panel()
@@ -1081,7 +1081,7 @@ Partial Class frm_C_Contacts_Cardex
     Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
     Friend WithEvents MSH_Moaref As RALVELIN.Tools.RALVELINDataGridView
     Friend WithEvents Z_Label6 As CRM.Z_Label
-    Friend WithEvents Z_Star1 As RALVELIN.Public.Z_Star
+    Friend WithEvents Z_Star1 As RALVELIN.Tools.Z_Star
     Friend WithEvents PNL_Kala As System.Windows.Forms.Panel
     Friend WithEvents PNL_VISitor As System.Windows.Forms.Panel
     Friend WithEvents PNL_Bar As System.Windows.Forms.Panel

@@ -137,11 +137,15 @@ Public Class frm_E_Event_Show
         End If
 
         Select Case Noe
+#If CRM_FORMS Then
             Case Event_Class.Event_Type.ET_AN_Recive, Event_Class.Event_Type.ET_AN_Recive_Copy
-                Call MDL_Form_Load(MdiMainForm, New frm_C_Andicator_Recive(Code_Asl, False), Code_Asl, True, Nothing)
+                Call MDL_Form_Load(MdiMainForm, New frm_C_Andicator_Recive(Code_Asl, False), True, True, Nothing)
+#End If
 
+#If CRM_FORMS Then
             Case Event_Class.Event_Type.ET_AN_Send, Event_Class.Event_Type.ET_AN_Send_Copy
-                Call MDL_Form_Load(MdiMainForm, New frm_C_Andicator_Send(Code_Asl, False), Code_Asl, True, Nothing)
+                Call MDL_Form_Load(MdiMainForm, New frm_C_Andicator_Send(Code_Asl, False), True, True, Nothing)
+#End If
 
             Case Event_Class.Event_Type.ET_SMS_Recive
                 Dim xCode_SMS As Long = 0

@@ -265,11 +265,13 @@ Module MDL_RENMENO
                 If Mfrm.ShowDialog = Windows.Forms.DialogResult.Yes Then
                     IS_Save = True
                 End If
+#If CRM_FORMS Then
             Case 0, 2
                 Dim Mfrm As New CRM.frm_C_Notes(Nothing, ID_, True, _Appointment.ResourceId, _Appointment.Start)
                 If Mfrm.ShowDialog = Windows.Forms.DialogResult.Yes Then
                     IS_Save = True
                 End If
+#End If
         End Select
         If IS_Save = True Then
             ' Sender is the open scheduler form. It is reloaded in refresh mode and its lists are
@@ -287,6 +289,7 @@ Module MDL_RENMENO
 
         ' Appointment IDs in this scheduler carry no prefix, so the ID is passed through
         ' unchanged.
+#If CRM_FORMS Then
         Dim Mfrm As New CRM.frm_K_Nobat(_Appointment.ID, _Appointment.ResourceId, _Appointment.Start)
         If Mfrm.ShowDialog = Windows.Forms.DialogResult.Yes Then
             Load_Scheduler_Nobat(Sender, True, x_Resources, x_Appointments)
@@ -294,12 +297,14 @@ Module MDL_RENMENO
             Sender._Appointments = x_Appointments
             IS_Save = True
         End If
+#End If
     End Sub
 
     Private Sub Scheduler_Notes_Edit(ByVal Sender As Object, ByVal _Appointment As RALVELIN.Dashboard.frm_Scheduler.Z_Appointment, ByRef IS_Save As Boolean)
         Dim x_Resources As Object = Nothing
         Dim x_Appointments As Object = Nothing
 
+#If CRM_FORMS Then
         Dim Mfrm As New CRM.frm_C_Notes(Nothing, _Appointment.ID, True, _Appointment.ResourceId, _Appointment.Start)
         If Mfrm.ShowDialog = Windows.Forms.DialogResult.Yes Then
             Load_Scheduler_User(Sender, True, x_Resources, x_Appointments)
@@ -307,6 +312,7 @@ Module MDL_RENMENO
             Sender._Appointments = x_Appointments
             IS_Save = True
         End If
+#End If
     End Sub
 
 

@@ -11,8 +11,10 @@ Partial Public Class MdiMainForm
     Inherits RALVELIN.Tools.Form
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
+#If NAMES_HIDDEN Then
         Dim frm As New frm_RPT_S(Table_Type.E_Moshtari_Asli, UC_RPT_Contact.EN_Noe_Report.Report)
         frm.ShowDialog()
+#End If
     End Sub
 
     Sub New()
@@ -76,8 +78,8 @@ Partial Public Class MdiMainForm
             AddHandler x.Tick, AddressOf SMS_Time
         End If
         Z_Email1.Visible = Visible_Email
-        Z_SMS1.Visible = Visible_SMS
         CallLine1.Visible = Visible_Voip
+        Z_SMS1.Visible = Visible_SMS
 		Dim z As New Cls_User_Setting
 		' The user list for the SMS panel takes its column and table names from Cls_User_Setting
 		' and keeps only rows with BGN = 1.
@@ -88,13 +90,13 @@ Partial Public Class MdiMainForm
 
 	Private Sub Update_Time(ByVal sender As Object, ByVal e As EventArgs)
 		Dim Updata_Sytetia As New Update_Sytetia("CRM.Net", My.Application.Info.Version.ToString)
-		Me.TSL_Update.Text = Updata_Sytetia.Load_Version
-		If Me.TSL_Update.Text = Nothing Then
-			Me.TSL_Update.Visible = False
-		Else
-			Me.TSL_Update.Visible = True
-		End If
-		Me.TSL_Update.Visible = True
+		' Load_Version answers through Load_Version_Completed: the update caption when a newer
+		' version is served, Nothing otherwise.
+		AddHandler Updata_Sytetia.Load_Version_Completed, Sub(Result As String)
+		                                                     Me.TSL_Update.Text = Result
+		                                                     Me.TSL_Update.Visible = Result <> Nothing
+		                                                 End Sub
+		Updata_Sytetia.Load_Version()
 		' The timer is stopped and disposed, so the check is not repeated.
 		sender.Enabled = False
 		sender.Dispose()

@@ -11,11 +11,13 @@ Partial Public Class MdiMainForm
         Select Case sender.name
 
 
-            Case Mt_ST_U_Tarif.Name : MDL_Form_RENMENO(Me, Z_MVC.MVC_Classes.Table_Type.Group, False, True, Nothing, 0, 0)
+            Case Mt_ST_U_Tarif.Name : MDL_Form_RENMENO(Me, Z_MVC.MVC_Classes.Table_Type.UserS, False, True, Nothing, 0, 0)
 
             Case Mt_ST_U_Report.Name : MDL_Form_Load(Me, New frm_ST_G_User, True, True, Nothing)
 
+#If CRM_FORMS Then
             Case Mt_ST_U_Setting.Name : MDL_Form_Load(Me, New frm_ST_User_Setting(0), True, True, Nothing)
+#End If
 
         End Select
 

@@ -1201,7 +1201,7 @@ Partial Class MdiMainForm
         Me.GR_Other.Size = New System.Drawing.Size(440, 226)
         Me.GR_Other.TabIndex = 14
         Me.GR_Other.TabStop = False
-        Me.GR_Other.Tag = "GR_Note"
+        Me.GR_Other.Tag = "GR_Other"
         Me.GR_Other.Text = "برنامه کاری"
         '
         'Z_Date1

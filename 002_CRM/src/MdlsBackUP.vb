@@ -23,4 +23,26 @@ Module MdlsBackUP
 
     End Function
 
+    ' The backup screens read the settings MDL_Back_UP_Setting put into E_Back.
+    Public ReadOnly Property Back_UP_Dir As String
+        Get
+            Return E_Back.Back_UP_Dir
+        End Get
+    End Property
+    Public ReadOnly Property Back_UP_Sub As Boolean
+        Get
+            Return E_Back.Back_UP_Sub
+        End Get
+    End Property
+    Public ReadOnly Property Back_UP_Enc As Boolean
+        Get
+            Return E_Back.Back_UP_Enc
+        End Get
+    End Property
+    Public ReadOnly Property Back_Client As Boolean
+        Get
+            Return E_Back.Back_Client
+        End Get
+    End Property
+
 End Module

@@ -78,7 +78,7 @@ Module Mdls_Amval
             E_Public.Company_Name = DT.Rows(0)("Titr_Report").ToString
             E_Public.Company_Desc = DT.Rows(0)("Company_Desc").ToString
             E_Public.Company_ADD = DT.Rows(0)("Company_ADD").ToString
-            E_Public.Company_Logo = MDL_Load_Image(DT.Rows(0)("Company_Logo"))
+            E_Public.Company_Logo = Mdl_Pic_Load(DT.Rows(0)("Company_Logo"))
         End If
         Return True
     End Function
@@ -108,6 +108,7 @@ Module Mdls_Amval
             Case "frm_ST_G_User"
                 MDL_Form_Load(MdiMainForm, frm_ST_G_User, True)
 
+#If NAMES_HIDDEN Then
             Case "frm_RPT_Contact" 'گزارش مخاطبين
                 ' The last argument repeats the menu name used to reach this report.
                 MDL_Form_Load(MdiMainForm, New frm_RPT_S(MVC_Classes.Table_Type.C_Contact, UC_RPT_Contact.EN_Noe_Report.Report), True, IS_Modal, "frm_RPT_Contact")
@@ -117,6 +118,7 @@ Module Mdls_Amval
                 MDL_Form_Load(MdiMainForm, New frm_RPT_S(MVC_Classes.Table_Type.F_Naghd_D, UC_RPT_Contact.EN_Noe_Report.Report), True, IS_Modal, "frm_RPT_Naghd_D")
             Case "frm_RPT_Naghd_P" 'گزارش پرداخت نقدی
                 MDL_Form_Load(MdiMainForm, New frm_RPT_S(MVC_Classes.Table_Type.F_Naghd_P, UC_RPT_Contact.EN_Noe_Report.Report), True, IS_Modal, "frm_RPT_Naghd_P")
+#End If
 
 
             Case "User_SMS"
@@ -126,26 +128,42 @@ Module Mdls_Amval
                 MdiMainForm.Z_SMS1.One_Send(MdiMainForm, Mag)
 
 
+#If CRM_FORMS Then
             Case "frm_C_Contacts" 'ثبت مخاطبين
                 MDL_Form_Load(MdiMainForm, New frm_C_Contacts, True, IS_Modal)
+#End If
+#If NAMES_HIDDEN Then
             Case "frm_C_Campaign" 'ثبت کمپین
                 MDL_Form_Load(MdiMainForm, New frm_C_Campaign, True, IS_Modal)
+#End If
+#If NAMES_HIDDEN Then
             Case "frm_F_Faktor"
                 MDL_Form_Load(MdiMainForm, New frm_F_Faktor(Cls_F_Faktor.Enum_Faktor.Faktor), True, IS_Modal)
+#End If
+#If NAMES_HIDDEN Then
             Case "frm_F_Naghd_Daryaft"
                 MDL_Form_Load(MdiMainForm, New frm_F_Naghd_Daryaft, True, IS_Modal)
+#End If
+#If CRM_FORMS Then
             Case "frm_F_Naghd_Pardakht"
                 MDL_Form_Load(MdiMainForm, New frm_F_Naghd_Pardakht, True, IS_Modal)
+#End If
+#If CRM_FORMS Then
             Case "frm_K_Khadamat"
                 MDL_Form_Load(MdiMainForm, New frm_K_Khadamat, True, IS_Modal)
+#End If
 
             Case "frm_SMS_Internet"
                 MDL_Form_Load(MdiMainForm, New RALVELIN.SMS.frm_SMS_Internet(MdiMainForm.Z_SMS1), True)
 
-            Case "frm_AN_Recive"
+#If CRM_FORMS Then
+            Case "frm_C_Andicator_Recive"
                 MDL_Form_Load(MdiMainForm, New frm_C_Andicator_Recive, True, IS_Modal)
-            Case "frm_AN_Send"
+#End If
+#If CRM_FORMS Then
+            Case "frm_C_Andicator_Send"
                 MDL_Form_Load(MdiMainForm, New frm_C_Andicator_Send, True, IS_Modal)
+#End If
 
 
             Case "frm_Map"
@@ -154,28 +172,64 @@ Module Mdls_Amval
 
             Case "frm_ST_G_Taghvim"
                 MDL_Form_Load(MdiMainForm, New frm_ST_G_Taghvim, True, IS_Modal)
+#If CRM_FORMS Then
             Case "frm_ST_User_Setting"
                 MDL_Form_Load(MdiMainForm, New frm_ST_User_Setting, True, IS_Modal)
+#End If
 
             Case "frm_S_Visitor"
                 MDL_Form_Load(MdiMainForm, New frm_S_Visitor, True, IS_Modal)
 
+#If CRM_FORMS Then
             Case "frm_S_Shobe"
                 MDL_Form_Load(MdiMainForm, New frm_S_Shobe, True, IS_Modal)
 
             Case "frm_C_Tamas"
                 MDL_Form_Load(MdiMainForm, New frm_C_Tamas(0, Table_Type.C_Contact, 0), True, IS_Modal)
 
-            Case "frm_C_Note"
+            Case "frm_C_Notes"
                 MDL_Form_Load(MdiMainForm, New frm_C_Notes(Nothing, 0, True), True, IS_Modal)
+
+            Case "frm_C_Tags"
+                MDL_Form_Load(MdiMainForm, New frm_C_Tags("", 0, True), True, IS_Modal)
+            Case "frm_F_Hazine"
+                MDL_Form_Load(MdiMainForm, New frm_F_Hazine, True, IS_Modal)
+            Case "frm_G_Tamas"
+                MDL_Form_Load(MdiMainForm, New frm_G_Tamas, True, IS_Modal)
+#End If
+
+#If CRM_FORMS Then
+            Case "frm_K_Nobat"
+                MDL_Form_Load(MdiMainForm, New frm_K_Nobat, True, IS_Modal)
+#End If
+            Case "frm_C_Meeting"
+                MDL_Form_Load(MdiMainForm, New frm_C_Meeting, True, IS_Modal)
+            Case "frm_C_Survey"
+                MDL_Form_Load(MdiMainForm, New frm_C_Survey, True, IS_Modal)
+#If NAMES_HIDDEN Then
+            Case "frm_C_Emtiaz"
+                MDL_Form_Load(MdiMainForm, New frm_C_Emtiaz, True, IS_Modal)
+            Case "frm_F_Dore"
+                MDL_Form_Load(MdiMainForm, New frm_F_Dore, True, IS_Modal)
+#End If
+            Case "frm_ACC_Sanad"
+                MDL_Form_Load(MdiMainForm, New frm_ACC_Sanad, True, IS_Modal)
+            Case "frm_S_ADD_Convert"
+                MDL_Form_Load(MdiMainForm, New frm_S_ADD_Convert, True, IS_Modal)
+            Case "frm_D_Viewer"
+                If E_User.Mdl_User_FormS("frm_D_Viewer", True) Then MDL_RENMENO.Load_Dashboard(MdiMainForm)
+            Case "MD_Restore_Data"
+                ' A successful restore ends the program, as the menu's restore does.
+                If E_User.Mdl_User_FormS("MD_Restore_Data", True) AndAlso E_Back.Restore_Data(E_Data) Then End
 
             Case Else
 
                 ' The comparison is exact and case-sensitive against the enum names, so list
-                ' entries registered with Table_Type.X.ToString resolve here.
-                For Each P_Tables As MVC_Classes.Table_Type In [Enum].GetValues(GetType(MVC_Classes.Table_Type))
-                    If NameForm = P_Tables.ToString Then  'check table 
-                        MDL_Form_RENMENO(MdiMainForm, P_Tables)
+                ' entries registered with Table_Type.X.ToString resolve here. Names are compared,
+                ' not values: several names share one code, and ToString gives only one of them.
+                For Each P_Name As String In [Enum].GetNames(GetType(MVC_Classes.Table_Type))
+                    If NameForm = P_Name Then  'check table 
+                        MDL_Form_RENMENO(MdiMainForm, [Enum].Parse(GetType(MVC_Classes.Table_Type), P_Name))
                     End If
                 Next
 
@@ -195,7 +249,7 @@ Module Mdls_Amval
         ' up to 523. Entries whose zName is a Table_Type name are opened by the enum loop in
         ' MDL_Short_Run, and the other names must match a Case there.
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.C_Contact.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.C_Contacts.ToString
         E_User.Short_z_Obj(Noe).zCaption = "لیست مخاطبین"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -230,13 +284,13 @@ Module Mdls_Amval
 
         Noe = 17
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.C_Data.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.C_Tags.ToString
         E_User.Short_z_Obj(Noe).zCaption = "لیست یادداشت مخاطبین"
         E_User.Short_z_Obj(Noe).Visible = True
 
         Noe = 20 'امتیاز مخاطبان
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.C_Star.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.C_Emtiaz.ToString
         E_User.Short_z_Obj(Noe).zCaption = "لیست امتیازات"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -254,7 +308,7 @@ Module Mdls_Amval
 
         Noe = 23 'لیست نظرسنجی  
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.Z_Survey.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.C_Survey.ToString
         E_User.Short_z_Obj(Noe).zCaption = "لیست نظرسنجی"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -284,7 +338,7 @@ Module Mdls_Amval
 
         Noe = 54 'لیست انبارها
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.A_Anbar.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.F_Anbar.ToString
         E_User.Short_z_Obj(Noe).zCaption = "لیست انبارها"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -308,7 +362,7 @@ Module Mdls_Amval
 
         Noe = 61 'لیست دریافتهای نقدی
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.F_Naghd_D.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.F_Naghd_Daryaft.ToString
         E_User.Short_z_Obj(Noe).zCaption = "لیست دریافتهای نقدی"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -320,7 +374,7 @@ Module Mdls_Amval
 
         Noe = 63 'لیست پرداختهای نقدی
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.F_Naghd_P.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.F_Naghd_Pardakht.ToString
         E_User.Short_z_Obj(Noe).zCaption = "لیست پرداختهای نقدی"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -332,7 +386,7 @@ Module Mdls_Amval
 
         Noe = 69 'لیست درآمد و هزینه
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.Z_Hazine.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.F_Hazine.ToString
         E_User.Short_z_Obj(Noe).zCaption = "لیست درآمدها و هزینه ها"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -351,7 +405,7 @@ Module Mdls_Amval
 
         Noe = 72 'تعريف خدمات
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.K_Khadamat_Setting.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.K_Kala.ToString
         E_User.Short_z_Obj(Noe).zCaption = "تعریف خدمات"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -408,14 +462,14 @@ Module Mdls_Amval
 
         Noe = 401 'لیست اصلاح نامه های اداری صادر شده
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.Andicator_Output.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.C_Andicator_Send.ToString
         E_User.Short_z_Obj(Noe).zCaption = "اصلاح نامه های صادره"
         E_User.Short_z_Obj(Noe).Visible = True
 
 
         Noe = 402 'لیست اصلاح نامه های اداری رسیده
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.Andicator_Input.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.C_Andicator_Recive.ToString
         E_User.Short_z_Obj(Noe).zCaption = "اصلاح نامه های دریافتی"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -437,7 +491,7 @@ Module Mdls_Amval
         '''ثبت تماس
         Noe = 420 'لیست تماسها
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.Z_Tamas.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.C_Tamas.ToString
         E_User.Short_z_Obj(Noe).zCaption = "لیست تماسها"
         E_User.Short_z_Obj(Noe).Visible = True
         Noe = 421
@@ -449,7 +503,7 @@ Module Mdls_Amval
         ''ثبت یادداشتها
         Noe = 422 'لیست یادداشتها
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.Z_Notes.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.C_Notes.ToString
         E_User.Short_z_Obj(Noe).zCaption = "لیست یادداشتها"
         E_User.Short_z_Obj(Noe).Visible = True
         Noe = 423
@@ -501,7 +555,7 @@ Module Mdls_Amval
 
         Noe = 454
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.Z_Letter.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.S_Monasebat.ToString
         E_User.Short_z_Obj(Noe).zCaption = "تعريف مناسبتها"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -525,7 +579,7 @@ Module Mdls_Amval
 
         Noe = 458
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.Z_User.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.UserS.ToString
         E_User.Short_z_Obj(Noe).zCaption = "تعريف كاربران"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -549,7 +603,7 @@ Module Mdls_Amval
 
         Noe = 463
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.S_Visitor.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.Visitor.ToString
         E_User.Short_z_Obj(Noe).zCaption = "لیست عوامل فروش"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -561,7 +615,7 @@ Module Mdls_Amval
 
         Noe = 467
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.S_Shobe.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.Shobe.ToString
         E_User.Short_z_Obj(Noe).zCaption = "لیست شعبات"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -629,7 +683,7 @@ Module Mdls_Amval
 
         Noe = 486 ' تنظیمات سامانه های پیامکی اتوماتیک
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.T_SMS_Sys_Internet.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.SMS_Panel.ToString
         E_User.Short_z_Obj(Noe).zCaption = "تعريف پنل اينترنتي"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -659,7 +713,7 @@ Module Mdls_Amval
 
         Noe = 492 ' تنظيمات پیامک هوشمند
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
-        E_User.Short_z_Obj(Noe).zName = Table_Type.T_SMS_Smart_Setting.ToString
+        E_User.Short_z_Obj(Noe).zName = Table_Type.SMS_Setting_Send.ToString
         E_User.Short_z_Obj(Noe).zCaption = "تنظیمات پیامک هوشمند"
         E_User.Short_z_Obj(Noe).Visible = True
 
@@ -1018,7 +1072,9 @@ Module Mdls_Amval
         ' A code of 0 means no contact, so no form opens.
         If Code_Contacts = 0 Then Exit Sub
 
+#If CRM_FORMS Then
         MDL_Form_Load(Meform, New frm_C_Contacts_Cardex(Code_Contacts, IS_Moaref), True)
+#End If
 
     End Sub
 

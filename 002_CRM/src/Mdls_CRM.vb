@@ -58,7 +58,7 @@ Module Mdls_CRM
             RALVELIN_Public.Company_Name = MeDS.Tables(0).Rows(0)("Titr_Report").ToString
             RALVELIN_Public.Company_Desc = MeDS.Tables(0).Rows(0)("Company_Desc").ToString
             RALVELIN_Public.Company_ADD = MeDS.Tables(0).Rows(0)("Company_ADD").ToString
-            RALVELIN_Public.Company_Logo = MDL_Load_Image(MeDS.Tables(0).Rows(0)("Company_Logo"))
+            RALVELIN_Public.Company_Logo = Mdl_Pic_Load(MeDS.Tables(0).Rows(0)("Company_Logo"))
         End If
         Return True
     End Function
@@ -551,64 +551,6 @@ Module Mdls_CRM
 #End Region
 
 
-    Public Function MDL_Form_Load(ByVal MeForm As System.Windows.Forms.Form, ByVal NewForm As System.Windows.Forms.Form, Optional ByVal TableCode As VariantType = Nothing, Optional ByVal TableName As String = Nothing, Optional ByVal cIs_User As Boolean = True, Optional ByVal isModal As Boolean = True) As DialogResult
-
-        Try
-
-            ' CObj makes the member access late-bound, so TableCode, TableName and name are looked
-            ' up at run time. A form without one of these members raises an exception, which ends
-            ' up in the Catch below.
-            With CObj(NewForm)
-                ' TableCode defaults to Nothing, which is 0 for an enum, so 0 means the form's
-                ' TableCode is left as it is.
-                If TableCode <> 0 Then .TableCode = TableCode
-                ' Comparing a String with Nothing treats Nothing as "", so an empty TableName is
-                ' skipped as well.
-                If TableName <> Nothing Then .TableName = TableName
-                ' If permission is denied, DialogResult.None is returned and the form is never
-                ' shown. The check uses the form's Name, so the Name must match a zName set in
-                ' MDL_Short_Load.
-                If cIs_User = True Then If RALVELIN_User.Mdl_User_FormS(.name, True) = False Then Return Windows.Forms.DialogResult.None
-                If isModal = True Then
-                    Return NewForm.ShowDialog(MeForm)
-                Else
-                    ' A non-modal form falls through to the end of the function. This path, a
-                    ' denied permission and a caught error therefore all return DialogResult.None.
-                    NewForm.Show(MeForm)
-                End If
-            End With
-        Catch ex As Exception
-            RALVELIN_Error.Error_Box(ex, MeForm)
-        End Try
-    End Function
-
-
-    Public Function MDL_Form_RENMENO(ByVal MeForm As System.Windows.Forms.Form, ByVal cNoe_Form As Z_SH.Noe_RENMENO, Optional ByVal Main_IS_Select As Boolean = False, Optional ByVal cIs_User As Boolean = False, Optional ByVal SQL_Filter As String = Nothing, Optional ByVal Code_Edit As Long = Nothing) As Long
-
-        ' Unlike MDL_Form_Load, the permission check is off by default here. It uses the enum
-        ' member's name, which must match the zName of an entry set in MDL_Short_Load.
-        If cIs_User = True Then If RALVELIN_User.Mdl_User_FormS(cNoe_Form.ToString, True) = False Then Return 0
-
-        Try
-            With CObj(New frm_MSH(cNoe_Form, Main_IS_Select, SQL_Filter, Code_Edit))
-                ' MSH_Code is reset before the picker is shown, so a value left by an earlier
-                ' picker is never returned. After OK it is read and then cleared.
-                MSH_Code = 0
-                If .ShowDialog = DialogResult.OK Then
-                    Dim temp As VariantType
-                    temp = MSH_Code
-                    MSH_Code = Nothing
-                    Return temp
-                End If
-            End With
-        Catch ex As Exception
-            RALVELIN_Error.Error_Box(ex, MeForm)
-        End Try
-        ' Cancel, a denied permission and an error all return 0. Callers cannot tell these cases
-        ' apart, and 0 cannot stand for a chosen code.
-        Return 0
-
-    End Function
 
     Public Function MDL_K_Taghvim(ByVal Meform As Form, ByVal Date_V As String)
         ' Cleared first so that closing the calendar without a choice returns Nothing rather than
@@ -663,7 +605,7 @@ Module Mdls_CRM
         pub_Tmp_K_G_Report = Tmp_K_G_Report
         ' Declared As Object so that zTop, zLeft, text, SQL_Report and Main_Noe are looked up at
         ' run time instead of being checked at compile time.
-        Dim PrvForm As Object = New frm_Prv
+        Dim PrvForm As Object = New frm_Prv(Tmp_K_G_Report, cNoe_Report, zCaption)
         With PrvForm
             .zTop = zTop
             .zLeft = zLeft

@@ -21,7 +21,7 @@ Module Mdls_Report
             Dim My_Adapter As New SqlDataAdapter
             My_Adapter.SelectCommand = New SqlClient.SqlCommand("Select '" & E_User.z_User.Code_User & " " & Now.ToString & "' as [كليد كاربري],'" & MeDate & "' as [تاريخ چاپ], '" & E_Public.Company_Name & "' as [نام شركت] ,'" & E_Public.Company_Desc & "' as [توضيحات شركت],'" & E_Public.Company_ADD & "' as [آدرس شركت], '" & Replace(Print_Filter_String, "'", "''") & "' as [فيلترها], Company_Logo as [آرم شرکت],'" & Replace(Report_Caption, "'", "''") & "' As [عنوان] From S_Setting", E_Data.Con)
             My_Adapter.Fill(Rpt_Dataset, "تنظيمات")
-            E_Public.User_Log(ZS_User_Log.Print, Nothing, MeForm.Text)
+            E_Public.User_Log(User.ZS_User_Log.Print, Nothing, MeForm.Text)
             Dim MdlsReport As New RALVELIN.Tools.Report(Dir_Report)
             Return MdlsReport.Reprot_Load(MeForm, Rpt_Dataset, Rpt_Name, Report_Caption, Print_Filter_String)
         Catch ex As Exception

@@ -54,7 +54,7 @@ Partial Class frm_C_Meeting
         Me.TMI_New = New System.Windows.Forms.ToolStripMenuItem()
         Me.TMI_Edit = New System.Windows.Forms.ToolStripMenuItem()
         Me.TMI_Delet = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Z_Star1 = New RALVELIN.Public.Z_Star()
+        Me.Z_Star1 = New RALVELIN.Tools.Z_Star()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
         Me.TabControl1.SuspendLayout()
@@ -535,7 +535,7 @@ Partial Class frm_C_Meeting
     Friend WithEvents TMI_Edit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TMI_Delet As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdProfile As Button
-    Friend WithEvents Z_Star1 As RALVELIN.Public.Z_Star
+    Friend WithEvents Z_Star1 As RALVELIN.Tools.Z_Star
     Friend WithEvents Matn_C_Meeting As RALVELIN.Tools.Textbox
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Noe_Makan As RALVELIN.Tools.ComboBox

@@ -102,6 +102,8 @@ Public Class Cls_Notes
         Return E_Data.ExecuteNonquery(MeForm, xSQl, CommandType.Text, xPa.Params, True)
     End Function
 End Class
+' Its base record class (Cls_C_Tags) stays out of the build while its names are hidden.
+#If CRM_FORMS Then
 Public Class Cls_Tags
     Inherits Z_MVC.Cls_C_Tags
     Public Function RENMENO_Tamas(Meform As Form, xPa As RALVELIN.Data.Databank.RALVELIN_ParametrCollection) As DataTable
@@ -118,6 +120,7 @@ Public Class Cls_Tags
     End Function
 
 End Class
+#End If
 Public Class Cls_Tamas_Erja
     Inherits Z_MVC.Cls_Tamas_Erja
     Public Function Update_BGS(MeForm As Form, cCode_C_Notes As Long, cBGS As Integer, cBGN As Integer) As Boolean

@@ -83,7 +83,7 @@ Partial Class frm_F_Faktor
         Me.Price_Kala = New RALVELIN.Tools.Z_Price()
         Me.Takhfif_F_Faktor = New RALVELIN.Tools.Z_Price()
         Me.Price_Kol = New RALVELIN.Tools.Z_Price()
-        Me.Z_Star1 = New RALVELIN.Public.Z_Star()
+        Me.Z_Star1 = New RALVELIN.Tools.Z_Star()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.Price_Mande = New RALVELIN.Tools.Z_Price()
         Me.Label15 = New System.Windows.Forms.Label()
@@ -1391,7 +1391,7 @@ Partial Class frm_F_Faktor
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents CB_Porsant As RALVELIN.Tools.ComboBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents Z_Star1 As RALVELIN.Public.Z_Star
+    Friend WithEvents Z_Star1 As RALVELIN.Tools.Z_Star
     Friend WithEvents GRP_Porsant As System.Windows.Forms.GroupBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents Price_Mande As RALVELIN.Tools.Z_Price

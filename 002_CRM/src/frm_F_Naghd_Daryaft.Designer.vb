@@ -69,7 +69,7 @@ Partial Class frm_F_Naghd_Daryaft
         Me.Mande_Emtiaz = New RALVELIN.Tools.Textbox()
         Me.Label17 = New System.Windows.Forms.Label()
         Me.Price_Etebar = New RALVELIN.Tools.Z_Price()
-        Me.Z_Star1 = New RALVELIN.Public.Z_Star()
+        Me.Z_Star1 = New RALVELIN.Tools.Z_Star()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.Z_Date_Variz = New Z_Date()
         Me.Z_Code_Hesab = New Z_SH()
@@ -1010,7 +1010,7 @@ Partial Class frm_F_Naghd_Daryaft
     Friend WithEvents Mande_Emtiaz As RALVELIN.Tools.Textbox
     Friend WithEvents Label17 As Label
     Friend WithEvents Price_Etebar As RALVELIN.Tools.Z_Price
-    Friend WithEvents Z_Star1 As RALVELIN.Public.Z_Star
+    Friend WithEvents Z_Star1 As RALVELIN.Tools.Z_Star
     Friend WithEvents GroupBox4 As GroupBox
     Friend WithEvents Z_Code_F_Sandogh As Z_SH
     Friend WithEvents Z_CH_Code_Bank As Z_SH

@@ -67,7 +67,7 @@ Partial Class frm_F_Naghd_Pardakht
         Me.Mande_Emtiaz = New RALVELIN.Tools.Textbox()
         Me.Label17 = New System.Windows.Forms.Label()
         Me.Price_Etebar = New RALVELIN.Tools.Z_Price()
-        Me.Z_Star1 = New RALVELIN.Public.Z_Star()
+        Me.Z_Star1 = New RALVELIN.Tools.Z_Star()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
@@ -766,7 +766,7 @@ Partial Class frm_F_Naghd_Pardakht
     Friend WithEvents Mande_Emtiaz As RALVELIN.Tools.Textbox
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents Price_Etebar As RALVELIN.Tools.Z_Price
-    Friend WithEvents Z_Star1 As RALVELIN.Public.Z_Star
+    Friend WithEvents Z_Star1 As RALVELIN.Tools.Z_Star
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents Z_Code_F_Sandogh As Z_SH
     Friend WithEvents Z_Code_F_Faktor As Z_SH

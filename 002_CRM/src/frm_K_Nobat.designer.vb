@@ -49,7 +49,7 @@ Partial Class frm_K_Nobat
         Me.TMI_New = New System.Windows.Forms.ToolStripMenuItem()
         Me.TMI_Edit = New System.Windows.Forms.ToolStripMenuItem()
         Me.TMI_Delet = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Z_Star1 = New RALVELIN.Public.Z_Star()
+        Me.Z_Star1 = New RALVELIN.Tools.Z_Star()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
         Me.TabControl1.SuspendLayout()
@@ -441,7 +441,7 @@ Partial Class frm_K_Nobat
     Friend WithEvents TMI_Edit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TMI_Delet As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdProfile As CRM.Button
-    Friend WithEvents Z_Star1 As RALVELIN.Public.Z_Star
+    Friend WithEvents Z_Star1 As RALVELIN.Tools.Z_Star
     Friend WithEvents Matn_K_Nobat As RALVELIN.Tools.Textbox
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Code_SL_Bon As CRM.Z_Select

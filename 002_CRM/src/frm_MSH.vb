@@ -193,6 +193,7 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                         Exit Sub
                     End If
                     If E_Data.MsgBox_Delete(Me, MainTableName, MainCodeName, Val(MSH.CurrentDataRow(0))) = False Then Exit Sub
+#If NAMES_HIDDEN Then
                 Case CRM.Z_MVC.MVC_Classes.Table_Type.F_Naghd_Daryaft
                     Dim xObj150 As New CRM.Z_MVC.Cls_F_Naghd
                     If MDL_MVC.E_Data_Select(Me, xObj150, Val(MSH.CurrentDataRow(0))) = False Then Exit Sub
@@ -203,6 +204,7 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                     If E_Data.MsgBox_Delete(Me, MainTableName, MainCodeName, Val(MSH.CurrentDataRow(0))) = False Then Exit Sub
 
 
+#End If
                 Case CRM.Z_MVC.MVC_Classes.Table_Type.F_Naghd_Pardakht
                     Dim xObj151 As New CRM.Z_MVC.Cls_F_N_Pardakht
                     If MDL_MVC.E_Data_Select(Me, xObj151, Val(MSH.CurrentDataRow(0))) = False Then Exit Sub
@@ -260,24 +262,31 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
         Dim xLate As String = Nothing
         Dim xfrm As Object = Nothing
         Select Case Noe_Table
+#If CRM_FORMS Then
             Case MVC_Classes.Table_Type.C_Contacts
                 xfrm = New frm_C_Contacts(Edit_Code)
+#End If
+#If NAMES_HIDDEN Then
             Case MVC_Classes.Table_Type.C_Campaign
                 xfrm = New frm_C_Campaign(Edit_Code)
             Case MVC_Classes.Table_Type.C_Emtiaz
                 xfrm = New frm_C_Emtiaz(Edit_Code)
-            Case MVC_Classes.Table_Type.S_User
+#End If
+            Case MVC_Classes.Table_Type.UserS
                 xfrm = New frm_S_User(Edit_Code, False)
             Case MVC_Classes.Table_Type.SMS_Panel
                 xfrm = New RALVELIN.SMS.frm_SMS_Panel(Edit_Code)
-            Case MVC_Classes.Table_Type.S_Visitor
+            Case MVC_Classes.Table_Type.Visitor
                 xfrm = New frm_S_Visitor(Edit_Code)
-            Case MVC_Classes.Table_Type.S_Shobe
+#If CRM_FORMS Then
+            Case MVC_Classes.Table_Type.Shobe
                 xfrm = New frm_S_Shobe(Edit_Code)
-            Case MVC_Classes.Table_Type.S_SMS_Setting
+#End If
+            Case MVC_Classes.Table_Type.SMS_Setting_Send
                 xfrm = New frm_S_SMS_Setting(Edit_Code)
-            Case MVC_Classes.Table_Type.ST_Monasebat
+            Case MVC_Classes.Table_Type.S_Monasebat
                 xfrm = New frm_ST_Monasebat(MeDate, Edit_Code)
+#If CRM_FORMS Then
             Case MVC_Classes.Table_Type.C_Andicator_Send
                 xfrm = New frm_C_Andicator_Send(Edit_Code, True)
             Case MVC_Classes.Table_Type.C_Andicator_Recive
@@ -286,14 +295,20 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                 xfrm = New CRM.frm_C_Notes("", Edit_Code, True)
             Case MVC_Classes.Table_Type.C_Tags
                 xfrm = New CRM.frm_C_Tags("", Edit_Code, True)
+#End If
             Case MVC_Classes.Table_Type.C_Survey
                 xfrm = New CRM.frm_C_Survey(Edit_Code)
+#If CRM_FORMS Then
             Case MVC_Classes.Table_Type.C_Tamas
                 xfrm = New frm_C_Tamas(Edit_Code, MVC_Classes.Table_Type.C_Contacts)
+#End If
             Case MVC_Classes.Table_Type.C_Meeting
                 xfrm = New CRM.frm_C_Meeting(Edit_Code)
+#If NAMES_HIDDEN Then
             Case MVC_Classes.Table_Type.F_Faktor
                 xfrm = New frm_F_Faktor(Cls_F_Faktor.Enum_Faktor.Forosh, Edit_Code)
+#End If
+#If NAMES_HIDDEN Then
             Case MVC_Classes.Table_Type.F_Dore
                 xfrm = New frm_F_Dore(Edit_Code)
             Case MVC_Classes.Table_Type.F_Naghd_Daryaft
@@ -301,6 +316,8 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                 ' editors.
                 xLate = "frm_F_Naghd_Daryaft"
                 xfrm = New frm_F_Naghd_Daryaft(Edit_Code)
+#End If
+#If CRM_FORMS Then
             Case MVC_Classes.Table_Type.F_Naghd_Pardakht
                 xLate = "frm_F_Naghd_Pardakht"
                 xfrm = New frm_F_Naghd_Pardakht(Edit_Code)
@@ -308,10 +325,13 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                 xfrm = New frm_F_Hazine(Edit_Code)
             Case MVC_Classes.Table_Type.K_Khadamat
                 xfrm = New frm_K_Khadamat(Edit_Code)
+#End If
             Case MVC_Classes.Table_Type.K_Kala
                 xfrm = New frm_K_Kala(Edit_Code)
+#If CRM_FORMS Then
             Case MVC_Classes.Table_Type.K_Nobat
                 xfrm = New frm_K_Nobat(Edit_Code)
+#End If
 
         End Select
         ' Table types without a case above leave xfrm as Nothing, and then nothing opens.
@@ -332,11 +352,13 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
             Select Case Noe_Table
                 Case MVC_Classes.Table_Type.C_Contacts
                     Contact_Profile(Me, Code)
+#If CRM_FORMS Then
                 Case CRM.Z_MVC.MVC_Classes.Table_Type.K_Nobat
                     ' For appointments, this button opens the service form for the selected code.
                     If subMain.MDL_Form_Load(Me, New frm_K_Khadamat(0, Code), True, True) = DialogResult.Yes Then
                         RENMENO()
                     End If
+#End If
                 Case MVC_Classes.Table_Type.F_Faktor
                     Dim xObj140 As New Cls_F_Faktor
                     ' The column is looked up by the class caption, so the grid header must match
@@ -474,7 +496,7 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
         Dim Tel As String = Nothing
 
         Select Case Noe_Table
-            Case MVC_Classes.Table_Type.C_Contacts, MVC_Classes.Table_Type.S_User
+            Case MVC_Classes.Table_Type.C_Contacts, MVC_Classes.Table_Type.UserS
                 ' Contacts and users take the number from the mobile column. Invoices take the
                 ' phone column and switch the contact code to the invoice's contact.
                 Tel = MSH.CurrentDataRow("همراه")
@@ -487,7 +509,7 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
             Case MVC_Classes.Table_Type.C_Andicator_Send, MVC_Classes.Table_Type.C_Andicator_Recive
                 Exit Sub
         End Select
-        Mdls_SMS.MDL_SMS_Send_Save(Me, , Noe_Table, Contact_Code, Tel)
+        Mdls_SMS.MDL_SMS_Send_Save(Me, 0, Noe_Table, Contact_Code, Tel, False, True)
     End Sub
     Private Sub cmdEmail_Click(sender As Object, e As EventArgs) Handles cmdEmail.Click
         Dim Contact_Code As Long
@@ -496,9 +518,9 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
         Dim Sub_Matn As String = Nothing
         Select Case Noe_Table
             Case MVC_Classes.Table_Type.C_Contacts
-                MdiMainForm.Z_Email1.Send_One(Me, Mdl_Find_Email(Me, Val(MSH.CurrentDataRow(0))))
-            Case MVC_Classes.Table_Type.S_User
-                MdiMainForm.Z_Email1.Send_One(Me, Mdl_Find_Email(Me, , Val(MSH.CurrentDataRow(0))))
+                MdiMainForm.Z_Email1.Send_One(Me, Mdl_Find_Email(Me, Val(MSH.CurrentDataRow(0)), 0))
+            Case MVC_Classes.Table_Type.UserS
+                MdiMainForm.Z_Email1.Send_One(Me, Mdl_Find_Email(Me, 0, Val(MSH.CurrentDataRow(0))))
             Case MVC_Classes.Table_Type.C_Andicator_Send
                 Dim xObj As New Cls_C_Andicator_Send
                 If MDL_MVC.E_Data_Select(Me, xObj, Val(MSH.CurrentDataRow(0))) = False Then Exit Sub
@@ -516,7 +538,7 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                 ' Copy recipients are added after the main contact. Each address is separated by
                 ' ";" plus a line break.
                 For i As Integer = 0 To DT.Rows.Count - 1
-                    Code_C_Email &= ";" & vbCrLf & Mdl_Find_Email(Me, Val(DT.Rows(i)(0)))
+                    Code_C_Email &= ";" & vbCrLf & Mdl_Find_Email(Me, Val(DT.Rows(i)(0)), 0)
                 Next
                 Dim Atach() As RALVELIN.Tools.Z_Atach.File_Atach = Atach_Load_SQL(Me, Val(MSH.CurrentDataRow(0)), xObj.Z_Name_Table)
                 MdiMainForm.Z_Email1.Send_One(Me, Code_C_Email, Sub_Matn, , Atach)
@@ -527,7 +549,7 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                 Sub_Matn = xObj.KeyMatn_RC.Value
                 Matn = xObj.Matn_RC.Value
                 Dim Atach() As RALVELIN.Tools.Z_Atach.File_Atach = Atach_Load_SQL(Me, Val(MSH.CurrentDataRow(0)), xObj.Z_Name_Table)
-                MdiMainForm.Z_Email1.Send_One(Me, Mdl_Find_Email(Me, Contact_Code), Sub_Matn, Matn, Atach)
+                MdiMainForm.Z_Email1.Send_One(Me, Mdl_Find_Email(Me, Contact_Code, 0), Sub_Matn, Matn, Atach)
 
         End Select
     End Sub
@@ -555,7 +577,9 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
         If MSH.CurrentDataRow Is Nothing Then Exit Sub
         If sender.Enabled = False Or sender.Visible = False Then Exit Sub
         ' The call is logged against this form's table type and the selected row's code.
+#If CRM_FORMS Then
         subMain.MDL_Form_Load(Me, New frm_C_Tamas(0, Noe_Table, Val(MSH.CurrentDataRow(0))), True)
+#End If
     End Sub
 
     Private Sub TMI_Voip_Click(sender As Object, e As EventArgs) Handles TMI_Voip.Click

@@ -84,7 +84,7 @@ Public Class frm_S_SMS_Setting
     Sub L_Data()
         On Error GoTo L0
         Dim DT As New DataTable
-        If Open_Data(Me, DT, "Select * from SMS_Setting_Send Where ID_SSS=" & ID_SSS) = False Then Exit Sub
+        If E_Data.Open_Data(Me, DT, "Select * from SMS_Setting_Send Where ID_SSS=" & ID_SSS) = False Then Exit Sub
         With DT
             txt_Name.Text = .Rows(0)("Name_SS")
             txt_Matn.Text = .Rows(0)("Matn_SMS")
@@ -136,7 +136,7 @@ L0:
         Dim xID_SSS As Long = ID_SSS
         ' Only new rows take their key from Max_Data; edits keep their own ID, so @ID_SSS and
         ' @STID are then equal.
-        If ID_SSS = 0 Then xID_SSS = Max_Data(Me, "SMS_Setting_Send", "ID_SSS", 1)
+        If ID_SSS = 0 Then xID_SSS = E_Data.Max_Data(Me, "SMS_Setting_Send", "ID_SSS", 1)
         PR.Add("@STID", SqlDbType.Int, ID_SSS, False, 0)
         PR.Add("@ID_SSS", SqlDbType.Int, xID_SSS, False, 0)
         PR.Add("@Noe_Form", SqlDbType.TinyInt, Noe_Form, False, 0)

@@ -253,7 +253,7 @@ Public Class frm_S_User
         xCls_Object.LVU.Set_Param(Add_Param, LVU, False)
         xCls_Object.Status.Set_Param(Add_Param, 1, False)
 
-        Z_User_Combo1.S_Data(Add_Param, "Code_User_Save", False)
+        Z_User_Combo1.S_Data(Add_Param, "@Code_User_Save", False)
 
         If E_Data.ExecuteNonquery(Me, xSQL, CommandType.Text, Add_Param.Params, True, 0) = True Then
             E_Public.User_Log(RALVELIN.Public.User.ZS_User_Log.Update, txtCode.Value, Me.Text)
