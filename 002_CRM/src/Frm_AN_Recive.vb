@@ -72,8 +72,9 @@ Public Class frm_AN_Recive
 
         TMP_Ronevesht = RALVELIN_Public.Get_TMP_Name("Copy", True)
         ' The copy-recipient temp table has to exist before L_data runs, because L_data fills it
-        ' from AN_Copy. Save later moves its rows into AN_Copy.
-        RALVELIN_Data.Sql_Command(Me, "CREATE TABLE " & TMP_Ronevesht & " ([Code_ANC] [int] IDENTITY(1,1) NOT NULL,[Code_User] [int] NULL,[Code_CRM] [int] NULL,[Matn_ANC] Varchar(50) Not null) ON [PRIMARY]")
+        ' from AN_Copy. Save later moves its rows into AN_Copy. Its columns are those of
+        ' Cls_C_Andicator_Copy, which the copy dialog writes.
+        RALVELIN_Data.Sql_Command(Me, "CREATE TABLE " & TMP_Ronevesht & " ([Code_C_Andicator_Copy] [int] IDENTITY(1,1) NOT NULL,[Code_User] [int] NULL,[Code_Contacts] [int] NULL,[Matn_C_Andicator_Copy] nvarchar(50) NULL,[Code_C_Andicator_Recive] [bigint] NULL,[Code_C_Andicator_Send] [bigint] NULL) ON [PRIMARY]")
 
         If TableCode > 0 Then
             L_data()
@@ -162,10 +163,11 @@ Public Class frm_AN_Recive
             End With
 
             '==================Rinevesht====================
-            RALVELIN_Data.Sql_Command(Me, "Insert into " & TMP_Ronevesht & " (Code_CRM,Code_User,Matn_ANC) Select Code_CRM,Code_User,Matn_ANC From AN_Copy Where Code_ANR = " & TableCode)
+            RALVELIN_Data.Sql_Command(Me, "Insert into " & TMP_Ronevesht & " (Code_Contacts,Code_User,Matn_C_Andicator_Copy) Select Code_CRM,Code_User,Matn_ANC From AN_Copy Where Code_ANR = " & TableCode)
             cmd_Ronevesht.Text = "رونوشتها (" & RALVELIN_Data.Find_Data(Me, "Select Count(*) From " & TMP_Ronevesht) & ")"
 
             Z_Date3.Text = RS.Rows(0)("Date_Y").ToString
+            CheckBox1.Checked = RS.Rows(0)("Date_Y").ToString <> ""
             '===================================================
             If Me.IS_Copy Then
                 EditMode = False
@@ -275,12 +277,12 @@ L0:
         ' deleted, then everything is rewritten under the code in txtCode. For a new letter,
         ' TableCode is 0.
         If RALVELIN_Data.Sql_Command(Me, "Delete from AN_Copy Where Code_ANR=" & Me.TableCode) = False Then GoTo RollBack
-        If RALVELIN_Data.Sql_Command(Me, "Insert into AN_Copy(Code_ANR,Code_CRM,Code_User,Matn_ANC) Select " & Val(txtCode.Text) & ",Code_CRM,Code_User,Matn_ANC From " & TMP_Ronevesht) = False Then GoTo RollBack
+        If RALVELIN_Data.Sql_Command(Me, "Insert into AN_Copy(Code_ANR,Code_CRM,Code_User,Matn_ANC) Select " & Val(txtCode.Text) & ",Code_Contacts,Code_User,Matn_C_Andicator_Copy From " & TMP_Ronevesht) = False Then GoTo RollBack
 
-        If RALVELIN_Data.Sql_Command(Me, "Delete from Atachment.dbo.E_Atach Where ID_Soft = 10 AND Table_Name = 'AN_Recive' AND ID_Data=" & Me.TableCode) = False Then GoTo RollBack
+        If RALVELIN_Data.Sql_Command(Me, "Delete from E_Atachment.dbo.E_Atach Where ID_Soft = 50 AND Table_Name = 'AN_Recive' AND ID_Data=" & Me.TableCode) = False Then GoTo RollBack
 
         For Each xFile As RALVELIN.Tools.Z_Atach.File_Atach In Z_Atach1.File_Atachs
-            If Atach_Save_SQL(Val(txtCode.Text), "AN_Recive", xFile.FileName, xFile.ZipByte(Pass_Atach), xFile.FileType) = False Then GoTo RollBack
+            If Mdls_RCRM.Atach_Save_SQL(Val(txtCode.Text), "AN_Recive", xFile.FileName, xFile.ZipByte(Pass_Atach), xFile.FileType) = False Then GoTo RollBack
         Next
         If Event_Save(Me, Event_Class.Event_Type.AN_Recive, Val(txtCode.Text)) = False Then GoTo RollBack
 
@@ -290,7 +292,7 @@ L0:
 
         Return RALVELIN_Data.Commit_Transaction("AN_RN" & ID_SYS_TMP)
 RollBack:
-        RALVELIN_Data.RollBack_Transaction("AN_RN" & ID_SYS_TMP)
+        RALVELIN_Data.RollBack_Transaction(Me, "AN_RN" & ID_SYS_TMP)
         Return False
     End Function
 

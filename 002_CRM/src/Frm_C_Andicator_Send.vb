@@ -101,14 +101,18 @@ Public Class frm_C_Andicator_Send
             E_Error.Error_Box(ex, Me, True, "L_Data_" & Me.Text)
         End Try
         MdlsPoblic.E_Public.Mdl_Wait(Me, "لطفا چند لحظه صبر كنيد...")
-        If Not E_Data_Select(Me, xCls_Andicator_Docs, TableCode) Then Exit Sub
-
-        ' G_ID_Docs holds the read password and the write password, joined by CRLF and encrypted
-        ' by Save_Word. The split depends on that exact layout.
-        Dim sp() As String = Split(E_Public.Mdl_DecryptStr(xCls_Andicator_Docs.G_ID_Docs.Value, Encrypt_Word), vbCrLf)
-        Z_Office1.Read_Pass = sp(0)
-        Z_Office1.Write_Pass = sp(1)
-        Z_Office1.Load_From_Byte(xCls_Andicator_Docs.Data_Docs.Value)
+        Dim xDoc_Param As New RALVELIN_ParametrCollection
+        xCls_Andicator_Docs.Code_C_Andicator_Send.Set_Param(xDoc_Param, TableCode)
+        Dim xDocs As DataTable = E_Data_Select(Me, xCls_Andicator_Docs, xDoc_Param)
+        If xDocs IsNot Nothing AndAlso xDocs.Rows.Count > 0 Then
+            xCls_Andicator_Docs.Load_From_DB(xDocs)
+            ' G_ID_Docs holds the read password and the write password, joined by CRLF and encrypted
+            ' by Save_Word. The split depends on that exact layout.
+            Dim sp() As String = Split(E_Public.Mdl_DecryptStr(xCls_Andicator_Docs.G_ID_Docs.Value, Encrypt_Word), vbCrLf)
+            Z_Office1.Read_Pass = sp(0)
+            Z_Office1.Write_Pass = sp(1)
+            Z_Office1.Load_From_Byte(xCls_Andicator_Docs.Data_Docs.Value)
+        End If
 
         Dim xRS() As RALVELIN.Tools.Z_Atach.File_Atach = Atach_Load_SQL(Me, TableCode, xCls_Object.Z_Name_Table)
         Z_Atach1.Load_Atach(xRS)
@@ -154,16 +158,16 @@ Public Class frm_C_Andicator_Send
 
                 xParam = New RALVELIN_ParametrCollection
                 xParam.Add("@STID", SqlDbType.Int, TableCode, False, 0)
-                xCls_C_Andicator_Copy.Code_C_Andicator_Recive.Set_Param(xParam, Code_C_Andicator_Send.Value, False)
-                xCls_C_Andicator_Copy.Code_C_Andicator_Send.Set_Param(xParam, vbNullString, True)
+                xCls_C_Andicator_Copy.Code_C_Andicator_Recive.Set_Param(xParam, vbNullString, True)
+                xCls_C_Andicator_Copy.Code_C_Andicator_Send.Set_Param(xParam, Code_C_Andicator_Send.Value, False)
                 ' Existing copies are deleted and then rebuilt from the temp table, so removals
                 ' made in the copy dialog take effect.
-                If Not MdlsPoblic.E_Data.ExecuteNonquery(Me, "Delete from " & xCls_C_Andicator_Copy.Z_Name_Table & " Where " & xCls_C_Andicator_Copy.Code_C_Andicator_Recive.DB_Name & "=@STID", CommandType.Text, xParam.Params, True, 0) Then GoTo ERROR_End
+                If Not MdlsPoblic.E_Data.ExecuteNonquery(Me, "Delete from " & xCls_C_Andicator_Copy.Z_Name_Table & " Where " & xCls_C_Andicator_Copy.Code_C_Andicator_Send.DB_Name & "=@STID", CommandType.Text, xParam.Params, True, 0) Then GoTo ERROR_End
 
                 If Not MdlsPoblic.E_Data.ExecuteNonquery(Me, xCls_C_Andicator_Copy.Save_From_TMP(TMP_Ronevesht), CommandType.Text, xParam.Params, True, 0) Then GoTo ERROR_End
 
 
-                If Not Atach_Save_SQL(Me, Val(Code_C_Andicator_Send.Text), xCls_Object.Z_Name_Table, Z_Atach1.File_Atachs, TableCode) Then GoTo ERROR_End
+                If Not Mdls_Andikator.Atach_Save_SQL(Me, Val(Code_C_Andicator_Send.Text), xCls_Object.Z_Name_Table, Z_Atach1.File_Atachs, TableCode) Then GoTo ERROR_End
 
 
                 If Not Event_Save(Me, Event_Class.Event_Type.ET_AN_Send, Val(Code_C_Andicator_Send.Text)) Then GoTo ERROR_End
@@ -191,7 +195,7 @@ ERROR_End:
             Return False
         End If
         If Not Z_Office1.xOffice.IsOpened Then Return True
-        Dim xSql As String = xCls_Andicator_Docs.Data_Save_SQL(TableCode, Nothing)
+        Dim xSql As String = xCls_Andicator_Docs.Data_Save_SQL(0, Nothing)
 
         Dim Text_PMO As String = Z_Office1.Read_Pass & vbCrLf & Z_Office1.Write_Pass
         Text_PMO = MdlsPoblic.E_Public.Mdl_EncryptStr(Text_PMO, Encrypt_Word)
@@ -214,7 +218,7 @@ ERROR_End:
         ' The secretariat number comes from a database function, using the date, the security
         ' index, the recipient and the signer. Quotes in the date are doubled, and non-numeric IDs
         ' become 0 through Val.
-        Code_SC_Dabir.Text = MdlsPoblic.E_Data.Find_Data(Me, "Select dbo.Get_Dabir_Send('" & Replace(Date_SC.Text, "'", "''") & "'," & Security_SC.SelectedIndex() & "," & Val(Z_Contact.ID) & "," & Val(Code_User_SC2.ID) & ")")
+        Code_SC_Dabir.Text = MdlsPoblic.E_Data.Find_Data(Me, "Select dbo.Get_Dabir_Send('" & Replace(Date_SC.Text, "'", "''") & "',0," & Security_SC.SelectedIndex() & "," & Val(Z_Contact.ID) & "," & Val(Code_User_SC2.ID) & ")")
 
     End Sub
 

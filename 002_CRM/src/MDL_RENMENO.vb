@@ -289,7 +289,6 @@ Module MDL_RENMENO
 
         ' Appointment IDs in this scheduler carry no prefix, so the ID is passed through
         ' unchanged.
-#If CRM_FORMS Then
         Dim Mfrm As New CRM.frm_K_Nobat(_Appointment.ID, _Appointment.ResourceId, _Appointment.Start)
         If Mfrm.ShowDialog = Windows.Forms.DialogResult.Yes Then
             Load_Scheduler_Nobat(Sender, True, x_Resources, x_Appointments)
@@ -297,7 +296,6 @@ Module MDL_RENMENO
             Sender._Appointments = x_Appointments
             IS_Save = True
         End If
-#End If
     End Sub
 
     Private Sub Scheduler_Notes_Edit(ByVal Sender As Object, ByVal _Appointment As RALVELIN.Dashboard.frm_Scheduler.Z_Appointment, ByRef IS_Save As Boolean)

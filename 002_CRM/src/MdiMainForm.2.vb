@@ -64,6 +64,10 @@ Partial Public Class MdiMainForm
 	End Sub
     Private Sub Load_Oject_Setting()
         Z_Email1._New(E_Data, E_Error, E_Public, E_User, E_Date, Encript_Atach)
+        ' A received e-mail made an incoming letter (with the incoming-letter right), and the event
+        ' of each e-mail kept.
+        AddHandler Z_Email1.Z_Letter, Sub(F, M) MDL_Form_Load(F, New frm_AN_Recive(M), True, True, "frm_C_Andicator_Recive")
+        AddHandler Z_Email1.Email_Recived, Sub(F, C) Mdls_Event.Event_Save(F, Event_Class.Event_Type.ET_Email_Recive, C)
         Z_SMS1._New(E_Data, E_Error, E_Public, E_User, E_Date)
         AddHandler Z_SMS1.Find_SMS_Name, AddressOf Mdls_SMS.Find_SMS_Name
         AddHandler Z_SMS1.Z_Contact, AddressOf Mdls_SMS.SMS_Contact

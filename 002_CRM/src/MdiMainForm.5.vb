@@ -83,6 +83,15 @@ Partial Public Class MdiMainForm
     Private Sub Mt_SMS_Recive_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Mt_SMS_Recive.Click
         Z_SMS1.Recive_SMS()
     End Sub
+    Private Sub Mt_Email_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Mt_Email_User.Click, Mt_Email_Recive.Click,
+            Mt_Email_Send.Click, Mt_Email_Reciv_List.Click
+        Select Case sender.Name
+            Case Mt_Email_User.Name : MDL_Form_Load(Me, New RALVELIN.Email.frm_ST_User_Email(Z_Email1), True, True)
+            Case Mt_Email_Recive.Name : MDL_Form_Load(Me, New RALVELIN.Email.frm_Email_Recive(Z_Email1), True, True)
+            Case Mt_Email_Send.Name : MDL_Form_Load(Me, New RALVELIN.Email.frm_Email_Send(Z_Email1), True, True)
+            Case Mt_Email_Reciv_List.Name : MDL_Form_Load(Me, New RALVELIN.Email.frm_Email_Recive_List(Z_Email1), True, True)
+        End Select
+    End Sub
     ''' <summary>The SMS panel's one-second tick (made in Load_Oject_Setting when the panel is shown).</summary>
     Private Sub SMS_Time(ByVal sender As Object, ByVal e As EventArgs)
         Z_SMS1.SMS_Time()

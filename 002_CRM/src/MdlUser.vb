@@ -6,6 +6,14 @@ Imports RALVELIN.Data.Databank
 ''' Encript_Level &amp; Pass &amp; Code_User رمز شده اند.
 ''' </summary>
 Module MdlUser
+    ''' <summary>صندوق خود کاربر (frm_S_User)؛ 0 یعنی کاربر صندوق ثابتی ندارد.</summary>
+    Public User_Code_F_Sandogh As Long
+
+    ''' <summary>ثبت یک ذخیره کاربر (نوع، کد سند، شرح) در کارکرد کاربران.</summary>
+    Public Sub Event_User_Save(ByVal Noe As RALVELIN.Public.User.ZS_User_Log, ByVal Code As Object, ByVal Matn As String)
+        E_Public.User_Log(Noe, Code, Matn)
+    End Sub
+
     ''' <summary>
     ''' False مگر آنکه کد و کلمه عبور با یک کاربر بخواند؛ فقط در این صورت اطلاعات کاربر، مجوزها،
     ''' شعبه و نمایش پنلها پر می شوند.
@@ -53,6 +61,7 @@ Module MdlUser
             Visible_Voip = .Mdl_User_FormS("Visible_Voip", False)
         End With
         Mdls_Amval.Code_Shobe = Val(E_Public.Null_Load(xUser.Code_Shobe.Value))
+        User_Code_F_Sandogh = Val(E_Public.Null_Load(xUser.Code_F_Sandogh.Value))
         ID_SYS_TMP = E_User.z_User.Code_User
         E_Public.User_Log(RALVELIN.Public.User.ZS_User_Log.Login, Nothing, Nothing)
         Return True

@@ -118,6 +118,9 @@ Public Class Event_Class
         ET_Paraf = 50
         ET_Tamas_Erja = 51
         ET_Tamas = 52
+        ' The names the older letter forms (frm_AN_Send, Frm_AN_Recive) give the same events.
+        AN_Recive = ET_AN_Recive
+        AN_Send = ET_AN_Send
     End Enum
 
 End Class
@@ -145,7 +148,7 @@ Module Mdls_Event
                             ' must follow the statement built by Save_Event_SQL. Quotes in the
                             ' text are doubled because it is embedded as an SQL literal.
                             SQL_Params = SQL_Params & " Union All Select " & Val(Arr_User(J)) & "," & Noe_Event & "," &
-                                Code_Event & ",0,1,Getdate(),'" & Replace(SMS_Copy, "'", "''") & "'"
+                                Code_Event & ",0,1,@MeDate,Getdate(),'" & Replace(SMS_Copy, "'", "''") & "'"
                         End If
                     Next
                     ' Mid from position 11 drops the leading " Union All " (11 characters: space,
@@ -162,7 +165,7 @@ Module Mdls_Event
                     For J = 0 To Arr_User.Length - 1
                         If E_Data.Find_Data(Meform, "Select Code_User From S_User_Setting Where Code_User =" & Val(Arr_User(J))) <> Nothing Then
                             SQL_Params = SQL_Params & " Union All Select " & Val(Arr_User(J)) & "," & Noe_Event & "," &
-                                Code_Event & ",0,1,Getdate(),'" & Replace(SMS_Copy, "'", "''") & "'"
+                                Code_Event & ",0,1,@MeDate,Getdate(),'" & Replace(SMS_Copy, "'", "''") & "'"
                         End If
                     Next
                     If SQL_Params <> Nothing Then SQL_Params = Mid(SQL_Params, 11)
@@ -178,7 +181,7 @@ Module Mdls_Event
                     For J = 0 To Arr_User.Length - 1
                         If E_Data.Find_Data(Meform, "Select Code_User From S_User_Setting Where Code_User =" & Val(Arr_User(J))) <> Nothing Then
                             SQL_Params = SQL_Params & " Union All Select " & Val(Arr_User(J)) & "," & Noe_Event & "," &
-                                Code_Event & ",0,1,Getdate(),'" & Replace(Mail_Copy, "'", "''") & "'"
+                                Code_Event & ",0,1,@MeDate,Getdate(),'" & Replace(Mail_Copy, "'", "''") & "'"
                         End If
                     Next
                     If SQL_Params <> Nothing Then SQL_Params = Mid(SQL_Params, 11)

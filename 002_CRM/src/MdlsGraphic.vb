@@ -22,10 +22,10 @@ Module MdlsGraphic
         Next
     End Sub
 
-    Public Sub Mdl_GotFocus(ByVal sender As Object, ByVal IS_Color As Boolean)
+    Public Sub Mdl_GotFocus(ByVal sender As Object, Optional ByVal IS_Color As Boolean = True)
         If IS_Color Then sender.BackColor = G_Focus_BackColor
     End Sub
-    Public Sub Mdl_LostFocus(ByVal sender As Object, ByVal IS_Color As Boolean)
+    Public Sub Mdl_LostFocus(ByVal sender As Object, Optional ByVal IS_Color As Boolean = True)
         If IS_Color Then sender.BackColor = SystemColors.Window
     End Sub
 End Module

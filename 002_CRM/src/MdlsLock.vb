@@ -11,6 +11,8 @@ Module MdlsLock
     Public Const Encript_Back As String = "CRM.Back.Key"
     ''' <summary>فایلهای پیوست و ایمیل.</summary>
     Public Const Encript_Atach As String = "CRM.Atach.Key"
+    ''' <summary>کلمه های عبور سند نامه ها (G_ID در AN_Docs و Tbl_C_Andicator_Docs).</summary>
+    Public Const Encrypt_Word As String = "ENCRYPTION_KEY_PLACEHOLDER"
 
     ''' <summary>نقشه (GIS) فقط با قفل سخت افزاری متصل باز می شود.</summary>
     Public Function MDL_Lock_GIS() As Boolean

@@ -22,6 +22,8 @@ Module MdlsPoblic
     Public ID_SYS_TMP As Long
     ''' <summary>کد برگزیده در فهرست انتخاب (frm_MSH) که MDL_Form_RENMENO برمی گرداند.</summary>
     Public MSH_Code As Long
+    ''' <summary>کد برگزیده در فهرستهای قدیمی (frm_KH_T_List).</summary>
+    Public Code_Select As Long
 
     Public ReadOnly Property RALVELIN_Public As RALVELIN.Public.Poblic
         Get

@@ -108,10 +108,10 @@ Module Mdls_Amval
             Case "frm_ST_G_User"
                 MDL_Form_Load(MdiMainForm, frm_ST_G_User, True)
 
-#If NAMES_HIDDEN Then
             Case "frm_RPT_Contact" 'گزارش مخاطبين
                 ' The last argument repeats the menu name used to reach this report.
-                MDL_Form_Load(MdiMainForm, New frm_RPT_S(MVC_Classes.Table_Type.C_Contact, UC_RPT_Contact.EN_Noe_Report.Report), True, IS_Modal, "frm_RPT_Contact")
+                MDL_Form_Load(MdiMainForm, New frm_RPT_S(MVC_Classes.Table_Type.C_Contacts, UC_RPT_Contact.EN_Noe_Report.Report), True, IS_Modal, "frm_RPT_Contact")
+#If NAMES_HIDDEN Then
             Case "frm_RPT_Faktor" 'گزارش فاکتور
                 MDL_Form_Load(MdiMainForm, New frm_RPT_S(MVC_Classes.Table_Type.F_Faktor, UC_RPT_Contact.EN_Noe_Report.Report), True, IS_Modal, "frm_RPT_Faktor")
             Case "frm_RPT_Naghd_D" 'گزارش دریافت نقدی
@@ -144,26 +144,18 @@ Module Mdls_Amval
             Case "frm_F_Naghd_Daryaft"
                 MDL_Form_Load(MdiMainForm, New frm_F_Naghd_Daryaft, True, IS_Modal)
 #End If
-#If CRM_FORMS Then
             Case "frm_F_Naghd_Pardakht"
                 MDL_Form_Load(MdiMainForm, New frm_F_Naghd_Pardakht, True, IS_Modal)
-#End If
-#If CRM_FORMS Then
             Case "frm_K_Khadamat"
                 MDL_Form_Load(MdiMainForm, New frm_K_Khadamat, True, IS_Modal)
-#End If
 
             Case "frm_SMS_Internet"
                 MDL_Form_Load(MdiMainForm, New RALVELIN.SMS.frm_SMS_Internet(MdiMainForm.Z_SMS1), True)
 
-#If CRM_FORMS Then
-            Case "frm_C_Andicator_Recive"
-                MDL_Form_Load(MdiMainForm, New frm_C_Andicator_Recive, True, IS_Modal)
-#End If
-#If CRM_FORMS Then
+            Case "frm_C_Andicator_Recive" ' incoming letters: frm_AN_Recive is their screen
+                MDL_Form_Load(MdiMainForm, New frm_AN_Recive, True, IS_Modal, NameForm)
             Case "frm_C_Andicator_Send"
                 MDL_Form_Load(MdiMainForm, New frm_C_Andicator_Send, True, IS_Modal)
-#End If
 
 
             Case "frm_Map"
@@ -198,10 +190,8 @@ Module Mdls_Amval
                 MDL_Form_Load(MdiMainForm, New frm_G_Tamas, True, IS_Modal)
 #End If
 
-#If CRM_FORMS Then
             Case "frm_K_Nobat"
                 MDL_Form_Load(MdiMainForm, New frm_K_Nobat, True, IS_Modal)
-#End If
             Case "frm_C_Meeting"
                 MDL_Form_Load(MdiMainForm, New frm_C_Meeting, True, IS_Modal)
             Case "frm_C_Survey"

@@ -1,5 +1,4 @@
 Imports System.Data.SqlClient
-Imports System.Windows.Forms
 Imports RALVELIN.SMS
 Imports RALVELIN.Tools
 Module Mdls_RCRM
@@ -61,7 +60,10 @@ Module Mdls_RCRM
 
             If RALVELIN_Data.Sql_Command(Meform, SQL) = False Then Return False
 
+#If CRM_FORMS Then
+            ' Waits for the contract event type (Event_Class has none yet).
             Mdls_Event.Event_Save(Meform, Event_Class.Event_Type.Gharar, Val(Code_N))
+#End If
 
             Mdl_SMS_Gharar(Meform, Code_N, False)
 
@@ -119,13 +121,16 @@ Module Mdls_RCRM
                 ElseIf RALVELIN_Data.Sql_Command(Meform, SQL) = False Then
                 Else
                     RALVELIN_Data.Commit_Transaction("JL" & ID_SYS_TMP)
+#If CRM_FORMS Then
+                    ' Waits for the meeting event type (Event_Class has none yet).
                     Mdls_Event.Event_Save(Meform, Event_Class.Event_Type.Jalase, Val(Code_N))
+#End If
 
                     Mdl_SMS_Jalase(Meform, Code_N, False)
 
                     Return True
                 End If
-                RALVELIN_Data.RollBack_Transaction("JL" & ID_SYS_TMP)
+                RALVELIN_Data.RollBack_Transaction(Meform, "JL" & ID_SYS_TMP)
                 Return False
             End If
 
@@ -247,10 +252,11 @@ Module Mdls_RCRM
         End If
 
     End Function
+    ''' <summary>Saves one attachment of an older form; Atach_Load_SQL (Mdls.vb) reads it back.</summary>
     Public Function Atach_Save_SQL(ByVal ID_Data As Long, ByVal Table As String, ByVal FileName As String, ByVal GetFile() As Byte, ByVal Noe_File As Z_Atach.Noe_Type) As Boolean
         Dim MyPass As String = ""
         If Pass_Atach <> Nothing Then MyPass = RALVELIN_Public.Mdl_EncryptStr(Pass_Atach, Encript_Pass)
-        Dim SQLStr As String = "insert into Atachment.dbo.E_Atach (ID_Soft,Table_Name,ID_Data,FileName,Data,NoeFile, ISK,DateFile) values (10,'" & Table & "'," & ID_Data & ",@Name, @Data," & Noe_File & ",'" & MyPass & "',getdate())"
+        Dim SQLStr As String = "insert into E_Atachment.dbo.E_Atach (ID_Soft,Table_Name,ID_Data,FileName,Data,NoeFile, ISK,DateFile) values (50,'" & Table & "'," & ID_Data & ",@Name, @Data," & Noe_File & ",'" & MyPass & "',getdate())"
 
         Dim insertCommand As New SqlCommand(SQLStr)
         insertCommand.Parameters.Add("@Name", SqlDbType.VarChar).Value = FileName
@@ -268,36 +274,6 @@ Module Mdls_RCRM
 
         End Try
     End Function
-    Public Function Atach_Load_SQL(ByVal MeForm As Form, ByVal ID_Data As Long, ByVal Table As String) As Z_Atach.File_Atach()
-        Dim Data As New DataTable
-        RALVELIN_Public.Mdl_Wait(MeForm, "لطفا چند لحظه صبر كنيد...")
-        If RALVELIN_Data.Open_Data(Nothing, Data, "Select ID_Atach,FileName,Len(Data) as FileSize,Data, NoeFile, DateFile, ISK From Atachment.dbo.E_Atach Where ID_Soft = 10 AND Table_Name = '" & Table & "' AND ID_Data=" & ID_Data, True) = False Then
-            RALVELIN_Public.Mdl_Wait_Remove(MeForm)
-            Return Nothing
-        Else
-            If Data.Rows.Count = 0 Then
-                RALVELIN_Public.Mdl_Wait_Remove(MeForm)
-                Return Nothing
-            End If
-        End If
-
-        Dim Out(Data.Rows.Count - 1) As Z_Atach.File_Atach
-
-        For i = 0 To Data.Rows.Count - 1
-            Dim StrByte() As Byte = Data.Rows(i)("Data")
-            Out(i).FileName = Data.Rows(i)("FileName")
-            Out(i).FilePath = Data.Rows(i)("ID_Atach")
-            Out(i).FileType = Data.Rows(i)("NoeFile")
-            Out(i).IS_SQL_Saves = True
-
-            Dim IS_K As String = Data.Rows(i)("ISK").ToString
-            If IS_K <> "" Then IS_K = RALVELIN_Public.Mdl_DecryptStr(IS_K, Encript_Pass)
-            Out(i).UnZipByte(StrByte, IS_K)
-        Next
-
-        RALVELIN_Public.Mdl_Wait_Remove(MeForm)
-        Return Out
-    End Function
     Public Sub MDL_K_Alert(ByVal Meform As Form)
         Dim uCampaing As New frm_K_Alert
         uCampaing.Show(Meform)
@@ -308,7 +284,7 @@ Module Mdls_RCRM
         Formula = RALVELIN_Data.Find_Data(Meform, "Select Formula From CRM_Formula Where ID=" & IS_Send)
         If Formula = Nothing Then Return Nothing
         For i = 0 To Formula.Split(",").Length - 1
-            RALVELIN_Data.Sql_Command(Meform, "Insert into " & Name_Table_TMP & " (Code_User,Matn_ANC) Values (" & Val(Formula.Split(",")(i)) & ",'')")
+            RALVELIN_Data.Sql_Command(Meform, "Insert into " & Name_Table_TMP & " (Code_User,Matn_C_Andicator_Copy) Values (" & Val(Formula.Split(",")(i)) & ",'')")
         Next
         Return "رونوشتها (" & RALVELIN_Data.Find_Data(Meform, "Select Count(*) From " & Name_Table_TMP) & ")"
     End Function

@@ -23,7 +23,7 @@ Module Mdls_SMS
             xRe(0) = PersonSMS
 
          Case Table_Type.K_Ax, Table_Type.K_sabt_Nam, Table_Type.K_Tavafoghname, Table_Type.Majmo_Pishnahad_Vagozari,
-            Table_Type.Logestic, Table_Type.Nobat
+            Table_Type.Logestic, Table_Type.Nobat, Table_Type.K_Nobat
             ReDim xRe(1)
             xRe(0) = PersonSMS
             xRe(1) = PayehSMS
@@ -98,7 +98,7 @@ Module Mdls_SMS
          If matn = Nothing And IS_MSH = False Then Return True
       End If
       Select Case Noe_Form
-         Case Table_Type.Nobat
+         Case Table_Type.Nobat, Table_Type.K_Nobat
             ' For Nobat records the Mobile argument is replaced by the mobile of the contact
             ' joined to that K_Nobat row.
             Mobile = E_Data.Find_Data(MeForm, "Select C1.Mobile  From C_Contacts C1 Inner Join K_Nobat C2 On C1.Code_Contacts = C2.Code_Contacts And C2.Code_K_Nobat = " & Code_CRM)

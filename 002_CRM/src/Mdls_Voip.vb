@@ -73,7 +73,7 @@ Module Mdls_Voip
 
 
         ' The stored password is encrypted and must be decrypted before Connect.
-        Voip_Pass = E_Public.Mdl_DecryptStr(Voip_Pass, "VOIP_PASSWORD_KEY_PLACEHOLDER")
+        Voip_Pass = E_Public.Mdl_DecryptStr(Voip_Pass, "VOIP_ENCRYPTION_KEY_PLACEHOLDER")
 
         ' Connect's result is kept in Call_L.Enabled; this function returns True regardless.
         Call_L.Enabled = Call_L.Connect(CStr(E_User.z_User.Extention), Host_Name, Voip_Port, Voip_UserName, Voip_Pass, City, Code_Tel)

@@ -28,6 +28,8 @@ Public Class frm_AN_Copy_Dtl : Inherits RALVELIN.Tools.Form
             Case True
                 Z_Users.Caption = "پرسنل :"
                 Z_Users.Noe_Form = CRM.Z_MVC.MVC_Classes.Table_Type.Select_User
+                ' Staff are looked up among the users (the designer names the contacts' table).
+                Z_Users.Name_Table = "User_Setting" : Z_Users.Name_Code = "Code_User" : Z_Users.Name_Name = "Name_User"
         End Select
     End Sub
 

@@ -7,7 +7,6 @@ Public Class frm_AN_Send
     End Sub
     Private EditMode As Boolean = False
     Private IS_Copy As Boolean
-    Private Encrypt_Word As String = "ENCRYPTION_KEY_PLACEHOLDER"
 
     Public Sub New(Optional ByVal TableCode As Int64 = 0, Optional ByVal Save_Visible As Boolean = True, Optional ByVal IS_Copy As Boolean = False)
         Me.IS_Copy = IS_Copy
@@ -41,14 +40,15 @@ Public Class frm_AN_Send
         Z_Date1.Text = MeDate
         TMP_Ronevesht = RALVELIN_Public.Get_TMP_Name("Copy", True)
         ' This temp table holds the copy recipients until save. L_data fills it from AN_Copy,
-        ' frm_AN_Copy gets its name, and S_Data copies it into AN_Copy.
-        RALVELIN_Data.Sql_Command(Me, "CREATE TABLE " & TMP_Ronevesht & " ([Code_ANC] [int] IDENTITY(1,1) NOT NULL,[Code_User] [int] NULL,[Code_CRM] [int] NULL,[Matn_ANC] Varchar(50) Not null) ON [PRIMARY]")
+        ' frm_AN_Copy gets its name (its columns are those of Cls_C_Andicator_Copy, which the
+        ' copy dialog writes), and S_Data copies it into AN_Copy.
+        RALVELIN_Data.Sql_Command(Me, "CREATE TABLE " & TMP_Ronevesht & " ([Code_C_Andicator_Copy] [int] IDENTITY(1,1) NOT NULL,[Code_User] [int] NULL,[Code_Contacts] [int] NULL,[Matn_C_Andicator_Copy] nvarchar(50) NULL,[Code_C_Andicator_Recive] [bigint] NULL,[Code_C_Andicator_Send] [bigint] NULL) ON [PRIMARY]")
         If TableCode > 0 Then
             L_data()
         Else
             ' A new letter starts with the number returned by Max_Data for AN_Send.Code_ANS.
             txtCode.Text = RALVELIN_Data.Max_Data(Me, "AN_Send", "Code_ANS")
-            cmd_Ronevesht.Text = List_Ronevesht(Me, TMP_Ronevesht)
+            cmd_Ronevesht.Text = List_Ronevesht(Me, TMP_Ronevesht, 1)
         End If
 
     End Sub
@@ -110,7 +110,8 @@ Public Class frm_AN_Send
             Z_Mozo.ID = .Rows(0).Item(12)
             txtMatn.Text = .Rows(0).Item(13).ToString
             Z_Date3.Text = .Rows(0).Item("Date_Y").ToString
-            RALVELIN_Data.Sql_Command(Me, "Insert into " & TMP_Ronevesht & " (Code_CRM,Code_User,Matn_ANC) Select Code_CRM,Code_User,Matn_ANC From AN_Copy Where Code_ANS = " & TableCode)
+            CheckBox1.Checked = .Rows(0).Item("Date_Y").ToString <> ""
+            RALVELIN_Data.Sql_Command(Me, "Insert into " & TMP_Ronevesht & " (Code_Contacts,Code_User,Matn_C_Andicator_Copy) Select Code_CRM,Code_User,Matn_ANC From AN_Copy Where Code_ANS = " & TableCode)
 
             cmd_Ronevesht.Text = "رونوشتها (" & RALVELIN_Data.Find_Data(Me, "Select Count(*) From " & TMP_Ronevesht) & ")"
             ' Copy mode keeps the loaded fields and copy list but clears TableCode, so S_Data
@@ -242,7 +243,7 @@ L0:     RALVELIN_Error.Error_Box(Err, Me, "L_Data_" & Me.Text)
             ' txtCode, so a changed letter number carries them over. For a new letter the delete
             ' matches code 0.
             If Not RALVELIN_Data.Sql_Command(Me, "Delete from AN_Copy Where Code_ANS=" & Val(TableCode)) Then GoTo L2
-            If Not RALVELIN_Data.Sql_Command(Me, "Insert into AN_Copy(Code_ANS,Code_CRM,Code_User,Matn_ANC) Select " & Val(txtCode.Text) & ",Code_CRM,Code_User,Matn_ANC From " & TMP_Ronevesht) Then GoTo L2
+            If Not RALVELIN_Data.Sql_Command(Me, "Insert into AN_Copy(Code_ANS,Code_CRM,Code_User,Matn_ANC) Select " & Val(txtCode.Text) & ",Code_Contacts,Code_User,Matn_C_Andicator_Copy From " & TMP_Ronevesht) Then GoTo L2
 
             ' The stored Word document is always deleted first. Save_Word writes a new one only
             ' when a document is open, so saving with no open document leaves this letter with
@@ -252,16 +253,16 @@ L0:     RALVELIN_Error.Error_Box(Err, Me, "L_Data_" & Me.Text)
 
             ' Attachments follow the same rule: they are deleted under the old code and every file
             ' now in Z_Atach1 is saved again under the new code.
-            If Not RALVELIN_Data.Sql_Command(Me, "Delete from Atachment.dbo.E_Atach Where ID_Soft = 10 AND Table_Name = 'AN_Send' AND ID_Data=" & Val(TableCode)) Then GoTo L2
+            If Not RALVELIN_Data.Sql_Command(Me, "Delete from E_Atachment.dbo.E_Atach Where ID_Soft = 50 AND Table_Name = 'AN_Send' AND ID_Data=" & Val(TableCode)) Then GoTo L2
             For Each Atach As RALVELIN.Tools.Z_Atach.File_Atach In Z_Atach1.File_Atachs
-                If Not Atach_Save_SQL(Val(txtCode.Text), "AN_Send", Atach.FileName, Atach.ZipByte(Pass_Atach), Atach.FileType) Then GoTo L2
+                If Not Mdls_RCRM.Atach_Save_SQL(Val(txtCode.Text), "AN_Send", Atach.FileName, Atach.ZipByte(Pass_Atach), Atach.FileType) Then GoTo L2
             Next
 
             If Not Event_Save(Me, Event_Class.Event_Type.AN_Send, Val(txtCode.Text)) Then GoTo L2
             RALVELIN_Data.Sql_Command(Me, "Drop TABLE " & TMP_Ronevesht)
             Return RALVELIN_Data.Commit_Transaction("AN_SN" & ID_SYS_TMP)
 L2:
-            RALVELIN_Data.RollBack_Transaction("AN_SN" & ID_SYS_TMP)
+            RALVELIN_Data.RollBack_Transaction(Me, "AN_SN" & ID_SYS_TMP)
             Return False
         End If
 

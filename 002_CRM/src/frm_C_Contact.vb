@@ -260,7 +260,7 @@ ErrHandler:
             Case txtTel1.Name : txtTel2.Focus()
             Case txtTel2.Name : txtFax.Focus()
             Case txtFax.Name : txtMobile.Focus()
-            Case txtMobile.Name : Call Mdl_Find_Mobile(Me, txtMobile.Text, txtPish.Text & Val(txtCode.Text)) : z_City.Focus()
+            Case txtMobile.Name : Call Mdls_RCRM.Mdl_Find_Mobile(Me, txtMobile.Text, txtPish.Text & Val(txtCode.Text)) : z_City.Focus()
             Case z_City.Name : txtAdd.Focus()
             Case txtAdd.Name : txtEmail.Focus()
             Case txtEmail.Name : txtSite.Focus()

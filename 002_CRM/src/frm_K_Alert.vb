@@ -41,7 +41,7 @@ Public Class frm_K_Alert
 
     End Sub
     Private Sub CmdShow_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdShow.Click
-        MDL_K_Taghvim(Me, MeDate)
+        Mdls_Amval.MDL_K_Taghvim(Me, MeDate)
     End Sub
     Private Sub cmd_S_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmd_S1.Click, cmd_S2.Click, cmd_S3.Click
         ' Defaults to the first box when the sender matches none.

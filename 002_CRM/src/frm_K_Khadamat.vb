@@ -122,10 +122,12 @@ Public Class frm_K_Khadamat
             If sender.name = cmdNaghd.Name Then
                 TabControl1.SelectedTab = TP_2
                 cmd_Daryaft.Enabled = True
+#If NAMES_HIDDEN Then
                 If MDL_Form_Load(Me, New frm_F_Naghd_Daryaft(0, TableCode, Tavasot.Value, Code_Contacts.Value, Price_Kol.Value, False), False, True, Nothing) = Windows.Forms.DialogResult.Yes Then
 
                     Me.DialogResult = System.Windows.Forms.DialogResult.Yes
                 End If
+#End If
             Else
                 Me.DialogResult = System.Windows.Forms.DialogResult.Yes
             End If
@@ -133,9 +135,11 @@ Public Class frm_K_Khadamat
     End Sub
 
     Private Sub cmd_Daryaft_Click(sender As Object, e As EventArgs) Handles cmd_Daryaft.Click
+#If NAMES_HIDDEN Then
         If MDL_Form_Load(Me, New frm_F_Naghd_Daryaft(0, TableCode, Tavasot.Value, Code_Contacts.Value, Price_Kol.Value, False), False, True, Nothing) = Windows.Forms.DialogResult.Yes Then
             RENMENO_Tasvie(Me.MSH_Naghd, Me.TableCode)
         End If
+#End If
     End Sub
     Public Sub L_Data()
         If Not MDL_MVC.E_Data_Select(Me, xCls_Object, TableCode, Nothing, False, Nothing) Then
@@ -254,6 +258,8 @@ Public Class frm_K_Khadamat
                 ' The text message goes out only after both the header and the lines have been
                 ' written.
                 Mdls_SMS.MDL_SMS_Send_Save(Me, Me.TableCode, xCls_Object.Z_Type, Me.Code_K_Khadamat.Value, Me.Tel_K_Khadamat.Text, True, False)
+                ' From here on the form holds the saved invoice, so a receipt links to its code.
+                Me.TableCode = Me.Code_K_Khadamat.Value
                 Return True
             Else
                 Return False
@@ -535,6 +541,7 @@ Public Class frm_K_Khadamat
     End Sub
 
     Private Sub RENMENO_Tasvie(ByVal MSH_ As RALVELIN.Tools.RALVELINDataGridView, ByVal Code_K_Khadamat As Long)
+#If NAMES_HIDDEN Then
         Dim dt As New DataTable
         Dim xCls_F_Naghd As New Cls_F_Naghd
         Dim StrParam As New Databank.RALVELIN_ParametrCollection
@@ -547,5 +554,6 @@ Public Class frm_K_Khadamat
         If Not E_Data.Open_Data(Me, dt, xSQL, StrParam.Params, True) Then Exit Sub
         MSH_.Initialize_DB(dt, True, "", "", "")
         Call MDL_MVC.E_RENMENO_BED(xCls_F_Naghd, MSH_)
+#End If
     End Sub
 End Class

@@ -199,7 +199,7 @@ Public Class frm_K_Nobat
             ' Reuses the booking's parameters, which still hold @STID and the booking code.
             If E_Data.ExecuteNonquery(Me, S1, 1, P.Params) Then
                 '-------------------------------------------------
-                Mdls_SMS.MDL_SMS_Send_Save(Me, TableCode, xCls_Object.Z_Type, Code_U, , True)
+                Mdls_SMS.MDL_SMS_Send_Save(Me, TableCode, xCls_Object.Z_Type, Code_U, Nothing, True)
                 '-------------------------------------------------
             End If
 

@@ -220,7 +220,7 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                             ' For sent and received letters, attachment rows with the same table
                             ' name and record code are removed after the record is deleted.
                             Case CRM.Z_MVC.MVC_Classes.Table_Type.C_Andicator_Send, CRM.Z_MVC.MVC_Classes.Table_Type.C_Andicator_Recive
-                                E_Data.Sql_Command(Me, "Delete from E_Atachment.dbo.E_Atach Where ID_Soft = 20 AND Table_Name = '" & MainTableName & "' AND ID_Data=" & Val(MSH.CurrentDataRow(0)))
+                                E_Data.Sql_Command(Me, "Delete from E_Atachment.dbo.E_Atach Where ID_Soft = 50 AND Table_Name = '" & MainTableName & "' AND ID_Data=" & Val(MSH.CurrentDataRow(0)))
 
                         End Select
                     End If
@@ -286,11 +286,11 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                 xfrm = New frm_S_SMS_Setting(Edit_Code)
             Case MVC_Classes.Table_Type.S_Monasebat
                 xfrm = New frm_ST_Monasebat(MeDate, Edit_Code)
-#If CRM_FORMS Then
             Case MVC_Classes.Table_Type.C_Andicator_Send
                 xfrm = New frm_C_Andicator_Send(Edit_Code, True)
             Case MVC_Classes.Table_Type.C_Andicator_Recive
-                xfrm = New frm_C_Andicator_Recive(Edit_Code, True)
+                xfrm = New frm_AN_Recive(Edit_Code, True)
+#If CRM_FORMS Then
             Case MVC_Classes.Table_Type.C_Notes
                 xfrm = New CRM.frm_C_Notes("", Edit_Code, True)
             Case MVC_Classes.Table_Type.C_Tags
@@ -317,21 +317,19 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                 xLate = "frm_F_Naghd_Daryaft"
                 xfrm = New frm_F_Naghd_Daryaft(Edit_Code)
 #End If
-#If CRM_FORMS Then
             Case MVC_Classes.Table_Type.F_Naghd_Pardakht
                 xLate = "frm_F_Naghd_Pardakht"
                 xfrm = New frm_F_Naghd_Pardakht(Edit_Code)
+#If CRM_FORMS Then
             Case MVC_Classes.Table_Type.F_Hazine
                 xfrm = New frm_F_Hazine(Edit_Code)
+#End If
             Case MVC_Classes.Table_Type.K_Khadamat
                 xfrm = New frm_K_Khadamat(Edit_Code)
-#End If
             Case MVC_Classes.Table_Type.K_Kala
                 xfrm = New frm_K_Kala(Edit_Code)
-#If CRM_FORMS Then
             Case MVC_Classes.Table_Type.K_Nobat
                 xfrm = New frm_K_Nobat(Edit_Code)
-#End If
 
         End Select
         ' Table types without a case above leave xfrm as Nothing, and then nothing opens.
@@ -352,13 +350,11 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
             Select Case Noe_Table
                 Case MVC_Classes.Table_Type.C_Contacts
                     Contact_Profile(Me, Code)
-#If CRM_FORMS Then
                 Case CRM.Z_MVC.MVC_Classes.Table_Type.K_Nobat
                     ' For appointments, this button opens the service form for the selected code.
                     If subMain.MDL_Form_Load(Me, New frm_K_Khadamat(0, Code), True, True) = DialogResult.Yes Then
                         RENMENO()
                     End If
-#End If
                 Case MVC_Classes.Table_Type.F_Faktor
                     Dim xObj140 As New Cls_F_Faktor
                     ' The column is looked up by the class caption, so the grid header must match
@@ -518,9 +514,9 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
         Dim Sub_Matn As String = Nothing
         Select Case Noe_Table
             Case MVC_Classes.Table_Type.C_Contacts
-                MdiMainForm.Z_Email1.Send_One(Me, Mdl_Find_Email(Me, Val(MSH.CurrentDataRow(0)), 0))
+                MdiMainForm.Z_Email1.Send_One(Me, Mdls_Andikator.Mdl_Find_Email(Me, Val(MSH.CurrentDataRow(0)), 0))
             Case MVC_Classes.Table_Type.UserS
-                MdiMainForm.Z_Email1.Send_One(Me, Mdl_Find_Email(Me, 0, Val(MSH.CurrentDataRow(0))))
+                MdiMainForm.Z_Email1.Send_One(Me, Mdls_Andikator.Mdl_Find_Email(Me, 0, Val(MSH.CurrentDataRow(0))))
             Case MVC_Classes.Table_Type.C_Andicator_Send
                 Dim xObj As New Cls_C_Andicator_Send
                 If MDL_MVC.E_Data_Select(Me, xObj, Val(MSH.CurrentDataRow(0))) = False Then Exit Sub
@@ -534,11 +530,11 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                 If E_Data.Open_Data(Me, DT, "Select " & Ob_Cop.Code_Contacts.DB_Name & " From " & Ob_Cop.Z_Name_Table & _
                             " Where " & Ob_Cop.Code_Contacts.DB_Name & " > 0 AND " & Ob_Cop.Code_C_Andicator_Send.DB_Name_Param(, " = ")) = False Then Exit Sub
 
-                Code_C_Email = Mdl_Find_Email(Me, Contact_Code, 0)
+                Code_C_Email = Mdls_Andikator.Mdl_Find_Email(Me, Contact_Code, 0)
                 ' Copy recipients are added after the main contact. Each address is separated by
                 ' ";" plus a line break.
                 For i As Integer = 0 To DT.Rows.Count - 1
-                    Code_C_Email &= ";" & vbCrLf & Mdl_Find_Email(Me, Val(DT.Rows(i)(0)), 0)
+                    Code_C_Email &= ";" & vbCrLf & Mdls_Andikator.Mdl_Find_Email(Me, Val(DT.Rows(i)(0)), 0)
                 Next
                 Dim Atach() As RALVELIN.Tools.Z_Atach.File_Atach = Atach_Load_SQL(Me, Val(MSH.CurrentDataRow(0)), xObj.Z_Name_Table)
                 MdiMainForm.Z_Email1.Send_One(Me, Code_C_Email, Sub_Matn, , Atach)
@@ -549,7 +545,7 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                 Sub_Matn = xObj.KeyMatn_RC.Value
                 Matn = xObj.Matn_RC.Value
                 Dim Atach() As RALVELIN.Tools.Z_Atach.File_Atach = Atach_Load_SQL(Me, Val(MSH.CurrentDataRow(0)), xObj.Z_Name_Table)
-                MdiMainForm.Z_Email1.Send_One(Me, Mdl_Find_Email(Me, Contact_Code, 0), Sub_Matn, Matn, Atach)
+                MdiMainForm.Z_Email1.Send_One(Me, Mdls_RCRM.Mdl_Find_Email(Me, Contact_Code, 0), Sub_Matn, Matn, Atach)
 
         End Select
     End Sub

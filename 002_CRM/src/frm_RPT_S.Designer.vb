@@ -36,7 +36,9 @@ Partial Class frm_RPT_S
         Me.TabPage1 = New System.Windows.Forms.TabPage()
         Me.UC_RPT_ST1 = New CRM.UC_RPT_Contact()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
+#If NAMES_HIDDEN Then
         Me.UC_RPT_MO1 = New CRM.UC_RPT_Faktor()
+#End If
         Me.TabPage3 = New System.Windows.Forms.TabPage()
         Me.UC_RPT_Naghd1 = New CRM.UC_RPT_Naghd()
         Me.GroupBox1.SuspendLayout()
@@ -230,7 +232,9 @@ Partial Class frm_RPT_S
         '
         'TabPage2
         '
+#If NAMES_HIDDEN Then
         Me.TabPage2.Controls.Add(Me.UC_RPT_MO1)
+#End If
         Me.TabPage2.Location = New System.Drawing.Point(4, 38)
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
@@ -241,6 +245,7 @@ Partial Class frm_RPT_S
         '
         'UC_RPT_MO1
         '
+#If NAMES_HIDDEN Then
         Me.UC_RPT_MO1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.UC_RPT_MO1.Font = New System.Drawing.Font("B Traffic", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
         Me.UC_RPT_MO1.Location = New System.Drawing.Point(3, 3)
@@ -248,6 +253,7 @@ Partial Class frm_RPT_S
         Me.UC_RPT_MO1.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.UC_RPT_MO1.Size = New System.Drawing.Size(476, 477)
         Me.UC_RPT_MO1.TabIndex = 0
+#End If
         '
         'TabPage3
         '
@@ -308,7 +314,10 @@ Partial Class frm_RPT_S
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+#If NAMES_HIDDEN Then
+    ' The sales-invoice filter needs Cls_F_Faktor_DTL, whose names are hidden.
     Friend WithEvents UC_RPT_MO1 As UC_RPT_Faktor
+#End If
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents UC_RPT_Naghd1 As UC_RPT_Naghd
 End Class

@@ -133,7 +133,7 @@ Public Class frm_RPT_S
     Sub RENMENO_F_Faktor()
         cmdKartex.Text = "مشاهده فاکتور"
         cmdKartex.Visible = True
-        RENMENO_Classes(Me, MSH, Noe_Table, xCls_Object, 0, , Tmp_K_G_Report)
+        RENMENO_Classes(Me, MSH, Noe_Table, xCls_Object, 0, False, Tmp_K_G_Report)
         Dim xCls_Faktor As New Cls_F_Faktor
         Dim col_ID As Integer = MSH.ColumnID(xCls_Faktor.BGM.Caption)
         Dim Col_ID_BGM_Type As Integer = MSH.ColumnID(xCls_Faktor.BGM_Type.Caption)
@@ -182,10 +182,12 @@ Public Class frm_RPT_S
         ' The first grid column is read as the record ID. Zero or negative IDs open nothing.
         Dim ID As Long = MSH.CurrentValue(0)
         Select Case Noe_Table
+#If NAMES_HIDDEN Then
             Case MVC_Classes.Table_Type.F_Faktor
                 If ID > 0 Then MDL_Form_Load(Me, New frm_F_Faktor(Cls_F_Faktor.Enum_Faktor.Naghd_Daryaft, ID), True)
             Case MVC_Classes.Table_Type.F_Naghd_Daryaft
                 If ID > 0 Then MDL_Form_Load(Me, New frm_F_Naghd_Daryaft(ID))
+#End If
             Case MVC_Classes.Table_Type.C_Contacts
                 If ID > 0 Then Contact_Profile(Me, ID)
         End Select
@@ -195,15 +197,21 @@ Public Class frm_RPT_S
     ''' The contact filter always runs first and builds Where. The invoice or receipt filter then
     ''' extends it. Any failure stops before drawing, and Print stays in its previous state.
     ''' </summary>
+#If NAMES_HIDDEN Then
     Private Sub cmd_Report_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Report.Click, UC_RPT_MO1.Refresh_Report_Click
+#Else
+    Private Sub cmd_Report_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Report.Click
+#End If
         Dim Where As String = Nothing
         If UC_RPT_ST1.Report_Click(Noe_Report, Tmp_K_G_Report, Where) = False Then Exit Sub
+#If NAMES_HIDDEN Then
         Select Case Noe_Table
             Case MVC_Classes.Table_Type.F_Naghd_Daryaft
                 If UC_RPT_Naghd1.Report_Click(sender, CType(Noe_Report, UC_RPT_Naghd.EN_Noe_Report), Tmp_K_G_Report, Tmp_K_G_Report_DTL, Where, UC_RPT_ST1) = False Then Exit Sub
             Case MVC_Classes.Table_Type.F_Faktor
                 If UC_RPT_MO1.Report_Click(sender, CType(Noe_Report, UC_RPT_Faktor.EN_Noe_Report), Tmp_K_G_Report, Tmp_K_G_Report_DTL, Where, UC_RPT_ST1) = False Then Exit Sub
         End Select
+#End If
         Select Case Noe_Report
             Case UC_RPT_Contact.EN_Noe_Report.Chart
                 Chart_Create()

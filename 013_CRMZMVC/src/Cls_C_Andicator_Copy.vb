@@ -23,33 +23,35 @@ Public Class Cls_C_Andicator_Copy
     End Sub
 
     Function Event_SQL(Noe_Event As Integer, Name_Column As String) As String
-        Dim SQL = " Insert into " & Code_User.DB_Name & ", " & Noe_Event & ", " & Name_Column &
-            " from " & Matn_C_Andicator_Copy.DB_Name &
+        ' One row for each staff copy of letter @STID (Name_Column: the sent or received letter's
+        ' column), in the column order of Cls_C_Event.Save_Event_SQL.
+        Dim SQL = " Select " & Code_User.DB_Name & ", " & Noe_Event & ", " & Name_Column & ",0,1,@MeDate,GetDate()," & Matn_C_Andicator_Copy.DB_Name &
                 " From " & Z_Name_Table &
-                   " as " & Code_User.DB_Name &
-            " Where " & Name_Column & " = @Code"
+            " Where " & Code_User.DB_Name & " > 0 AND " & Name_Column & " = @STID"
         Return SQL
     End Function
     Public Function RENMENO_Users() As String
-        Return " Select " & Code_C_Andicator_Copy.DB_Name_Cpation() & Code_User.DB_Name_Cpation(", ") _
-            & " FROM CRM.Users as " & Code_User.DB_Name _
-             & " outer apply (Select " & Matn_C_Andicator_Copy.DB_Name_Cpation(", ") _
-               & " From " & Z_Name_Table & " as " & Code_User.DB_Name & ")"
+        ' The staff copies in Z_Name_Table (the copy dialog's temporary table): key, the user's
+        ' name and the note.
+        Return " Select " & Code_C_Andicator_Copy.DB_Name_Cpation() & ", dbo.Get_Name_User(" & Code_User.DB_Name & ") AS [" & Code_User.Caption & "]" _
+            & Matn_C_Andicator_Copy.DB_Name_Cpation(", ") _
+            & " FROM " & Z_Name_Table & " Where " & Code_User.DB_Name & " > 0"
     End Function
     ''' <summary>
     ''' Same shape as RENMENO_Users but over contacts, so a change to one likely belongs in both.
     ''' </summary>
     Public Function RENMENO_Contact() As String
-        Return " Select " & Code_C_Andicator_Copy.DB_Name_Cpation() & Code_Contacts.DB_Name_Cpation(", ") _
-            & " FROM CRM.Contacts as " & Code_Contacts.DB_Name _
-             & " outer apply (Select " & Matn_C_Andicator_Copy.DB_Name_Cpation(", ") _
-               & " From " & Z_Name_Table & " as " & Code_Contacts.DB_Name & ")"
+        Return " Select " & Code_C_Andicator_Copy.DB_Name_Cpation() _
+            & ", (Select C.Name_Contacts + ' ' + IsNull(C.Fame_Contacts, '') From C_Contacts AS C Where C.Code_Contacts = T." & Code_Contacts.DB_Name & ") AS [" & Code_Contacts.Caption & "]" _
+            & Matn_C_Andicator_Copy.DB_Name_Cpation(", ") _
+            & " FROM " & Z_Name_Table & " AS T Where T." & Code_Contacts.DB_Name & " > 0"
 
     End Function
     Public Function Save_From_TMP(TMP_Ronevesht As String) As String
-        ' TMP_Ronevesht is appended as raw SQL after the column list, so it must yield exactly two
-        ' columns, receiving code first and sending code second.
-        Return "Insert Into " & Z_Name_Table & " (" & Code_C_Andicator_Recive.DB_Name & "," & Code_C_Andicator_Send.DB_Name & ") " & TMP_Ronevesht
+        ' Copies the rows of the temporary table TMP_Ronevesht into this table under the letter
+        ' given by the parameters @Code_C_Andicator_Recive and @Code_C_Andicator_Send.
+        Return "Insert Into " & Z_Name_Table & " (" & Code_C_Andicator_Recive.DB_Name & "," & Code_C_Andicator_Send.DB_Name & "," & Matn_C_Andicator_Copy.DB_Name & "," & Code_Contacts.DB_Name & "," & Code_User.DB_Name & ")" _
+            & " Select @" & Code_C_Andicator_Recive.DB_Name & ",@" & Code_C_Andicator_Send.DB_Name & "," & Matn_C_Andicator_Copy.DB_Name & "," & Code_Contacts.DB_Name & "," & Code_User.DB_Name & " From " & TMP_Ronevesht
     End Function
 #End Region
 End Class

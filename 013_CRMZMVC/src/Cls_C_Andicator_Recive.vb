@@ -94,11 +94,11 @@ Public Class Cls_C_Andicator_Recive : Inherits MVC_Classes
 #End Region
 
     Function Event_SQL(Noe_Event As Integer) As String
-        Return "set @Code_C_Event_User =" + Code_User_RC.DB_Name _
-                    + ",@Noe_Event = " + CStr(Noe_Event) _
-                    + ",@Noe_Ersal =" + Code_C_Andicator_Recive.DB_Name _
-                    + ",@Code_C_KeyMatn = " + KeyMatn_RC.DB_Name _
-                        + "exec [dbo].[" + Z_Name_Table + "_Event_Insert] " + Code_C_Andicator_Recive.DB_Name + ""
+        ' One row for the letter's user (Code_User_RC) of letter @STID, in the column order of
+        ' Cls_C_Event.Save_Event_SQL.
+        Return " Select " + Code_User_RC.DB_Name + "," + CStr(Noe_Event) + "," + Code_C_Andicator_Recive.DB_Name _
+                    + "," + Foriat_RC.DB_Name + ",1,@MeDate,GetDate()," + KeyMatn_RC.DB_Name _
+                    + " From " + Z_Name_Table + " WHERE " + Code_C_Andicator_Recive.DB_Name + " = @STID"
     End Function
 
 End Class

@@ -40,15 +40,15 @@ Public Class Cls_C_Event
 
     End Sub
     ''' <summary>
-    ''' Builds only the head of an INSERT, ending after "VALUES". The caller must append value
-    ''' tuples in exactly this column order: user, type, the column named by Name_Code_Event,
-    ''' urgency, status, date, time, text. Code_C_Event is left out because IS_Identity is set, so
+    ''' Builds only the head of an INSERT, ending after the column list. The caller must append a
+    ''' query (SELECT ... [UNION ALL SELECT ...]) whose columns follow exactly this order: user,
+    ''' type, the column named by Name_Code_Event, urgency, status, date, time, text. Code_C_Event is left out because IS_Identity is set, so
     ''' the database supplies the key.
     ''' </summary>
     Function Save_Event_SQL(Name_Code_Event As String) As String
         ' Name_Code_Event is joined in as a column name, not a value, and always sits third.
         ' Reordering this list changes the value order every caller must follow.
-        Return "INSERT INTO  " & Me.Z_Name_Table & " ( " & Me.Code_User.DB_Name & ", " & Me.Noe_C_Event.DB_Name & ", " & Name_Code_Event & ", " & Me.Fori_C_Event.DB_Name & ", " & Me.Status_C_Event.DB_Name & ", " & Me.Date_C_Event.DB_Name & ", " & Me.Time_C_Event.DB_Name & ", " & Me.Matn_C_Event.DB_Name & ") VALUES  "
+        Return "INSERT INTO  " & Me.Z_Name_Table & " ( " & Me.Code_User.DB_Name & ", " & Me.Noe_C_Event.DB_Name & ", " & Name_Code_Event & ", " & Me.Fori_C_Event.DB_Name & ", " & Me.Status_C_Event.DB_Name & ", " & Me.Date_C_Event.DB_Name & ", " & Me.Time_C_Event.DB_Name & ", " & Me.Matn_C_Event.DB_Name & ") "
 
 
     End Function

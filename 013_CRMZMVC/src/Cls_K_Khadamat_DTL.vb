@@ -26,10 +26,11 @@ Public Class Cls_K_Khadamat_DTL
         Price_Kala = New V_Object("Price_Kala", "قیمت کالا", V_Object.DataType.bedehkar, 0, True, V_Object.List_View_Type.text)
         Takhfif_Kala = New V_Object("Takhfif_Kala", "تخفیف این کالا", V_Object.DataType.bedehkar, 0, True, V_Object.List_View_Type.text)
         ' Built as an SQL expression, not a stored column: price 1000 with discount 150 shows 850.
-        Price_End = New V_Object("E." & Price_Kala.DB_Name & " - " & Takhfif_Kala.DB_Name, "قیمت مشتری", V_Object.DataType.bedehkar, 0, True, V_Object.List_View_Type.Merge)
+        Price_End = New V_Object("(" & Price_Kala.DB_Name & " - " & Takhfif_Kala.DB_Name & ")", "قیمت مشتری", V_Object.DataType.bedehkar, 0, True, V_Object.List_View_Type.Merge)
 
         Num_Kala = New V_Object("Num_Kala", "تعداد ", V_Object.DataType.bedehkar, 0, True, V_Object.List_View_Type.text)
-        Price_Kol = New V_Object("E." & Price_Kala.DB_Name & " - " & Takhfif_Kala.DB_Name & "*" & Num_Kala.DB_Name, "قیمت کل", V_Object.DataType.bedehkar, 0, True, V_Object.List_View_Type.Merge)
+        ' The line total: (price - discount) * quantity.
+        Price_Kol = New V_Object("(" & Price_Kala.DB_Name & " - " & Takhfif_Kala.DB_Name & ")*" & Num_Kala.DB_Name, "قیمت کل", V_Object.DataType.bedehkar, 0, True, V_Object.List_View_Type.Merge)
 
         Takhfif_Kala_P = New V_Object("Takhfif_Kala_P", "درصد تخفیف ", V_Object.DataType.bedehkar, 0, True, V_Object.List_View_Type.Text_Area)
         Me.Z_Type = Table_Type.FR_K_Khadamat_DTL
@@ -61,9 +62,16 @@ Public Class Cls_K_Khadamat_DTL
     Public Function SQL_Create_TMP(ByVal Name_TMP As String) As String
         Return "SELECT * INTO " & Name_TMP & " FROM dbo." & Z_Name_Table & " WHERE " & Code_K_Khadamat.DB_Name_Param(Nothing, "@")
     End Function
+    ''' <summary>
+    ''' Fills Name_TMP with one line per service of the appointment @Code_K_Nobat, under
+    ''' @Code_K_Khadamat, priced by the contact's price tier (Noe_Price 1 and 2 take the second and
+    ''' third price, others the first), quantity 1.
+    ''' </summary>
     Public Function SQL_From_Nobat(ByVal Name_TMP As String) As String
-        ' Reads from the dbo schema, so Name_TMP must name a table there.
-        Return " FROM dbo." & Name_TMP & " "
+        Return "INSERT INTO " & Name_TMP & " (Code_K_Khadamat, Code_K_Kala, Price_Kala, Takhfif_Kala, Num_Kala, Takhfif_Kala_P)" &
+               " SELECT @Code_K_Khadamat, N.Code_K_Kala, CASE C.Noe_Price WHEN 1 THEN K.Price_K_Kala_2 WHEN 2 THEN K.Price_K_Kala_3 ELSE K.Price_K_Kala_1 END, 0, 1, 0" &
+               " FROM dbo.K_Nobat_DTL N INNER JOIN dbo.K_Kala K ON K.Code_K_Kala = N.Code_K_Kala INNER JOIN dbo.K_Nobat B ON B.Code_K_Nobat = N.Code_K_Nobat" &
+               " LEFT JOIN dbo.C_Contacts C ON C.Code_Contacts = B.Code_Contacts WHERE N.Code_K_Nobat = @Code_K_Nobat"
     End Function
     Public Function SQL_Save_TMP(ByVal Name_TMP As String) As String
         Return "SELECT * INTO " & Name_TMP & " FROM dbo." & Z_Name_Table & " WHERE " & Code_K_Khadamat.DB_Name_Param(Nothing, "@")
@@ -88,7 +96,7 @@ Public Class Cls_K_Khadamat_DTL
         ' As in the update, inserted lines get the parent key from the parameter, not from the
         ' temp table.
         str &= " VALUES (" & All_Filds("S.").Replace("S." & Code_K_Khadamat.DB_Name, "@" & Code_K_Khadamat.DB_Name) & ")"
-        str &= " WHEN NOT MATCHED BY SOURCE AND T." & Code_K_Khadamat.DB_Name & " THEN DELETE"
+        str &= " WHEN NOT MATCHED BY SOURCE AND T." & Code_K_Khadamat.DB_Name_Param(Nothing, "@") & " THEN DELETE"
         str &= ";"
         Return str
     End Function

@@ -12,9 +12,8 @@ Public Class Cls_K_Nobat_DTL
         Code_K_Kala = New V_Object("Code_K_Kala", "کد کالا", , 172, , True)
 
 
-        ' The column name is "V_" plus the goods code's DB_Name, so renaming Code_K_Kala renames
-        ' this column too.
-        Name_K_Kala = New V_Object("V_" & Code_K_Kala.DB_Name, "نام کالا", V_Object.DataType.Var, 50, , V_Object.List_View_Type.MedViewFull)
+        ' The service's name, read from K_Kala by List_View; it is not saved with the line.
+        Name_K_Kala = New V_Object("Name_K_Kala", "نام کالا", V_Object.DataType.Var, 50, , V_Object.List_View_Type.Include_List)
 
 
 
@@ -38,9 +37,8 @@ Public Class Cls_K_Nobat_DTL
 
     Public Function SQL_Create_TMP(Name_TMP As String) As String
 
-        ' Doubling the quotes keeps a name with an apostrophe inside the literal. This builds the
-        ' same SQL as SQL_Save_TMP.
-        Return "Delete From TMP Where Table_Name='" & Replace(Name_TMP, "'", "''") & "'  ;" & vbCrLf & "Insert into TMP (Table_Name,PK_V) Select Table_Name,PK_V From " & Z_Name_Table & " Where " & Me.Code_K_Nobat.DB_Name_Param()
+        ' A copy of the appointment's lines (@Code_K_Nobat) in the session temp table Name_TMP.
+        Return "SELECT * INTO " & Name_TMP & " FROM " & Z_Name_Table & " WHERE " & Me.Code_K_Nobat.DB_Name_Param()
 
     End Function
 
@@ -54,17 +52,18 @@ Public Class Cls_K_Nobat_DTL
 
 
         Dim str As String = ""
-        ' This removes lines of appointments staged in TMP under this table whose goods and
-        ' appointment pair is no longer in Name_TMP, limited to the appointment parameter.
-        str &= "Delete A From " & Z_Name_Table & " A Where " & vbCrLf & "A." & Code_K_Nobat.DB_Name & " IN " & vbCrLf
-        str &= "(Select T.PK_V From TMP T Where T.Table_Name='" & Z_Name_Table & "') And Not Exists (Select * From " & Name_TMP & " B Where " & vbCrLf
+        ' This removes the lines of the appointment (@Code_K_Nobat) whose goods are no longer in
+        ' Name_TMP, then adds the goods of Name_TMP it does not hold yet.
+        str &= "Delete A From " & Z_Name_Table & " A Where " & vbCrLf
+        str &= "Not Exists (Select * From " & Name_TMP & " B Where " & vbCrLf
         str &= "B." & Code_K_Kala.DB_Name & "=A." & Code_K_Kala.DB_Name
         str &= " And B." & Code_K_Nobat.DB_Name & "=A." & Code_K_Nobat.DB_Name
         str &= ") And A." & Code_K_Nobat.DB_Name_Param()
         str &= vbCrLf & ";" & vbCrLf
 
         str &= "Insert Into K_Nobat_DTL (" & All_Filds() & ")" & vbCrLf
-        str &= "(Select " & All_Filds("B.").Replace("B." & Code_K_Nobat.DB_Name, "A." & Code_K_Nobat.DB_Name) & ")" & vbCrLf
+        str &= "Select " & All_Filds("B.").Replace("B." & Code_K_Nobat.DB_Name, "@" & Code_K_Nobat.DB_Name) & " From " & Name_TMP & " B Where Not Exists (Select * From " & Z_Name_Table & " A Where " & vbCrLf
+        str &= "A." & Code_K_Kala.DB_Name & "=B." & Code_K_Kala.DB_Name & " And A." & Code_K_Nobat.DB_Name_Param() & ")" & vbCrLf
 
         str &= ";"
 
@@ -74,12 +73,13 @@ Public Class Cls_K_Nobat_DTL
 
     Public Function List_View() As String
 
-        Return " Select " & _
+        ' Every service, with 1 in the third column when the appointment @STID holds it.
+        Return " Select K_Kala." & _
             Code_K_Kala.DB_Name & "," & _
                   Name_K_Kala.DB_Name & "," & _
-                  Code_K_Nobat.DB_Name & _
-             " From K_Kala," & Z_Name_Table & _
-            " Where " & Z_Name_Table & "." & Code_K_Kala.DB_Name & "=K_Kala." & Code_K_Kala.DB_Name & " Order By " & Code_K_Nobat.DB_Name & " "
+                  "Case When Exists (Select * From " & Z_Name_Table & " Where " & Z_Name_Table & "." & Code_K_Kala.DB_Name & "=K_Kala." & Code_K_Kala.DB_Name & " And " & Z_Name_Table & "." & Code_K_Nobat.DB_Name & " = @STID) Then 1 Else 0 End" & _
+             " From K_Kala" & _
+            " Order By K_Kala." & Code_K_Kala.DB_Name & " "
 
     End Function
 
