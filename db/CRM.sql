@@ -540,9 +540,9 @@ CREATE TABLE [C_Andicator_Recive] (
     [Security_RC] INT NULL,
     [Code_Contacts] INT NULL,
     [Date_RC_S] NVARCHAR(10) NULL,
-    [Code_RC_Dabir] NVARCHAR(10) NULL,
-    [Atf_RC] NVARCHAR(10) NULL,
-    [Peyro_RC] NVARCHAR(10) NULL,
+    [Code_RC_Dabir] NVARCHAR(20) NULL,
+    [Atf_RC] NVARCHAR(20) NULL,
+    [Peyro_RC] NVARCHAR(20) NULL,
     [Code_User_RC] INT NULL,
     [Matn_RC] NVARCHAR(1000) NULL,
     [KeyMatn_RC] NVARCHAR(200) NULL,
@@ -555,7 +555,9 @@ CREATE TABLE [C_Andicator_Recive] (
     [Code_User] INT NULL,
     [Code_Shobe] INT NULL,
     [Date_Update] DATETIME NOT NULL DEFAULT GETDATE(),
-    [Save_Setting] NVARCHAR(50) NULL
+    [Save_Setting] NVARCHAR(50) NULL,
+    [Code_C_Proje] INT NULL,
+    [Date_Y] NVARCHAR(10) NULL
 )
 GO
 CREATE TABLE [C_Andicator_Send] (
@@ -564,9 +566,9 @@ CREATE TABLE [C_Andicator_Send] (
     [Foriat_SC] INT NULL,
     [Security_SC] INT NULL,
     [Code_Contacts] INT NULL,
-    [Code_SC_Dabir] NVARCHAR(10) NULL,
-    [Atf_SC] NVARCHAR(10) NULL,
-    [Peyro_SC] NVARCHAR(10) NULL,
+    [Code_SC_Dabir] NVARCHAR(20) NULL,
+    [Atf_SC] NVARCHAR(20) NULL,
+    [Peyro_SC] NVARCHAR(20) NULL,
     [Code_User_SC] INT NULL,
     [Code_User_SC2] INT NULL,
     [KeyMatn_SC] NVARCHAR(200) NULL,
@@ -578,7 +580,9 @@ CREATE TABLE [C_Andicator_Send] (
     [Code_User] INT NULL,
     [Code_Shobe] INT NULL,
     [Date_Update] DATETIME NOT NULL DEFAULT GETDATE(),
-    [Save_Setting] NVARCHAR(50) NULL
+    [Save_Setting] NVARCHAR(50) NULL,
+    [Code_C_Proje] INT NULL,
+    [Date_Y] NVARCHAR(10) NULL
 )
 GO
 -- Copies of a letter (013 Cls_C_Andicator_Copy, identity key; Frm_C_Andicator_Send copies rows
@@ -587,7 +591,7 @@ CREATE TABLE [C_Andicator_Copy] (
     [Code_C_Andicator_Copy] INT IDENTITY(1,1) PRIMARY KEY,
     [Code_C_Andicator_Recive] BIGINT NULL,
     [Code_C_Andicator_Send] BIGINT NULL,
-    [Matn_C_Andicator_Copy] NVARCHAR(100) NULL,
+    [Matn_C_Andicator_Copy] NVARCHAR(200) NULL,
     [Code_Contacts] INT NULL,
     [Code_User] INT NULL
 )
@@ -596,7 +600,9 @@ CREATE TABLE [Tbl_C_Andicator_Docs] (
     [Code_C_Andicator_Docs] INT IDENTITY(1,1) PRIMARY KEY,
     [Code_C_Andicator_Send] BIGINT NULL,
     [Data_Docs] VARBINARY(MAX) NULL,
-    [G_ID_Docs] NVARCHAR(200) NULL
+    [G_ID_Docs] NVARCHAR(200) NULL,
+    [Date_Edit] DATETIME NULL,
+    [KeyExport] NVARCHAR(MAX) NULL
 )
 GO
 
@@ -1256,71 +1262,29 @@ GO
 CREATE TABLE [AN_Noe_Send] ([Code_AN_Noe_Send] INT NOT NULL PRIMARY KEY, [Name_AN_Noe_Send] NVARCHAR(50) NOT NULL)
 GO
 
--- Older letters.
-CREATE TABLE [AN_Recive] (
-    [Code_ANR] INT NOT NULL PRIMARY KEY,
-    [SN_ANR] NVARCHAR(25) NULL,
-    [Date_ANR] NVARCHAR(10) NULL,
-    [Foriat_ANR] TINYINT NULL,
-    [Security_ANR] TINYINT NULL,
-    [Code_CRM] INT NULL,
-    [Date_ANR_S] NVARCHAR(10) NULL,
-    [Code_AN_Noe_Send] INT NULL,
-    [Code_Dabir] NVARCHAR(20) NULL,
-    [Atf] NVARCHAR(20) NULL,
-    [Peyro] NVARCHAR(20) NULL,
-    [Code_C_Proje] INT NULL,
-    [Code_User_D] INT NULL,
-    [Code_AN_Mozo] INT NULL,
-    [Matn_ANR] NVARCHAR(MAX) NULL,
-    [KeyMatn] NVARCHAR(200) NULL,
-    [Code_AN_Mohal] INT NULL,
-    [Code_User] INT NULL,
-    [BGN] TINYINT NOT NULL DEFAULT 1,
-    [BGE] TINYINT NOT NULL DEFAULT 1,
-    [Date_Edit] DATETIME NULL,
-    [Date_Y] NVARCHAR(10) NULL
-)
+-- Older letters: the older forms (Frm_AN_Recive, frm_AN_Send) keep the same letters as the new
+-- ones (incoming letters have no other screen; events, lists and the event pop-up read the
+-- C_Andicator_* names), so their tables are views over those registers, columns in the order of
+-- the older forms' positional INSERTs.
+CREATE VIEW [AN_Recive] AS SELECT [Code_C_Andicator_Recive] AS [Code_ANR], [SN_RC] AS [SN_ANR], [Date_RC] AS [Date_ANR],
+    [Foriat_RC] AS [Foriat_ANR], [Security_RC] AS [Security_ANR], [Code_Contacts] AS [Code_CRM], [Date_RC_S] AS [Date_ANR_S],
+    [Code_SL_Noe_Send] AS [Code_AN_Noe_Send], [Code_RC_Dabir] AS [Code_Dabir], [Atf_RC] AS [Atf], [Peyro_RC] AS [Peyro],
+    [Code_C_Proje], [Code_User_RC] AS [Code_User_D], [Code_SL_Mozo] AS [Code_AN_Mozo], [Matn_RC] AS [Matn_ANR],
+    [KeyMatn_RC] AS [KeyMatn], [Code_SL_Mohal] AS [Code_AN_Mohal], [Code_User], [Status] AS [BGN], [BGM] AS [BGE],
+    [Date_Update] AS [Date_Edit], [Date_Y] FROM [C_Andicator_Recive]
 GO
-CREATE TABLE [AN_Send] (
-    [Code_ANS] INT NOT NULL PRIMARY KEY,
-    [Code_Dabir] NVARCHAR(20) NULL,
-    [Date_ANS] NVARCHAR(10) NULL,
-    [Foriat_ANS] TINYINT NULL,
-    [Security_ANS] TINYINT NULL,
-    [Code_User_D] INT NULL,
-    [Code_C_Proje] INT NULL,
-    [Atf] NVARCHAR(20) NULL,
-    [Code_CRM] INT NULL,
-    [Code_AN_Noe_Send] INT NULL,
-    [Peyro] NVARCHAR(20) NULL,
-    [Code_User_E] INT NULL,
-    [Code_AN_Mozo] INT NULL,
-    [KeyMatn] NVARCHAR(200) NULL,
-    [Code_User] INT NULL,
-    [BGN] TINYINT NOT NULL DEFAULT 1,
-    [BGE] TINYINT NOT NULL DEFAULT 1,
-    [Date_Edit] DATETIME NULL,
-    [Date_Y] NVARCHAR(10) NULL
-)
+CREATE VIEW [AN_Send] AS SELECT [Code_C_Andicator_Send] AS [Code_ANS], [Code_SC_Dabir] AS [Code_Dabir], [Date_SC] AS [Date_ANS],
+    [Foriat_SC] AS [Foriat_ANS], [Security_SC] AS [Security_ANS], [Code_User_SC] AS [Code_User_D], [Code_C_Proje],
+    [Atf_SC] AS [Atf], [Code_Contacts] AS [Code_CRM], [Code_SL_Noe_Send] AS [Code_AN_Noe_Send], [Peyro_SC] AS [Peyro],
+    [Code_User_SC2] AS [Code_User_E], [Code_SL_Mozo] AS [Code_AN_Mozo], [KeyMatn_SC] AS [KeyMatn], [Code_User],
+    [Status] AS [BGN], [BGM] AS [BGE], [Date_Update] AS [Date_Edit], [Date_Y] FROM [C_Andicator_Send]
 GO
-CREATE TABLE [AN_Copy] (
-    [ID_ANC] INT IDENTITY(1,1) PRIMARY KEY,
-    [Code_ANR] INT NULL,
-    [Code_ANS] INT NULL,
-    [Code_CRM] INT NULL,
-    [Code_User] INT NULL,
-    [Matn_ANC] NVARCHAR(200) NULL
-)
+CREATE VIEW [AN_Copy] AS SELECT [Code_C_Andicator_Copy] AS [ID_ANC], [Code_C_Andicator_Recive] AS [Code_ANR],
+    [Code_C_Andicator_Send] AS [Code_ANS], [Code_Contacts] AS [Code_CRM], [Code_User], [Matn_C_Andicator_Copy] AS [Matn_ANC]
+    FROM [C_Andicator_Copy]
 GO
-CREATE TABLE [AN_Docs] (
-    [ID_AND] INT IDENTITY(1,1) PRIMARY KEY,
-    [Code_ANS] INT NOT NULL,
-    [Date_Edit] DATETIME NULL,
-    [KeyExport] NVARCHAR(MAX) NULL,
-    [G_ID] NVARCHAR(50) NULL,
-    [Data] VARBINARY(MAX) NULL
-)
+CREATE VIEW [AN_Docs] AS SELECT [Code_C_Andicator_Docs] AS [ID_AND], [Code_C_Andicator_Send] AS [Code_ANS], [Date_Edit],
+    [KeyExport], [G_ID_Docs] AS [G_ID], [Data_Docs] AS [Data] FROM [Tbl_C_Andicator_Docs]
 GO
 
 -- Older notes, referrals, appointments, meetings, support.
@@ -1669,6 +1633,24 @@ BEGIN
     RETURN @Name
 END
 GO
+-- A contact's totals (013 Cls_Contacts: Price_Kol, Price_Bedehi, Last_Faktor): what it was invoiced
+-- (V_Hesab), that less what it paid (as PR_VOIP_Name), and its last invoice date.
+CREATE FUNCTION [Get_Price_Kol] (@Code_Contacts INT) RETURNS MONEY AS
+BEGIN
+    RETURN ISNULL((SELECT SUM([BED]) FROM [V_Hesab] WHERE [Code_Contacts] = @Code_Contacts), 0)
+END
+GO
+CREATE FUNCTION [Get_Price_Bedehi] (@Code_Contacts INT) RETURNS MONEY AS
+BEGIN
+    RETURN ISNULL((SELECT SUM([Price_Kol]) FROM [F_Faktor] WHERE [Code_Contacts] = @Code_Contacts), 0)
+         - ISNULL((SELECT SUM([Price_F_Naghd]) FROM [F_Naghd] WHERE [Code_Contacts] = @Code_Contacts), 0)
+END
+GO
+CREATE FUNCTION [Get_Last_Faktor] (@Code_Contacts INT) RETURNS NVARCHAR(10) AS
+BEGIN
+    RETURN (SELECT MAX([Date_S]) FROM [V_Hesab] WHERE [Code_Contacts] = @Code_Contacts)
+END
+GO
 -- Name of the contact with this mobile (Frm_E_Event_Show wraps it in isnull).
 CREATE FUNCTION [Get_Name_SMS] (@Mobile NVARCHAR(15)) RETURNS NVARCHAR(101) AS
 BEGIN
@@ -1695,9 +1677,9 @@ BEGIN
     RETURN CONVERT(NVARCHAR(5), @Time, 108)
 END
 GO
--- Next registry number of an outgoing letter: year/sequence (Frm_C_Andicator_Send passes
--- date, security, contact, signer).
-CREATE FUNCTION [Get_Dabir_Send] (@Date NVARCHAR(10), @Security INT, @Code_Contacts INT, @Code_User INT) RETURNS NVARCHAR(10) AS
+-- Next registry number of an outgoing letter: year/sequence (the forms pass date, project,
+-- security, contact, signer, as Get_Dabir_Recive takes them).
+CREATE FUNCTION [Get_Dabir_Send] (@Date NVARCHAR(10), @Code_C_Proje INT, @Security INT, @Code_Contacts INT, @Code_User INT) RETURNS NVARCHAR(10) AS
 BEGIN
     DECLARE @N INT
     SELECT @N = COUNT(*) + 1 FROM [C_Andicator_Send] WHERE LEFT([Date_SC], 4) = LEFT(@Date, 4)

@@ -26,6 +26,9 @@ Public Class CrmHarness
                                 UI_Form.CreateControl()
                                 Dim H = UI_Form.Handle
                                 Made.Set()
+                                ' An error on this thread (the end of the run aborts it) is written out
+                                ' instead of closing the main window, whose close asks the licence to log out.
+                                AddHandler Application.ThreadException, Sub(S, E) Console.Error.WriteLine(E.Exception)
                                 Application.Run()
                             End Sub) With {.IsBackground = True}
         T.SetApartmentState(ApartmentState.STA)
@@ -63,46 +66,64 @@ Public Class CrmHarness
     Private Shared Sub Behind_Lock()
         RALVELIN.Error.RALVELIN_Error.Answer = MsgBoxResult.Yes
         ' DB.DB beside the program names the stand-in: server, user, password (encrypted), path, database.
-        Dim DB_File As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DB.DB")
-        If Not File.Exists(DB_File) Then File.Copy(Path.Combine(Path.GetDirectoryName(GetType(MdiMainForm).Assembly.Location), "DB.DB"), DB_File)
+        ' Databank reads it beside its own assembly, which the runner may load from a copy elsewhere;
+        ' the other programs' DB.DB land in the same test folder, so the CRM's is written here.
+        Dim Pass As String = New RALVELIN.Public.Poblic(Color.White, Color.White).Mdl_EncryptStr("standin", "Log_Setting.RALVELIN")
+        For Each Dir As String In {Path.GetDirectoryName(GetType(RALVELIN.Data.Databank).Assembly.Location), Path.GetDirectoryName(GetType(MdiMainForm).Assembly.Location)}
+            File.WriteAllText(Path.Combine(Dir, "DB.DB"), """127.0.0.1"",""standin"",""" & Pass & ""","""",""RALVELIN_CRM""" & vbCrLf)
+        Next
         If Not subMain.Start_Globals() Then Throw New Exception("RALVELIN_CRM does not open")
-        Seed_Keys()
+        Seed_Stamp()
         MdlsDate.MDL_Date_Sync()
         Mdls_Update.Mdl_Setting_Update_Master()
         Mdls_Amval.Mdl_Setting_Data_load()
         MdlsBackUP.MDL_Back_UP_Setting()
         Mdls_Amval.MDL_Short_Load()
+        Seed_Rights()
         Login_1()
         CRM.My.MyProject.Forms.MdiMainForm.Show()
     End Sub
 
     Public Shared Sub Login_1()
+        If MdlUser.Mdl_UserCheck(Nothing, 1, "1234") Then Return
+        ' frm_S_User hashes Pass + password as nvarchar (its columns' parameter type): a seed hashed
+        ' over varchar text is hashed again the way the program stores it.
+        Exec_Param("Update User_Setting Set ID_S = HASHBYTES('SHA1', Pass + @A) Where Code_User = 1", "1234")
         If Not MdlUser.Mdl_UserCheck(Nothing, 1, "1234") Then Throw New Exception("user 1 does not log in")
     End Sub
 
     ''' <summary>
-    ''' The seed's fields that db/CRM.sql marks for the product's cipher (update stamp and user 1's
-    ''' rights, under the keys this program uses), when the loaded schema still carries the marks.
+    ''' The seed's fields that db/CRM.sql marks for the product's cipher, under the keys this program
+    ''' uses, when the loaded schema still carries the marks. The update stamp goes first: without it
+    ''' the update gate would run every upgrade step.
     ''' </summary>
-    Private Shared Sub Seed_Keys()
+    Private Shared Sub Seed_Stamp()
         If CStr(E_Data.Find_Data(Nothing, "Select UPD11 From S_Setting Where Code_Set = 1")).StartsWith("<<") Then
             Exec_Param("Update S_Setting Set UPD11 = @A, UPV12 = @B Where Code_Set = 1",
                        E_Public.Mdl_EncryptStr("1397/05/21", Mdls_Update.Update_Enc), E_Public.Mdl_EncryptStr("0", Mdls_Update.Update_Enc))
         End If
-        If CStr(E_Data.Find_Data(Nothing, "Select LVU From User_Setting Where Code_User = 1")).StartsWith("<<") Then
-            Dim Key As String = MdlsLock.Encript_Level & E_Data.Find_Data(Nothing, "Select Pass From User_Setting Where Code_User = 1") & "1"
-            Dim All As String = ""
-            For I As Integer = 1 To 549
-                All &= I & " "
-            Next
-            Exec_Param("Update User_Setting Set En_C1 = @A, En_C2 = @A, En_C3 = @A, En_C4 = @A, PLW = @A, LVU = @B Where Code_User = 1",
-                       E_Public.Mdl_EncryptStr(All, Key), E_Public.Mdl_EncryptStr("1", Key))
-        End If
     End Sub
-    Private Shared Sub Exec_Param(ByVal SQL As String, ByVal A As String, ByVal B As String)
+    ''' <summary>User 1: every registered right, grouped as frm_S_User saves them (En_C1..En_C4, PLW), and level 1.</summary>
+    Private Shared Sub Seed_Rights()
+        If Not CStr(E_Data.Find_Data(Nothing, "Select LVU From User_Setting Where Code_User = 1")).StartsWith("<<") Then Return
+        Dim Key As String = MdlsLock.Encript_Level & E_Data.Find_Data(Nothing, "Select Pass From User_Setting Where Code_User = 1") & "1"
+        Dim Tabs(,) As Integer = {{1, 300}, {400, 449}, {450, 479}, {480, 499}, {500, 549}}
+        Dim En(4) As String
+        For T As Integer = 0 To 4
+            For I As Integer = Tabs(T, 0) To Tabs(T, 1)
+                If E_User.Short_z_Obj(I).zName <> Nothing Then En(T) &= I & " "
+            Next
+            En(T) = E_Public.Mdl_EncryptStr(En(T), Key)
+        Next
+        Exec_Param("Update User_Setting Set En_C1 = @A, En_C2 = @B, En_C3 = @C, En_C4 = @D, PLW = @E, LVU = @F Where Code_User = 1",
+                   En(0), En(1), En(2), En(3), En(4), E_Public.Mdl_EncryptStr("1", Key))
+    End Sub
+    ''' <summary>Runs SQL with the values as nvarchar parameters @A, @B ...</summary>
+    Private Shared Sub Exec_Param(ByVal SQL As String, ByVal ParamArray Values() As String)
         Dim P As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
-        P.Add("@A", SqlDbType.NVarChar, A)
-        P.Add("@B", SqlDbType.NVarChar, B)
+        For I As Integer = 0 To Values.Length - 1
+            P.Add("@" & ChrW(AscW("A"c) + I), SqlDbType.NVarChar, Values(I))
+        Next
         E_Data.ExecuteNonquery(Nothing, SQL, CommandType.Text, P.Params, False)
     End Sub
 End Class

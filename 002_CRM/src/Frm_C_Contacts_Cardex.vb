@@ -73,19 +73,17 @@ Public Class frm_C_Contacts_Cardex
         Dim Pn As New Databank.RALVELIN_ParametrCollection
         Pn.Add("@Code_Contacts", SqlDbType.Int, TableCode, False, 0)
 
-        ' A mobile of 8 characters or fewer is sent as the fixed value "XXXX" instead of its own
-        ' value.
-        If Len(xCls_Object.Mobile.Value) > 8 Then
-            Pn.Add("@Mobile", SqlDbType.VarChar, xCls_Object.Mobile.Value, False, 0)
-        Else
-            Pn.Add("@Mobile", SqlDbType.VarChar, "XXXX", False, 0)
-        End If
-
-
         ' The one Pn, holding both @Code_Contacts and @Mobile, is passed to every query below. Any
         ' exception stops the remaining grids from loading.
         Try
+            ' The contact is read first, as its mobile picks its SMS rows. A mobile of 8 characters
+            ' or fewer is sent as the fixed value "XXXX", which matches none.
             Load_Contacts()
+            If Len(xCls_Object.Mobile.Value) > 8 Then
+                Pn.Add("@Mobile", SqlDbType.VarChar, xCls_Object.Mobile.Value, False, 0)
+            Else
+                Pn.Add("@Mobile", SqlDbType.VarChar, "XXXX", False, 0)
+            End If
             Dim xMod_Tamas As New Cls_Tamas
             xTable = xMod_Tamas.RENMENO_Tamas(Me, TableCode, Pn)
             MSH_Tamas.Initialize_DB(xTable, False, "", "", "")
@@ -94,9 +92,11 @@ Public Class frm_C_Contacts_Cardex
             xTable = xMod_SMS.RENMENO_Tamas(Me, Pn)
             MSH_SMS.Initialize_DB(xTable, False, "", "", "")
 
+#If NAMES_HIDDEN Then
             Dim xMod_Tag As New Cls_Tags
             xTable = xMod_Tag.RENMENO_Tamas(Me, Pn)
             MSH_Tags.Initialize_DB(xTable, False, "", "", "")
+#End If
 
             xTable = New DataTable
             If E_Data.Open_Data(Me, xTable, " PR_Cardex_Hesab @Code_Contacts", Pn.Params, True) Then
@@ -128,6 +128,18 @@ Public Class frm_C_Contacts_Cardex
         Catch ex As Exception
             E_Error.Error_Box(ex, Me, True, "RENMENO_" & Me.Text)
         End Try
+    End Sub
+    ''' <summary>
+    ''' Shows a procedure's rows as one series of the given view: C2 (the second column) is the
+    ''' argument and C1 (the first) the value.
+    ''' </summary>
+    Private Sub Bar_Charting(ByVal Chart As ChartControl, ByVal View As ViewType, ByVal xTable As DataTable)
+        Dim xSeries As New Series(Chart.Name, View)
+        xSeries.DataSource = xTable
+        xSeries.ArgumentDataMember = xTable.Columns(1).ColumnName
+        xSeries.ValueDataMembers.Add(xTable.Columns(0).ColumnName)
+        Chart.Series.Clear()
+        Chart.Series.Add(xSeries)
     End Sub
     Private Sub Load_Contacts()
         ' If the select fails, the labels keep their designer placeholder text.

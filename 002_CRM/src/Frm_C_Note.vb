@@ -102,9 +102,10 @@ Public Class frm_C_Note
         Z_Date1.Text = Dt.Rows(0)(2).ToString
         Z_Time1.Text = Dt.Rows(0)(3).ToString
 
-        ' Fields are read by column position, so this depends on the column order of R_Note.
-        COM_Fori.SelectedIndex = Dt.Rows(0)(4).ToString
-        COM_Mahr.SelectedIndex = Dt.Rows(0)(5).ToString
+        ' Fields are read by column position, so this depends on the column order of R_Note:
+        ' Security_Note (4), then Fori_Note (5), as S_Data writes them.
+        COM_Mahr.SelectedIndex = Dt.Rows(0)(4).ToString
+        COM_Fori.SelectedIndex = Dt.Rows(0)(5).ToString
 
         txtMatn.Text = Dt.Rows(0)(6).ToString
 
@@ -159,9 +160,12 @@ L0:
 
         If RALVELIN_Data.Sql_Command(Me, S, True, "", Nothing) = False Then Return False
 
-        Code_Note_T = RALVELIN_Data.Max_Data(Me, "R_Note", "Code_Note", 1) - 1
+        Code_Note_T = If(EditMode, Val(TableCode), RALVELIN_Data.Max_Data(Me, "R_Note", "Code_Note", 1) - 1)
 
+#If CRM_FORMS Then
+        ' Waits for the note event type of the older event register (Event_Class has none yet).
         Event_Save(Me, Event_Class.Event_Type.Note, Code_Note_T)
+#End If
 
         ' A result of Yes tells the caller a save happened and closes the form when it is shown
         ' modally.

@@ -137,15 +137,12 @@ Public Class frm_E_Event_Show
         End If
 
         Select Case Noe
-#If CRM_FORMS Then
             Case Event_Class.Event_Type.ET_AN_Recive, Event_Class.Event_Type.ET_AN_Recive_Copy
-                Call MDL_Form_Load(MdiMainForm, New frm_C_Andicator_Recive(Code_Asl, False), True, True, Nothing)
-#End If
+                ' Incoming letters have one screen, frm_AN_Recive (as the menu opens them).
+                Call MDL_Form_Load(MdiMainForm, New frm_AN_Recive(Code_Asl, False), True, True, Nothing)
 
-#If CRM_FORMS Then
             Case Event_Class.Event_Type.ET_AN_Send, Event_Class.Event_Type.ET_AN_Send_Copy
                 Call MDL_Form_Load(MdiMainForm, New frm_C_Andicator_Send(Code_Asl, False), True, True, Nothing)
-#End If
 
             Case Event_Class.Event_Type.ET_SMS_Recive
                 Dim xCode_SMS As Long = 0
@@ -217,7 +214,7 @@ Public Class frm_E_Event_Show
                 Case Event_Class.Event_Type.ET_SMS_Send
                     lblTitr.Text = "پیامک ارسالی"
                     xMatn = E_Data.Find_Data(Me, "Select 'پیامک به شماره ' + lTrim(Mobile) " & _
-                                             " + isnull(' به ' + dbo.Get_Name_SMS(Mobile),'') + ' '+ " & xKMatn & " + Matn_Rcv From SMS_Send Where ID_Send = " & Code_Asl)
+                                             " + isnull(' به ' + dbo.Get_Name_SMS(Mobile),'') + ' '+ " & xKMatn & " + Matn_Send From SMS_Send Where ID_Send = " & Code_Asl)
 
                 Case Event_Class.Event_Type.ET_Email_Recive
                     lblTitr.Text = "ایمیل رسیده"

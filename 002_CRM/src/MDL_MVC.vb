@@ -37,7 +37,7 @@ Module MDL_MVC
     Public Function E_Data_Select(ByVal MeForm As Form, ByVal xCls_Object As EMVC, ByVal Params As RALVELIN_ParametrCollection) As DataTable
         Dim DT As New DataTable
         Dim Where As String = ""
-        For Each P As RALVELIN_Parametr In Params.Params
+        For Each P As RALVELIN_Parametr In If(Params.Params, {})
             Where &= If(Where = "", " WHERE ", " AND ") & P.ParametrName.TrimStart("@"c) & " = " & P.ParametrName
         Next
         If Not E_Data.Open_Data(MeForm, DT, xCls_Object.Select_SQL & Where, Params.Params, True) Then Return Nothing

@@ -14,11 +14,11 @@ Module MDL_Map
         ' kilometres; for example, 850 gives metres and 2500 gives kilometres. A null Distance
         ' gives an empty Description.
         Dim Z_Des As String = ",isnull('" & "فاصله تا دفتر " & " ' + Case When Distance < 1000 then Ltrim(Distance) + ' متر' else Ltrim(Distance/1000) + ' کیلومتر' end,'') as Description"
-        SQL_Layer = "           Select Noe_Layer,Name_Layer,Code_Point,Name_Point" & Z_Des & ",location.Lat as Lat, location.Long From V_Map" & " Where Noe_Layer = " & RALVELIN.GIS.GIS_Layer.enuLayer.Cartable & " AND Code_Point =" & Val(Code_Shobe)
+        SQL_Layer = "           Select Noe_Layer,Name_Layer,Code_Point,Name_Point" & Z_Des & ",location.Long, location.Lat From V_Map" & " Where Noe_Layer = " & RALVELIN.GIS.GIS_Layer.enuLayer.Cartable & " AND Code_Point =" & Val(Code_Shobe)
         If SQL_Filter <> Nothing Then
             ' The office row is always kept. SQL_Filter is appended directly after the branch
             ' filter, so it must start with its own AND. Union also drops duplicate rows.
-            SQL_Layer = "Select * From (" & SQL_Layer & ") as A Union Select Noe_Layer,Name_Layer,Code_Point,Name_Point" & Z_Des & ",location.Lat as Lat, location.Long From V_Map Where Code_Point > 0 " & Filter_Shobe("V_Map", True) & SQL_Filter
+            SQL_Layer = "Select * From (" & SQL_Layer & ") as A Union Select Noe_Layer,Name_Layer,Code_Point,Name_Point" & Z_Des & ",location.Long, location.Lat From V_Map Where Code_Point > 0 " & Filter_Shobe("V_Map", True) & SQL_Filter
         End If
         If E_Data.Open_Data(MeForm, Rec_Layer, SQL_Layer) = False Then
             E_Public.Mdl_Wait_Remove(MeForm)

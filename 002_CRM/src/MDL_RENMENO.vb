@@ -138,7 +138,9 @@ Module MDL_RENMENO
                 x_Appointment.ID = Tbl_Data.Rows(i)(Cls_Nobat.Code_K_Nobat.DB_Name)
                 x_Appointment.Start = Tbl_Data.Rows(i)(Cls_Nobat.Time_1.DB_Name)
                 x_Appointment.END = Tbl_Data.Rows(i)(Cls_Nobat.Time_2.DB_Name)
-                x_Appointment.Subject = Tbl_Data.Rows(i)(Cls_Nobat.Name_Contacts.DB_Name)
+                ' The subject is the contact's name, read through the contacts class.
+                Dim xContact As New Cls_Contacts
+                If MDL_MVC.E_Data_Select(Meform, xContact, Val(E_Public.Null_Load(Tbl_Data.Rows(i)(Cls_Nobat.Code_Contacts.DB_Name)))) Then x_Appointment.Subject = xContact.Name_Contacts.Value & " " & xContact.Fame_Contacts.Value_NotNull
                 x_Appointment.Description = Tbl_Data.Rows(i)(Cls_Nobat.Matn_K_Nobat.DB_Name)
                 x_Appointment.Location = ""
                 x_Appointment.ResourceId = Tbl_Data.Rows(i)(Cls_Nobat.Code_SL_Reserv.DB_Name)
@@ -265,13 +267,11 @@ Module MDL_RENMENO
                 If Mfrm.ShowDialog = Windows.Forms.DialogResult.Yes Then
                     IS_Save = True
                 End If
-#If CRM_FORMS Then
             Case 0, 2
                 Dim Mfrm As New CRM.frm_C_Notes(Nothing, ID_, True, _Appointment.ResourceId, _Appointment.Start)
                 If Mfrm.ShowDialog = Windows.Forms.DialogResult.Yes Then
                     IS_Save = True
                 End If
-#End If
         End Select
         If IS_Save = True Then
             ' Sender is the open scheduler form. It is reloaded in refresh mode and its lists are
@@ -302,7 +302,6 @@ Module MDL_RENMENO
         Dim x_Resources As Object = Nothing
         Dim x_Appointments As Object = Nothing
 
-#If CRM_FORMS Then
         Dim Mfrm As New CRM.frm_C_Notes(Nothing, _Appointment.ID, True, _Appointment.ResourceId, _Appointment.Start)
         If Mfrm.ShowDialog = Windows.Forms.DialogResult.Yes Then
             Load_Scheduler_User(Sender, True, x_Resources, x_Appointments)
@@ -310,7 +309,6 @@ Module MDL_RENMENO
             Sender._Appointments = x_Appointments
             IS_Save = True
         End If
-#End If
     End Sub
 
 

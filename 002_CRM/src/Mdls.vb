@@ -225,7 +225,6 @@ Module Mdls_Event
             Dim params As New RALVELIN_ParametrCollection
             params.Add("@STID", SqlDbType.Int, Code_Event)
             params.Add("@MeDate", SqlDbType.VarChar, MdlsDate.MeDate)
-            Clipboard.SetText(C_Event.Create_Save_Params)
             If E_Data.ExecuteNonquery(Meform, C_Event.Save_Event_SQL(Name_PK) & SQL_Params, CommandType.Text, params.Params, True) = True Then Return True
         End If
         Return False

@@ -128,10 +128,10 @@ Module Mdls_Amval
                 MdiMainForm.Z_SMS1.One_Send(MdiMainForm, Mag)
 
 
-#If CRM_FORMS Then
             Case "frm_C_Contacts" 'ثبت مخاطبين
                 MDL_Form_Load(MdiMainForm, New frm_C_Contacts, True, IS_Modal)
-#End If
+            Case "frm_C_Contacts_Cardex" 'کارتکس مخاطبين: مخاطب از فهرست برگزیده می شود
+                Contact_Profile(MdiMainForm, MDL_Form_RENMENO(MdiMainForm, Table_Type.C_Contacts, True))
 #If NAMES_HIDDEN Then
             Case "frm_C_Campaign" 'ثبت کمپین
                 MDL_Form_Load(MdiMainForm, New frm_C_Campaign, True, IS_Modal)
@@ -172,15 +172,15 @@ Module Mdls_Amval
             Case "frm_S_Visitor"
                 MDL_Form_Load(MdiMainForm, New frm_S_Visitor, True, IS_Modal)
 
-#If CRM_FORMS Then
-            Case "frm_S_Shobe"
-                MDL_Form_Load(MdiMainForm, New frm_S_Shobe, True, IS_Modal)
-
             Case "frm_C_Tamas"
                 MDL_Form_Load(MdiMainForm, New frm_C_Tamas(0, Table_Type.C_Contact, 0), True, IS_Modal)
 
             Case "frm_C_Notes"
                 MDL_Form_Load(MdiMainForm, New frm_C_Notes(Nothing, 0, True), True, IS_Modal)
+
+#If CRM_FORMS Then
+            Case "frm_S_Shobe"
+                MDL_Form_Load(MdiMainForm, New frm_S_Shobe, True, IS_Modal)
 
             Case "frm_C_Tags"
                 MDL_Form_Load(MdiMainForm, New frm_C_Tags("", 0, True), True, IS_Modal)
@@ -1062,9 +1062,7 @@ Module Mdls_Amval
         ' A code of 0 means no contact, so no form opens.
         If Code_Contacts = 0 Then Exit Sub
 
-#If CRM_FORMS Then
         MDL_Form_Load(Meform, New frm_C_Contacts_Cardex(Code_Contacts, IS_Moaref), True)
-#End If
 
     End Sub
 

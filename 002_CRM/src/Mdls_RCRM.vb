@@ -78,7 +78,8 @@ Module Mdls_RCRM
 
         If SQL_Jalase(2) <> Nothing Then
             Dim Code_N As Long
-            Code_N = RALVELIN_Data.Max_Data(Meform, "R_Jalase", "Code_Jalase", 1)
+            ' An edited meeting keeps its code: its old rows are deleted below before the insert.
+            Code_N = If(TableCode > 0, TableCode, RALVELIN_Data.Max_Data(Meform, "R_Jalase", "Code_Jalase", 1))
             Dim N_Date As String = Format(RALVELIN_Date.Mdl_Date_To_Miladi(SQL_Jalase(3), SQL_Jalase(4)), "M/d/yyyy HH:mm")
             SQL = SQL & " INSERT INTO R_Jalase (Code_Jalase,Code_IT, Code_User, Date_Jalase, Time_Jalase, Security_Jalase, Fori_Jalase, Matn_Jalase, Makan_Jalase, ADD_Jalase, BGM_Jalase,Name_Jalase,Code_C_Proje,Date_Jalase_S,Code_User_S,Is_Read, BGN,BGS) VALUES ("
             SQL = SQL & Code_N

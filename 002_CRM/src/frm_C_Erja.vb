@@ -76,8 +76,8 @@ Public Class frm_C_Erja
         Z_Mozo.ID = SQL_Erja(3)
         ' An index outside 0 to 3 raises an error and jumps to L0, leaving the fields already set
         ' in place.
-        COM_Fori.SelectedIndex = SQL_Erja(4)
-        COM_Mahr.SelectedIndex = SQL_Erja(5)
+        COM_Mahr.SelectedIndex = SQL_Erja(4)
+        COM_Fori.SelectedIndex = SQL_Erja(5)
         txtMatn.Text = SQL_Erja(6)
         Exit Sub
 L0:

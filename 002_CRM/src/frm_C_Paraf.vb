@@ -97,13 +97,13 @@ Public Class Cls_Notes
         Dim xPa As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
         Dim xSQl As String = " Update " & Z_Name_Table & " Set " & BGS.DB_Name_Param & Status.DB_Name_Param(",") & " Where " & Code_C_Notes.DB_Name_Param
         Code_C_Notes.Set_Param(xPa, cCode_C_Notes)
-        Status.Set_Param(xPa, cBGS)
-        BGS.Set_Param(xPa, cBGN)
+        BGS.Set_Param(xPa, cBGS)
+        Status.Set_Param(xPa, cBGN)
         Return E_Data.ExecuteNonquery(MeForm, xSQl, CommandType.Text, xPa.Params, True)
     End Function
 End Class
 ' Its base record class (Cls_C_Tags) stays out of the build while its names are hidden.
-#If CRM_FORMS Then
+#If NAMES_HIDDEN Then
 Public Class Cls_Tags
     Inherits Z_MVC.Cls_C_Tags
     Public Function RENMENO_Tamas(Meform As Form, xPa As RALVELIN.Data.Databank.RALVELIN_ParametrCollection) As DataTable

@@ -26,8 +26,7 @@ Public Class frm_C_SMS_Setting
 
 
     Public Sub CmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSave.Click
-        S_Data()
-        DialogResult = System.Windows.Forms.DialogResult.Yes
+        If S_Data() Then DialogResult = System.Windows.Forms.DialogResult.Yes
     End Sub
 
     ''' <summary>
@@ -79,7 +78,7 @@ L0:
         RALVELIN_Error.Error_Box(Err, Me, "S_Data_" & Me.Text)
     End Function
 
-    Private Sub TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SMS_Jalase.KeyPress, IS_SMS_Jalase.KeyPress, SMS_Jalase.KeyPress, SMS_Gharar.KeyPress
+    Private Sub TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SMS_Jalase.KeyPress, IS_SMS_Jalase.KeyPress, IS_SMS_Gharar.KeyPress, SMS_Gharar.KeyPress
         Dim Done_Name As String = sender.Name
         ' Enter on a checkbox moves focus to that tab's template text.
         If e.KeyChar = Chr(Keys.Enter) Then

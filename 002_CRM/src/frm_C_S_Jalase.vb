@@ -121,7 +121,7 @@ Public Class frm_C_S_Jalase
         If Not RALVELIN_Data.Open_Data(Me, RSTz, "Select R_S_Jalase_C.*,dbo.Get_Name_CRM(Code_CRM) as [Name_CRM], dbo.Get_Foriat(Fori_S_Jalase_C) as Name_Fori from R_S_Jalase_C Where Code_S_Jalase =" & TableCode, Nothing, "DB") Then Exit Sub
         Dim DtbZ As DataTable = RSTz.Tables(0)
         For I = 0 To DtbZ.Rows.Count - 1
-            Dim BLF As Object() = {I, DtbZ.Rows(I).Item("Code_CRM"), DtbZ.Rows(I).Item("Name_CRM"), DtbZ.Rows(I).Item("Name_Fori"), DtbZ.Rows(I).Item("Matn_S_Jalase_C"), DtbZ.Rows(I).Item("Fori_S_Jalase_C")}
+            Dim BLF As Object() = {I + 1, DtbZ.Rows(I).Item("Code_CRM"), DtbZ.Rows(I).Item("Name_CRM"), DtbZ.Rows(I).Item("Name_Fori"), DtbZ.Rows(I).Item("Matn_S_Jalase_C"), DtbZ.Rows(I).Item("Fori_S_Jalase_C")}
             DBL2.Tables(0).Rows.Add(BLF)
         Next
         DtbZ.Dispose()
@@ -176,7 +176,8 @@ L0:
             ' name shown in the grid.
             SQL_STR &= "," & DBL.Tables(0).Rows(I).Item(5)
             SQL_STR &= ",'" & Replace(DBL.Tables(0).Rows(I).Item(4).ToString, "'", "''") & "'"
-            SQL_STR &= ",0,1)"
+            ' The follow-up columns (Code_User_N, Date_Jalase_U, Matn_U2) are not on this form.
+            SQL_STR &= ",Null,Null,Null,0,1)"
         Next
 
         For I As Integer = 0 To DBL2.Tables(0).Rows.Count - 1
@@ -185,7 +186,7 @@ L0:
             SQL_STR &= "," & DBL2.Tables(0).Rows(I).Item(1)
             SQL_STR &= "," & DBL2.Tables(0).Rows(I).Item(5)
             SQL_STR &= ",'" & Replace(DBL2.Tables(0).Rows(I).Item(4).ToString, "'", "''") & "'"
-            SQL_STR &= ",0,1)"
+            SQL_STR &= ",Null,Null,Null,0,1)"
         Next
 
         ' Saving also marks the chosen meeting as documented (BGN = 5, BGM_Jalase = 1). This runs
@@ -194,7 +195,10 @@ L0:
         ' All statements go out as one ";"-joined command. On failure the method returns False and
         ' the form stays open.
         If Not RALVELIN_Data.Sql_Command(Me, SQL_STR, True, "", Nothing) Then Return False
+#If CRM_FORMS Then
+        ' Waits for the minutes event type of the older event register (Event_Class has none yet).
         Mdls_Event.Event_Save(Me, CRM.Event_Class.Event_Type.Jalase_Paper, CodeS_Jalase)
+#End If
         ' Yes tells the caller that a save happened, and it closes the form when shown as a
         ' dialog.
         Me.DialogResult = Windows.Forms.DialogResult.Yes

@@ -32,7 +32,8 @@ Public Class frm_E_Note
 
         With C
             lblUser.Text = Get_Name_User(Me, .Code_User_Notes.Value)
-            lblDate.Text = .Date_C_Notes.Value
+            ' When it was written (Date_Update), then the date and time it is for.
+            lblDate.Text = E_Date.Mdl_Date_Load(.Date_Update.Value)
             lblTime.Text = Format(.Date_Update.Value, "hh:mm")
             lblDate2.Text = .Date_C_Notes.Value
             lblTime2.Text = Format(.Time_C_Notes.Value, "hh:mm")

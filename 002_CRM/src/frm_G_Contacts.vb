@@ -73,7 +73,7 @@ Public Class frm_G_Contacts
             Sql_Filter = Sql_Filter & xCls_Object.Code_Contacts.Set_RPT_Param(ZZ_Contact.Value)
         End If
         If CHB_Name.Checked = True Then
-            Sql_Filter = Sql_Filter & xCls_Object.Fame_Contacts.Set_RPT_Param_Like(ZZ_Name.Value)
+            Sql_Filter = Sql_Filter & " AND (" & Mid(xCls_Object.Name_Contacts.Set_RPT_Param_Like(ZZ_Name.Value), 6) & " OR " & Mid(xCls_Object.Fame_Contacts.Set_RPT_Param_Like(ZZ_Name.Value), 6) & ")"
         End If
         If CHB_Madrak.Checked = True Then
             Sql_Filter = Sql_Filter & xCls_Object.Code_SL_Madrak.Set_RPT_Param_In(ZZ_Madrak.ID(""))
@@ -147,7 +147,7 @@ Public Class frm_G_Contacts
             End If
             If Not E_Data.Sql_Command(Me, " Del_Filde " & Chart_Tbl_Name, True, "", Nothing) Then Exit Sub
         ElseIf Lbl_ = cmd_GIS.Name Then
-            MDL_Map.Map_Form_Show(Me, True, Nothing, " AND Code_Point > 0 ", Nothing)
+            MDL_Map.Map_Form_Show(Me, True, Nothing, " AND Code_Point In (Select Code_Contacts From " & Str_Create & ") ", Nothing)
         ElseIf Lbl_ = Me.cmdSMS.Name Then
             Dim SMS_Tbl_Name As String = E_Public.Get_TMP_Name("C_SMS_", False)
             Dim S_SMS As String = "Select " & xCls_Object.Code_Contacts.DB_Name & " As Code_SMS, " & xCls_Object.Onvan.DB_Name & " As Onvan , " & xCls_Object.Name_Contacts.DB_Name & " + ' ' + " & xCls_Object.Fame_Contacts.DB_Name & " as Name_SMS, " & xCls_Object.Mobile.DB_Name & ",Null as Code_SMS2," & Table_Type.Contacts & " as Noe_Form From " & Str_Create & "  Where len(" & xCls_Object.Mobile.DB_Name & ") > 3 "

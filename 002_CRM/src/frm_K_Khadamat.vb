@@ -475,14 +475,14 @@ Public Class frm_K_Khadamat
 
             ' A company name takes priority for the invoice name. Tavasot always gets the person's
             ' name.
-            If xCls_Contacts.Name_Company.Value = Nothing Then
+            If xCls_Contacts.Name_Company.Value_NotNull = Nothing Then
 
-                Me.Name_K_Khadamat.Value = xCls_Contacts.Name_Contacts.Value + " " + xCls_Contacts.Fame_Contacts.Value
+                Me.Name_K_Khadamat.Value = xCls_Contacts.Name_Contacts.Value + " " + xCls_Contacts.Fame_Contacts.Value_NotNull
 
             Else
                 Me.Name_K_Khadamat.Value = xCls_Contacts.Name_Company.Value
             End If
-            Me.Tavasot.Value = xCls_Contacts.Name_Contacts.Value + " " + xCls_Contacts.Fame_Contacts.Value
+            Me.Tavasot.Value = xCls_Contacts.Name_Contacts.Value + " " + xCls_Contacts.Fame_Contacts.Value_NotNull
             Me.Tel_K_Khadamat.Value = xCls_Contacts.Mobile.Value_NotNull
 
 

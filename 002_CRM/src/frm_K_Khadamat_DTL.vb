@@ -91,8 +91,11 @@ Public Class frm_K_Khadamat_DTL
                 End Select
 
             End If
-            ' The last price for this contact and service is shown for both new and edited lines.
-            lbl_LastPrice.Text = E_Public.Mdl_Price_Format(xCls_Contacts.Last_Price(Me, Code_K_Kala.Value))
+            ' The last price this contact paid for this service, shown for both new and edited lines.
+            Dim Pa As New Databank.RALVELIN_ParametrCollection
+            Pa.Add("@Code_Contacts", SqlDbType.Int, cCode_Contacts)
+            Pa.Add("@Code_K_Kala", SqlDbType.Int, Code_K_Kala.Value)
+            lbl_LastPrice.Text = E_Public.Mdl_Price_Format(E_Data.Find_Data(Me, "Select Top 1 D.Price_Kala From K_Khadamat K Inner Join K_Khadamat_DTL D On K.Code_K_Khadamat = D.Code_K_Khadamat Where K.Code_Contacts = @Code_Contacts And D.Code_K_Kala = @Code_K_Kala Order By K.Date_K_Khadamat Desc, K.Code_K_Khadamat Desc", Pa.Params))
 
         Catch ex As Exception
 
@@ -131,7 +134,7 @@ Public Class frm_K_Khadamat_DTL
         xCls_Object.Price_Kala.Set_Param(MyParams, Z_Price_Vahed.Value, False)
         xCls_Object.Takhfif_Kala.Set_Param(MyParams, Z_Price_Takhfif.Value, False)
         xCls_Object.Takhfif_Kala_P.Set_Param(MyParams, txt_Takhfif_P.Value, False)
-        xCls_Object.Code_SL_Foroshande.Set_Param(MyParams, Code_SL_Foroshande.ID_Null, True)
+        xCls_Object.Code_SL_Foroshande.Set_Param(MyParams, Code_SL_Foroshande.Value, True)
         If Not E_Data.ExecuteNonquery(Me, CMD, CommandType.Text, MyParams.Params, True, 0) Then Return False
 
         ' The message is built before Empty clears the fields it reads.

@@ -262,10 +262,8 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
         Dim xLate As String = Nothing
         Dim xfrm As Object = Nothing
         Select Case Noe_Table
-#If CRM_FORMS Then
             Case MVC_Classes.Table_Type.C_Contacts
                 xfrm = New frm_C_Contacts(Edit_Code)
-#End If
 #If NAMES_HIDDEN Then
             Case MVC_Classes.Table_Type.C_Campaign
                 xfrm = New frm_C_Campaign(Edit_Code)
@@ -290,18 +288,16 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                 xfrm = New frm_C_Andicator_Send(Edit_Code, True)
             Case MVC_Classes.Table_Type.C_Andicator_Recive
                 xfrm = New frm_AN_Recive(Edit_Code, True)
-#If CRM_FORMS Then
             Case MVC_Classes.Table_Type.C_Notes
                 xfrm = New CRM.frm_C_Notes("", Edit_Code, True)
+#If NAMES_HIDDEN Then
             Case MVC_Classes.Table_Type.C_Tags
                 xfrm = New CRM.frm_C_Tags("", Edit_Code, True)
 #End If
             Case MVC_Classes.Table_Type.C_Survey
                 xfrm = New CRM.frm_C_Survey(Edit_Code)
-#If CRM_FORMS Then
             Case MVC_Classes.Table_Type.C_Tamas
                 xfrm = New frm_C_Tamas(Edit_Code, MVC_Classes.Table_Type.C_Contacts)
-#End If
             Case MVC_Classes.Table_Type.C_Meeting
                 xfrm = New CRM.frm_C_Meeting(Edit_Code)
 #If NAMES_HIDDEN Then
@@ -573,9 +569,7 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
         If MSH.CurrentDataRow Is Nothing Then Exit Sub
         If sender.Enabled = False Or sender.Visible = False Then Exit Sub
         ' The call is logged against this form's table type and the selected row's code.
-#If CRM_FORMS Then
         subMain.MDL_Form_Load(Me, New frm_C_Tamas(0, Noe_Table, Val(MSH.CurrentDataRow(0))), True)
-#End If
     End Sub
 
     Private Sub TMI_Voip_Click(sender As Object, e As EventArgs) Handles TMI_Voip.Click

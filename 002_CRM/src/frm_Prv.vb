@@ -127,7 +127,8 @@ Public Class frm_Prv
         cmdSelect.Visible = True
         On Error GoTo Error_Frm
         Select Case Noe_Report
-            Case Z_MVC.MVC_Classes.Table_Type.Console_RENMENO_S_Tamas '102
+            ' The contact report (frm_G_Contacts) lists its filtered view through the contacts class.
+            Case Z_MVC.MVC_Classes.Table_Type.Console_RENMENO_S_Tamas, Z_MVC.MVC_Classes.Table_Type.Contacts '102, 100
 
                 MDL_RENMENO.RENMENO_Classes(Me, MSH, Noe_Report, xCls_Object, 0, False, Name_tmp_G_Report, Nothing)
 

@@ -344,24 +344,26 @@ L0:
         If RALVELIN_Data.Sql_Command(Me, Sql) = False Then GoTo L1
         ' Attachments for this code are deleted and then re-saved from the control's current list,
         ' so an edit replaces the whole attachment set.
-        RALVELIN_Data.Sql_Command(Me, "Delete from Atachment.dbo.E_Atach Where ID_Soft = 10 AND Table_Name = 'S_Support' AND ID_Data=" & Code)
+        RALVELIN_Data.Sql_Command(Me, "Delete from E_Atachment.dbo.E_Atach Where ID_Soft = 50 AND Table_Name = 'S_Support' AND ID_Data=" & Code)
         For Each myatach As Z_Atach.File_Atach In Z_Atach1.File_Atachs
             Dim fs As Z_Atach.File_Atach = myatach
 
             ' If any attachment fails to save, the jump to L1 rolls back the request row and the
             ' attachments saved before it.
-            If Atach_Save_SQL(Code, "S_Support", fs.FileName, fs.ZipByte(Pass_Atach), fs.FileType) = False Then GoTo L1
+            If Mdls_RCRM.Atach_Save_SQL(Code, "S_Support", fs.FileName, fs.ZipByte(Pass_Atach), fs.FileType) = False Then GoTo L1
         Next
 
-        ' The event is recorded inside the transaction before the commit.
+#If CRM_FORMS Then
+        ' Waits for the support event type of the older event register (Event_Class has none yet).
         Event_Save(Me, Event_Class.Event_Type.Support, Code)
+#End If
 
         ' The result of the commit decides whether the caller sees success.
         Return RALVELIN_Data.Commit_Transaction("SU" & ID_SYS_TMP)
 
 L1:
 
-        RALVELIN_Data.RollBack_Transaction("SU" & ID_SYS_TMP)
+        RALVELIN_Data.RollBack_Transaction(Me, "SU" & ID_SYS_TMP)
 
             Return False
 

@@ -141,11 +141,11 @@ Public Class Cls_C_Notes
     End Function
 
     ''' <summary>
-    ''' Builds a SELECT of user, event number, note code, urgent flag and text, in that order.
-    ''' Noe_Event is written in as a literal, so Noe_Event = 3 gives every row a constant column 3.
+    ''' One row for the note's user of note @STID, in the column order of Cls_C_Event.Save_Event_SQL:
+    ''' user, event number (a literal), note code, urgency, status 1, date, time and text.
     ''' </summary>
     Public Function Event_SQL(Noe_Event As Integer) As String
-        Return vbCrLf & " ( SELECT " & Code_User_Notes.DB_Name & "," & Noe_Event & "," & Code_C_Notes.DB_Name & "," & Fori_C_Notes.DB_Name & "," & Matn_C_Notes.DB_Name &
-           "  From dbo.C_Notes Where " & Z_Name_Table & "." & Code_C_Notes.DB_Name & "=Code_C_Notes)"
+        Return vbCrLf & " SELECT " & Code_User_Notes.DB_Name & "," & Noe_Event & "," & Code_C_Notes.DB_Name & "," & Fori_C_Notes.DB_Name & ",1,@MeDate,GetDate()," & Matn_C_Notes.DB_Name &
+           "  From dbo.C_Notes Where " & Z_Name_Table & "." & Code_C_Notes.DB_Name & " = @STID"
     End Function
 End Class

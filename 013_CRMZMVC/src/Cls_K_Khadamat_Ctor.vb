@@ -65,7 +65,7 @@ Partial Public Class Cls_K_Khadamat
         Z_Name_Table = "tb_K_Khadamat"
         ' Must match Code_K_Khadamat's database name.
         Z_Name_PK = "Code_K_Khadamat"
-        Z_Name_Caption = "Name_Contacts"
+        Z_Name_Caption = "Name_K_Khadamat"
         Z_Name_Form = "K_Khadamat_F"
         IS_Identity = False
 

@@ -10,27 +10,27 @@ Public Class Cls_Tamas
 
 
     Public Sub New()
-        ' S_C_Tamas is also used below as the table name and key name. Renaming this field means
-        ' changing Z_Name_Table and Z_Name_PK with it.
-        Me.Code_C_Tamas = New V_Object("S_C_Tamas",
+        ' The column names are those of the table S_C_Tamas (and of the call report's C_Tamas);
+        ' Z_Name_PK names this field's column.
+        Me.Code_C_Tamas = New V_Object("Code_C_Tamas",
                                   "com_" & "S_C_Tamas",
                                   V_Object.DataType.Int,
                                   0,
                                   True,
                                   List_View)
 
-        Me.Date_C_Tamas = New V_Object("S_D_Tamas",
+        Me.Date_C_Tamas = New V_Object("Date_C_Tamas",
                                     "com_" & "S_D_Tamas",
                                         V_Object.DataType.ShamsiDate,
                                        10,
                                        True,
                                        List_View)
 
-        Me.Time_C_Tamas = New V_Object("S_T_Tamas",
+        Me.Time_C_Tamas = New V_Object("Time_C_Tamas",
                                    "com_" & "S_T_Tamas",
                                    V_Object.DataType.MiladiDateTime, 10,
                                    True, Empty)
-        Me.Tel_C_Tamas = New V_Object("S_Tel_Tamas",
+        Me.Tel_C_Tamas = New V_Object("Tel_C_Tamas",
                                   "com_" & "S_Tel_Tamas",
                                   V_Object.DataType.Varchar_Language,
                                   11,
@@ -116,7 +116,7 @@ Public Class Cls_Tamas
         Me.Z_Type = Table_Type.Z_MVC
         Me.Z_Caption = "تام صوتی مخاطبین"
         Me.Z_Name_Table = "S_C_Tamas"
-        Me.Z_Name_PK = "S_C_Tamas"
+        Me.Z_Name_PK = "Code_C_Tamas"
         Me.Z_Name_Caption = "Name_C_Tamas"
         Me.Z_Name_Form = "Cls_Tamas"
 

@@ -260,7 +260,7 @@ Public Class MVC_Classes
     SL_Meeting = 183
     SL_BGN = 200
 
-    ' Other names the record classes give these lists (the same list as the member of that code).
+    ' Other names the record classes and forms give these lists (the same list as the member of that code).
     City_C = 100
     Madrak = 101
     Jop_C = 102
@@ -271,7 +271,10 @@ Public Class MVC_Classes
     SL_Noe = 120
     SL_F_Faktor_Tasvie = 152
     _152_SL_Pards = 152
+    Select_Tasvie = 152
     Sl_Rezerv = 155
+    SL_Reserv1 = 155
+    N_Resources_Classes_Name = 155
     Is_Fildsarfasl = 156
     SL_Mohal = 160
     SL_Mozo = 161
@@ -296,10 +299,7 @@ Public Class MVC_Classes
     [Jop] = 1015
     [M_Sub] = 1016
     [Madrak_Tahsili] = 1017
-    [N_Resources_Classes_Name] = 1018
     [Noe_Visitor] = 1019
-    [SL_Reserv1] = 1020
-    [Select_Tasvie] = 1021
     [Sub_Child_Kargozar] = 1022
     [Tasvie] = 1023
     [Tbl_SL_Listview] = 1024

@@ -397,10 +397,13 @@ public sealed class Session : IDisposable
             {
                 string stmt = pars.Count > 0 ? pars[0].Value as string ?? "" : "";
                 if (pars.Count > 1 && pars[1].Value is string decl) DeclaredTypes(decl);
+                var assigned = Assigned(stmt);
                 foreach (var p in pars.Skip(2))
                 {
                     string pn = p.Name.StartsWith("@") ? p.Name : "@" + p.Name;
-                    curParams.Add(new MySqlParameter(pn, p.Value ?? DBNull.Value));
+                    // a parameter is a variable of the batch: one it assigns becomes a session variable
+                    if (assigned.Contains(pn)) Exec("SET " + pn + " = @v", new MySqlParameter("@v", p.Value ?? DBNull.Value));
+                    else curParams.Add(new MySqlParameter(pn, p.Value ?? DBNull.Value));
                     if (!ctx.VarTypes.ContainsKey(pn)) ctx.VarTypes[pn] = p.Type;
                 }
                 Batch(stmt, null);
@@ -455,6 +458,18 @@ public sealed class Session : IDisposable
     {
         foreach (Tok[] item in SplitTop(Lexer.Lex(decl)))
             if (item.Length >= 2 && item[0].Kind == TK.Var) ctx.VarTypes[item[0].Text] = item[1].Text;
+    }
+
+    /// <summary>Variables a batch assigns: SET @x = (or +=...), SELECT @x = and @x = after a comma in such a list.</summary>
+    static HashSet<string> Assigned(string text)
+    {
+        var t = Lexer.Lex(text);
+        var set = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
+        for (int i = 1; i + 1 < t.Count; i++)
+            if (t[i].Kind == TK.Var && (t[i + 1].IsOp("=") || (t[i - 1].Is("SET") && t[i + 1].Kind == TK.Op && t[i + 1].Text.EndsWith("=")))
+                && (t[i - 1].Is("SET") || t[i - 1].Is("SELECT") || t[i - 1].Kind == TK.Comma))
+                set.Add(t[i].Text);
+        return set;
     }
 
     static IEnumerable<Tok[]> SplitTop(List<Tok> t)
@@ -757,7 +772,8 @@ public sealed class Session : IDisposable
                 case MySqlDbType.Decimal: case MySqlDbType.NewDecimal:
                     {
                         int prec = Math.Min(38, Math.Max(1, dc.NumericPrecision ?? 38));
-                        int scale = Math.Min(prec, Math.Max(0, dc.NumericScale ?? 0));
+                        // a variable that holds a DECIMAL reports scale 38; .NET's decimal takes 28 at most
+                        int scale = Math.Min(Math.Min(prec, 28), Math.Max(0, dc.NumericScale ?? 0));
                         col.Type = TdsType.DecimalN; col.Prec = (byte)prec; col.Scale = (byte)scale; break;
                     }
                 case MySqlDbType.Double: col.Type = TdsType.FltN; col.Len = 8; break;

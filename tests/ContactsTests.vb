@@ -1,0 +1,247 @@
+Imports System.Threading.Tasks
+Imports CRM
+Imports Xunit
+
+''' <summary>
+''' The CRM's contacts and relations screens behind its licence check (CrmHarness), on the SQL
+''' Server stand-in: contacts and their card, the contact report, meetings and their minutes,
+''' notes, calls and their referrals, sign-offs and the event pop-up.
+''' </summary>
+<Collection("CRM")>
+Public Class ContactsTests
+    Public Sub New()
+        CrmHarness.Start()
+        For Each SQL As String In {
+            "Delete From C_Mozo Where Code_C_Mozo = 1", "Insert Into C_Mozo Values (1, N'پیگیری')",
+            "Delete From C_Proje Where Code_C_Proje = 1", "Insert Into C_Proje Values (1, N'عمومی')"}
+            CrmHarness.Exec(SQL)
+        Next
+    End Sub
+
+    ''' <summary>Shows the form on the program's thread, runs Work on it and disposes of it.</summary>
+    Private Shared Function On_Form(Of F As Form, T)(ByVal Make As Func(Of F), ByVal Work As Func(Of F, T)) As T
+        Return CrmHarness.UI(Function()
+                                 Dim Frm As F = Make()
+                                 Frm.Show()
+                                 Try
+                                     Return Work(Frm)
+                                 Finally
+                                     Frm.Dispose()
+                                 End Try
+                             End Function)
+    End Function
+    ''' <summary>
+    ''' Runs Open on the program's thread, where it shows a dialog F; Work then runs on that dialog
+    ''' (and closes it) while Open waits in it.
+    ''' </summary>
+    Private Shared Sub On_Dialog(Of F As Form)(ByVal Open As Action, ByVal Work As Action(Of F))
+        Dim Opening As Task = Task.Run(Sub() CrmHarness.UI(Open))
+        Dim Dialog As F = Nothing
+        Assert.True(CrmHarness.Wait(Function()
+                                        Dialog = Application.OpenForms.OfType(Of F).FirstOrDefault(Function(D) D.Visible)
+                                        Return Dialog IsNot Nothing
+                                    End Function), GetType(F).Name & " did not open")
+        CrmHarness.UI(Sub() Work(Dialog))
+        Assert.True(Opening.Wait(10000), GetType(F).Name & " did not close")
+    End Sub
+    Private Shared Function Scalar_Text(ByVal SQL As String) As String
+        Return CrmHarness.Scalar(SQL).ToString
+    End Function
+    ''' <summary>Saves a contact through the contact form and returns its code.</summary>
+    Private Shared Function New_Contact(ByVal Name As String, ByVal Mobile As String, Optional ByRef Result As DialogResult = Nothing) As Long
+        Dim Saved As DialogResult
+        Dim Code As Long = On_Form(Function() New frm_C_Contacts(),
+                                   Function(Frm)
+                                       Frm.Name_Contacts.Text = Name
+                                       Frm.Fame_Contacts.Text = "آزمون"
+                                       Frm.Mobile.Text = Mobile
+                                       Frm.CmdSave.PerformClick()
+                                       Saved = Frm.DialogResult
+                                       Return CLng(Frm.Code_Contacts.Value)
+                                   End Function)
+        Result = Saved
+        Return Code
+    End Function
+
+    <Fact>
+    Public Sub A_contact_saved_in_the_contact_form_shows_in_its_card_with_the_messages_to_its_mobile()
+        Dim Mobile As String = "0912" & Now.ToString("HHmmssf")
+        Dim Saved As DialogResult
+        Dim Code As Long = New_Contact("کارت", Mobile, Saved)
+        Assert.Equal(DialogResult.Yes, Saved)
+        Assert.Equal(Mobile, Scalar_Text("Select Mobile From C_Contacts Where Code_Contacts = " & Code))
+        ' A message sent to the number alone (no contact code) belongs on the card by its mobile.
+        CrmHarness.Exec("Insert Into SMS_Send (Code_SMS, Mobile, Matn_Send, Date_Send) Values (0, '" & Mobile & "', N'سلام', '1399/01/01')")
+
+        Dim Card As frm_C_Contacts_Cardex = CrmHarness.UI(Function()
+                                                               Dim F As New frm_C_Contacts_Cardex(Code)
+                                                               F.Show()
+                                                               Return F
+                                                           End Function)
+        Try
+            Assert.True(CrmHarness.Wait(Function() Card.MSH_SMS.RowCount > 0), "the card lists no message to the contact's mobile")
+            Assert.Equal("کارت آزمون", CrmHarness.UI(Function() Card.lbl_Name.Text))
+            Assert.Equal(Mobile, CrmHarness.UI(Function() Card.lbl_Moile.Text))
+        Finally
+            CrmHarness.UI(Sub() Card.Dispose())
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub A_contact_with_a_mobile_already_saved_is_not_saved_when_the_warning_is_declined()
+        Dim Mobile As String = "0935" & Now.ToString("HHmmssf")
+        New_Contact("نخست", Mobile)
+        RALVELIN.Error.RALVELIN_Error.Answer = MsgBoxResult.No
+        Dim Saved As DialogResult
+        Try
+            New_Contact("دوم", Mobile, Saved)
+        Finally
+            RALVELIN.Error.RALVELIN_Error.Answer = MsgBoxResult.Yes
+        End Try
+        Assert.NotEqual(DialogResult.Yes, Saved)
+        Assert.Equal("1", Scalar_Text("Select Count(*) From C_Contacts Where Mobile = '" & Mobile & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub The_contact_report_lists_the_contacts_whose_first_name_matches()
+        Dim Name As String = "گزارش" & Now.ToString("HHmmssf")
+        Dim Code As Long = New_Contact(Name, "")
+        Dim Report As frm_G_Contacts = CrmHarness.UI(Function()
+                                                         Dim F As New frm_G_Contacts()
+                                                         F.Show()
+                                                         F.CHB_Name.Checked = True
+                                                         F.ZZ_Name.Text = Name
+                                                         Return F
+                                                     End Function)
+        Try
+            Dim Codes As String() = Nothing
+            On_Dialog(Of frm_Prv)(Sub() Report.CmdReport.PerformClick(),
+                                  Sub(Prv)
+                                      Codes = CType(Prv.MSH.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray
+                                      Prv.CmdExit.PerformClick()
+                                  End Sub)
+            Assert.Equal({Code.ToString}, Codes)
+        Finally
+            CrmHarness.UI(Sub() Report.Dispose())
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub A_meeting_saved_and_its_minutes_with_a_task_mark_it_held()
+        Dim Title As String = "جلسه " & Now.ToString("HHmmssf")
+        Dim Saved As DialogResult = On_Form(Function() New frm_C_Jalase(),
+                                            Function(Frm)
+                                                Frm.txtName.Text = Title
+                                                Frm.Z_Proje.ID = 1
+                                                Frm.txtMatn.Text = "دستور"
+                                                Frm.CmdSave.PerformClick()
+                                                Return Frm.DialogResult
+                                            End Function)
+        Assert.Equal(DialogResult.Yes, Saved)
+        Dim Meeting As Long = CLng(CrmHarness.Scalar("Select Code_Jalase From R_Jalase Where Name_Jalase = N'" & Title & "'"))
+
+        Dim Minutes As frm_C_S_Jalase = CrmHarness.UI(Function()
+                                                          Dim F As New frm_C_S_Jalase()
+                                                          F.Show()
+                                                          F.Z_SH1.ID = Meeting
+                                                          F.txtMatn.Text = "مصوبات"
+                                                          Return F
+                                                      End Function)
+        Try
+            On_Dialog(Of frm_C_S_J_User)(Sub() Minutes.cmdSNew.PerformClick(),
+                                         Sub(Task_Row)
+                                             Task_Row.Z_Users.ID = 1
+                                             Task_Row.txtAdd.Text = "پیگیری قرارداد"
+                                             Task_Row.CmdSave.PerformClick()
+                                         End Sub)
+            CrmHarness.UI(Sub() Minutes.CmdSave.PerformClick())
+            Assert.Equal(DialogResult.Yes, CrmHarness.UI(Function() Minutes.DialogResult))
+        Finally
+            CrmHarness.UI(Sub() Minutes.Dispose())
+        End Try
+        Dim Code As String = Scalar_Text("Select Code_S_Jalase From R_S_Jalase Where Code_Jalase = " & Meeting)
+        Assert.Equal("پیگیری قرارداد", Scalar_Text("Select Matn_S_Jalase_U From R_S_Jalase_U Where Code_S_Jalase = " & Code))
+        Assert.Equal("1", Scalar_Text("Select BGM_Jalase From R_Jalase Where Code_Jalase = " & Meeting))
+    End Sub
+
+    <Fact>
+    Public Sub A_note_comes_back_with_its_security_and_urgency()
+        Dim Text As String = "یادداشت " & Now.ToString("HHmmssf")
+        Assert.Equal(DialogResult.Yes, On_Form(Function() New frm_C_Note(),
+                                               Function(Frm)
+                                                   Frm.txtMatn.Text = Text
+                                                   Frm.COM_Mahr.SelectedIndex = 2
+                                                   Frm.COM_Fori.SelectedIndex = 3
+                                                   Frm.CmdSave.PerformClick()
+                                                   Return Frm.DialogResult
+                                               End Function))
+        Dim Code As String = Scalar_Text("Select Code_Note From R_Note Where Matn_Note = N'" & Text & "'")
+        Dim Shown As Integer() = On_Form(Function() New frm_C_Note() With {.TableCode = Code},
+                                         Function(Frm) {Frm.COM_Mahr.SelectedIndex, Frm.COM_Fori.SelectedIndex})
+        Assert.Equal({2, 3}, Shown)
+    End Sub
+
+    <Fact>
+    Public Sub A_call_with_a_referral_is_logged_and_the_referral_comes_back_as_it_was_given()
+        Dim Tel As String = "021" & Now.ToString("HHmmssf")
+        Dim Call_Form As frm_C_Tamas = CrmHarness.UI(Function()
+                                                         Dim F As New frm_C_Tamas()
+                                                         F.Show()
+                                                         F.Tel_C_Tamas.Text = Tel
+                                                         F.Matn_C_Tamas.Text = "درخواست پیش فاکتور"
+                                                         Return F
+                                                     End Function)
+        Try
+            Dim Erja As Action(Of frm_C_Erja) = Sub(Dialog)
+                                                    Dialog.Z_Users.ID = 1
+                                                    Dialog.Z_Mozo.ID = 1
+                                                    Dialog.COM_Mahr.SelectedIndex = 2
+                                                    Dialog.COM_Fori.SelectedIndex = 1
+                                                    Dialog.CmdSave.PerformClick()
+                                                End Sub
+            On_Dialog(Sub() Call_Form.cmdErja.PerformClick(), Erja)
+            ' Opened again, the referral shows what was given: security 2, urgency 1.
+            Dim Shown As Integer() = Nothing
+            On_Dialog(Of frm_C_Erja)(Sub() Call_Form.cmdErja.PerformClick(),
+                                     Sub(Dialog)
+                                         Shown = {Dialog.COM_Mahr.SelectedIndex, Dialog.COM_Fori.SelectedIndex}
+                                         Dialog.CmdExit.PerformClick()
+                                     End Sub)
+            Assert.Equal({2, 1}, Shown)
+            CrmHarness.UI(Sub() Call_Form.CmdSave.PerformClick())
+            Assert.Equal(DialogResult.Yes, CrmHarness.UI(Function() Call_Form.DialogResult))
+        Finally
+            CrmHarness.UI(Sub() Call_Form.Dispose())
+        End Try
+        Dim Code As Long = CLng(CrmHarness.Scalar("Select Code_C_Tamas From S_C_Tamas Where Tel_C_Tamas = '" & Tel & "'"))
+        Assert.Equal("2 1", Scalar_Text("Select Concat(Security_Erja, ' ', Fori_Erja) From R_Erja Where Code_IT = " & Code))
+        ' The call's viewer (the desktop's call pop-up) reads it back.
+        Assert.Equal(Tel, On_Form(Function() New frm_E_Tamas(0, 0, Code), Function(Frm) Frm.lblTel.Text))
+    End Sub
+
+    <Fact>
+    Public Sub A_note_for_the_user_pops_up_as_a_new_event_and_its_sign_off_sets_its_state()
+        Dim Text As String = "یادآوری " & Now.ToString("HHmmssf")
+        Assert.Equal(DialogResult.Yes, On_Form(Function() New frm_C_Notes(Text, 0, True),
+                                               Function(Frm)
+                                                   Frm.CmdSave.PerformClick()
+                                                   Return Frm.DialogResult
+                                               End Function))
+        Dim Note As String = Scalar_Text("Select Code_C_Notes From C_Notes Where Matn_C_Notes = N'" & Text & "'")
+        Dim Event_Code As String = Scalar_Text("Select Code_C_Event From Tbl_C_Event Where Status_C_Event = 1 And Code_User = 1 And Code_C_Notes = " & Note)
+
+        CrmHarness.UI(Sub() Mdls_Event.MDL_Event_Load(CrmHarness.Main_Form()))
+        Dim Popup As frm_E_Event_Show = CrmHarness.UI(Function() Application.OpenForms.OfType(Of frm_E_Event_Show).First(Function(F) F.lblSubject.Text = Text))
+        CrmHarness.UI(Sub() Popup.Dispose())
+        Assert.Equal("2", Scalar_Text("Select Status_C_Event From Tbl_C_Event Where Code_C_Event = " & Event_Code))
+
+        ' Signed off as the sign-off form saves it: its state (BGS) and status move on.
+        On_Form(Function() New frm_C_Paraf(Event_Class.Event_Type.ET_Note, CLng(Note)),
+                Function(Frm)
+                    Frm.txtMatn.Text = "انجام شد"
+                    Frm.CmdSave.PerformClick()
+                    Return Frm.DialogResult
+                End Function)
+        Assert.Equal("2 3", Scalar_Text("Select Concat(BGS, ' ', Status) From C_Notes Where Code_C_Notes = " & Note))
+    End Sub
+End Class

@@ -1,0 +1,204 @@
+Imports CRM
+Imports Xunit
+
+''' <summary>
+''' The CRM's sales, cash and service screens and its reports behind the licence check
+''' (CrmHarness), on the SQL Server stand-in. Rows made here use codes from 9500 up and are
+''' removed again.
+''' </summary>
+<Collection("CRM")>
+Public Class SalesTests
+    Public Sub New()
+        CrmHarness.Start()
+    End Sub
+
+    ''' <summary>The list a menu item opened in the main window, once its grid holds rows.</summary>
+    Private Shared Function Opened_List(ByVal Item As ToolStripMenuItem) As frm_MSH
+        Dim Main As MdiMainForm = CrmHarness.Main_Form()
+        CrmHarness.UI(Sub() Item.PerformClick())
+        Dim List As frm_MSH = Nothing
+        Assert.True(CrmHarness.Wait(Function()
+                                        List = Main.Controls.OfType(Of frm_MSH).FirstOrDefault()
+                                        Return List IsNot Nothing AndAlso List.MSH.RowCount > 0
+                                    End Function), "the list did not open with rows")
+        Return List
+    End Function
+    Private Shared Function Column_Values(ByVal List As frm_MSH, ByVal Column As Integer) As String()
+        Return CrmHarness.UI(Function() CType(List.MSH.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R(Column).ToString).ToArray)
+    End Function
+    ''' <summary>
+    ''' Starts Work on the program's thread without waiting for it (it opens a modal window, as the
+    ''' menus do) and gives the window of type T once it shows.
+    ''' </summary>
+    Private Shared Function Opened(Of T As Form)(ByVal Work As Action) As T
+        CrmHarness.Main_Form().BeginInvoke(Work)
+        Dim Frm As T = Nothing
+        Assert.True(CrmHarness.Wait(Function()
+                                        Frm = Application.OpenForms.OfType(Of T).LastOrDefault()
+                                        Return Frm IsNot Nothing AndAlso Frm.Visible
+                                    End Function), GetType(T).Name & " did not open")
+        Return Frm
+    End Function
+    ''' <summary>A contact (9501) of price tier Noe_Price, a service (9501) at three prices and the settlement kind 1521 and reservation kind 1551.</summary>
+    Private Shared Sub Seed_Service(ByVal Noe_Price As Integer)
+        Clean_Service()
+        CrmHarness.Exec("Insert Into C_Contacts (Code_Contacts, Onvan, Name_Contacts, Fame_Contacts, Mobile, Noe_Price) Values (9501, N'خانم', N'سارا', N'احمدی', '09120009501', " & Noe_Price & ")")
+        CrmHarness.Exec("Insert Into K_Kala (Code_K_Kala, Name_K_Kala, Price_K_Kala_1, Price_K_Kala_2, Price_K_Kala_3) Values (9501, N'کوتاهی مو', 200000, 180000, 150000)")
+        CrmHarness.Exec("Insert Into SUB_Child (ID_SC, Code_SC, Noe_SC, Name_SC) Values (1521, 1, 152, N'نقدی')")
+        CrmHarness.Exec("Insert Into SUB_Child (ID_SC, Code_SC, Noe_SC, Name_SC) Values (1551, 1, 155, N'سالن یک')")
+    End Sub
+    Private Shared Sub Clean_Service()
+        CrmHarness.Exec("Delete From K_Khadamat_DTL Where Code_K_Kala = 9501")
+        CrmHarness.Exec("Delete From K_Khadamat Where Code_Contacts = 9501")
+        CrmHarness.Exec("Delete From K_Nobat Where Code_Contacts = 9501")
+        CrmHarness.Exec("Delete From C_Contacts Where Code_Contacts = 9501")
+        CrmHarness.Exec("Delete From K_Kala Where Code_K_Kala = 9501")
+        CrmHarness.Exec("Delete From SUB_Child Where ID_SC In (1521, 1551)")
+    End Sub
+    ''' <summary>Adds a line of Num of service 9501 through the invoice's line window, and closes it.</summary>
+    Private Shared Sub Add_Line(ByVal Invoice As frm_K_Khadamat, ByVal Num As Integer)
+        Dim Line As frm_K_Khadamat_DTL = Opened(Of frm_K_Khadamat_DTL)(Sub() Invoice.CmdSNew.PerformClick())
+        CrmHarness.UI(Sub()
+                          Line.Code_K_Kala.Value = 9501
+                          Line.txtNUM.Text = Num
+                          Line.CmdSave.PerformClick()
+                          Line.CmdExit.PerformClick()
+                      End Sub)
+    End Sub
+
+
+    <Fact>
+    Public Sub A_service_item_saved_in_its_form_is_listed_by_the_menu()
+        CrmHarness.Exec("Delete From SUB_Child Where ID_SC = 1150901")
+        CrmHarness.Exec("Insert Into SUB_Child (ID_SC, Code_SC, Noe_SC, Name_SC) Values (1150901, 1, 150, N'جلسه')")
+        Dim Code As Long = 0
+        Try
+            Dim Saved As DialogResult = CrmHarness.UI(Function()
+                                                          Dim Frm As New frm_K_Kala(0)
+                                                          Frm.Show()
+                                                          Code = Val(Frm.Code_K_Kala.Text)
+                                                          Frm.Name_K_Kala.Text = "ماساژ آزمون"
+                                                          Frm.Code_SL_Vahed.ID = 1150901
+                                                          Frm.Price_K_Kala_1.Value = 100000
+                                                          Frm.Price_K_Kala_2.Value = 90000
+                                                          Frm.CmdSave.PerformClick()
+                                                          Dim R As DialogResult = Frm.DialogResult
+                                                          Frm.Dispose()
+                                                          Return R
+                                                      End Function)
+            Assert.Equal(DialogResult.Yes, Saved)
+            Assert.Equal(90000D, CDec(CrmHarness.Scalar("Select Price_K_Kala_2 From K_Kala Where Code_K_Kala = " & Code)))
+            Dim List As frm_MSH = Opened_List(CrmHarness.Main_Form().Mt_khadamat)
+            Try
+                Assert.Contains("ماساژ آزمون", Column_Values(List, 1))
+            Finally
+                CrmHarness.UI(Sub() List.CmdExit.PerformClick())
+            End Try
+        Finally
+            If Code > 0 Then CrmHarness.Exec("Delete From K_Kala Where Code_K_Kala = " & Code)
+            CrmHarness.Exec("Delete From SUB_Child Where ID_SC = 1150901")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub A_service_invoice_opened_from_the_menu_is_saved_with_its_lines_and_total()
+        Seed_Service(0)
+        Try
+            Dim Invoice As frm_K_Khadamat = Opened(Of frm_K_Khadamat)(Sub() CrmHarness.Main_Form().MT_K_Khadamat.PerformClick())
+            Dim Code As Long = CrmHarness.UI(Function()
+                                                 Invoice.Code_Contacts.Value = 9501
+                                                 Invoice.IS_Mal.Checked = False
+                                                 Return Val(Invoice.Code_K_Khadamat.Text)
+                                             End Function)
+            Add_Line(Invoice, 2)
+            Dim Saved As DialogResult = CrmHarness.UI(Function()
+                                                          Invoice.Takhfif_K_Khadamat.Value = 50000
+                                                          Invoice.CmdSave.PerformClick()
+                                                          Return Invoice.DialogResult
+                                                      End Function)
+            Assert.Equal(DialogResult.Yes, Saved)
+            ' Two at the first price, less the invoice discount.
+            Assert.Equal(350000D, CDec(CrmHarness.Scalar("Select Price_Kol From K_Khadamat Where Code_K_Khadamat = " & Code)))
+            Assert.Equal("سارا احمدی", CStr(CrmHarness.Scalar("Select Name_K_Khadamat From K_Khadamat Where Code_K_Khadamat = " & Code)))
+            Assert.Equal(2D, CDec(CrmHarness.Scalar("Select Sum(Num_Kala) From K_Khadamat_DTL Where Code_K_Khadamat = " & Code & " And Price_Kala = 200000")))
+        Finally
+            Clean_Service()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub A_service_line_takes_the_price_of_the_contacts_tier()
+        ' Noe_Price 2 is the third price.
+        Seed_Service(2)
+        Try
+            Dim Invoice As frm_K_Khadamat = Opened(Of frm_K_Khadamat)(Sub() CrmHarness.Main_Form().MT_K_Khadamat.PerformClick())
+            CrmHarness.UI(Sub() Invoice.Code_Contacts.Value = 9501)
+            Add_Line(Invoice, 1)
+            Assert.Equal(150000.0, CrmHarness.UI(Function() Invoice.Price_Kala.Value))
+            CrmHarness.UI(Sub() Invoice.CmdExit.PerformClick())
+        Finally
+            Clean_Service()
+        End Try
+    End Sub
+
+    ''' <summary>The appointment of contact 9501 made in its form, with service 9501 ticked, in reservation kind 1551.</summary>
+    Private Shared Function Saved_Appointment() As Long
+        Dim Nobat As frm_K_Nobat = Opened(Of frm_K_Nobat)(Sub() CrmHarness.Main_Form().MT_K_Nobat.PerformClick())
+        Dim Saved As DialogResult = CrmHarness.UI(Function()
+                                                      Nobat.Code_Contacts.Value = 9501
+                                                      Nobat.Code_SL_Bon.ID = 1551
+                                                      For I As Integer = 0 To Nobat.ZZ_List.Items.Count - 1
+                                                          If Nobat.ZZ_List.Items(I).ToString = "کوتاهی مو" Then Nobat.ZZ_List.SetItemChecked(I, True)
+                                                      Next
+                                                      Nobat.CmdSave.PerformClick()
+                                                      Return Nobat.DialogResult
+                                                  End Function)
+        Assert.Equal(DialogResult.Yes, Saved)
+        Return CLng(CrmHarness.Scalar("Select Code_K_Nobat From K_Nobat Where Code_Contacts = 9501"))
+    End Function
+
+    <Fact>
+    Public Sub An_appointment_with_its_services_becomes_a_service_invoice_from_the_appointment_list()
+        ' Noe_Price 1 is the second price.
+        Seed_Service(1)
+        Try
+            Dim Code As Long = Saved_Appointment()
+            Assert.Equal(1, CInt(CrmHarness.Scalar("Select Count(*) From K_Nobat_DTL Where Code_K_Kala = 9501 And Code_K_Nobat = " & Code)))
+
+            Dim List As frm_MSH = Opened_List(CrmHarness.Main_Form().MT_K_Nobat_List)
+            Dim Invoice As frm_K_Khadamat = Opened(Of frm_K_Khadamat)(Sub()
+                                                                          List.MSH.CurrentRowIndex = Array.IndexOf(Column_Values(List, 0), CStr(Code))
+                                                                          List.cmdKartex.PerformClick()
+                                                                      End Sub)
+            Dim Saved As DialogResult = CrmHarness.UI(Function()
+                                                          Invoice.IS_Mal.Checked = False
+                                                          Invoice.CmdSave.PerformClick()
+                                                          Return Invoice.DialogResult
+                                                      End Function)
+            CrmHarness.UI(Sub() List.CmdExit.PerformClick())
+            Assert.Equal(DialogResult.Yes, Saved)
+            Assert.Equal(180000D, CDec(CrmHarness.Scalar("Select Price_Kol From K_Khadamat Where Code_Contacts = 9501 And Code_K_Nobat = " & Code)))
+            Assert.Equal(1D, CDec(CrmHarness.Scalar("Select Sum(D.Num_Kala) From K_Khadamat K Inner Join K_Khadamat_DTL D On K.Code_K_Khadamat = D.Code_K_Khadamat Where K.Code_K_Nobat = " & Code)))
+        Finally
+            Clean_Service()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub The_appointments_view_shows_a_saved_appointment_under_its_reservation()
+        Seed_Service(0)
+        Try
+            Dim Code As Long = Saved_Appointment()
+            Dim View As RALVELIN.Dashboard.frm_Scheduler = Opened(Of RALVELIN.Dashboard.frm_Scheduler)(Sub() CrmHarness.Main_Form().MT_K_Nobat_View.PerformClick())
+            Dim Shown = CrmHarness.UI(Function()
+                                          Dim A = View._Appointments.Single(Function(X) X.ID = Code)
+                                          View.Close()
+                                          Return A
+                                      End Function)
+            Assert.Equal("سارا احمدی", Shown.Subject)
+            Assert.Equal(1551L, Shown.ResourceId)
+        Finally
+            Clean_Service()
+        End Try
+    End Sub
+End Class
