@@ -1677,13 +1677,14 @@ BEGIN
     RETURN CONVERT(NVARCHAR(5), @Time, 108)
 END
 GO
--- Next registry number of an outgoing letter: year/sequence (the forms pass date, project,
--- security, contact, signer, as Get_Dabir_Recive takes them).
+-- Next registry number of an outgoing letter: the year and a four-digit sequence, digits only
+-- (Frm_C_Andicator_Send's box takes digits). The forms pass date, project, security, contact and
+-- signer, as Get_Dabir_Recive takes them.
 CREATE FUNCTION [Get_Dabir_Send] (@Date NVARCHAR(10), @Code_C_Proje INT, @Security INT, @Code_Contacts INT, @Code_User INT) RETURNS NVARCHAR(10) AS
 BEGIN
     DECLARE @N INT
     SELECT @N = COUNT(*) + 1 FROM [C_Andicator_Send] WHERE LEFT([Date_SC], 4) = LEFT(@Date, 4)
-    RETURN LEFT(@Date, 4) + N'/' + LTRIM(STR(@N))
+    RETURN LEFT(@Date, 4) + RIGHT(N'000' + LTRIM(STR(@N)), 4)
 END
 GO
 -- Next registry number of an incoming letter (Frm_AN_Recive passes date, project, security,
@@ -1695,11 +1696,11 @@ BEGIN
     RETURN LEFT(@Date, 4) + N'/' + LTRIM(STR(@N))
 END
 GO
--- Amount of an invoice charge (frm_KH_T_List): method 0 = percent of the total, 1 = percent of
--- the items, otherwise a fixed amount.
+-- Amount of an invoice charge (frm_KH_T_List), by the method of frm_KH_Hazine's list: 0 = a fixed
+-- amount, 1 = percent of the items, otherwise percent of the total.
 CREATE FUNCTION [VH_Jame] (@Ravesh INT, @Darsad REAL, @Price_Kol MONEY, @Price_Aghlam MONEY) RETURNS MONEY AS
 BEGIN
-    RETURN CASE @Ravesh WHEN 0 THEN @Price_Kol * @Darsad / 100 WHEN 1 THEN @Price_Aghlam * @Darsad / 100 ELSE @Darsad END
+    RETURN CASE @Ravesh WHEN 0 THEN @Darsad WHEN 1 THEN @Price_Aghlam * @Darsad / 100 ELSE @Price_Kol * @Darsad / 100 END
 END
 GO
 -- Path texts the tree boxes show (Z_Groh.Get_Funtcion "Get_G_Groh(@)", "Get_G_Vahed(@)",

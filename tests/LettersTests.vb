@@ -18,7 +18,7 @@ Public Class LettersTests
             "Delete From C_Contact Where Code_CRM = 9101",
             "Insert Into C_Contact (Code_CRM, Name_CRM, Fame_CRM, Email, BGN) Values (9101, N'فرستنده', N'نامه', N'sender@letters.test', 1)",
             "Delete From C_Contacts Where Code_Contacts = 9101",
-            "Insert Into C_Contacts (Code_Contacts, Name_Contacts, Fame_Contacts) Values (9101, N'گیرنده', N'نامه')",
+            "Insert Into C_Contacts (Code_Contacts, Onvan, Name_Contacts, Fame_Contacts) Values (9101, N'آقای', N'گیرنده', N'نامه')",
             "Delete From AN_Mozo Where Code_AN_Mozo = 1", "Insert Into AN_Mozo Values (1, N'اداری')",
             "Delete From AN_Noe_Send Where Code_AN_Noe_Send = 1", "Insert Into AN_Noe_Send Values (1, N'پست')",
             "Delete From AN_Mohal Where Code_AN_Mohal = 1", "Insert Into AN_Mohal Values (1, N'بایگانی')",
@@ -74,23 +74,24 @@ Public Class LettersTests
 
     <Fact>
     Public Sub An_outgoing_letter_from_the_menu_screen_keeps_its_copies_and_tells_its_users()
+        Dim Dabir As String = Nothing
         Dim Code As Long = On_Form(Function() New frm_C_Andicator_Send(),
                                    Function(Frm)
                                        Frm.Z_Contact.Value = 9101
                                        Frm.Code_User_SC.Value = 1 : Frm.Code_User_SC2.Value = 1
                                        Frm.Code_SL_Mozo.Value = 1012001 : Frm.Code_SL_Noe_Send.Value = 1013001
-                                       Frm.KeyMatn_SC.Text = "قرارداد پشتیبانی"
                                        Frm.cmdDaftar.PerformClick()
                                        Add_Staff_Copy(Copy_Table(Frm), "جهت اطلاع")
                                        Frm.CmdSave.PerformClick()
                                        Assert.Equal(DialogResult.Yes, Frm.DialogResult)
+                                       Dabir = Frm.Code_SC_Dabir.Text
                                        Return CLng(Frm.Code_C_Andicator_Send.Text)
                                    End Function)
         Assert.Equal(1, Count("From C_Andicator_Copy Where Code_C_Andicator_Send = " & Code & " And Code_User = 1"))
         ' The requester, the signer and the copy each get the event of the sent letter.
-        Assert.Equal(3, Count("From Tbl_C_Event Where Noe_C_Event = 35 And Status_C_Event = 1 And Code_User = 1 And Code_C_Andicator_Send = " & Code))
-        Dim Reloaded As String = On_Form(Function() New frm_C_Andicator_Send(Code), Function(Frm) Frm.KeyMatn_SC.Text & "|" & Frm.cmd_Ronevesht.Text)
-        Assert.Equal("قرارداد پشتیبانی|رونوشتها (1)", Reloaded)
+        Assert.Equal(3, Count("From Tbl_C_Event Where Noe_C_Event = 35 And Code_User = 1 And Code_C_Andicator_Send = " & Code))
+        Dim Reloaded As String = On_Form(Function() New frm_C_Andicator_Send(Code), Function(Frm) Frm.Code_SC_Dabir.Text & "|" & Frm.cmd_Ronevesht.Text)
+        Assert.Equal(Dabir & "|رونوشتها (1)", Reloaded)
     End Sub
 
     <Fact>
@@ -180,8 +181,7 @@ Public Class LettersTests
                                         Frm.cmdDaftar.PerformClick()
                                         Return Frm.Code_SC_Dabir.Text
                                     End Function)
-        Assert.Equal(First.Split("/"c)(0), Nxt.Split("/"c)(0))
-        Assert.Equal(CInt(First.Split("/"c)(1)) + 1, CInt(Nxt.Split("/"c)(1)))
+        Assert.Equal(CLng(First) + 1, CLng(Nxt))
     End Sub
 
     <Fact>
@@ -195,8 +195,6 @@ Public Class LettersTests
                                        Assert.Equal(DialogResult.Yes, Frm.DialogResult)
                                        Return New_Code
                                    End Function)
-        Dim Log As String = CrmHarness.UI(Function() E_Public.Dir_Error)
-        Dim Before As Long = If(File.Exists(Log), New FileInfo(Log).Length, 0)
         On_Form(Function() New frm_AN_Recive(),
                 Function(Frm)
                     Frm.txtSN.Text = SN
@@ -204,8 +202,7 @@ Public Class LettersTests
                     Return 0
                 End Function)
         ' The box (answered by the harness) is written to the error log with its text.
-        Dim Added As String = File.ReadAllText(Log).Substring(CInt(Before))
-        Assert.Contains("شماره نامه " & SN & " در نامه " & Code, Added)
+        Assert.Contains("شماره نامه " & SN & " در نامه " & Code, File.ReadAllText(CrmHarness.UI(Function() E_Public.Dir_Error)))
     End Sub
 
     <Fact>

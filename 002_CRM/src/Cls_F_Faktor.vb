@@ -7,7 +7,7 @@ Public Class Cls_F_Faktor
         Dim DT_T As New DataTable
         ' xPa must hold @Code_Contacts and @Mobile. The parentheses keep the OR inside the
         ' conditions from RENMENO_SQL.
-        cSQL = cSQL & " And (" & Code_F_Faktor.DB_Name & " = @Code_Contacts OR " & Tel_F_Faktor.DB_Name & " = @Mobile)"
+        cSQL = cSQL & " And (" & Code_Contacts.DB_Name & " = @Code_Contacts OR " & Tel_F_Faktor.DB_Name & " = @Mobile)"
 
         If Not E_Data.Open_Data(Meform, DT_T, cSQL, xPa.Params, True) Then Return Nothing
         Return DT_T

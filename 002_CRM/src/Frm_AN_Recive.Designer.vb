@@ -212,7 +212,7 @@ Partial Class frm_AN_Recive
         Me.Z_Mohal.Name_Table = "AN_Mohal"
         Me.Z_Mohal.Size = New System.Drawing.Size(409, 36)
         Me.Z_Mohal.SQL_Filter = Nothing
-        Me.Z_Mohal.SQL_Select = "*"
+        Me.Z_Mohal.SQL_Select = "Code_AN_Mohal, Name_AN_Mohal"
         Me.Z_Mohal.TabIndex = 0
         '
         'Label10
@@ -465,7 +465,7 @@ Partial Class frm_AN_Recive
         Me.Z_Noe_Send.Name_Table = "AN_Noe_Send"
         Me.Z_Noe_Send.Size = New System.Drawing.Size(274, 36)
         Me.Z_Noe_Send.SQL_Filter = Nothing
-        Me.Z_Noe_Send.SQL_Select = "*"
+        Me.Z_Noe_Send.SQL_Select = "Code_AN_Noe_Send, Name_AN_Noe_Send"
         Me.Z_Noe_Send.TabIndex = 3
         '
         'Z_Proje
@@ -482,7 +482,7 @@ Partial Class frm_AN_Recive
         Me.Z_Proje.Name_Table = "C_Proje"
         Me.Z_Proje.Size = New System.Drawing.Size(265, 36)
         Me.Z_Proje.SQL_Filter = Nothing
-        Me.Z_Proje.SQL_Select = "*"
+        Me.Z_Proje.SQL_Select = "Code_C_Proje, Name_C_Proje"
         Me.Z_Proje.TabIndex = 11
         '
         'Z_Contact
@@ -551,7 +551,7 @@ Partial Class frm_AN_Recive
         Me.Z_Mozo.Name_Table = "AN_Mozo"
         Me.Z_Mozo.Size = New System.Drawing.Size(428, 36)
         Me.Z_Mozo.SQL_Filter = Nothing
-        Me.Z_Mozo.SQL_Select = "*"
+        Me.Z_Mozo.SQL_Select = "Code_AN_Mozo, Name_AN_Mozo"
         Me.Z_Mozo.TabIndex = 3
         '
         'Z_User

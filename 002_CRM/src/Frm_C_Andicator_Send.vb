@@ -215,9 +215,9 @@ ERROR_End:
     End Sub
 
     Private Sub cmdDaftar_Click(sender As Object, e As EventArgs) Handles cmdDaftar.Click
-        ' The secretariat number comes from a database function, using the date, the security
-        ' index, the recipient and the signer. Quotes in the date are doubled, and non-numeric IDs
-        ' become 0 through Val.
+        ' The secretariat number comes from a database function, using the date, the project (this
+        ' form has none: 0), the security index, the recipient and the signer. Quotes in the date
+        ' are doubled, and non-numeric IDs become 0 through Val.
         Code_SC_Dabir.Text = MdlsPoblic.E_Data.Find_Data(Me, "Select dbo.Get_Dabir_Send('" & Replace(Date_SC.Text, "'", "''") & "',0," & Security_SC.SelectedIndex() & "," & Val(Z_Contact.ID) & "," & Val(Code_User_SC2.ID) & ")")
 
     End Sub

@@ -345,7 +345,7 @@ Partial Class frm_AN_Send
         Me.Z_Mozo.Name_Table = "AN_Mozo"
         Me.Z_Mozo.Size = New System.Drawing.Size(428, 36)
         Me.Z_Mozo.SQL_Filter = Nothing
-        Me.Z_Mozo.SQL_Select = "*"
+        Me.Z_Mozo.SQL_Select = "Code_AN_Mozo, Name_AN_Mozo"
         Me.Z_Mozo.TabIndex = 3
         '
         'Z_Office1
@@ -373,7 +373,7 @@ Partial Class frm_AN_Send
         Me.Z_Noe_Send.Name_Table = "AN_Noe_Send"
         Me.Z_Noe_Send.Size = New System.Drawing.Size(262, 36)
         Me.Z_Noe_Send.SQL_Filter = Nothing
-        Me.Z_Noe_Send.SQL_Select = "*"
+        Me.Z_Noe_Send.SQL_Select = "Code_AN_Noe_Send, Name_AN_Noe_Send"
         Me.Z_Noe_Send.TabIndex = 5
         '
         'Z_Proje
@@ -390,7 +390,7 @@ Partial Class frm_AN_Send
         Me.Z_Proje.Name_Table = "C_Proje"
         Me.Z_Proje.Size = New System.Drawing.Size(260, 36)
         Me.Z_Proje.SQL_Filter = Nothing
-        Me.Z_Proje.SQL_Select = "*"
+        Me.Z_Proje.SQL_Select = "Code_C_Proje, Name_C_Proje"
         Me.Z_Proje.TabIndex = 1
         '
         'GroupBox2

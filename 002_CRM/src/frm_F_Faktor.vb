@@ -252,7 +252,9 @@ Public Class frm_F_Faktor
             SQL = xCls_F_Faktor_DTL.Merg_SQL(TMP_DTL)
             If E_Data.ExecuteNonquery(Me, SQL, CommandType.Text, xpar.Params) Then
                 Event_User_Save(ZS_User_Log.Save, Code_F_Faktor.Value, "ذخیره فاکتور به مبلغ " & Price_Kol.Value)
-                MDL_SMS_Send_Save(Me, TableCode, xCls_Object.Z_Type, Code_F_Faktor.Value, Tel_F_Faktor.Text)
+                MDL_SMS_Send_Save(Me, TableCode, xCls_Object.Z_Type, Code_F_Faktor.Value, Tel_F_Faktor.Text, True)
+                ' From here on the form holds the saved invoice, so a receipt links to its code.
+                TableCode = Code_F_Faktor.Value
                 Return True
             End If
         End If

@@ -148,8 +148,9 @@ Public Class frm_F_Naghd_Pardakht
         xCls_Object.Price_F_Pardakht.Set_Param(Parametr, Z_Price_F_Pardakht.Value, False)
         xCls_Object.Code_F_Sandogh.Set_Param(Parametr, Z_Code_F_Sandogh.Value, False)
         xCls_Object.CH_IS.Set_Param(Parametr, cmb_Naghd.Value, False)
-        xCls_Object.CH_Code.Set_Param(Parametr, CH_Code.Value, False)
-        xCls_Object.CH_Sarresid.Set_Param(Parametr, Date_CH_Sarrsid.Value, False)
+        ' The cheque number and due date belong to a cheque payment (index 1) only.
+        xCls_Object.CH_Code.Set_Param(Parametr, If(cmb_Naghd.SelectedIndex = 1, CH_Code.Value, Nothing), True)
+        xCls_Object.CH_Sarresid.Set_Param(Parametr, If(cmb_Naghd.SelectedIndex = 1, Date_CH_Sarrsid.Value, Nothing), True)
 
         xCls_Object.Status.Set_Param(Parametr, 1, False)
         xCls_Object.Code_F_Dore.Set_Param(Parametr, Z_Dore1.Value, True)

@@ -77,7 +77,7 @@ Public Class frm_KH_T_List
             ' Shares add to 0.95 of the grid width, leaving room for the 25-pixel row header; a
             ' 600-pixel grid gives column 3 240 pixels.
             .Columns(0).Width = .Width * 0.05
-            .Columns(1).Width = 0 : .Columns(1).Visible = False
+            .Columns(1).Visible = False
             .Columns(2).Width = .Width * 0.2
             .Columns(3).Width = .Width * 0.4
             .Columns(4).Width = .Width * 0.15
@@ -113,7 +113,7 @@ Public Class frm_KH_T_List
 
             ' Shares add to 0.93 of the grid width.
             .Columns(0).Width = .Width * 0.1
-            .Columns(1).Width = 0 : .Columns(1).Visible = False
+            .Columns(1).Visible = False
             .Columns(2).Width = .Width * 0.1
             .Columns(3).Width = .Width * 0.33
             .Columns(4).Width = .Width * 0.2

@@ -33,9 +33,9 @@ Public Class Cls_F_N_Pardakht
         Me.Date_F_Pardakht = New V_Object("Date_F_Pardakht", "Payment Record date", V_Object.DataType.Dt_Date, 10, True, V_Object.List_View_Type.Lv_Show)
         Me.SN_F_Pardakht = New V_Object("SN_F_Pardakht", "Payment Number", V_Object.DataType.Dt_String, 12, True, V_Object.List_View_Type.Lv_Show)
         Me.Code_Contacts = New V_Object("Code_Contacts", "Code Of Person", True, 100, V_Object.List_View_Type.Lv_Show, True)
-        ' This reads Code_Contacts.DB_Name, so Code_Contacts has to be created first. Moving this
-        ' line above it would throw a NullReferenceException.
-        Me.Name_Contacts = New V_Object("FML_" + Code_Contacts.DB_Name + "", "", V_Object.DataType.Dt_String, 50, True, V_Object.List_View_Type.Lv_Only_List)
+        ' No such column ("FML_Code_Contacts") exists: lists show the contact's name through
+        ' Code_Contacts' lookup, so this list-only name stays empty, like N_Pardakht_Noe's.
+        Me.Name_Contacts = New V_Object("", "", V_Object.DataType.Dt_String, 50, True, V_Object.List_View_Type.Lv_Only_List)
         Me.Tavasot = New V_Object("Tavasot", "Distributed By", V_Object.DataType.Dt_String, 50, True, V_Object.List_View_Type.Lv_Hide)
         Me.Code_F_Faktor = New V_Object("Code_F_Faktor", "Factor Code", False, 140, V_Object.List_View_Type.Lv_Hide, False)
         Me.Code_K_Khadamat = New V_Object("Code_K_Khadamat", "Product Code", False, 170, V_Object.List_View_Type.Lv_Hide, False)
