@@ -65,10 +65,11 @@ Public Class AmvalHarness
                   End Function)
     End Function
 
-    ''' <summary>Closes the forms a test left open.</summary>
+    ''' <summary>Closes the forms a test left open: those of the program's thread (Mono's OpenForms also
+    ''' holds the forms other programs' harnesses keep on their own threads).</summary>
     Public Shared Sub Close_All()
         UI(Sub()
-               For Each Frm As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X IsNot UI_Form).ToList
+               For Each Frm As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X IsNot UI_Form AndAlso Not X.InvokeRequired).ToList
                    Frm.Dispose()
                Next
            End Sub)
