@@ -11,6 +11,8 @@ Imports Xunit
 Public Class CrmStartTests
     Public Sub New()
         CrmHarness.Start()
+        ' Other tests of the run leave their own answer for the message boxes.
+        RALVELIN.Error.RALVELIN_Error.Answer = MsgBoxResult.Yes
     End Sub
 
     ''' <summary>The list a menu item opened in the main window, once its grid holds rows.</summary>
@@ -123,6 +125,12 @@ Public Class CrmStartTests
             CrmHarness.Exec("Delete From G_Vahed Where Code_G_Vahed = 99")
 
             Dim Restored As DialogResult = CrmHarness.UI(Function()
+                                                             ' The restore opens master through frm_ST_Open, whose worker
+                                                             ' ends the dialog through this thread's message loop; a run
+                                                             ' where the thread has lost its Forms context would end it early.
+                                                             If Not TypeOf Threading.SynchronizationContext.Current Is WindowsFormsSynchronizationContext Then
+                                                                 Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+                                                             End If
                                                              Dim Frm As New RALVELIN.Data.frm_ST_Restore(E_Data)
                                                              Frm.Show()
                                                              Frm.Controls.Find("txt_DIR", True)(0).Text = Bak & ".bak"
@@ -139,6 +147,13 @@ Public Class CrmStartTests
                           End Sub)
             Assert.Equal("واحد پشتیبان", CStr(CrmHarness.Scalar("Select Name_G_Vahed From G_Vahed Where Code_G_Vahed = 99")))
         Finally
+            ' Whatever happened, the session goes on in RALVELIN_CRM for the tests after this one.
+            CrmHarness.UI(Sub()
+                              If E_Data.Con Is Nothing OrElse E_Data.Con.State <> ConnectionState.Open OrElse E_Data.Con.Database <> "RALVELIN_CRM" Then
+                                  E_Data.Database_Open("RALVELIN_CRM", "RALVELIN_CRM", "\", True)
+                                  E_Back = New RALVELIN.Data.BackUP(E_Data.Con, E_Data.IS_Server)
+                              End If
+                          End Sub)
             CrmHarness.Exec("Delete From G_Vahed Where Code_G_Vahed = 99")
             Directory.Delete(Dir, True)
         End Try

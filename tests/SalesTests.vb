@@ -3,8 +3,8 @@ Imports Xunit
 
 ''' <summary>
 ''' The CRM's sales, cash and service screens and its reports behind the licence check
-''' (CrmHarness), on the SQL Server stand-in. Rows made here use codes from 9500 up and are
-''' removed again.
+''' (CrmHarness), on the SQL Server stand-in. Rows made here use codes 9501 and up and
+''' are removed again.
 ''' </summary>
 <Collection("CRM")>
 Public Class SalesTests
@@ -28,26 +28,28 @@ Public Class SalesTests
     End Function
     ''' <summary>
     ''' Starts Work on the program's thread without waiting for it (it opens a modal window, as the
-    ''' menus do) and gives the window of type T once it shows.
+    ''' menus do) and gives the window of type T (named Type_Name, when given) once it shows.
     ''' </summary>
-    Private Shared Function Opened(Of T As Form)(ByVal Work As Action) As T
+    Private Shared Function Opened(Of T As Form)(ByVal Work As Action, Optional ByVal Type_Name As String = Nothing) As T
         CrmHarness.Main_Form().BeginInvoke(Work)
         Dim Frm As T = Nothing
         Assert.True(CrmHarness.Wait(Function()
-                                        Frm = Application.OpenForms.OfType(Of T).LastOrDefault()
+                                        Frm = Application.OpenForms.OfType(Of T).LastOrDefault(Function(F) Type_Name = Nothing OrElse F.GetType.Name = Type_Name)
                                         Return Frm IsNot Nothing AndAlso Frm.Visible
                                     End Function), GetType(T).Name & " did not open")
         Return Frm
     End Function
-    ''' <summary>A contact (9501) of price tier Noe_Price, a service (9501) at three prices and the settlement kind 1521 and reservation kind 1551.</summary>
+    ''' <summary>A contact (9501) of price tier Noe_Price, a service (9501) at three prices, settlement kind 1521 and reservation 1551.</summary>
     Private Shared Sub Seed_Service(ByVal Noe_Price As Integer)
         Clean_Service()
-        CrmHarness.Exec("Insert Into C_Contacts (Code_Contacts, Onvan, Name_Contacts, Fame_Contacts, Mobile, Noe_Price) Values (9501, N'خانم', N'سارا', N'احمدی', '09120009501', " & Noe_Price & ")")
+        CrmHarness.Exec("Insert Into C_Contacts (Code_Contacts, Onvan, Name_Contacts, Fame_Contacts, Mobile, Noe_Price) Values (9501, N'خانم', N'سارا', N'آزمونیان', '09120009501', " & Noe_Price & ")")
         CrmHarness.Exec("Insert Into K_Kala (Code_K_Kala, Name_K_Kala, Price_K_Kala_1, Price_K_Kala_2, Price_K_Kala_3) Values (9501, N'کوتاهی مو', 200000, 180000, 150000)")
         CrmHarness.Exec("Insert Into SUB_Child (ID_SC, Code_SC, Noe_SC, Name_SC) Values (1521, 1, 152, N'نقدی')")
         CrmHarness.Exec("Insert Into SUB_Child (ID_SC, Code_SC, Noe_SC, Name_SC) Values (1551, 1, 155, N'سالن یک')")
     End Sub
     Private Shared Sub Clean_Service()
+        ' Windows a failed step left open are closed first.
+        CrmHarness.UI(Sub() Application.OpenForms.Cast(Of Form).Where(Function(F) F.Modal).ToList.ForEach(Sub(F) F.Close()))
         CrmHarness.Exec("Delete From K_Khadamat_DTL Where Code_K_Kala = 9501")
         CrmHarness.Exec("Delete From K_Khadamat Where Code_Contacts = 9501")
         CrmHarness.Exec("Delete From K_Nobat Where Code_Contacts = 9501")
@@ -65,7 +67,6 @@ Public Class SalesTests
                           Line.CmdExit.PerformClick()
                       End Sub)
     End Sub
-
 
     <Fact>
     Public Sub A_service_item_saved_in_its_form_is_listed_by_the_menu()
@@ -119,7 +120,7 @@ Public Class SalesTests
             Assert.Equal(DialogResult.Yes, Saved)
             ' Two at the first price, less the invoice discount.
             Assert.Equal(350000D, CDec(CrmHarness.Scalar("Select Price_Kol From K_Khadamat Where Code_K_Khadamat = " & Code)))
-            Assert.Equal("سارا احمدی", CStr(CrmHarness.Scalar("Select Name_K_Khadamat From K_Khadamat Where Code_K_Khadamat = " & Code)))
+            Assert.Equal("سارا آزمونیان", CStr(CrmHarness.Scalar("Select Name_K_Khadamat From K_Khadamat Where Code_K_Khadamat = " & Code)))
             Assert.Equal(2D, CDec(CrmHarness.Scalar("Select Sum(Num_Kala) From K_Khadamat_DTL Where Code_K_Khadamat = " & Code & " And Price_Kala = 200000")))
         Finally
             Clean_Service()
@@ -195,10 +196,144 @@ Public Class SalesTests
                                           View.Close()
                                           Return A
                                       End Function)
-            Assert.Equal("سارا احمدی", Shown.Subject)
+            Assert.Equal("سارا آزمونیان", Shown.Subject)
             Assert.Equal(1551L, Shown.ResourceId)
         Finally
             Clean_Service()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub A_payment_entered_from_the_menu_is_saved_from_its_cash_box()
+        Seed_Service(0)
+        CrmHarness.Exec("Delete From TM_F_Sandogh Where Code_F_Sandogh = 9501")
+        CrmHarness.Exec("Insert Into TM_F_Sandogh (Code_F_Sandogh, Name_F_Sandogh) Values (9501, N'صندوق آزمون')")
+        Try
+            Dim Pay As frm_F_Naghd_Pardakht = Opened(Of frm_F_Naghd_Pardakht)(Sub() CrmHarness.Main_Form().MT_F_Naghd_P.PerformClick())
+            Dim Code As Long = 0
+            Dim Saved As DialogResult = CrmHarness.UI(Function()
+                                                          Code = Val(Pay.Code_F_Pardakht.Text)
+                                                          Pay.Code_Contacts.Value = 9501
+                                                          Pay.Z_Code_F_Sandogh.Value = 9501
+                                                          Pay.Z_Price_F_Pardakht.Value = 75000
+                                                          Pay.CmdSave.PerformClick()
+                                                          Return Pay.DialogResult
+                                                      End Function)
+            Assert.Equal(DialogResult.Yes, Saved)
+            Assert.Equal(75000D, CDec(CrmHarness.Scalar("Select Price_F_Pardakht From F_N_Pardakht Where Code_Contacts = 9501 And Code_F_Sandogh = 9501 And Code_F_Pardakht = " & Code)))
+            Assert.Equal("سارا آزمونیان", CStr(CrmHarness.Scalar("Select Tavasot From F_N_Pardakht Where Code_F_Pardakht = " & Code)))
+            ' A cash payment keeps no cheque due date.
+            Assert.Null(CrmHarness.Scalar("Select CH_Sarresid From F_N_Pardakht Where Code_F_Pardakht = " & Code))
+        Finally
+            CrmHarness.Exec("Delete From F_N_Pardakht Where Code_Contacts = 9501")
+            CrmHarness.Exec("Delete From TM_F_Sandogh Where Code_F_Sandogh = 9501")
+            Clean_Service()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub An_invoice_charge_saved_in_its_window_is_listed_with_its_amount()
+        CrmHarness.Exec("Delete From KH_Hazine Where Code_AHZ = 9501")
+        CrmHarness.Exec("Delete From KH_T_Hazine Where Code_AHZ = 9501")
+        CrmHarness.Exec("Insert Into KH_T_Hazine (Code_AHZ, Name_AHZ) Values (9501, N'حمل')")
+        Try
+            Dim List As frm_KH_T_List = CrmHarness.UI(Function()
+                                                          Dim L As New frm_KH_T_List With {.TableCode = 2, .TableName = "KH_Hazine", .Price_Kol = 1000000, .Price_Aghlam = 800000}
+                                                          L.Show()
+                                                          Return L
+                                                      End Function)
+            Dim Charge As frm_KH_Hazine = Opened(Of frm_KH_Hazine)(Sub() List.CmdNew.PerformClick())
+            CrmHarness.UI(Sub()
+                              Charge.Z_S_Vizitor.ID = 9501
+                              Charge.txtName.Text = "حمل بار"
+                              Charge.cmbRavesh.SelectedIndex = 0
+                              Charge.txtCode.Text = "50000"
+                              Charge.CmdSave.PerformClick()
+                          End Sub)
+            ' A fixed amount (the first method), whatever the invoice's totals.
+            Dim Row As Object() = CrmHarness.UI(Function()
+                                                    Dim R = List.DGW.Rows.Cast(Of DataGridViewRow).Single(Function(X) CStr(X.Cells(3).Value) = "حمل بار")
+                                                    Dim Values As Object() = {R.Cells(2).Value, CDec(R.Cells(5).Value)}
+                                                    List.Dispose()
+                                                    Return Values
+                                                End Function)
+            Assert.Equal(New Object() {"حمل", 50000D}, Row)
+        Finally
+            CrmHarness.Exec("Delete From KH_Hazine Where Code_AHZ = 9501")
+            CrmHarness.Exec("Delete From KH_T_Hazine Where Code_AHZ = 9501")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub The_contact_report_filtered_by_name_lists_the_matching_contacts_and_prints_them()
+        Seed_Service(0)
+        Try
+            Dim Report As frm_RPT_S = Opened(Of frm_RPT_S)(Sub() CrmHarness.Main_Form().Mt_Report_Contact.PerformClick())
+            Dim Codes As String() = CrmHarness.UI(Function()
+                                                      Report.UC_RPT_ST1.CHB_Name.Checked = True
+                                                      Report.UC_RPT_ST1.ZZ_Name.Text = "آزمونیان"
+                                                      Report.cmd_Report.PerformClick()
+                                                      Return CType(Report.MSH.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray
+                                                  End Function)
+            Assert.Equal({"9501"}, Codes)
+            ' The print preview (RALVELIN.Tools.Report) shows the report's view.
+            Dim Preview As Form = Opened(Of Form)(Sub() Report.cmdPrint.PerformClick(), "frm_Report")
+            Dim Printed As Integer = CrmHarness.UI(Function()
+                                                       Dim Rows As Integer = Preview.Controls.OfType(Of TabControl).Single().TabPages(0).Controls.OfType(Of DataGridView).Single().Rows.Count
+                                                       Preview.Close()
+                                                       Return Rows
+                                                   End Function)
+            CrmHarness.UI(Sub() Report.Close())
+            Assert.Equal(1, Printed)
+        Finally
+            Clean_Service()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub The_contact_card_opened_from_a_service_invoice_charts_the_contacts_purchases()
+        Seed_Service(0)
+        CrmHarness.Exec("Insert Into K_Khadamat (Code_K_Khadamat, Date_K_Khadamat, Code_Contacts, Price_Kol) Values (9501, '1405/01/15', 9501, 350000)")
+        Try
+            Dim Invoice As frm_K_Khadamat = Opened(Of frm_K_Khadamat)(Sub() CrmHarness.Main_Form().MT_K_Khadamat.PerformClick())
+            Dim Card As frm_C_Contacts_Cardex = Opened(Of frm_C_Contacts_Cardex)(Sub()
+                                                                                      Invoice.Code_Contacts.Value = 9501
+                                                                                      Invoice.cmdProfile.PerformClick()
+                                                                                  End Sub)
+            ' PR_Chart_Bar's rows: the purchases of each day.
+            Dim Points As String() = CrmHarness.UI(Function()
+                                                       Dim S = Card.Chart_Bar.Series.Single()
+                                                       Dim Rows = CType(S.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R(S.ArgumentDataMember).ToString & "=" & CLng(R(S.ValueDataMembers(0)))).ToArray
+                                                       Card.Close()
+                                                       Invoice.Close()
+                                                       Return Rows
+                                                   End Function)
+            Assert.Equal({"1405/01/15=350000"}, Points)
+        Finally
+            Clean_Service()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub The_dashboard_menu_opens_the_saved_dashboards_on_the_programs_database()
+        Dim Dir As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(MdiMainForm).Assembly.Location), "Dashboard")
+        IO.Directory.CreateDirectory(Dir)
+        Dim Saved As New DevExpress.DashboardCommon.Dashboard
+        Saved.DataSources.Add(New DevExpress.DashboardCommon.DashboardSqlDataSource("Connected SQL Data source", New DevExpress.DataAccess.ConnectionParameters.MsSqlConnectionParameters With {.ServerName = "elsewhere", .DatabaseName = "Other"}))
+        Saved.SaveToXml(IO.Path.Combine(Dir, "Sales_9501.xml"))
+        Dim Viewer As RALVELIN.Dashboard.frm_D_Viewer = Nothing
+        Try
+            Viewer = Opened(Of RALVELIN.Dashboard.frm_D_Viewer)(Sub() CrmHarness.Main_Form().Mt_Report_Dashboard.PerformClick())
+            Dim Shown As String() = CrmHarness.UI(Function()
+                                                      Dim Selector = CType(Viewer.Controls.Find("ReportSelector", True).Single(), ComboBox)
+                                                      Dim Board = Viewer.Controls.OfType(Of DevExpress.DashboardWin.DashboardViewer)().Single().Dashboard
+                                                      Dim Login = CType(CType(Board.DataSources.Single(), DevExpress.DashboardCommon.DashboardSqlDataSource).ConnectionParameters, DevExpress.DataAccess.ConnectionParameters.MsSqlConnectionParameters)
+                                                      Return {Selector.Text, Login.DatabaseName, Login.UserName}
+                                                  End Function)
+            Assert.Equal({"Sales_9501", "RALVELIN_CRM", "standin"}, Shown)
+        Finally
+            If Viewer IsNot Nothing Then CrmHarness.UI(Sub() Viewer.Close())
+            IO.File.Delete(IO.Path.Combine(Dir, "Sales_9501.xml"))
         End Try
     End Sub
 End Class
