@@ -79,7 +79,7 @@ Public Class frm_C_Contacts_Cardex
             ' The contact is read first, as its mobile picks its SMS rows. A mobile of 8 characters
             ' or fewer is sent as the fixed value "XXXX", which matches none.
             Load_Contacts()
-            If Len(xCls_Object.Mobile.Value) > 8 Then
+            If Len(xCls_Object.Mobile.Value_NotNull) > 8 Then
                 Pn.Add("@Mobile", SqlDbType.VarChar, xCls_Object.Mobile.Value, False, 0)
             Else
                 Pn.Add("@Mobile", SqlDbType.VarChar, "XXXX", False, 0)
@@ -145,15 +145,15 @@ Public Class frm_C_Contacts_Cardex
         ' If the select fails, the labels keep their designer placeholder text.
         If Not MDL_MVC.E_Data_Select(Me, xCls_Object, TableCode, Nothing, False, Nothing) Then Exit Sub
         lbl_Code.Text = TableCode
-        lbl_Name.Text = xCls_Object.Name_Contacts.Value + " " + xCls_Object.Fame_Contacts.Value
-        lbl_Date.Text = xCls_Object.Date_Tavalod.Value
-        lbl_Groh.Text = xCls_Object.Code_G_Groh.Value
+        lbl_Name.Text = xCls_Object.Name_Contacts.Value_NotNull & " " & xCls_Object.Fame_Contacts.Value_NotNull
+        lbl_Date.Text = xCls_Object.Date_Tavalod.Value_NotNull
+        lbl_Groh.Text = xCls_Object.Code_G_Groh.Value_NotNull
         lbl_Madrak.Text = MDL_MVC.E_Get_Child(Me, xCls_Object.Code_SL_Madrak.Value)
         lbl_Jop.Text = MDL_MVC.E_Get_Child(Me, xCls_Object.Code_SL_Jop.Value)
-        lbl_Tel.Text = xCls_Object.Tel1.Value
-        lbl_Moile.Text = xCls_Object.Mobile.Value
+        lbl_Tel.Text = xCls_Object.Tel1.Value_NotNull
+        lbl_Moile.Text = xCls_Object.Mobile.Value_NotNull
         lbl_Grade.Text = MDL_MVC.E_Get_Child(Me, xCls_Object.Code_SL_Grade.Value)
-        lbl_Matn.Text = xCls_Object.Matn_Contacts.Value
+        lbl_Matn.Text = xCls_Object.Matn_Contacts.Value_NotNull
         lbl_Camp.Text = xCls_Object.Code_Campaign.Value_NotNull
         lbl_Moaref.Text = xCls_Object.Code_Contacts_Moaref.Value_NotNull
 

@@ -10,7 +10,9 @@ Module MDL_MVC
 
     ''' <summary>کد بعدی سند: بزرگترین کلید جدول به اضافه یک.</summary>
     Public Function E_Data_Max(ByVal MeForm As Form, ByVal xCls_Object As EMVC) As Long
-        Return E_Data.Max_Data(MeForm, xCls_Object.Z_Name_Table, xCls_Object.Z_Name_PK, 1)
+        ' Max_Data brackets a bare table name; one named with its schema (dbo.C_Notes) goes as it is.
+        Dim Table As String = xCls_Object.Z_Name_Table
+        Return E_Data.Max_Data(MeForm, If(Table.Contains("."), "(Select * From " & Table & ") AS T", Table), xCls_Object.Z_Name_PK, 1)
     End Function
 
     ''' <summary>

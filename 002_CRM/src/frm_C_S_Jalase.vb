@@ -324,7 +324,6 @@ L0:
         xDGW.Columns(2).Width = 170
         xDGW.Columns(3).Width = 60
         xDGW.Columns(4).Width = 300
-        xDGW.Columns(5).Width = 0
         xDGW.Columns(5).Visible = False
 
         Exit Sub

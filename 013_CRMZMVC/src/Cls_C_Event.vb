@@ -13,8 +13,8 @@ Public Class Cls_C_Event
     ''' Unlike the fields above, these pass an empty column name and False, yet are still shown in
     ''' the list view.
     ''' </summary>
-    Public Property Time_C_Recive As V_Object = New V_Object("", "ساعت درخواست", V_Object.DataType.Time, 0, False, V_Object.List_View_Type.Show)
-    Public Property SysRecive As V_Object = New V_Object("", "سيستم درخواست", V_Object.DataType.Varchar, 50, False, V_Object.List_View_Type.Show)
+    Public Property Time_C_Recive As V_Object = New V_Object("Time_C_Recive", "ساعت درخواست", V_Object.DataType.Time, 0, False, V_Object.List_View_Type.Show)
+    Public Property SysRecive As V_Object = New V_Object("SysRecive", "سيستم درخواست", V_Object.DataType.Varchar, 50, False, V_Object.List_View_Type.Show)
 
     Public Property Code_User As V_Object = New V_Object("Code_User", "شماره پرسنلي", True, 200, V_Object.List_View_Type.Hide, False)
     Public Property Code_C_Event_GH As V_Object = New V_Object("Code_C_Event_GH", "رمز پيشآمد پراکنده", False, 103, V_Object.List_View_Type.Hide, False)

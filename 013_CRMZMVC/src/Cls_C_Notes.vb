@@ -135,7 +135,7 @@ Public Class Cls_C_Notes
     ''' is appended: 42 ends the text with "Code_User=42".
     ''' </summary>
     Public Function RENMENO_Notes(xCode_User As Long) As String
-        Return vbCrLf & " ( SELECT " & Code_C_Notes.DB_Name & "," & Date_C_Notes.DB_Name & Time_C_Notes.DB_Name_ToTime("Time1") & Matn_C_Notes.DB_Name_Cpation(",") & Fori_C_Notes.DB_Name_Cpation(",") &
+        Return vbCrLf & " SELECT " & Code_C_Notes.DB_Name & "," & Date_C_Notes.DB_Name & Time_C_Notes.DB_Name_ToTime(",") & Matn_C_Notes.DB_Name_Cpation(",") & Fori_C_Notes.DB_Name_Cpation(",") &
            ", " & Z_Name_Table & "." & Status.DB_Name & ",'كد یادداشت'as Name_Control , " & Code_User.DB_Name &
            "  From dbo.C_Notes Where dbo.C_Notes.Status=1 And dbo.C_Notes.Code_User=" & xCode_User
     End Function

@@ -57,7 +57,7 @@ Public Class Cls_Tamas_Erja
         ' Only referrals with Status = 1 that belong to xCode_User are returned. Because
         ' xCode_User is a Long, it is written into the text as a plain number, so 42 gives "... =
         ' 42".
-        Return "Select " & Me.Code_C_Tamas_Erja.DB_Name & ", " & Me.Date_C_Tamas_Erja.DB_Name & Date_Update.DB_Name_ToTime("column") & Me.Code_SL_Note_Mozo.DB_Name_Child(", ") & Matn_C_Tamas_Erja.DB_Name_Cpation(", ") & ", " & Me.Fori_C_Tamas_Erja.DB_Name & " From " & Me.Z_Name_Table & " Where " & Me.Status.DB_Name & " = 1 And " & Me.Code_User.DB_Name & " = " & xCode_User
+        Return "Select " & Me.Code_C_Tamas_Erja.DB_Name & ", " & Me.Date_C_Tamas_Erja.DB_Name & Date_Update.DB_Name_ToTime(",") & Me.Code_SL_Note_Mozo.DB_Name_Child(", ") & Matn_C_Tamas_Erja.DB_Name_Cpation(", ") & ", " & Me.Fori_C_Tamas_Erja.DB_Name & " From " & Me.Z_Name_Table & " Where " & Me.Status.DB_Name & " = 1 And " & Me.Code_User.DB_Name & " = " & xCode_User
     End Function
     ''' <summary>
     ''' Builds the query that feeds a single referral into event notifications.
