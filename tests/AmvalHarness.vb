@@ -41,10 +41,10 @@ Public Class AmvalHarness
     Public Shared Function UI(Of T)(ByVal Work As Func(Of T)) As T
         Return CType(UI_Form.Invoke(Work), T)
     End Function
-    ''' <summary>Starts Work on the program's thread without waiting (it opens a modal dialog).</summary>
-    Public Shared Sub UI_Post(ByVal Work As Action)
-        UI_Form.BeginInvoke(Work)
-    End Sub
+    ''' <summary>Starts Work on the program's thread without waiting (it opens a modal dialog); the result tells when it is done.</summary>
+    Public Shared Function UI_Post(ByVal Work As Action) As IAsyncResult
+        Return UI_Form.BeginInvoke(Work)
+    End Function
     ''' <summary>The form of type F the program opened, once it is shown (Nothing after 10 s).</summary>
     Public Shared Function Opened(Of F As Form)() As F
         Dim Found As F = Nothing

@@ -40,13 +40,15 @@ Public Class AmvalTests
     End Sub
     ''' <summary>Runs Open on the program's thread (it opens dialog D modally), fills D and saves it.</summary>
     Private Shared Sub Dialog(Of D As Form)(ByVal Open As Action, ByVal Fill As Action(Of D))
-        AmvalHarness.UI_Post(Open)
+        Dim Posted As IAsyncResult = AmvalHarness.UI_Post(Open)
         Dim Dlg As D = AmvalHarness.Opened(Of D)()
         Assert.NotNull(Dlg)
         UI(Sub()
                Fill(Dlg)
                If Dlg.Visible Then Dlg.Close()
            End Sub)
+        ' Open goes on after its dialog closes (the caller's own result comes then): wait for it.
+        Posted.AsyncWaitHandle.WaitOne(10000)
     End Sub
 
 #Region "Base definitions"
