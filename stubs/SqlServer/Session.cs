@@ -407,6 +407,15 @@ public sealed class Session : IDisposable
                     if (!ctx.VarTypes.ContainsKey(pn)) ctx.VarTypes[pn] = p.Type;
                 }
                 Batch(stmt, null);
+                // OUTPUT parameters: their values once the batch has run
+                for (int k = 2; k < pars.Count; k++)
+                {
+                    if (!pars[k].Out) continue;
+                    string pn = pars[k].Name.StartsWith("@") ? pars[k].Name : "@" + pars[k].Name;
+                    object v = assigned.Contains(pn) ? Scalar("SELECT " + pn) : pars[k].Value;
+                    if (v is decimal d && ctx.VarTypes.TryGetValue(pn, out var t) && t.Contains("int", StringComparison.OrdinalIgnoreCase)) v = (long)d;
+                    ReturnValue(k, pars[k].Name, v);
+                }
             }
             else
             {
@@ -610,6 +619,10 @@ public sealed class Session : IDisposable
                 }
                 RunSql(a.Sql, !a.Discard);
                 return;
+            case "selectinto":
+                RunSql(a.Sql, true);
+                if (a.A2 != null) KeepIdentity(a.A1, a.A2, a.Args);
+                return;
             case "noop": return;
             case "fmtonly": fmtOnly = a.A1 == "ON"; return;
             case "bulk": bulkTable = a.A1; return;
@@ -692,6 +705,21 @@ public sealed class Session : IDisposable
                 tranCount = 0; tranName = null; savepoints.Clear();
                 return;
         }
+    }
+
+    /// <summary>SELECT .. INTO: an identity column of the source selected as it is stays an identity column of the new table.</summary>
+    void KeepIdentity(string table, string source, List<(string Name, string Value, bool Out)> cols)
+    {
+        string ident = null, type = null;
+        using (var cmd = new MySqlCommand("SHOW COLUMNS FROM " + source, My))
+        using (var rd = cmd.ExecuteReader())
+            while (rd.Read())
+                if (rd.GetString(5).Contains("auto_increment", StringComparison.OrdinalIgnoreCase)) { ident = rd.GetString(0); type = rd.GetString(1); }
+        if (ident == null) return;
+        var sel = cols.FirstOrDefault(x => x.Name == "*" || x.Name.Equals(ident, StringComparison.OrdinalIgnoreCase));
+        if (sel.Name == null) return;
+        string name = sel.Name == "*" ? ident : sel.Value;
+        Exec("ALTER TABLE " + table + " MODIFY COLUMN " + Expr.Q(name) + " " + type + " NOT NULL AUTO_INCREMENT, ADD KEY (" + Expr.Q(name) + ")");
     }
 
     // ======================================================================= MariaDB

@@ -4,7 +4,7 @@ namespace SqlServerStandIn;
 
 public sealed class Act
 {
-    public string Kind = "sql";   // sql | use | tran | backup | restore | headeronly | filelist | noop | error | call | dynamic | return | declare
+    public string Kind = "sql";   // sql | selectinto (A1 new table, A2 source) | use | tran | backup | restore | headeronly | filelist | noop | error | call | dynamic | return | declare
     public string Sql;            // MariaDB text (sql), expression (dynamic), proc name (call)
     public bool Discard;          // run, but send no result set (SELECT @x = ...)
     public string A1, A2;         // use: db; tran: op, name; backup/restore: db, file
@@ -197,10 +197,41 @@ public static class Translator
                 string name = ReadName(l, ref j, c, out var last);
                 l.RemoveRange(i, j - i);
                 bool temp = last != null && last.StartsWith("#");
-                return new List<Act> { new Act { Sql = "CREATE " + (temp ? "TEMPORARY " : "") + "TABLE " + name + " AS " + Expr.Emit(l, c), Temp = temp } };
+                return new List<Act> { new Act { Kind = "selectinto", Sql = "CREATE " + (temp ? "TEMPORARY " : "") + "TABLE " + name + " AS " + Expr.Emit(l, c), Temp = temp, A1 = name, A2 = IntoSource(l, c, out var cols), Args = cols } };
             }
         }
         return new List<Act> { new Act { Sql = Expr.Emit(l, c), Discard = assign } };
+    }
+
+    /// <summary>SELECT .. INTO from one table (no join, grouping, DISTINCT or UNION) keeps an identity column selected as it
+    /// is: the source table, and the columns selected as they are (source name, new name; "*" for all).</summary>
+    static string IntoSource(List<Node> l, Ctx c, out List<(string, string, bool)> cols)
+    {
+        cols = new();
+        int from = l.FindIndex(n => n.IsWord("FROM"));
+        if (from < 2 || l.Any(n => n.IsWord("JOIN") || n.IsWord("GROUP") || n.IsWord("UNION") || n.IsWord("DISTINCT") || n.IsWord("APPLY"))) return null;
+        int k = from + 1;
+        string src = ReadName(l, ref k, c, out var last);
+        if (last == null || l[k - 1].G != null) return null;
+        for (; k < l.Count && !l[k].IsWord("WHERE") && !l[k].IsWord("ORDER"); k++)
+            if (l[k].T != null && l[k].G == null && l[k].T.Kind == TK.Comma) return null;
+        foreach (var item in SplitCommas(l.GetRange(1, from - 1)))
+        {
+            // [TOP (n)] [a.]col [[AS] name]  |  [a.]*
+            int p = 0;
+            if (p < item.Count && item[p].T != null && item[p].T.Is("TOP")) p += item[p].G != null ? 1 : 2;
+            if (p + 1 < item.Count && item[p + 1].T != null && item[p + 1].G == null && item[p + 1].T.Kind == TK.Dot) p += 2;
+            if (p >= item.Count || item[p].G != null || item[p].Raw != null) continue;
+            if (p == item.Count - 1 && item[p].T.IsOp("*")) { cols.Add(("*", "*", false)); continue; }
+            if (!item[p].T.IsName) continue;
+            string col = item[p].T.Text, name = col;
+            int rest = item.Count - p - 1;
+            if (rest == 2 && W(item, p + 1, "AS") && Nm(item[p + 2])) name = item[p + 2].T.Text;
+            else if (rest == 1 && Nm(item[p + 1])) name = item[p + 1].T.Text;
+            else if (rest != 0) continue;
+            cols.Add((col, name, false));
+        }
+        return cols.Count > 0 ? src : null;
     }
 
     // ------------------------------------------------------------------ UPDATE / DELETE
