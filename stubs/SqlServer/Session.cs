@@ -623,6 +623,7 @@ public sealed class Session : IDisposable
                 RunSql(a.Sql, true);
                 if (a.A2 != null) KeepIdentity(a.A1, a.A2, a.Args);
                 return;
+            case "insertexec": InsertExec(a); return;
             case "noop": return;
             case "fmtonly": fmtOnly = a.A1 == "ON"; return;
             case "bulk": bulkTable = a.A1; return;
@@ -705,6 +706,38 @@ public sealed class Session : IDisposable
                 tranCount = 0; tranName = null; savepoints.Clear();
                 return;
         }
+    }
+
+    /// <summary>INSERT INTO t (cols) EXEC proc: runs the procedure, then inserts the rows of its result sets.</summary>
+    void InsertExec(Act a)
+    {
+        var call = a.Inner;
+        var pars = LookupParams(call.A1, call.A2) ?? throw new TsqlError(2812, "Could not find stored procedure '" + call.A2 + "'.");
+        var rows = new List<object[]>();
+        using (var cmd = new MySqlCommand(Routines.Call(call, pars), My))
+        {
+            foreach (var p in curParams) cmd.Parameters.Add(p.Clone());
+            using var rd = cmd.ExecuteReader();
+            do
+            {
+                while (rd.FieldCount > 0 && rd.Read())
+                {
+                    var row = new object[rd.FieldCount];
+                    rd.GetValues(row);
+                    rows.Add(row);
+                }
+            } while (rd.NextResult());
+        }
+        foreach (var row in rows)
+        {
+            var ps = row.Select((v, k) => new MySqlParameter("@_standin_v" + k, v)).ToArray();
+            using var ins = new MySqlCommand(a.Sql + " VALUES (" + string.Join(", ", ps.Select(p => p.ParameterName)) + ")", My);
+            ins.Parameters.AddRange(ps);
+            ins.ExecuteNonQuery();
+            if (ins.LastInsertedId > 0) { scopeIdentity = ins.LastInsertedId; lastIdentity = ins.LastInsertedId; }
+        }
+        lastRowCount = rows.Count;
+        w?.Done(inRpc ? (byte)0xFF : (byte)0xFD, (ushort)(TdsWriter.DoneMore | TdsWriter.DoneCount), 0xC3, rows.Count);
     }
 
     /// <summary>SELECT .. INTO: an identity column of the source selected as it is stays an identity column of the new table.</summary>

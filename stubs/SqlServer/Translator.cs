@@ -4,13 +4,14 @@ namespace SqlServerStandIn;
 
 public sealed class Act
 {
-    public string Kind = "sql";   // sql | selectinto (A1 new table, A2 source) | use | tran | backup | restore | headeronly | filelist | noop | error | call | dynamic | return | declare
+    public string Kind = "sql";   // sql | selectinto (A1 new table, A2 source) | insertexec | use | tran | backup | restore | headeronly | filelist | noop | error | call | dynamic | return | declare
     public string Sql;            // MariaDB text (sql), expression (dynamic), proc name (call)
     public bool Discard;          // run, but send no result set (SELECT @x = ...)
     public string A1, A2;         // use: db; tran: op, name; backup/restore: db, file
     public int Num;               // error number
     public List<(string Name, string Value, bool Out)> Args;
     public bool Temp;             // CREATE TEMPORARY TABLE ... (SELECT INTO #t)
+    public Act Inner;             // insertexec: the procedure call whose rows go into the table (Sql: INSERT INTO t (cols))
 }
 
 public sealed class TsqlError : Exception
@@ -172,7 +173,16 @@ public static class Translator
                     for (int k = i; k < l.Count; k++)
                         if (l[k].IsWord("DEFAULT") && W(l, k + 1, "VALUES")) { l.RemoveRange(k, 2); l.Insert(k, Node.R("() VALUES ()")); break; }
                     if (!W(l, 1, "INTO")) l.Insert(1, Node.R("INTO"));
-                    if (l.Any(n => n.IsWord("EXEC") || n.IsWord("EXECUTE"))) { acts.Add(new Act { Kind = "error", Num = 102, Sql = "INSERT ... EXEC is not supported by this stand-in." }); return acts; }
+                    int ex = l.FindIndex(n => n.IsWord("EXEC") || n.IsWord("EXECUTE"));
+                    if (ex > 0)
+                    {
+                        // INSERT INTO t (cols) EXEC proc args: the rows of the procedure's results go into t
+                        int e = toks.FindIndex(t => t.Is("EXEC") || t.Is("EXECUTE"));
+                        var call = Exec(toks.GetRange(e, toks.Count - e), c).Single();
+                        if (call.Kind != "call") throw new TsqlError(102, "INSERT ... EXEC takes a procedure here.");
+                        acts.Add(new Act { Kind = "insertexec", Sql = Expr.Emit(l.GetRange(0, ex), c), Inner = call });
+                        return acts;
+                    }
                     acts.Add(new Act { Sql = Expr.Emit(l, c) });
                     return acts;
                 }
