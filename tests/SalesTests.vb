@@ -250,9 +250,12 @@ Public Class SalesTests
                               Charge.txtCode.Text = "50000"
                               Charge.CmdSave.PerformClick()
                           End Sub)
+            ' The list reloads once the window's modal loop has ended.
+            Dim Saved = Function() List.DGW.Rows.Cast(Of DataGridViewRow).Where(Function(X) CStr(X.Cells(3).Value) = "حمل بار")
+            Assert.True(CrmHarness.Wait(Function() Saved().Any()), "the charge was not listed")
             ' A fixed amount (the first method), whatever the invoice's totals.
             Dim Row As Object() = CrmHarness.UI(Function()
-                                                    Dim R = List.DGW.Rows.Cast(Of DataGridViewRow).Single(Function(X) CStr(X.Cells(3).Value) = "حمل بار")
+                                                    Dim R = Saved().Single()
                                                     Dim Values As Object() = {R.Cells(2).Value, CDec(R.Cells(5).Value)}
                                                     List.Dispose()
                                                     Return Values
