@@ -82,6 +82,8 @@ Public Class LettersTests
                                        Frm.Code_SL_Mozo.Value = 1012001 : Frm.Code_SL_Noe_Send.Value = 1013001
                                        Frm.cmdDaftar.PerformClick()
                                        Add_Staff_Copy(Copy_Table(Frm), "جهت اطلاع")
+                                       ' The copy list (a SELECT INTO copy of the letter's copies) keys each copy, as its edit and delete need.
+                                       Assert.Equal(1, Count("From " & Copy_Table(Frm) & " Where Code_C_Andicator_Copy > 0"))
                                        Frm.CmdSave.PerformClick()
                                        Assert.Equal(DialogResult.Yes, Frm.DialogResult)
                                        Dabir = Frm.Code_SC_Dabir.Text
