@@ -299,6 +299,13 @@ public static class Expr
                     continue;
                 }
             }
+            // INFORMATION_SCHEMA.VIEWS holds the current database's views only, as in SQL Server
+            if (n.T != null && n.G == null && n.T.IsName && n.T.Text.Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase) && i + 2 < l.Count && IsDot(l[i + 1]) && l[i + 2].T != null && l[i + 2].G == null && l[i + 2].T.Text.Equals("VIEWS", StringComparison.OrdinalIgnoreCase) && !dotBefore)
+            {
+                l.RemoveRange(i, 3);
+                l.Insert(i, Node.R("(SELECT * FROM information_schema.VIEWS WHERE TABLE_SCHEMA = DATABASE())" + AliasFor(l, i, null, "VIEWS")));
+                continue;
+            }
             if (n.T != null && n.G == null && n.T.IsName && SysNames.Contains(n.T.Text))
             {
                 // master.sysdatabases -> drop the database prefix
