@@ -2052,6 +2052,16 @@ BEGIN
     WHERE [Date_F_Naghd] BETWEEN @Date_1 AND @Date_2 AND [BGM] < 10 AND [CH_IS] IN (2, 3, 4)
 END
 GO
+-- The event row of the sign-off just saved (Cls_Paraf.Event_SQL: INSERT INTO Tbl_C_Event (...) EXEC):
+-- user, event kind, key, not urgent, open, the sign-off's date, now, its text. Its arguments are the
+-- column names, the table name and the key name.
+CREATE PROCEDURE [Update_C_Paraf] @Col_User NVARCHAR(128), @Noe_Event INT, @Col_Code NVARCHAR(128), @Col_Matn NVARCHAR(128), @Table NVARCHAR(128), @Name_PK NVARCHAR(128) AS
+BEGIN
+    DECLARE @SQL NVARCHAR(MAX)
+    SET @SQL = N'SELECT ' + @Col_User + N', ' + CAST(@Noe_Event AS NVARCHAR(10)) + N', ' + @Col_Code + N', 0, 1, Date_' + @Table + N', CURRENT_TIMESTAMP, ' + @Col_Matn + N' FROM ' + @Table + N' WHERE ' + @Name_PK + N' = (SELECT MAX(' + @Name_PK + N') FROM ' + @Table + N')'
+    EXEC sp_executesql @SQL
+END
+GO
 
 -- ------------------------------------------------------------------ seed rows
 -- Settings row. UPD11/UPV12 are Mdl_EncryptStr(value, Update_Enc = "&*#$SDG") (Mdls_Update.vb):
