@@ -38,11 +38,39 @@ Public Class CrmHarness
     End Sub
 
     Public Shared Sub UI(ByVal Work As Action)
-        UI_Form.Invoke(Work)
+        UI_Form.Invoke(Sub() In_Own_Context(Work))
     End Sub
     Public Shared Function UI(Of T)(ByVal Work As Func(Of T)) As T
-        Return CType(UI_Form.Invoke(Work), T)
+        Dim R As T
+        UI_Form.Invoke(Sub() In_Own_Context(Sub() R = Work()))
+        Return R
     End Function
+    ''' <summary>
+    ''' Mono's WindowsFormsSynchronizationContext posts to the first UI thread of the process, in a
+    ''' full run another program's harness: a worker that ends its dialog through it (frm_ST_Open,
+    ''' which the restore and Databank's reconnect show) would end it there, and this thread would
+    ''' wait for ever. Work runs with a context that posts to this thread, kept while forms are made.
+    ''' </summary>
+    Private Shared Sub In_Own_Context(ByVal Work As Action)
+        Dim Before As SynchronizationContext = SynchronizationContext.Current
+        WindowsFormsSynchronizationContext.AutoInstall = False
+        SynchronizationContext.SetSynchronizationContext(New Own_Context)
+        Try
+            Work()
+        Finally
+            WindowsFormsSynchronizationContext.AutoInstall = True
+            SynchronizationContext.SetSynchronizationContext(Before)
+        End Try
+    End Sub
+    Private Class Own_Context
+        Inherits SynchronizationContext
+        Public Overrides Sub Post(ByVal D As SendOrPostCallback, ByVal State As Object)
+            UI_Form.BeginInvoke(D, State)
+        End Sub
+        Public Overrides Sub Send(ByVal D As SendOrPostCallback, ByVal State As Object)
+            UI_Form.Invoke(D, State)
+        End Sub
+    End Class
     ''' <summary>Waits (up to Seconds) until Check, run on the program's thread, holds.</summary>
     Public Shared Function Wait(ByVal Check As Func(Of Boolean), Optional ByVal Seconds As Integer = 10) As Boolean
         Dim Until As Date = Now.AddSeconds(Seconds)

@@ -125,12 +125,6 @@ Public Class CrmStartTests
             CrmHarness.Exec("Delete From G_Vahed Where Code_G_Vahed = 99")
 
             Dim Restored As DialogResult = CrmHarness.UI(Function()
-                                                             ' The restore opens master through frm_ST_Open, whose worker
-                                                             ' ends the dialog through this thread's message loop; a run
-                                                             ' where the thread has lost its Forms context would end it early.
-                                                             If Not TypeOf Threading.SynchronizationContext.Current Is WindowsFormsSynchronizationContext Then
-                                                                 Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-                                                             End If
                                                              Dim Frm As New RALVELIN.Data.frm_ST_Restore(E_Data)
                                                              Frm.Show()
                                                              Frm.Controls.Find("txt_DIR", True)(0).Text = Bak & ".bak"
@@ -156,6 +150,73 @@ Public Class CrmStartTests
                           End Sub)
             CrmHarness.Exec("Delete From G_Vahed Where Code_G_Vahed = 99")
             Directory.Delete(Dir, True)
+        End Try
+    End Sub
+
+    ''' <summary>Clicks a menu item that opens a dialog, and returns the dialog once it is shown.</summary>
+    Private Shared Function Opened_Dialog(Of F As Form)(ByVal Item As ToolStripMenuItem) As F
+        CrmHarness.Main_Form().BeginInvoke(New Action(Sub() Item.PerformClick()))
+        Dim Frm As F = Nothing
+        Assert.True(CrmHarness.Wait(Function()
+                                        Frm = Application.OpenForms.OfType(Of F).FirstOrDefault(Function(X) X.Visible AndAlso Not X.InvokeRequired)
+                                        Return Frm IsNot Nothing
+                                    End Function), GetType(F).Name & " did not open")
+        Return Frm
+    End Function
+
+    <Fact>
+    Public Sub Own_settings_from_the_menu_change_the_password_and_the_user_keeps_the_rights()
+        Dim Mobile As Object = CrmHarness.Scalar("Select Mobile_User From User_Setting Where Code_User = 1")
+        Dim Frm As frm_ST_User_Setting = Opened_Dialog(Of frm_ST_User_Setting)(CrmHarness.Main_Form().Mt_ST_U_Setting)
+        Try
+            Assert.Equal("1234", CrmHarness.UI(Function() Frm.txtPass.Text))
+            CrmHarness.UI(Sub()
+                              Frm.txtPass.Text = "Nine99"
+                              Frm.txtPass2.Text = "Nine99"
+                              Frm.txtMobile.Text = "09120000099"
+                              Frm.CmdSave.PerformClick()
+                          End Sub)
+            Assert.True(CrmHarness.Wait(Function() Not Frm.Visible), "the form did not close on save")
+            Assert.Equal("09120000099", CStr(CrmHarness.Scalar("Select Mobile_User From User_Setting Where Code_User = 1")))
+            Assert.False(CrmHarness.UI(Function() MdlUser.Mdl_UserCheck(Nothing, 1, "1234")))
+            Assert.True(CrmHarness.UI(Function() MdlUser.Mdl_UserCheck(Nothing, 1, "Nine99")))
+            ' The rights are kept under the user's own key, which the save leaves as it was.
+            Assert.True(CrmHarness.UI(Function() E_User.Mdl_User_FormS("frm_ST_User_Setting", False)))
+        Finally
+            CrmHarness.UI(Sub() If Frm.Visible Then Frm.CmdExit.PerformClick())
+            CrmHarness.UI(Sub() CrmHarness.Login_1())
+            CrmHarness.Exec("Update User_Setting Set Mobile_User = " & If(IsDBNull(Mobile), "Null", "N'" & CStr(Mobile) & "'") & " Where Code_User = 1")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub The_user_log_is_kept_in_the_CRM_database_once_the_main_window_is_open()
+        ' The main window opens the attachment database when it loads.
+        CrmHarness.Main_Form()
+        Dim SQL As String = "Select Count(*) From User_Opr Where Code_User = 1 And Noe_SU = 0"
+        Dim Before As Integer = CInt(CrmHarness.Scalar(SQL))
+        Assert.True(CrmHarness.UI(Function() MdlUser.Mdl_UserCheck(Nothing, 1, "1234")))
+        Assert.Equal(Before + 1, CInt(CrmHarness.Scalar(SQL)))
+    End Sub
+
+    <Fact>
+    Public Sub A_shortcut_button_saved_in_the_main_window_comes_back_for_the_user()
+        Dim Main As MdiMainForm = CrmHarness.Main_Form()
+        CrmHarness.Exec("Delete From S_User_ShortCut Where Code_User = 1")
+        Try
+            CrmHarness.UI(Sub()
+                              Main.TL_Short_Edit.PerformClick()
+                              Main.Controls.Add(New CRM.Button With {.Name = "BTN_Setting", .Text = "تنظیمات", .Tag = "frm_ST_Setting", .ShortKey = "s"})
+                              Main.TL_Short_Save.PerformClick()
+                              Main.Controls.RemoveByKey("BTN_Setting")
+                              Main.SH_Create()
+                          End Sub)
+            Dim Back As CRM.Button = CrmHarness.UI(Function() Main.Controls.OfType(Of CRM.Button).FirstOrDefault(Function(X) X.Name = "BTN_Setting"))
+            Assert.NotNull(Back)
+            Assert.Equal({"تنظیمات", "frm_ST_Setting", "s"}, CrmHarness.UI(Function() {Back.Text, CStr(Back.Tag), Back.ShortKey}))
+        Finally
+            CrmHarness.Exec("Delete From S_User_ShortCut Where Code_User = 1")
+            CrmHarness.UI(Sub() Main.Controls.RemoveByKey("BTN_Setting"))
         End Try
     End Sub
 End Class

@@ -130,6 +130,8 @@ Partial Public Class MdiMainForm
 				Data = Nothing
 			End If
 		End If
+		' Opening a database hands its connection to E_Public for the user log; the log stays in the CRM's.
+		E_Public.Connection = E_Data.Con
 	End Sub
 
 	Private Sub Time_First_Load_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Time_First_Load.Tick

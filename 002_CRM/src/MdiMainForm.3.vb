@@ -15,9 +15,7 @@ Partial Public Class MdiMainForm
 
             Case Mt_ST_U_Report.Name : MDL_Form_Load(Me, New frm_ST_G_User, True, True, Nothing)
 
-#If CRM_FORMS Then
             Case Mt_ST_U_Setting.Name : MDL_Form_Load(Me, New frm_ST_User_Setting(0), True, True, Nothing)
-#End If
 
         End Select
 

@@ -164,10 +164,8 @@ Module Mdls_Amval
 
             Case "frm_ST_G_Taghvim"
                 MDL_Form_Load(MdiMainForm, New frm_ST_G_Taghvim, True, IS_Modal)
-#If CRM_FORMS Then
             Case "frm_ST_User_Setting"
                 MDL_Form_Load(MdiMainForm, New frm_ST_User_Setting, True, IS_Modal)
-#End If
 
             Case "frm_S_Visitor"
                 MDL_Form_Load(MdiMainForm, New frm_S_Visitor, True, IS_Modal)
