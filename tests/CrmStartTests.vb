@@ -219,4 +219,27 @@ Public Class CrmStartTests
             CrmHarness.UI(Sub() Main.Controls.RemoveByKey("BTN_Setting"))
         End Try
     End Sub
+
+    <Fact>
+    Public Sub The_desktop_layout_saved_for_the_user_comes_back_and_resets()
+        Dim Main As MdiMainForm = CrmHarness.Main_Form()
+        CrmHarness.Exec("Delete From S_User_Desktop Where Code_User = 1")
+        Try
+            Dim Top As Integer = CrmHarness.UI(Function()
+                                                   Main.TL_RENMENO_Short_Edit.PerformClick()
+                                                   Main.GR_Other.Top += 17
+                                                   Main.TL_RENMENO_Short_Save.PerformClick()
+                                                   Dim Saved As Integer = Main.GR_Other.Top
+                                                   Main.Desktop_Reset()
+                                                   Main.Desktop_Load()
+                                                   Return Saved
+                                               End Function)
+            Assert.Equal(Top, CrmHarness.UI(Function() Main.GR_Other.Top))
+            CrmHarness.UI(Sub() Main.TL_RENMENO_Short_Reset.PerformClick())
+            Assert.Equal(0, CInt(CrmHarness.Scalar("Select Count(*) From S_User_Desktop Where Code_User = 1")))
+        Finally
+            CrmHarness.Exec("Delete From S_User_Desktop Where Code_User = 1")
+            CrmHarness.UI(Sub() Main.Desktop_Reset())
+        End Try
+    End Sub
 End Class
