@@ -20,17 +20,7 @@ Public Class AmvalHarness
 
     Public Shared Sub Start()
         If UI_Form IsNot Nothing Then Return
-        Dim Made As New ManualResetEvent(False)
-        Dim T As New Thread(Sub()
-                                UI_Form = New Form
-                                UI_Form.CreateControl()
-                                Dim H = UI_Form.Handle
-                                Made.Set()
-                                Application.Run()
-                            End Sub) With {.IsBackground = True}
-        T.SetApartmentState(ApartmentState.STA)
-        T.Start()
-        Made.WaitOne()
+        UI_Form = UiThread.Form()
         UI(Sub() Behind_Lock())
     End Sub
 
@@ -65,11 +55,12 @@ Public Class AmvalHarness
                   End Function)
     End Function
 
-    ''' <summary>Closes the forms a test left open: those of the program's thread (Mono's OpenForms also
-    ''' holds the forms other programs' harnesses keep on their own threads).</summary>
+    ''' <summary>Closes the forms a test left open, but not the windows the other programs' harnesses
+    ''' keep open on the same thread (the CRM's and CallerID's).</summary>
     Public Shared Sub Close_All()
+        Dim Others = {GetType(CRM.MdiMainForm).Assembly, GetType(CallerID.frm_Main).Assembly}
         UI(Sub()
-               For Each Frm As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X IsNot UI_Form AndAlso Not X.InvokeRequired).ToList
+               For Each Frm As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X IsNot UI_Form AndAlso Not Others.Contains(X.GetType.Assembly)).ToList
                    Frm.Dispose()
                Next
            End Sub)

@@ -25,17 +25,7 @@ Public Class CallerHarness
 
     Public Shared Sub Start()
         If UI_Form IsNot Nothing Then Return
-        Dim Made As New ManualResetEvent(False)
-        Dim T As New Thread(Sub()
-                                UI_Form = New Form
-                                UI_Form.CreateControl()
-                                Dim H = UI_Form.Handle
-                                Made.Set()
-                                Application.Run()
-                            End Sub) With {.IsBackground = True}
-        T.SetApartmentState(ApartmentState.STA)
-        T.Start()
-        Made.WaitOne()
+        UI_Form = UiThread.Form()
         UI(Sub() Behind_Lock())
     End Sub
 

@@ -20,20 +20,7 @@ Public Class CrmHarness
 
     Public Shared Sub Start()
         If UI_Form IsNot Nothing Then Return
-        Dim Made As New ManualResetEvent(False)
-        Dim T As New Thread(Sub()
-                                UI_Form = New Form
-                                UI_Form.CreateControl()
-                                Dim H = UI_Form.Handle
-                                Made.Set()
-                                ' An error on this thread (the end of the run aborts it) is written out
-                                ' instead of closing the main window, whose close asks the licence to log out.
-                                AddHandler Application.ThreadException, Sub(S, E) Console.Error.WriteLine(E.Exception)
-                                Application.Run()
-                            End Sub) With {.IsBackground = True}
-        T.SetApartmentState(ApartmentState.STA)
-        T.Start()
-        Made.WaitOne()
+        UI_Form = UiThread.Form()
         UI(Sub() Behind_Lock())
     End Sub
 

@@ -1,0 +1,34 @@
+Imports System.Threading
+
+''' <summary>
+''' The one thread that runs the message loop of every program the harnesses start (CRM, Amval,
+''' CallerID). Mono's GDI+ (libgdiplus) is not safe to use from several UI threads at once: programs
+''' painting on threads of their own corrupted its heap now and then and ended the test host.
+''' </summary>
+Public Class UiThread
+    Private Shared Loop_Form As Form
+    Private Shared ReadOnly Gate As New Object
+
+    ''' <summary>A form of that thread to Invoke on; the thread is started by the first call.</summary>
+    Public Shared Function Form() As Form
+        SyncLock Gate
+            If Loop_Form Is Nothing Then
+                Dim Made As New ManualResetEvent(False)
+                Dim T As New Thread(Sub()
+                                        Loop_Form = New Form
+                                        Loop_Form.CreateControl()
+                                        Dim H = Loop_Form.Handle
+                                        Made.Set()
+                                        ' An error on this thread (the end of the run aborts it) is written out
+                                        ' instead of closing a program's main window, whose close asks the licence to log out.
+                                        AddHandler Application.ThreadException, Sub(S, E) Console.Error.WriteLine(E.Exception)
+                                        Application.Run()
+                                    End Sub) With {.IsBackground = True}
+                T.SetApartmentState(ApartmentState.STA)
+                T.Start()
+                Made.WaitOne()
+            End If
+            Return Loop_Form
+        End SyncLock
+    End Function
+End Class
