@@ -11,12 +11,12 @@ Imports RALVELIN.SMS
 ''' open, user 1 logged in, panels 1-3 (SmsApp, Sepahan, PayamKotah) with panel 1 the default.
 ''' </summary>
 Public Class SmsTests
-    Private Shared Server As SmsProviders.SmsServer
+    Friend Shared Server As SmsProviders.SmsServer
     Private Shared Data As Databank
     Private Shared Z As Z_SMS
     Private Shared ReadOnly Lines() As String = {"", "3000101", "3000102", "3000103"}
 
-    Private Shared Sub Start()
+    Friend Shared Sub Start()
         If Z IsNot Nothing Then Exit Sub
         RALVELIN.Error.RALVELIN_Error.Answer = MsgBoxResult.Ok
         Server = New SmsProviders.SmsServer

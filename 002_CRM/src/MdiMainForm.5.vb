@@ -13,7 +13,8 @@ Partial Public Class MdiMainForm
             MT_K_Khadamat.Click, MT_K_Nobat.Click, MT_F_Naghd_D.Click, MT_F_Naghd_P.Click, MT_F_Hazine.Click, Mt_AN_Tamas.Click,
             Mt_AN_Note.Click, MT_C_Meeting.Click, MT_C_Survery.Click, Mt_AN_Recive.Click, Mt_AN_Send.Click, Mt_Report_Contact.Click,
             Mt_Report_Faktor.Click, Mt_Report_Naghd_D.Click, Mt_Report_Tamas.Click, Mt_Report_Dashboard.Click, Mt_S_ADD_Convert.Click,
-            Mt_S_Sanad.Click, TSL_Calender.Click, Mt_SMS_Setting.Click, Mt_SMS_SendOne.Click
+            Mt_S_Sanad.Click, TSL_Calender.Click, Mt_SMS_Setting.Click, Mt_SMS_SendOne.Click, Mt_SMS_SendList.Click, Mt_SMS_SendBGN.Click,
+            Mt_SMS_Recive_List.Click, Mt_SMS_G_Send.Click
         Select Case sender.Name
             Case MT_C_Contacts.Name : MDL_Short_Run("frm_C_Contacts")
             Case MT_F_Faktor.Name : MDL_Short_Run("frm_F_Faktor")
@@ -38,6 +39,10 @@ Partial Public Class MdiMainForm
             Case TSL_Calender.Name : MDL_Short_Run("frm_ST_G_Taghvim")
             Case Mt_SMS_Setting.Name : MDL_Short_Run("frm_SMS_Internet")
             Case Mt_SMS_SendOne.Name : MDL_Short_Run("User_SMS")
+            Case Mt_SMS_SendList.Name : MDL_Short_Run("frm_SMS_Send_List")
+            Case Mt_SMS_SendBGN.Name : MDL_Short_Run("frm_SMS_Status")
+            Case Mt_SMS_Recive_List.Name : MDL_Short_Run("frm_SMS_Recive_List")
+            Case Mt_SMS_G_Send.Name : MDL_Short_Run("frm_SMS_G_Send")
         End Select
     End Sub
 
@@ -45,7 +50,7 @@ Partial Public Class MdiMainForm
             MT_C_Emtiaz_List.Click, MT_C_Tags_List.Click, MT_F_Faktor_List.Click, MT_K_Khadamat_List.Click, MT_K_Nobat_List.Click,
             MT_F_Naghd_D_List.Click, MT_F_Naghd_P_List.Click, MT_F_Hazine_List.Click, Mt_AN_Tamas_E.Click, Mt_AN_Note_E.Click,
             MT_C_Meeting_List.Click, MT_C_Survery_List.Click, Mt_AN_Recive_E.Click, Mt_AN_Send_E.Click, Mt_S_Tahsildar.Click,
-            Mt_S_Shobe.Click, Mt_khadamat.Click, Mt_SMS_Setting_Send.Click
+            Mt_S_Shobe.Click, Mt_khadamat.Click, Mt_SMS_Setting_Send.Click, Mt_SMS_Send_List.Click
         Dim Noe As Table_Type
         Select Case sender.Name
             Case MT_C_Contacts_List.Name : Noe = Table_Type.C_Contacts
@@ -68,6 +73,7 @@ Partial Public Class MdiMainForm
             Case Mt_S_Shobe.Name : Noe = Table_Type.Shobe
             Case Mt_khadamat.Name : Noe = Table_Type.K_Kala
             Case Mt_SMS_Setting_Send.Name : Noe = Table_Type.SMS_Setting_Send
+            Case Mt_SMS_Send_List.Name : Noe = Table_Type.SMS_Send
         End Select
         MDL_Form_RENMENO(Me, Noe, False, True)
     End Sub

@@ -124,7 +124,7 @@ Module Mdls_Amval
             Case "User_SMS"
 
                 ' The SMS list is built from contacts before the send dialog opens.
-                Dim Mag() As RALVELIN.Public.Magic_SMS = MDL_SMS_Set_List(Table_Type.C_Contact)
+                Dim Mag() As RALVELIN.Public.Magic_SMS = MDL_SMS_Set_List(Table_Type.C_Contacts)
                 MdiMainForm.Z_SMS1.One_Send(MdiMainForm, Mag)
 
 
@@ -151,6 +151,14 @@ Module Mdls_Amval
 
             Case "frm_SMS_Internet"
                 MDL_Form_Load(MdiMainForm, New RALVELIN.SMS.frm_SMS_Internet(MdiMainForm.Z_SMS1), True)
+            Case "frm_SMS_Send_List" ' صندوق ارسال: the messages kept and not sent yet
+                If E_User.Mdl_User_FormS(NameForm, True) Then MDL_Form_RENMENO(MdiMainForm, Table_Type.SMS_Send, False, False, " AND BGN = " & CInt(SMS_INT.SMS_Status_Delivery.Saving))
+            Case "frm_SMS_Recive_List"
+                If E_User.Mdl_User_FormS(NameForm, True) Then MDL_Form_RENMENO(MdiMainForm, Table_Type.SMS_Recive)
+            Case "frm_SMS_Status" ' asks the providers the delivery of the messages sent
+                If E_User.Mdl_User_FormS(NameForm, True) Then E_Error.MDL_MsgBox("وضعیت تحویل " & MdiMainForm.Z_SMS1.Check_Delivery() & " پیامک روشن شد", RALVELIN.Error.RALVELIN_Error.Noe_Msgbox.Information, "پیامک")
+            Case "frm_SMS_G_Send"
+                If E_User.Mdl_User_FormS(NameForm, True) Then Mdls_SMS.SMS_Send_Report(MdiMainForm, "SMS_Send")
 
             Case "frm_C_Andicator_Recive" ' incoming letters: frm_AN_Recive is their screen
                 MDL_Form_Load(MdiMainForm, New frm_AN_Recive, True, IS_Modal, NameForm)

@@ -40,6 +40,7 @@ Module Mdls_SMS
       Find_SMS_Name = ""
       Dim Code As Object = E_Data.Find_Dual_Data(MdiMainForm, _
                       "Select * From dbo.FindSmsNumber(" & Code_SMS & ",'" & Replace(Mobile, "'", "''") & "')", xOnvan, Find_SMS_Name, Nothing, Nothing, Nothing)
+      xName = Find_SMS_Name
       ' A nonzero Code_SMS passed in is kept; only a zero code is filled from the lookup.
       If Code_SMS = 0 Then Code_SMS = Code
    End Function
@@ -102,6 +103,11 @@ Module Mdls_SMS
             ' For Nobat records the Mobile argument is replaced by the mobile of the contact
             ' joined to that K_Nobat row.
             Mobile = E_Data.Find_Data(MeForm, "Select C1.Mobile  From C_Contacts C1 Inner Join K_Nobat C2 On C1.Code_Contacts = C2.Code_Contacts And C2.Code_K_Nobat = " & Code_CRM)
+         Case Table_Type.C_Meeting
+            ' A meeting's message goes to the mobile of its contact.
+            Dim P As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
+            P.Add("@Code_C_Meeting", SqlDbType.BigInt, Code_CRM)
+            Mobile = E_Data.Find_Data(MeForm, "Select C1.Mobile From C_Contacts C1 Inner Join MA_C_Meeting C2 On C1.Code_Contacts = C2.Code_Contacts Where C2.Code_C_Meeting = @Code_C_Meeting", P.Params)
       End Select
       ' A missing mobile is not an error; the save still returns True.
       If Mobile = Nothing Then Return True
@@ -110,6 +116,6 @@ Module Mdls_SMS
    End Function
 
    Public Sub SMS_Send_Report(Meform As Object, Tablename As String)
-      MDL_Form_Load(Meform, New frm_Prv(Tablename, Table_Type.SMS_Send, "گزارش پیامهای ارسالی"), False, True, Nothing)
+      MDL_Form_Load(Meform, New frm_Prv(Tablename, Table_Type.Console_SMS_Send, "گزارش پیامهای ارسالی"), False, True, Nothing)
     End Sub
 End Module

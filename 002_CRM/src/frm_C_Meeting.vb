@@ -182,7 +182,10 @@ Public Class frm_C_Meeting
             '__________________________
         End With
         Z_User_Combo1.S_Data(P, "@Code_User", False)
-        If E_Data.ExecuteNonquery(Me, SQL, CommandType.Text, P.Params, True, 0) Then
+        Dim ID As Long
+        If E_Data.ExecuteNonquery(Me, SQL, CommandType.Text, P.Params, True, ID) Then
+            ' A new meeting sends its message per the smart-SMS rule of meetings.
+            Mdls_SMS.MDL_SMS_Send_Save(Me, TableCode, xCls_Object.Z_Type, ID, Nothing, True)
             Return True
         Else
             Return False

@@ -63,8 +63,7 @@ Public Class frm_S_SMS_Setting
         ' stays open.
         If txt_Matn.Check_Validate(Nothing) = False Then Exit Sub
         If txt_Name.Check_Validate(Nothing) = False Then Exit Sub
-        S_Data()
-        Me.DialogResult = Windows.Forms.DialogResult.Yes
+        If S_Data() Then Me.DialogResult = Windows.Forms.DialogResult.Yes
     End Sub
     Private Sub cmd_Pish_Click(sender As Object, e As EventArgs) Handles cmd_Pish.Click
         E_Error.MDL_MsgBox(MdiMainForm.Z_SMS1.Replcae_SMS_Find(xList_List, txt_Matn.Text, -1, ""), RALVELIN_Error.Noe_Msgbox.Info, "", RALVELIN_Error.Noe_Button.OK)
