@@ -97,6 +97,27 @@ Public Class CrmCommsTests
     End Sub
 
     <Fact>
+    Public Sub The_outbox_menu_lists_the_queued_messages_only()
+        Dim Matn As String = "صندوق " & Guid.NewGuid.ToString("N")
+        CrmHarness.Exec("Insert Into SMS_Send (Code_SMS, Mobile, Matn_Send, Code_IPn, BGN) Values (9301, '" & Mobile & "', N'" & Matn & "', 1, 0)")
+        Try
+            Dim Lists = Function() CrmHarness.Main_Form().Controls.OfType(Of frm_MSH).ToList
+            Dim Before = CrmHarness.UI(Lists)
+            CrmHarness.UI(Sub() CrmHarness.Main_Form().Mt_SMS_SendList.PerformClick())
+            Dim Texts As String() = CrmHarness.UI(Function()
+                                                      Dim F As frm_MSH = Lists().Except(Before).Single
+                                                      Dim R = F.MSH.Rows.Select(Function(x) String.Join("|", x.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value & "")))).ToArray
+                                                      F.Close()
+                                                      Return R
+                                                  End Function)
+            Assert.Single(Texts, Function(x) x.Contains(Matn))
+            Assert.DoesNotContain(Texts, Function(x) x.Contains("منو "))
+        Finally
+            CrmHarness.Exec("Delete From SMS_Send Where Matn_Send = N'" & Matn & "'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Saving_a_new_meeting_sends_the_meeting_rule_text_to_its_contact()
         Dim Key As String = Guid.NewGuid.ToString("N").Substring(0, 8)
         For Each SQL As String In {
