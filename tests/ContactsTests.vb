@@ -9,6 +9,14 @@ Imports Xunit
 ''' </summary>
 <Collection("CRM")>
 Public Class ContactsTests
+    Implements IDisposable
+    ''' <summary>Rows a test leaves that other tests' expectations would see (SMS sends, contacts).</summary>
+    Private ReadOnly Cleanup As New List(Of String)
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each SQL As String In Cleanup
+            CrmHarness.Exec(SQL)
+        Next
+    End Sub
     Public Sub New()
         CrmHarness.Start()
         For Each SQL As String In {
@@ -48,7 +56,7 @@ Public Class ContactsTests
         Return CrmHarness.Scalar(SQL).ToString
     End Function
     ''' <summary>Saves a contact through the contact form and returns its code.</summary>
-    Private Shared Function New_Contact(ByVal Name As String, ByVal Mobile As String, Optional ByRef Result As DialogResult = Nothing) As Long
+    Private Function New_Contact(ByVal Name As String, ByVal Mobile As String, Optional ByRef Result As DialogResult = Nothing) As Long
         Dim Saved As DialogResult
         Dim Code As Long = On_Form(Function() New frm_C_Contacts(),
                                    Function(Frm)
@@ -60,6 +68,7 @@ Public Class ContactsTests
                                        Return CLng(Frm.Code_Contacts.Value)
                                    End Function)
         Result = Saved
+        Cleanup.Add("Delete From C_Contacts Where Code_Contacts = " & Code)
         Return Code
     End Function
 
@@ -70,8 +79,10 @@ Public Class ContactsTests
         Dim Code As Long = New_Contact("کارت", Mobile, Saved)
         Assert.Equal(DialogResult.Yes, Saved)
         Assert.Equal(Mobile, Scalar_Text("Select Mobile From C_Contacts Where Code_Contacts = " & Code))
-        ' A message sent to the number alone (no contact code) belongs on the card by its mobile.
-        CrmHarness.Exec("Insert Into SMS_Send (Code_SMS, Mobile, Matn_Send, Date_Send) Values (0, '" & Mobile & "', N'سلام', '1399/01/01')")
+        ' A message sent to the number alone (no contact code) belongs on the card by its mobile;
+        ' kept as delivered (BGN 5), so no send queue takes it.
+        CrmHarness.Exec("Insert Into SMS_Send (Code_SMS, Mobile, Matn_Send, Date_Send, BGN) Values (0, '" & Mobile & "', N'سلام', '1399/01/01', 5)")
+        Cleanup.Add("Delete From SMS_Send Where Mobile = '" & Mobile & "'")
 
         Dim Card As frm_C_Contacts_Cardex = CrmHarness.UI(Function()
                                                                Dim F As New frm_C_Contacts_Cardex(Code)
