@@ -255,4 +255,97 @@ Public Class ContactsTests
                 End Function)
         Assert.Equal("2 3", Scalar_Text("Select Concat(BGS, ' ', Status) From C_Notes Where Code_C_Notes = " & Note))
     End Sub
+    <Fact>
+    Public Sub An_expense_entered_from_the_menu_is_saved_and_listed()
+        CrmHarness.Exec("Delete From TM_F_Sandogh Where Code_F_Sandogh = 9601")
+        CrmHarness.Exec("Insert Into TM_F_Sandogh (Code_F_Sandogh, Name_F_Sandogh) Values (9601, N'صندوق هزینه')")
+        Cleanup.Add("Delete From F_Hazine Where Code_F_Sandogh = 9601")
+        Cleanup.Add("Delete From TM_F_Sandogh Where Code_F_Sandogh = 9601")
+        Dim Code As Long
+        On_Dialog(Of frm_F_Hazine)(Sub() CrmHarness.Main_Form().MT_F_Hazine.PerformClick(),
+                                   Sub(Frm)
+                                       Code = Val(Frm.Code_F_Hazine.Text)
+                                       Frm.Tavasot.Text = "انبار"
+                                       Frm.Z_Code_F_Sandogh.Value = 9601
+                                       Frm.Price_F_Hazine.Value = 42000
+                                       Frm.CmdSave.PerformClick()
+                                       If Frm.Visible Then Frm.Dispose()
+                                   End Sub)
+        Assert.Equal("42000 انبار 0", Scalar_Text("Select Concat(Cast(Price_F_Hazine As Int), ' ', Tavasot, ' ', CH_IS) From F_Hazine Where Code_F_Sandogh = 9601 And Code_F_Hazine = " & Code))
+        ' The expense list (its menu) shows it.
+        CrmHarness.UI(Sub() CrmHarness.Main_Form().MT_F_Hazine_List.PerformClick())
+        Dim List As frm_MSH = Nothing
+        Assert.True(CrmHarness.Wait(Function()
+                                        List = Application.OpenForms.OfType(Of frm_MSH).LastOrDefault()
+                                        Return List IsNot Nothing AndAlso List.MSH.RowCount > 0
+                                    End Function), "the expense list did not open with rows")
+        Dim Codes As String() = CrmHarness.UI(Function()
+                                                  Dim C = CType(List.MSH.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray
+                                                  List.Dispose()
+                                                  Return C
+                                              End Function)
+        Assert.Contains(Code.ToString, Codes)
+    End Sub
+
+    <Fact>
+    Public Sub The_calls_report_lists_only_the_calls_of_the_number_given()
+        Dim Tel As String = "026" & Now.ToString("HHmmssf")
+        CrmHarness.Exec("Delete From S_C_Tamas Where Code_C_Tamas In (9601, 9602)")
+        CrmHarness.Exec("Insert Into S_C_Tamas (Code_C_Tamas, Date_C_Tamas, Tel_C_Tamas) Values (9601, '1399/01/01', '" & Tel & "')")
+        CrmHarness.Exec("Insert Into S_C_Tamas (Code_C_Tamas, Date_C_Tamas, Tel_C_Tamas) Values (9602, '1399/01/01', '0021')")
+        Cleanup.Add("Delete From S_C_Tamas Where Code_C_Tamas In (9601, 9602)")
+        Dim Opening As Task = Task.Run(Sub() CrmHarness.UI(Sub() CrmHarness.Main_Form().Mt_Report_Tamas.PerformClick()))
+        Dim Report As frm_G_Tamas = Nothing
+        Assert.True(CrmHarness.Wait(Function()
+                                        Report = Application.OpenForms.OfType(Of frm_G_Tamas).FirstOrDefault(Function(F) F.Visible)
+                                        Return Report IsNot Nothing
+                                    End Function), "frm_G_Tamas did not open")
+        Dim Codes As String() = Nothing
+        Try
+            CrmHarness.UI(Sub()
+                              Report.CHB_Tel.Checked = True
+                              Report.ZZ_Tel.Text = Tel
+                          End Sub)
+            On_Dialog(Of frm_Prv)(Sub() Report.CmdReport.PerformClick(),
+                                  Sub(Prv)
+                                      Codes = CType(Prv.MSH.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray
+                                      Prv.CmdExit.PerformClick()
+                                  End Sub)
+        Finally
+            CrmHarness.UI(Sub() Report.Dispose())
+            Opening.Wait(10000)
+        End Try
+        Assert.Equal({"9601"}, Codes)
+    End Sub
+
+    <Fact>
+    Public Sub An_invoice_intermediary_saved_in_its_window_is_listed_with_its_share()
+        CrmHarness.Exec("Delete From KH_Vizit Where Code_AV = 9601")
+        CrmHarness.Exec("Delete From KH_T_Vizitor Where Code_AV = 9601")
+        CrmHarness.Exec("Insert Into KH_T_Vizitor (Code_AV, Name_AV) Values (9601, N'واسطه آزمون')")
+        Cleanup.Add("Delete From KH_Vizit Where Code_AV = 9601")
+        Cleanup.Add("Delete From KH_T_Vizitor Where Code_AV = 9601")
+        Dim List As frm_KH_T_List = CrmHarness.UI(Function()
+                                                      Dim L As New frm_KH_T_List With {.TableCode = 1, .TableName = "KH_Vizit", .Price_Kol = 1000000, .Price_Aghlam = 800000}
+                                                      L.Show()
+                                                      Return L
+                                                  End Function)
+        Try
+            On_Dialog(Of frm_KH_Vizit)(Sub() List.CmdNew.PerformClick(),
+                                       Sub(Row)
+                                           Row.Z_S_Vizitor.ID = 9601
+                                           Row.cmbRavesh.SelectedIndex = 1
+                                           Row.txtCode.Text = "5"
+                                           Row.CmdSave.PerformClick()
+                                       End Sub)
+            ' Five percent of the items (800000).
+            Dim Shown As Object() = CrmHarness.UI(Function()
+                                                      Dim R = List.DGW.Rows.Cast(Of DataGridViewRow).Single(Function(X) Val(X.Cells(2).Value) = 9601)
+                                                      Return New Object() {R.Cells(3).Value, CDec(R.Cells(5).Value)}
+                                                  End Function)
+            Assert.Equal(New Object() {"واسطه آزمون", 40000D}, Shown)
+        Finally
+            CrmHarness.UI(Sub() List.Dispose())
+        End Try
+    End Sub
 End Class

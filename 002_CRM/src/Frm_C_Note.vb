@@ -162,10 +162,7 @@ L0:
 
         Code_Note_T = If(EditMode, Val(TableCode), RALVELIN_Data.Max_Data(Me, "R_Note", "Code_Note", 1) - 1)
 
-#If CRM_FORMS Then
-        ' Waits for the note event type of the older event register (Event_Class has none yet).
         Event_Save(Me, Event_Class.Event_Type.Note, Code_Note_T)
-#End If
 
         ' A result of Yes tells the caller a save happened and closes the form when it is shown
         ' modally.

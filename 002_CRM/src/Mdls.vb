@@ -121,6 +121,14 @@ Public Class Event_Class
         ' The names the older letter forms (frm_AN_Send, Frm_AN_Recive) give the same events.
         AN_Recive = ET_AN_Recive
         AN_Send = ET_AN_Send
+        ' Types of the older event register that the legacy contract, meeting, minutes, support and
+        ' note forms (R_Gharar, R_Jalase, R_S_Jalase, S_Support, R_Note) raise. Tbl_C_Event has no
+        ' column for these sources, so Event_Save records none of them and returns False.
+        Gharar = 60
+        Jalase = 61
+        Jalase_Paper = 62
+        Support = 63
+        Note = 64
     End Enum
 
 End Class
@@ -219,7 +227,8 @@ Module Mdls_Event
 
         End Select
 
-        ' Types without a Case (ET_AN_Recive_Copy, ET_AN_Send_Copy, ET_Tamas), or a record with no
+        ' Types without a Case (ET_AN_Recive_Copy, ET_AN_Send_Copy, ET_Tamas and the older register's
+        ' Gharar, Jalase, Jalase_Paper, Support, Note), or a record with no
         ' valid users, leave SQL_Params empty and return False.
         If SQL_Params <> Nothing Then
             Dim params As New RALVELIN_ParametrCollection

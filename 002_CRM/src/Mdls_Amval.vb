@@ -178,17 +178,17 @@ Module Mdls_Amval
             Case "frm_C_Notes"
                 MDL_Form_Load(MdiMainForm, New frm_C_Notes(Nothing, 0, True), True, IS_Modal)
 
-#If CRM_FORMS Then
+#If NAMES_HIDDEN Then
             Case "frm_S_Shobe"
                 MDL_Form_Load(MdiMainForm, New frm_S_Shobe, True, IS_Modal)
 
             Case "frm_C_Tags"
                 MDL_Form_Load(MdiMainForm, New frm_C_Tags("", 0, True), True, IS_Modal)
+#End If
             Case "frm_F_Hazine"
                 MDL_Form_Load(MdiMainForm, New frm_F_Hazine, True, IS_Modal)
             Case "frm_G_Tamas"
                 MDL_Form_Load(MdiMainForm, New frm_G_Tamas, True, IS_Modal)
-#End If
 
             Case "frm_K_Nobat"
                 MDL_Form_Load(MdiMainForm, New frm_K_Nobat, True, IS_Modal)

@@ -60,10 +60,7 @@ Module Mdls_RCRM
 
             If RALVELIN_Data.Sql_Command(Meform, SQL) = False Then Return False
 
-#If CRM_FORMS Then
-            ' Waits for the contract event type (Event_Class has none yet).
             Mdls_Event.Event_Save(Meform, Event_Class.Event_Type.Gharar, Val(Code_N))
-#End If
 
             Mdl_SMS_Gharar(Meform, Code_N, False)
 
@@ -122,10 +119,7 @@ Module Mdls_RCRM
                 ElseIf RALVELIN_Data.Sql_Command(Meform, SQL) = False Then
                 Else
                     RALVELIN_Data.Commit_Transaction("JL" & ID_SYS_TMP)
-#If CRM_FORMS Then
-                    ' Waits for the meeting event type (Event_Class has none yet).
                     Mdls_Event.Event_Save(Meform, Event_Class.Event_Type.Jalase, Val(Code_N))
-#End If
 
                     Mdl_SMS_Jalase(Meform, Code_N, False)
 

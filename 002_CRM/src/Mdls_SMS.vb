@@ -45,9 +45,7 @@ Module Mdls_SMS
    End Function
 
    Public Sub SMS_Tamas(cSMS As RALVELIN.SMS.ZE_SMS, Code_SMS As Long)
-#If CRM_FORMS Then
       MDL_Form_Load(MdiMainForm, New frm_C_Tamas(cSMS.Mobile, cSMS.Matn, cSMS.Refrence, False), True, True, Nothing)
-#End If
    End Sub
 
    Public Sub SMS_Contact(cSMS As RALVELIN.SMS.ZE_SMS, Code_SMS As Long)

@@ -195,10 +195,7 @@ L0:
         ' All statements go out as one ";"-joined command. On failure the method returns False and
         ' the form stays open.
         If Not RALVELIN_Data.Sql_Command(Me, SQL_STR, True, "", Nothing) Then Return False
-#If CRM_FORMS Then
-        ' Waits for the minutes event type of the older event register (Event_Class has none yet).
         Mdls_Event.Event_Save(Me, CRM.Event_Class.Event_Type.Jalase_Paper, CodeS_Jalase)
-#End If
         ' Yes tells the caller that a save happened, and it closes the form when shown as a
         ' dialog.
         Me.DialogResult = Windows.Forms.DialogResult.Yes

@@ -26,6 +26,16 @@ Public Class frm_C_Tamas
         End Select
     End Sub
 
+    ''' <summary>
+    ''' A call noted from a message of the SMS panel (Mdls_SMS.SMS_Tamas): its number and text fill the
+    ''' call. The message's reference and the flag the panel passes have no column in S_C_Tamas.
+    ''' </summary>
+    Public Sub New(ByVal Tel As String, ByVal Matn As String, ByVal Refrence As Long, ByVal IS_Edit As Boolean)
+        Me.New()
+        Tel_C_Tamas.Value = Tel
+        Matn_C_Tamas.Value = Matn
+    End Sub
+
     Public Sub CmdExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdExit.Click
         Me.Dispose()
     End Sub

@@ -155,11 +155,9 @@ Public Class frm_KH_T_List
         If RALVELIN_User.Mdl_User_FormS(Noe_form.ToString, True) = False Then Exit Sub
 
         Select Case Noe_form
-#If CRM_FORMS Then
             Case Z_SH.Noe_RENMENO.zn_KH_T_Vizitor
                 ' Empty means a new entry; only a Yes result reloads the list.
                 If MDL_Form_Load(Me, New frm_KH_Vizit, VariantType.Empty, TableName, False, True) = Windows.Forms.DialogResult.Yes Then RENMENO()
-#End If
 
 
             Case Z_SH.Noe_RENMENO.zn_KH_T_Hazine
@@ -175,10 +173,8 @@ Public Class frm_KH_T_List
         If RALVELIN_User.Mdl_User_FormS(Noe_form.ToString, True) = False Then Exit Sub
 
         Select Case Noe_form
-#If CRM_FORMS Then
             Case Z_SH.Noe_RENMENO.zn_KH_T_Vizitor
                 If MDL_Form_Load(Me, New frm_KH_Vizit, Val(DGW.CurrentRow.Cells(1).Value), TableName, False, True) = Windows.Forms.DialogResult.Yes Then RENMENO()
-#End If
 
             Case Z_SH.Noe_RENMENO.zn_KH_T_Hazine
                 If MDL_Form_Load(Me, New frm_KH_Hazine, Val(DGW.CurrentRow.Cells(1).Value), TableName, False, True) = Windows.Forms.DialogResult.Yes Then RENMENO()

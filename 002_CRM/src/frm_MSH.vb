@@ -276,7 +276,7 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                 xfrm = New RALVELIN.SMS.frm_SMS_Panel(Edit_Code)
             Case MVC_Classes.Table_Type.Visitor
                 xfrm = New frm_S_Visitor(Edit_Code)
-#If CRM_FORMS Then
+#If NAMES_HIDDEN Then
             Case MVC_Classes.Table_Type.Shobe
                 xfrm = New frm_S_Shobe(Edit_Code)
 #End If
@@ -316,10 +316,8 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
             Case MVC_Classes.Table_Type.F_Naghd_Pardakht
                 xLate = "frm_F_Naghd_Pardakht"
                 xfrm = New frm_F_Naghd_Pardakht(Edit_Code)
-#If CRM_FORMS Then
             Case MVC_Classes.Table_Type.F_Hazine
                 xfrm = New frm_F_Hazine(Edit_Code)
-#End If
             Case MVC_Classes.Table_Type.K_Khadamat
                 xfrm = New frm_K_Khadamat(Edit_Code)
             Case MVC_Classes.Table_Type.K_Kala

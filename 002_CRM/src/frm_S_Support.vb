@@ -353,10 +353,7 @@ L0:
             If Mdls_RCRM.Atach_Save_SQL(Code, "S_Support", fs.FileName, fs.ZipByte(Pass_Atach), fs.FileType) = False Then GoTo L1
         Next
 
-#If CRM_FORMS Then
-        ' Waits for the support event type of the older event register (Event_Class has none yet).
         Event_Save(Me, Event_Class.Event_Type.Support, Code)
-#End If
 
         ' The result of the commit decides whether the caller sees success.
         Return RALVELIN_Data.Commit_Transaction("SU" & ID_SYS_TMP)

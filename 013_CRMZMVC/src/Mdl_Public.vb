@@ -168,6 +168,8 @@ Public Class MVC_Classes
     FR_K_Khadamat_DTL = 171
     DTL = 174
     TBL_13 = 205
+    ' frm_Prv's call report, which lists the calls of a view through Cls_Tamas (its '102).
+    Console_RENMENO_S_Tamas = 102
     ' Names the callers use that have no code of their own above: numbered from 1001.
     [SL_F_Faktor] = 1001
     [_218_Horof] = 1002
@@ -180,7 +182,6 @@ Public Class MVC_Classes
     [C_Star] = 1009
     [Campaign] = 1010
     [Campaigns] = 1011
-    [Console_RENMENO_S_Tamas] = 1012
     [Console_SMS_Send] = 1013
     [Console_User_OP] = 1014
     [Contact] = 1015
