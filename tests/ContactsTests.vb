@@ -348,4 +348,23 @@ Public Class ContactsTests
             CrmHarness.UI(Sub() List.Dispose())
         End Try
     End Sub
+    <Fact>
+    Public Sub A_survey_of_a_contact_entered_from_the_menu_takes_the_contacts_name_and_mobile()
+        CrmHarness.Exec("Delete From C_Contacts Where Code_Contacts = 9602")
+        CrmHarness.Exec("Insert Into C_Contacts (Code_Contacts, Onvan, Name_Contacts, Fame_Contacts, Mobile) Values (9602, N'آقای', N'نظر', N'سنج', '09120009602')")
+        Cleanup.Add("Delete From C_Survey Where Code_Contacts = 9602")
+        Cleanup.Add("Delete From C_Contacts Where Code_Contacts = 9602")
+        On_Dialog(Of frm_C_Survey)(Sub() CrmHarness.Main_Form().MT_C_Survery.PerformClick(),
+                                   Sub(Frm)
+                                       Frm.RadioButton1.Checked = True
+                                       Frm.Z_Code_Contact.Value = 9602
+                                       Frm.Rate_1.Text = "4"
+                                       Frm.Rate_2.Text = "3"
+                                       Frm.Rate_3.Text = "5"
+                                       Frm.Matn_C_Survey.Text = "راضی"
+                                       Frm.CmdSave.PerformClick()
+                                       If Frm.Visible Then Frm.Dispose()
+                                   End Sub)
+        Assert.Equal("نظر سنج 09120009602 4 3 5", Scalar_Text("Select Concat(Name_C_Survey, ' ', Mobile, ' ', Rate_1, ' ', Rate_2, ' ', Rate_3) From C_Survey Where Code_Contacts = 9602"))
+    End Sub
 End Class
