@@ -9,6 +9,14 @@ Imports Xunit
 ''' </summary>
 <Collection("CRM")>
 Public Class ContactsTests
+    Implements IDisposable
+    ''' <summary>Rows a test leaves that other tests' expectations would see (SMS sends, contacts).</summary>
+    Private ReadOnly Cleanup As New List(Of String)
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each SQL As String In Cleanup
+            CrmHarness.Exec(SQL)
+        Next
+    End Sub
     Public Sub New()
         CrmHarness.Start()
         For Each SQL As String In {
@@ -48,7 +56,7 @@ Public Class ContactsTests
         Return CrmHarness.Scalar(SQL).ToString
     End Function
     ''' <summary>Saves a contact through the contact form and returns its code.</summary>
-    Private Shared Function New_Contact(ByVal Name As String, ByVal Mobile As String, Optional ByRef Result As DialogResult = Nothing) As Long
+    Private Function New_Contact(ByVal Name As String, ByVal Mobile As String, Optional ByRef Result As DialogResult = Nothing) As Long
         Dim Saved As DialogResult
         Dim Code As Long = On_Form(Function() New frm_C_Contacts(),
                                    Function(Frm)
@@ -60,6 +68,7 @@ Public Class ContactsTests
                                        Return CLng(Frm.Code_Contacts.Value)
                                    End Function)
         Result = Saved
+        Cleanup.Add("Delete From C_Contacts Where Code_Contacts = " & Code)
         Return Code
     End Function
 
@@ -70,8 +79,10 @@ Public Class ContactsTests
         Dim Code As Long = New_Contact("کارت", Mobile, Saved)
         Assert.Equal(DialogResult.Yes, Saved)
         Assert.Equal(Mobile, Scalar_Text("Select Mobile From C_Contacts Where Code_Contacts = " & Code))
-        ' A message sent to the number alone (no contact code) belongs on the card by its mobile.
-        CrmHarness.Exec("Insert Into SMS_Send (Code_SMS, Mobile, Matn_Send, Date_Send) Values (0, '" & Mobile & "', N'سلام', '1399/01/01')")
+        ' A message sent to the number alone (no contact code) belongs on the card by its mobile;
+        ' kept as delivered (BGN 5), so no send queue takes it.
+        CrmHarness.Exec("Insert Into SMS_Send (Code_SMS, Mobile, Matn_Send, Date_Send, BGN) Values (0, '" & Mobile & "', N'سلام', '1399/01/01', 5)")
+        Cleanup.Add("Delete From SMS_Send Where Mobile = '" & Mobile & "'")
 
         Dim Card As frm_C_Contacts_Cardex = CrmHarness.UI(Function()
                                                                Dim F As New frm_C_Contacts_Cardex(Code)
@@ -243,5 +254,117 @@ Public Class ContactsTests
                     Return Frm.DialogResult
                 End Function)
         Assert.Equal("2 3", Scalar_Text("Select Concat(BGS, ' ', Status) From C_Notes Where Code_C_Notes = " & Note))
+    End Sub
+    <Fact>
+    Public Sub An_expense_entered_from_the_menu_is_saved_and_listed()
+        CrmHarness.Exec("Delete From TM_F_Sandogh Where Code_F_Sandogh = 9601")
+        CrmHarness.Exec("Insert Into TM_F_Sandogh (Code_F_Sandogh, Name_F_Sandogh) Values (9601, N'صندوق هزینه')")
+        Cleanup.Add("Delete From F_Hazine Where Code_F_Sandogh = 9601")
+        Cleanup.Add("Delete From TM_F_Sandogh Where Code_F_Sandogh = 9601")
+        Dim Code As Long
+        On_Dialog(Of frm_F_Hazine)(Sub() CrmHarness.Main_Form().MT_F_Hazine.PerformClick(),
+                                   Sub(Frm)
+                                       Code = Val(Frm.Code_F_Hazine.Text)
+                                       Frm.Tavasot.Text = "انبار"
+                                       Frm.Z_Code_F_Sandogh.Value = 9601
+                                       Frm.Price_F_Hazine.Value = 42000
+                                       Frm.CmdSave.PerformClick()
+                                       If Frm.Visible Then Frm.Dispose()
+                                   End Sub)
+        Assert.Equal("42000 انبار 0", Scalar_Text("Select Concat(Cast(Price_F_Hazine As Int), ' ', Tavasot, ' ', CH_IS) From F_Hazine Where Code_F_Sandogh = 9601 And Code_F_Hazine = " & Code))
+        ' The expense list (its menu) shows it.
+        CrmHarness.UI(Sub() CrmHarness.Main_Form().MT_F_Hazine_List.PerformClick())
+        Dim List As frm_MSH = Nothing
+        Assert.True(CrmHarness.Wait(Function()
+                                        List = Application.OpenForms.OfType(Of frm_MSH).LastOrDefault()
+                                        Return List IsNot Nothing AndAlso List.MSH.RowCount > 0
+                                    End Function), "the expense list did not open with rows")
+        Dim Codes As String() = CrmHarness.UI(Function()
+                                                  Dim C = CType(List.MSH.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray
+                                                  List.Dispose()
+                                                  Return C
+                                              End Function)
+        Assert.Contains(Code.ToString, Codes)
+    End Sub
+
+    <Fact>
+    Public Sub The_calls_report_lists_only_the_calls_of_the_number_given()
+        Dim Tel As String = "026" & Now.ToString("HHmmssf")
+        CrmHarness.Exec("Delete From S_C_Tamas Where Code_C_Tamas In (9601, 9602)")
+        CrmHarness.Exec("Insert Into S_C_Tamas (Code_C_Tamas, Date_C_Tamas, Tel_C_Tamas) Values (9601, '1399/01/01', '" & Tel & "')")
+        CrmHarness.Exec("Insert Into S_C_Tamas (Code_C_Tamas, Date_C_Tamas, Tel_C_Tamas) Values (9602, '1399/01/01', '0021')")
+        Cleanup.Add("Delete From S_C_Tamas Where Code_C_Tamas In (9601, 9602)")
+        Dim Opening As Task = Task.Run(Sub() CrmHarness.UI(Sub() CrmHarness.Main_Form().Mt_Report_Tamas.PerformClick()))
+        Dim Report As frm_G_Tamas = Nothing
+        Assert.True(CrmHarness.Wait(Function()
+                                        Report = Application.OpenForms.OfType(Of frm_G_Tamas).FirstOrDefault(Function(F) F.Visible)
+                                        Return Report IsNot Nothing
+                                    End Function), "frm_G_Tamas did not open")
+        Dim Codes As String() = Nothing
+        Try
+            CrmHarness.UI(Sub()
+                              Report.CHB_Tel.Checked = True
+                              Report.ZZ_Tel.Text = Tel
+                          End Sub)
+            On_Dialog(Of frm_Prv)(Sub() Report.CmdReport.PerformClick(),
+                                  Sub(Prv)
+                                      Codes = CType(Prv.MSH.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray
+                                      Prv.CmdExit.PerformClick()
+                                  End Sub)
+        Finally
+            CrmHarness.UI(Sub() Report.Dispose())
+            Opening.Wait(10000)
+        End Try
+        Assert.Equal({"9601"}, Codes)
+    End Sub
+
+    <Fact>
+    Public Sub An_invoice_intermediary_saved_in_its_window_is_listed_with_its_share()
+        CrmHarness.Exec("Delete From KH_Vizit Where Code_AV = 9601")
+        CrmHarness.Exec("Delete From KH_T_Vizitor Where Code_AV = 9601")
+        CrmHarness.Exec("Insert Into KH_T_Vizitor (Code_AV, Name_AV) Values (9601, N'واسطه آزمون')")
+        Cleanup.Add("Delete From KH_Vizit Where Code_AV = 9601")
+        Cleanup.Add("Delete From KH_T_Vizitor Where Code_AV = 9601")
+        Dim List As frm_KH_T_List = CrmHarness.UI(Function()
+                                                      Dim L As New frm_KH_T_List With {.TableCode = 1, .TableName = "KH_Vizit", .Price_Kol = 1000000, .Price_Aghlam = 800000}
+                                                      L.Show()
+                                                      Return L
+                                                  End Function)
+        Try
+            On_Dialog(Of frm_KH_Vizit)(Sub() List.CmdNew.PerformClick(),
+                                       Sub(Row)
+                                           Row.Z_S_Vizitor.ID = 9601
+                                           Row.cmbRavesh.SelectedIndex = 1
+                                           Row.txtCode.Text = "5"
+                                           Row.CmdSave.PerformClick()
+                                       End Sub)
+            ' Five percent of the items (800000).
+            Dim Shown As Object() = CrmHarness.UI(Function()
+                                                      Dim R = List.DGW.Rows.Cast(Of DataGridViewRow).Single(Function(X) Val(X.Cells(2).Value) = 9601)
+                                                      Return New Object() {R.Cells(3).Value, CDec(R.Cells(5).Value)}
+                                                  End Function)
+            Assert.Equal(New Object() {"واسطه آزمون", 40000D}, Shown)
+        Finally
+            CrmHarness.UI(Sub() List.Dispose())
+        End Try
+    End Sub
+    <Fact>
+    Public Sub A_survey_of_a_contact_entered_from_the_menu_takes_the_contacts_name_and_mobile()
+        CrmHarness.Exec("Delete From C_Contacts Where Code_Contacts = 9602")
+        CrmHarness.Exec("Insert Into C_Contacts (Code_Contacts, Onvan, Name_Contacts, Fame_Contacts, Mobile) Values (9602, N'آقای', N'نظر', N'سنج', '09120009602')")
+        Cleanup.Add("Delete From C_Survey Where Code_Contacts = 9602")
+        Cleanup.Add("Delete From C_Contacts Where Code_Contacts = 9602")
+        On_Dialog(Of frm_C_Survey)(Sub() CrmHarness.Main_Form().MT_C_Survery.PerformClick(),
+                                   Sub(Frm)
+                                       Frm.RadioButton1.Checked = True
+                                       Frm.Z_Code_Contact.Value = 9602
+                                       Frm.Rate_1.Text = "4"
+                                       Frm.Rate_2.Text = "3"
+                                       Frm.Rate_3.Text = "5"
+                                       Frm.Matn_C_Survey.Text = "راضی"
+                                       Frm.CmdSave.PerformClick()
+                                       If Frm.Visible Then Frm.Dispose()
+                                   End Sub)
+        Assert.Equal("نظر سنج 09120009602 4 3 5", Scalar_Text("Select Concat(Name_C_Survey, ' ', Mobile, ' ', Rate_1, ' ', Rate_2, ' ', Rate_3) From C_Survey Where Code_Contacts = 9602"))
     End Sub
 End Class
