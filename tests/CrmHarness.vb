@@ -19,7 +19,13 @@ Public Class CrmHarness
     Private Shared UI_Form As Form
 
     Public Shared Sub Start()
-        If UI_Form IsNot Nothing Then Return
+        ' RALVELIN.Tools keeps one set of globals per process: other programs' tests hand it theirs.
+        If UI_Form IsNot Nothing Then
+            UI(Sub()
+                   Dim Tools As New RALVELIN.Tools.Set_New(E_Data, E_Public, E_Error, E_User)
+               End Sub)
+            Return
+        End If
         UI_Form = UiThread.Form()
         UI(Sub() Behind_Lock())
     End Sub

@@ -192,11 +192,16 @@ Public Class CrmStartTests
     <Fact>
     Public Sub The_user_log_is_kept_in_the_CRM_database_once_the_main_window_is_open()
         ' The main window opens the attachment database when it loads.
-        CrmHarness.Main_Form()
-        Dim SQL As String = "Select Count(*) From User_Opr Where Code_User = 1 And Noe_SU = 0"
-        Dim Before As Integer = CInt(CrmHarness.Scalar(SQL))
-        Assert.True(CrmHarness.UI(Function() MdlUser.Mdl_UserCheck(Nothing, 1, "1234")))
-        Assert.Equal(Before + 1, CInt(CrmHarness.Scalar(SQL)))
+        Dim Main As MdiMainForm = CrmHarness.UI(Function() New MdiMainForm)
+        Try
+            CrmHarness.UI(Sub() Main.Show())
+            Dim SQL As String = "Select Count(*) From User_Opr Where Code_User = 1 And Noe_SU = 0"
+            Dim Before As Integer = CInt(CrmHarness.Scalar(SQL))
+            Assert.True(CrmHarness.UI(Function() MdlUser.Mdl_UserCheck(Nothing, 1, "1234")))
+            Assert.Equal(Before + 1, CInt(CrmHarness.Scalar(SQL)))
+        Finally
+            CrmHarness.UI(Sub() Main.Dispose())
+        End Try
     End Sub
 
     <Fact>

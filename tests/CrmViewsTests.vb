@@ -82,7 +82,7 @@ Public Class CrmViewsTests
                                             List = CrmHarness.Main_Form().Controls.OfType(Of frm_MSH).LastOrDefault(Function(F) F.Text = New RALVELIN.EMVC.Subs.CLs_S_Monasebat().Z_Caption)
                                             Return List IsNot Nothing
                                         End Function), "the occasions list did not open")
-            Dim Occasion As Form = Opened(Of RALVELIN.Tools.frm_ST_Monasebat)(Sub() List.CmdNew.PerformClick())
+            Dim Occasion As Form = Opened(Of RALVELIN.Tools.frm_ST_Monasebat)(Sub() List.CmdNew_Click(Nothing, Nothing))
             CrmHarness.UI(Sub()
                               Box(Occasion, "Name_S_Monasebat").Text = Name
                               Box(Occasion, "Date_S_Monasebat").Text = "0000/11/27"
