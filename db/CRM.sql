@@ -2008,9 +2008,9 @@ BEGIN
     RETURN
 END
 GO
--- Accounting preview and posting (frm_ACC_Sanad). The ledger database they post to is outside
--- this product: each returns the rows of its group in the date range, and the form then marks
--- them BGM = 10.
+-- Accounting preview and posting (frm_ACC_Sanad): the previews list the rows of the date range not
+-- yet sent (BGM = 3 invoices, BGM < 10 receipts); after each posting step the form marks its rows
+-- BGM = 10.
 CREATE PROCEDURE [PR_ACC_V_Faktor] @Date_1 CHAR(10), @Date_2 CHAR(10) AS
 BEGIN
     SELECT [Code_F_Faktor], [Date_F_Faktor], [Code_Contacts], [Price_Kol], [Takhfif_F_Faktor], [Price_Mal]
@@ -2028,28 +2028,62 @@ BEGIN
     SELECT [ID_SC], [Name_SC] FROM [SUB_Child] WHERE [Noe_SC] = 156
 END
 GO
+-- The posting steps. The accounting program is outside this product (stand-in:
+-- stubs/Accounting/Accounting.sql); its database is the current period's F_Dore.Name_F_DB (the last
+-- period, which Z_Dore proposes). Each step writes the lines of its group into #ACC and
+-- PR_ACC_Sanad posts them there as one voucher (HS_Sanad, lines HS_Sanad_Dtl: account Code_H,
+-- the contact in Code_PR), numbered after the last, dated @Name_Dore (the form sends today's
+-- date). A step with no rows posts nothing. Accounts: 1101 cash box, 1102 bank, 1103 cheques
+-- received, 1301 receivables, 2201 VAT, 4101 sales.
+CREATE PROCEDURE [PR_ACC_Sanad] AS
+BEGIN
+    DECLARE @DB NVARCHAR(128)
+    IF (SELECT COUNT(*) FROM [#ACC]) = 0 RETURN
+    SELECT TOP 1 @DB = [Name_F_DB] FROM [F_Dore] ORDER BY [Code_F_Dore] DESC
+    EXEC (N'INSERT INTO [' + @DB + N'].[dbo].[HS_Sanad] ([Code_S], [Date_S], [Sharh_S], [Code_User]) SELECT (SELECT COALESCE(MAX([Code_S]), 0) + 1 FROM [' + @DB + N'].[dbo].[HS_Sanad]), MAX([Date_S]), MAX([Sharh_S]), 0 FROM [#ACC]')
+    EXEC (N'INSERT INTO [' + @DB + N'].[dbo].[HS_Sanad_Dtl] ([Code_S], [Code_H], [Code_SF], [Sharh], [Bed], [Bes], [Code_PR], [Code_Hz]) SELECT (SELECT MAX([Code_S]) FROM [' + @DB + N'].[dbo].[HS_Sanad]), [Code_H], N'''', [Sharh], [Bed], [Bes], [Code_PR], 0 FROM [#ACC]')
+END
+GO
+-- Sales invoices: the contact owes the total; sales and VAT are credited.
 CREATE PROCEDURE [PR_ACC_Faktor] @Name_Dore CHAR(10), @Date_1 CHAR(10), @Date_2 CHAR(10) AS
 BEGIN
-    SELECT [Code_F_Faktor], [Date_F_Faktor], [Code_Contacts], [Price_Kol] FROM [F_Faktor]
-    WHERE [Date_F_Faktor] BETWEEN @Date_1 AND @Date_2 AND [BGM] = 3
+    CREATE TABLE [#ACC] ([Date_S] NVARCHAR(10), [Sharh_S] NVARCHAR(250), [Code_H] NVARCHAR(30), [Sharh] NVARCHAR(250), [Bed] BIGINT, [Bes] BIGINT, [Code_PR] NVARCHAR(30))
+    INSERT INTO [#ACC] SELECT @Name_Dore, N'فاکتورهای فروش ' + @Date_1 + N' تا ' + @Date_2, N'1301', N'فاکتور ' + CAST([Code_F_Faktor] AS NVARCHAR(12)) + N' ' + ISNULL([Name_F_Faktor], N''), [Price_Kol], 0, CAST([Code_Contacts] AS NVARCHAR(12))
+    FROM [F_Faktor] WHERE [Date_F_Faktor] BETWEEN @Date_1 AND @Date_2 AND [BGM] = 3
+    INSERT INTO [#ACC] SELECT @Name_Dore, N'فاکتورهای فروش ' + @Date_1 + N' تا ' + @Date_2, N'4101', N'فروش فاکتور ' + CAST([Code_F_Faktor] AS NVARCHAR(12)), 0, [Price_Kol] - [Price_Mal], N''
+    FROM [F_Faktor] WHERE [Date_F_Faktor] BETWEEN @Date_1 AND @Date_2 AND [BGM] = 3
+    INSERT INTO [#ACC] SELECT @Name_Dore, N'فاکتورهای فروش ' + @Date_1 + N' تا ' + @Date_2, N'2201', N'مالیات فاکتور ' + CAST([Code_F_Faktor] AS NVARCHAR(12)), 0, [Price_Mal], N''
+    FROM [F_Faktor] WHERE [Date_F_Faktor] BETWEEN @Date_1 AND @Date_2 AND [BGM] = 3 AND [Price_Mal] <> 0
+    EXEC [PR_ACC_Sanad]
+    DROP TABLE [#ACC]
+END
+GO
+-- Receipts of the kinds CH_IS_1..CH_IS_2: the cash box, cheques received or the bank (@Code_H) is
+-- debited, the contact credited.
+CREATE PROCEDURE [PR_ACC_Daryaft] @Name_Dore CHAR(10), @Date_1 CHAR(10), @Date_2 CHAR(10), @CH_IS_1 TINYINT, @CH_IS_2 TINYINT, @Code_H NVARCHAR(30), @Sharh_S NVARCHAR(100) AS
+BEGIN
+    CREATE TABLE [#ACC] ([Date_S] NVARCHAR(10), [Sharh_S] NVARCHAR(250), [Code_H] NVARCHAR(30), [Sharh] NVARCHAR(250), [Bed] BIGINT, [Bes] BIGINT, [Code_PR] NVARCHAR(30))
+    INSERT INTO [#ACC] SELECT @Name_Dore, @Sharh_S + N' ' + @Date_1 + N' تا ' + @Date_2, @Code_H, N'دریافت ' + CAST([Code_F_Naghd] AS NVARCHAR(12)) + N' ' + ISNULL([Tavasot], N''), [Price_F_Naghd], 0, N''
+    FROM [F_Naghd] WHERE [Date_F_Naghd] BETWEEN @Date_1 AND @Date_2 AND [BGM] < 10 AND [CH_IS] BETWEEN @CH_IS_1 AND @CH_IS_2
+    INSERT INTO [#ACC] SELECT @Name_Dore, @Sharh_S + N' ' + @Date_1 + N' تا ' + @Date_2, N'1301', N'دریافت ' + CAST([Code_F_Naghd] AS NVARCHAR(12)) + N' ' + ISNULL([Tavasot], N''), 0, [Price_F_Naghd], CAST([Code_Contacts] AS NVARCHAR(12))
+    FROM [F_Naghd] WHERE [Date_F_Naghd] BETWEEN @Date_1 AND @Date_2 AND [BGM] < 10 AND [CH_IS] BETWEEN @CH_IS_1 AND @CH_IS_2
+    EXEC [PR_ACC_Sanad]
+    DROP TABLE [#ACC]
 END
 GO
 CREATE PROCEDURE [PR_ACC_Naghd] @Name_Dore CHAR(10), @Date_1 CHAR(10), @Date_2 CHAR(10) AS
 BEGIN
-    SELECT [Code_F_Naghd], [Date_F_Naghd], [Code_Contacts], [Price_F_Naghd] FROM [F_Naghd]
-    WHERE [Date_F_Naghd] BETWEEN @Date_1 AND @Date_2 AND [BGM] < 10 AND [CH_IS] = 0
+    EXEC [PR_ACC_Daryaft] @Name_Dore, @Date_1, @Date_2, 0, 0, N'1101', N'دریافتهای نقدی'
 END
 GO
 CREATE PROCEDURE [PR_ACC_Check] @Name_Dore CHAR(10), @Date_1 CHAR(10), @Date_2 CHAR(10) AS
 BEGIN
-    SELECT [Code_F_Naghd], [Date_F_Naghd], [Code_Contacts], [Price_F_Naghd] FROM [F_Naghd]
-    WHERE [Date_F_Naghd] BETWEEN @Date_1 AND @Date_2 AND [BGM] < 10 AND [CH_IS] = 1
+    EXEC [PR_ACC_Daryaft] @Name_Dore, @Date_1, @Date_2, 1, 1, N'1103', N'چکهای دریافتی'
 END
 GO
 CREATE PROCEDURE [PR_ACC_Variz] @Name_Dore CHAR(10), @Date_1 CHAR(10), @Date_2 CHAR(10) AS
 BEGIN
-    SELECT [Code_F_Naghd], [Date_F_Naghd], [Code_Contacts], [Price_F_Naghd] FROM [F_Naghd]
-    WHERE [Date_F_Naghd] BETWEEN @Date_1 AND @Date_2 AND [BGM] < 10 AND [CH_IS] IN (2, 3, 4)
+    EXEC [PR_ACC_Daryaft] @Name_Dore, @Date_1, @Date_2, 2, 4, N'1102', N'واریزها و کارتها'
 END
 GO
 -- The event row of the sign-off just saved (Cls_Paraf.Event_SQL: INSERT INTO Tbl_C_Event (...) EXEC):
@@ -2070,7 +2104,7 @@ GO
 INSERT INTO [S_Setting] ([Code_Set], [Titr_Report], [Company_Desc], [Company_ADD], [Date_Set], [Back_Dir], [Back_Auto], [Back_Client], [Back_Enc], [Back_Pass], [UPD11], [UPV12], [Company_Logo], [Code_F_Dore], [Voip_hostname], [Voip_username], [Voip_port], [Voip_password], [Voip_City], [Voip_Code])
 VALUES (1, N'', N'', N'', GETDATE(), N'', 0, 0, 0, N'', N'<<ENC:1397/05/21|&*#$SDG>>', N'<<ENC:0|&*#$SDG>>', NULL, 1405, N'127.0.0.1', N'', 5038, N'', N'', N'')
 GO
-INSERT INTO [F_Dore] ([Code_F_Dore], [Name_F_Dore], [Name_F_DB], [Darad_Maliat]) VALUES (1405, N'سال مالی 1405', N'', 0)
+INSERT INTO [F_Dore] ([Code_F_Dore], [Name_F_Dore], [Name_F_DB], [Darad_Maliat]) VALUES (1405, N'سال مالی 1405', N'RENBEBEX_Maly_1_1405', 0)
 GO
 INSERT INTO [S_Shobe] ([Code_Shobe], [Name_Shobe]) VALUES (1, N'دفتر مرکزی')
 GO

@@ -1,7 +1,9 @@
 -- =====================================================================================
 -- Stand-in for the accounting program's databases, which are outside this product: the fixed-assets
 -- program (007_Amval) reads account names and the next voucher number from them and posts its
--- vouchers into them (Mdls_Amval.Dore_Select, frm_Sanad, procedure PR_Sanad in db/Amval.sql).
+-- vouchers into them (Mdls_Amval.Dore_Select, frm_Sanad, procedure PR_Sanad in db/Amval.sql); the
+-- CRM (002) posts its sales invoices and receipts into its period's database (F_Dore.Name_F_DB,
+-- frm_ACC_Sanad, procedures PR_ACC_* in db/CRM.sql).
 -- RENBEBEX_Setting.E_Dore names the company of each period; RENBEBEX_Maly_<company>_<period> holds
 -- that company's accounts (HS_Hesab), vouchers (HS_Sanad) and voucher lines (HS_Sanad_Dtl).
 -- Load it after db/Amval.sql: stubs/SqlServer/start.sh db/Amval.sql stubs/Accounting/Accounting.sql
@@ -69,4 +71,17 @@ GO
 INSERT INTO [HS_Hesab] ([Code_H], [Name_H]) VALUES (N'8102', N'هزینه تعمیرات')
 GO
 INSERT INTO [HS_Hesab] ([Code_H], [Name_H]) VALUES (N'8103', N'زیان فروش و اسقاط دارایی')
+GO
+-- The CRM's accounts (PR_ACC_* in db/CRM.sql).
+INSERT INTO [HS_Hesab] ([Code_H], [Name_H]) VALUES (N'1101', N'صندوق')
+GO
+INSERT INTO [HS_Hesab] ([Code_H], [Name_H]) VALUES (N'1102', N'بانک')
+GO
+INSERT INTO [HS_Hesab] ([Code_H], [Name_H]) VALUES (N'1103', N'اسناد دریافتنی')
+GO
+INSERT INTO [HS_Hesab] ([Code_H], [Name_H]) VALUES (N'1301', N'حسابهای دریافتنی')
+GO
+INSERT INTO [HS_Hesab] ([Code_H], [Name_H]) VALUES (N'2201', N'مالیات بر ارزش افزوده')
+GO
+INSERT INTO [HS_Hesab] ([Code_H], [Name_H]) VALUES (N'4101', N'فروش')
 GO
