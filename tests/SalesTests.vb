@@ -339,4 +339,80 @@ Public Class SalesTests
             IO.File.Delete(IO.Path.Combine(Dir, "Sales_9501.xml"))
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Sending_a_period_to_accounting_posts_its_invoices_and_receipts_as_vouchers_and_locks_them()
+        Const Voucher As String = "Select Count(*) From RENBEBEX_Maly_1_1405.dbo.HS_Sanad Where Sharh_S Like N'%1390/01/01 تا 1390/01/02'"
+        ' Rows an invoice and a receipt window would leave (their forms are out of the build).
+        CrmHarness.Exec("Insert Into F_Faktor (Code_F_Faktor, Date_F_Faktor, Name_F_Faktor, Code_Contacts, BGM, Price_Kol, Price_Mal) Values (9501, '1390/01/01', N'سارا آزمونیان', 9501, 3, 1090000, 90000)")
+        CrmHarness.Exec("Insert Into F_Naghd (Code_F_Naghd, Date_F_Naghd, Code_Contacts, Tavasot, Price_F_Naghd, CH_IS) Values (9501, '1390/01/01', 9501, N'سارا آزمونیان', 500000, 0)")
+        CrmHarness.Exec("Insert Into F_Naghd (Code_F_Naghd, Date_F_Naghd, Code_Contacts, Tavasot, Price_F_Naghd, CH_IS) Values (9502, '1390/01/02', 9501, N'سارا آزمونیان', 300000, 1)")
+        Try
+            Dim Sanad As frm_ACC_Sanad = Opened(Of frm_ACC_Sanad)(Sub() CrmHarness.Main_Form().Mt_S_Sanad.PerformClick())
+            Dim Shown As Integer() = CrmHarness.UI(Function()
+                                                       Sanad.Z_Date_Filter1.Value = "1390/01/01"
+                                                       Sanad.Z_Date_Filter2.Value = "1390/01/02"
+                                                       Sanad.cmd_refresh.PerformClick()
+                                                       Return {Sanad.MSH_Faktor.RowCount, Sanad.MSH_Naghd.RowCount}
+                                                   End Function)
+            Assert.Equal({1, 2}, Shown)
+            Dim Sent As DialogResult = CrmHarness.UI(Function()
+                                                         Sanad.CmdSave.PerformClick()
+                                                         Return Sanad.DialogResult
+                                                     End Function)
+            Assert.Equal(DialogResult.Yes, Sent)
+            ' One voucher per group with rows (invoices, cash, cheques), dated today, each balanced.
+            Assert.Equal(3, CInt(CrmHarness.Scalar(Voucher)))
+            Assert.Equal(MdlsDate.MeDate, CStr(CrmHarness.Scalar("Select Max(Date_S) From RENBEBEX_Maly_1_1405.dbo.HS_Sanad Where Sharh_S Like N'%1390/01/01 تا 1390/01/02'")))
+            Dim Lines As String = "From RENBEBEX_Maly_1_1405.dbo.HS_Sanad_Dtl D Inner Join RENBEBEX_Maly_1_1405.dbo.HS_Sanad S On S.Code_S = D.Code_S Where S.Sharh_S Like N'%1390/01/01 تا 1390/01/02'"
+            Assert.Equal(1090000D + 500000D + 300000D, CDec(CrmHarness.Scalar("Select Sum(D.Bed) " & Lines)))
+            Assert.Equal(1090000D + 500000D + 300000D, CDec(CrmHarness.Scalar("Select Sum(D.Bes) " & Lines)))
+            Assert.Equal(1090000D - 800000D, CDec(CrmHarness.Scalar("Select Sum(D.Bed - D.Bes) " & Lines & " And D.Code_H = '1301' And D.Code_PR = '9501'")))
+            Assert.Equal(300000D, CDec(CrmHarness.Scalar("Select Sum(D.Bed) " & Lines & " And D.Code_H = '1103'")))
+            ' Sent rows are locked and a second send posts nothing more.
+            Assert.Equal(3, CInt(CrmHarness.Scalar("Select (Select Count(*) From F_Faktor Where Code_F_Faktor = 9501 And BGM = 10) + (Select Count(*) From F_Naghd Where Code_F_Naghd In (9501, 9502) And BGM = 10)")))
+            Sanad = Opened(Of frm_ACC_Sanad)(Sub() CrmHarness.Main_Form().Mt_S_Sanad.PerformClick())
+            CrmHarness.UI(Sub()
+                              Sanad.Z_Date_Filter1.Value = "1390/01/01"
+                              Sanad.Z_Date_Filter2.Value = "1390/01/02"
+                              Sanad.CmdSave.PerformClick()
+                          End Sub)
+            Assert.Equal(3, CInt(CrmHarness.Scalar(Voucher)))
+        Finally
+            CrmHarness.UI(Sub() Application.OpenForms.OfType(Of frm_ACC_Sanad).ToList.ForEach(Sub(F) F.Close()))
+            CrmHarness.Exec("Delete From RENBEBEX_Maly_1_1405.dbo.HS_Sanad Where Sharh_S Like N'%1390/01/01 تا 1390/01/02'")
+            CrmHarness.Exec("Delete From F_Faktor Where Code_F_Faktor = 9501")
+            CrmHarness.Exec("Delete From F_Naghd Where Code_F_Naghd In (9501, 9502)")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub The_turnover_alert_shows_three_days_of_service_invoices_and_pages_by_three()
+        Dim Day_1 As String = "1390/02/10"
+        CrmHarness.Exec("Delete From KH_Khadamat Where Code_KH In (9501, 9502, 9503)")
+        CrmHarness.Exec("Insert Into KH_Khadamat (Code_KH, Date_KP, Price_Kol) Values (9501, '1390/02/10', 100000)")
+        CrmHarness.Exec("Insert Into KH_Khadamat (Code_KH, Date_KP, Price_Kol) Values (9502, '1390/02/10', 50000)")
+        CrmHarness.Exec("Insert Into KH_Khadamat (Code_KH, Date_KP, Price_Kol) Values (9503, '1390/02/14', 70000)")
+        Try
+            Dim Alert As frm_K_Alert = CrmHarness.UI(Function()
+                                                         Mdls_RCRM.MDL_K_Alert(CrmHarness.Main_Form())
+                                                         Return Application.OpenForms.OfType(Of frm_K_Alert).Last()
+                                                     End Function)
+            Dim Pages As Double()() = CrmHarness.UI(Function()
+                                                        Alert.L_data(Day_1)
+                                                        Dim First As Double() = {Alert.Z_Price_S1.z_Price, Alert.Z_Price_S2.z_Price, Alert.Z_Price_S3.z_Price}
+                                                        Alert.cmdNext.PerformClick()
+                                                        Dim Second As Double() = {Alert.Z_Price_S1.z_Price, Alert.Z_Price_S2.z_Price, Alert.Z_Price_S3.z_Price}
+                                                        Alert.cmdPer.PerformClick()
+                                                        Dim Back As Double() = {Alert.Z_Price_S1.z_Price, Alert.Z_Price_S2.z_Price, Alert.Z_Price_S3.z_Price}
+                                                        Alert.Close()
+                                                        Return {First, Second, Back}
+                                                    End Function)
+            Assert.Equal({150000.0, 0, 0}, Pages(0))
+            Assert.Equal({0, 70000.0, 0}, Pages(1))
+            Assert.Equal(Pages(0), Pages(2))
+        Finally
+            CrmHarness.Exec("Delete From KH_Khadamat Where Code_KH In (9501, 9502, 9503)")
+        End Try
+    End Sub
 End Class
