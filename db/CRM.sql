@@ -429,7 +429,7 @@ GO
 CREATE VIEW [CRM_Survey_Header] AS SELECT * FROM [C_Survey]
 GO
 
--- Calls (013 Cls_Tamas, table S_C_Tamas).
+-- Calls (013 Cls_Tamas, table S_C_Tamas; Code_KH, Code_S, Code_M: the calls report, Mdls_Report.MDL_Report_S_Tamas).
 CREATE TABLE [S_C_Tamas] (
     [Code_C_Tamas] INT NOT NULL PRIMARY KEY,
     [Date_C_Tamas] NVARCHAR(10) NULL,
@@ -443,6 +443,9 @@ CREATE TABLE [S_C_Tamas] (
     [Code_SL_Natije] INT NULL,
     [Matn_C_Tamas] NVARCHAR(200) NULL,
     [Code_Campaign] INT NULL,
+    [Code_KH] INT NULL,
+    [Code_S] INT NULL,
+    [Code_M] INT NULL,
     [Level_U] TINYINT NOT NULL DEFAULT 1,
     [Status] TINYINT NOT NULL DEFAULT 1,
     [BGN] TINYINT NOT NULL DEFAULT 1,

@@ -52,6 +52,22 @@ Public Class ContactsTests
         CrmHarness.UI(Sub() Work(Dialog))
         Assert.True(Opening.Wait(10000), GetType(F).Name & " did not close")
     End Sub
+    ''' <summary>
+    ''' Starts Open on the program's thread without waiting (it shows a modal window) and gives the
+    ''' window of type F (of the type named Type_Name, when given) once it shows.
+    ''' </summary>
+    Private Shared Function Opened(Of F As Form)(ByVal Open As Action, Optional ByVal Type_Name As String = Nothing) As F
+        Task.Run(Sub() CrmHarness.UI(Open))
+        Dim Frm As F = Nothing
+        Assert.True(CrmHarness.Wait(Function()
+                                        Frm = Application.OpenForms.OfType(Of F).LastOrDefault(Function(X) X.Visible AndAlso (Type_Name = Nothing OrElse X.GetType.Name = Type_Name))
+                                        Return Frm IsNot Nothing
+                                    End Function), If(Type_Name, GetType(F).Name) & " did not open")
+        Return Frm
+    End Function
+    Private Shared Function First_Column(ByVal Grid As Object) As String()
+        Return CrmHarness.UI(Function() CType(Grid.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray)
+    End Function
     Private Shared Function Scalar_Text(ByVal SQL As String) As String
         Return CrmHarness.Scalar(SQL).ToString
     End Function
@@ -114,26 +130,22 @@ Public Class ContactsTests
     End Sub
 
     <Fact>
-    Public Sub The_contact_report_lists_the_contacts_whose_first_name_matches()
+    Public Sub The_contact_filter_opened_by_its_registered_name_lists_the_contacts_whose_first_name_matches()
         Dim Name As String = "گزارش" & Now.ToString("HHmmssf")
         Dim Code As Long = New_Contact(Name, "")
-        Dim Report As frm_G_Contacts = CrmHarness.UI(Function()
-                                                         Dim F As New frm_G_Contacts()
-                                                         F.Show()
-                                                         F.CHB_Name.Checked = True
-                                                         F.ZZ_Name.Text = Name
-                                                         Return F
-                                                     End Function)
+        ' As a shortcut button or hot key opens it: the name MDL_Short_Load registers for it.
+        Dim Report As frm_G_Contacts = Opened(Of frm_G_Contacts)(Sub() MDL_Short_Run("frm_G_Contacts"))
         Try
-            Dim Codes As String() = Nothing
-            On_Dialog(Of frm_Prv)(Sub() Report.CmdReport.PerformClick(),
-                                  Sub(Prv)
-                                      Codes = CType(Prv.MSH.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray
-                                      Prv.CmdExit.PerformClick()
-                                  End Sub)
+            CrmHarness.UI(Sub()
+                              Report.CHB_Name.Checked = True
+                              Report.ZZ_Name.Text = Name
+                          End Sub)
+            Dim Prv As frm_Prv = Opened(Of frm_Prv)(Sub() Report.CmdReport.PerformClick())
+            Dim Codes As String() = First_Column(Prv.MSH)
+            CrmHarness.UI(Sub() Prv.CmdExit.PerformClick())
             Assert.Equal({Code.ToString}, Codes)
         Finally
-            CrmHarness.UI(Sub() Report.Dispose())
+            CrmHarness.UI(Sub() Report.CmdExit.PerformClick())
         End Try
     End Sub
 
@@ -288,34 +300,32 @@ Public Class ContactsTests
     End Sub
 
     <Fact>
-    Public Sub The_calls_report_lists_only_the_calls_of_the_number_given()
+    Public Sub The_calls_report_lists_only_the_calls_of_the_number_given_and_prints_them()
         Dim Tel As String = "026" & Now.ToString("HHmmssf")
         CrmHarness.Exec("Delete From S_C_Tamas Where Code_C_Tamas In (9601, 9602)")
         CrmHarness.Exec("Insert Into S_C_Tamas (Code_C_Tamas, Date_C_Tamas, Tel_C_Tamas) Values (9601, '1399/01/01', '" & Tel & "')")
         CrmHarness.Exec("Insert Into S_C_Tamas (Code_C_Tamas, Date_C_Tamas, Tel_C_Tamas) Values (9602, '1399/01/01', '0021')")
         Cleanup.Add("Delete From S_C_Tamas Where Code_C_Tamas In (9601, 9602)")
-        Dim Opening As Task = Task.Run(Sub() CrmHarness.UI(Sub() CrmHarness.Main_Form().Mt_Report_Tamas.PerformClick()))
-        Dim Report As frm_G_Tamas = Nothing
-        Assert.True(CrmHarness.Wait(Function()
-                                        Report = Application.OpenForms.OfType(Of frm_G_Tamas).FirstOrDefault(Function(F) F.Visible)
-                                        Return Report IsNot Nothing
-                                    End Function), "frm_G_Tamas did not open")
-        Dim Codes As String() = Nothing
+        Dim Report As frm_G_Tamas = Opened(Of frm_G_Tamas)(Sub() CrmHarness.Main_Form().Mt_Report_Tamas.PerformClick())
         Try
             CrmHarness.UI(Sub()
                               Report.CHB_Tel.Checked = True
                               Report.ZZ_Tel.Text = Tel
                           End Sub)
-            On_Dialog(Of frm_Prv)(Sub() Report.CmdReport.PerformClick(),
-                                  Sub(Prv)
-                                      Codes = CType(Prv.MSH.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray
-                                      Prv.CmdExit.PerformClick()
-                                  End Sub)
+            Dim Prv As frm_Prv = Opened(Of frm_Prv)(Sub() Report.CmdReport.PerformClick())
+            Assert.Equal({"9601"}, First_Column(Prv.MSH))
+            ' Its print (Mdls_Report.MDL_Report_S_Tamas) previews the same calls.
+            Dim Preview As Form = Opened(Of Form)(Sub() Prv.cmdPrint.PerformClick(), "frm_Report")
+            Dim Printed As String() = First_Column(CrmHarness.UI(Function() Preview.Controls.OfType(Of TabControl).Single().TabPages(0).Controls.OfType(Of DataGridView).Single()))
+            CrmHarness.UI(Sub()
+                              Preview.Close()
+                              Prv.CmdExit.PerformClick()
+                          End Sub)
+            Assert.Equal({"9601"}, Printed)
         Finally
-            CrmHarness.UI(Sub() Report.Dispose())
-            Opening.Wait(10000)
+            ' Closed as its exit button closes it: a modal window disposed while shown leaves the main window disabled under Mono.
+            CrmHarness.UI(Sub() Report.CmdExit.PerformClick())
         End Try
-        Assert.Equal({"9601"}, Codes)
     End Sub
 
     <Fact>

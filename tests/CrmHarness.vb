@@ -124,15 +124,19 @@ Public Class CrmHarness
                        E_Public.Mdl_EncryptStr("1397/05/21", Mdls_Update.Update_Enc), E_Public.Mdl_EncryptStr("0", Mdls_Update.Update_Enc))
         End If
     End Sub
-    ''' <summary>User 1: every registered right, grouped as frm_S_User saves them (En_C1..En_C4, PLW), and level 1.</summary>
+    ''' <summary>
+    ''' User 1: every registered right, grouped as frm_S_User saves them (En_C1..En_C4, PLW), and level 1.
+    ''' Once seeded, the rights held stay and rights registered since are added.
+    ''' </summary>
     Private Shared Sub Seed_Rights()
-        If Not CStr(E_Data.Find_Data(Nothing, "Select LVU From User_Setting Where Code_User = 1")).StartsWith("<<") Then Return
+        Dim Seeded As Boolean = Not CStr(E_Data.Find_Data(Nothing, "Select LVU From User_Setting Where Code_User = 1")).StartsWith("<<")
         Dim Key As String = MdlsLock.Encript_Level & E_Data.Find_Data(Nothing, "Select Pass From User_Setting Where Code_User = 1") & "1"
         Dim Tabs(,) As Integer = {{1, 300}, {400, 449}, {450, 479}, {480, 499}, {500, 549}}
         Dim En(4) As String
         For T As Integer = 0 To 4
+            If Seeded Then En(T) = Trim(E_Public.Mdl_DecryptStr(E_Public.Null_Load(E_Data.Find_Data(Nothing, "Select " & {"En_C1", "En_C2", "En_C3", "En_C4", "PLW"}(T) & " From User_Setting Where Code_User = 1")), Key)) & " "
             For I As Integer = Tabs(T, 0) To Tabs(T, 1)
-                If E_User.Short_z_Obj(I).zName <> Nothing Then En(T) &= I & " "
+                If E_User.Short_z_Obj(I).zName <> Nothing AndAlso Not (" " & En(T)).Contains(" " & I & " ") Then En(T) &= I & " "
             Next
             En(T) = E_Public.Mdl_EncryptStr(En(T), Key)
         Next

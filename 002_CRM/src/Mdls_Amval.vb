@@ -195,6 +195,14 @@ Module Mdls_Amval
                 MDL_Form_Load(MdiMainForm, New frm_F_Hazine, True, IS_Modal)
             Case "frm_G_Tamas"
                 MDL_Form_Load(MdiMainForm, New frm_G_Tamas, True, IS_Modal)
+            Case "frm_G_Contacts" ' the contact filter (its report, chart, SMS and map)
+                MDL_Form_Load(MdiMainForm, New frm_G_Contacts, True, IS_Modal)
+            Case "frm_C_SMS_Setting"
+                MDL_Form_Load(MdiMainForm, New frm_C_SMS_Setting, True, IS_Modal)
+            Case "frm_C_Jalase"
+                MDL_Form_Load(MdiMainForm, New frm_C_Jalase, True, IS_Modal)
+            Case "frm_S_Support"
+                MDL_Form_Load(MdiMainForm, New frm_S_Support, True, IS_Modal)
 
             Case "frm_K_Nobat"
                 MDL_Form_Load(MdiMainForm, New frm_K_Nobat, True, IS_Modal)
@@ -308,6 +316,12 @@ Module Mdls_Amval
         E_User.Short_z_Obj(Noe).zCaption = "لیست نظرسنجی"
         E_User.Short_z_Obj(Noe).Visible = True
 
+        Noe = 34 'جلسات
+        E_User.Short_z_Obj(Noe).zID_Sc = Noe
+        E_User.Short_z_Obj(Noe).zName = "frm_C_Jalase"
+        E_User.Short_z_Obj(Noe).zCaption = "ثبت جلسات"
+        E_User.Short_z_Obj(Noe).Visible = True
+
         Noe = 50 'لیست فاکتور فروش
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
         E_User.Short_z_Obj(Noe).zName = Table_Type.F_Faktor.ToString
@@ -417,6 +431,12 @@ Module Mdls_Amval
         E_User.Short_z_Obj(Noe).zCaption = "ثبت نوبت"
         E_User.Short_z_Obj(Noe).Visible = True
 
+        Noe = 120 'پیامک جلسات و قرارها
+        E_User.Short_z_Obj(Noe).zID_Sc = Noe
+        E_User.Short_z_Obj(Noe).zName = "frm_C_SMS_Setting"
+        E_User.Short_z_Obj(Noe).zCaption = "تنظيمات پیامک هوشمند"
+        E_User.Short_z_Obj(Noe).Visible = True
+
         '''گزارش 
         Noe = 200 'گزارش مخاطبين
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
@@ -448,6 +468,12 @@ Module Mdls_Amval
         E_User.Short_z_Obj(Noe).zCaption = "گزارش تماسها"
         E_User.Short_z_Obj(Noe).Visible = True
 
+
+        Noe = 206 'فیلتر و گزارش مخاطبين
+        E_User.Short_z_Obj(Noe).zID_Sc = Noe
+        E_User.Short_z_Obj(Noe).zName = "frm_G_Contacts"
+        E_User.Short_z_Obj(Noe).zCaption = "گزارش مخاطبين"
+        E_User.Short_z_Obj(Noe).Visible = True
 
         Noe = 205 'داشبورد
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
@@ -601,6 +627,12 @@ Module Mdls_Amval
         E_User.Short_z_Obj(Noe).zID_Sc = Noe
         E_User.Short_z_Obj(Noe).zName = Table_Type.Visitor.ToString
         E_User.Short_z_Obj(Noe).zCaption = "لیست عوامل فروش"
+        E_User.Short_z_Obj(Noe).Visible = True
+
+        Noe = 464 'درخواست پشتیبانی
+        E_User.Short_z_Obj(Noe).zID_Sc = Noe
+        E_User.Short_z_Obj(Noe).zName = "frm_S_Support"
+        E_User.Short_z_Obj(Noe).zCaption = "ثبت درخواست پشتیبانی"
         E_User.Short_z_Obj(Noe).Visible = True
 
         Noe = 466

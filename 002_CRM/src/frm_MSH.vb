@@ -554,9 +554,9 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
         Dim DB As New SqlClient.SqlDataAdapter
         Select Case Noe_Table
             Case MVC_Classes.Table_Type.C_Tamas
-                ' Call records print through the call report, filtered to this row's code. All
-                ' other types use the generic form report.
-                Mdls_Report.MDL_Report_S_Tamas(Me, True, " And Code_C_Tamas = " & Code, "C_Tamas", " >0 ", "C_Tamas")
+                ' Call records print through the call report from the list's own table (S_C_Tamas),
+                ' filtered to this row's code. All other types use the generic form report.
+                Mdls_Report.MDL_Report_S_Tamas(Me, True, " And Code_C_Tamas = " & Code, MainTableName, " >0 ", "C_Tamas")
             Case Else
                 Mdls_Report.Report_ALL_Form(Me, Noe_Table, Code)
         End Select
