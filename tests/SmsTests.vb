@@ -15,6 +15,14 @@ Public Class SmsTests
     Private Shared Data As Databank
     Private Shared Z As Z_SMS
     Private Shared ReadOnly Lines() As String = {"", "3000101", "3000102", "3000103"}
+    Private Shared Pub As Poblic, Err As RALVELIN.Error.RALVELIN_Error, U As User
+
+    ''' <summary>RALVELIN.SMS keeps one database, user and settings per process: a CRM main window made
+    ''' since (other tests) handed it the CRM's, so each test hands it these again.</summary>
+    Public Sub New()
+        Start()
+        Z._New(Data, Err, Pub, U, New _Date)
+    End Sub
 
     Friend Shared Sub Start()
         If Z IsNot Nothing Then Exit Sub
@@ -30,8 +38,8 @@ Public Class SmsTests
         Settings("RALVELIN_SMS_WS_Sepahan_smsSendWebServiceforPHP") = Url & "smsSendWebServiceforphp.asmx"
         Settings("RALVELIN_SMS_WS_PayamKotah_SMSPanel") = Url & "service.asmx"
 
-        Dim Pub As New Poblic(Color.White, Color.Gray)
-        Dim Err As New RALVELIN.Error.RALVELIN_Error(Pub)
+        Pub = New Poblic(Color.White, Color.Gray)
+        Err = New RALVELIN.Error.RALVELIN_Error(Pub)
         Data = New Databank("RALVELIN_CRM", "standin", "standin", Pub, Err)
         Data.db_ServerName = "127.0.0.1," & If(Environment.GetEnvironmentVariable("STANDIN_PORT"), "1433")
         Assert.True(Data.Database_Open("RALVELIN_CRM", "", "", True))
@@ -41,7 +49,7 @@ Public Class SmsTests
         Next
         Run("Delete From SMS_I_Setting Where Code_I_Setting = 1")
         Run("Insert Into SMS_I_Setting (Code_I_Setting, Code_IPn, Timer, IS_I_Def, IS_I_GSM, IS_Timer) Values (1, 1, 60, 1, 0, 0)")
-        Dim U As New User
+        U = New User
         U.z_User.Code_User = 1
         Z = New Z_SMS
         Z._New(Data, Err, Pub, U, New _Date)
