@@ -19,6 +19,7 @@ Public Class AmvalHarness
     Private Shared UI_Form As Form
 
     Public Shared Sub Start()
+        UiThread.Collect()
         If UI_Form IsNot Nothing Then Return
         UI_Form = UiThread.Form()
         UI(Sub() Behind_Lock())

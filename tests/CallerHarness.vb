@@ -24,6 +24,7 @@ Public Class CallerHarness
                                       "Union All Select 8, N'CRM', N'', N'Reza', N'Karimi', N'Nima', N'" & Tel2 & "'"
 
     Public Shared Sub Start()
+        UiThread.Collect()
         If UI_Form IsNot Nothing Then Return
         UI_Form = UiThread.Form()
         UI(Sub() Behind_Lock())

@@ -19,6 +19,7 @@ Public Class CrmHarness
     Private Shared UI_Form As Form
 
     Public Shared Sub Start()
+        UiThread.Collect()
         ' RALVELIN.Tools keeps one set of globals per process: other programs' tests hand it theirs.
         If UI_Form IsNot Nothing Then
             UI(Sub()

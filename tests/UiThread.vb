@@ -9,6 +9,17 @@ Public Class UiThread
     Private Shared Loop_Form As Form
     Private Shared ReadOnly Gate As New Object
 
+    ''' <summary>
+    ''' Collects garbage and runs the finalizers while that thread waits (each program's test begins with
+    ''' it): libgdiplus' font and region finalizers, run while the thread painted, corrupted its heap.
+    ''' </summary>
+    Public Shared Sub Collect()
+        Form().Invoke(Sub()
+                          GC.Collect()
+                          GC.WaitForPendingFinalizers()
+                      End Sub)
+    End Sub
+
     ''' <summary>A form of that thread to Invoke on; the thread is started by the first call.</summary>
     Public Shared Function Form() As Form
         SyncLock Gate
