@@ -1,4 +1,4 @@
-Imports Amval
+﻿Imports Amval
 Imports Xunit
 
 ' Amval behind its licence check (AmvalHarness) on the SQL Server stand-in: one test per job, through
@@ -108,6 +108,7 @@ Public Class AmvalTests
             Assert.False(UI(Function() RALVELIN_User.Mdl_User_FormS("T_Kala", False)))
         Finally
             UI(Function() Mdl_UserCheck(Nothing, 1, "1234"))
+            AmvalHarness.Exec("Delete From User_Setting Where Code_User = 5")
         End Try
     End Sub
 #End Region

@@ -1,4 +1,4 @@
-Imports CallerID
+﻿Imports CallerID
 Imports Xunit
 Imports H = Tests.CallerHarness
 
@@ -192,6 +192,7 @@ Public Class CallerTests
             Assert.False(H.UI(Function() MDL_Form_Load(Nothing, New frm_T_Soft, True, True)) = DialogResult.OK)
         Finally
             H.UI(Function() Mdl_UserCheck(Nothing, 1, "1234"))
+            H.UI(Function() RALVELIN_Data.Sql_Command(Nothing, "Delete From User_Setting Where Code_User > 1"))
         End Try
     End Sub
 
@@ -216,6 +217,7 @@ Public Class CallerTests
     Public Sub Backup_settings_are_kept_and_the_backup_is_written_there()
         Dim Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName()) & "/"
         IO.Directory.CreateDirectory(Dir)
+        Dim Old As DataRow = UiThread.Setting_Row(RALVELIN_Data, "Setting", "Back_Dir, Back_Auto, Back_Sub, Back_Client, Back_Enc, Back_Pass")
         Dim S = H.UI(Function() New frm_ST_Back_UP_Setting)
         H.UI(Sub()
                  S.Show()
@@ -231,6 +233,8 @@ Public Class CallerTests
                  B.CmdSave_Click(Nothing, Nothing)
                  B.Close()
              End Sub)
+        UiThread.Put_Back(RALVELIN_Data, "Setting", Old)
+        H.UI(Sub() MDL_Back_UP_Setting())
         Assert.Single(IO.Directory.GetFiles(Dir, "RALVELIN_CallerID(*.bak"))
         IO.Directory.Delete(Dir, True)
     End Sub

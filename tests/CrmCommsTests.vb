@@ -1,4 +1,4 @@
-Imports System.Net
+﻿Imports System.Net
 Imports System.Reflection
 Imports CRM
 Imports Xunit
@@ -153,7 +153,8 @@ Public Class CrmCommsTests
         Dim Port As Integer = Ami.Start(IPAddress.Loopback, 0)
         Dim Old_Ext As Integer = CrmHarness.UI(Function() E_User.z_User.Extention)
         Dim Line As RALVELIN.VOIP.CallLine = CrmHarness.UI(Function() CrmHarness.Main_Form().CallLine1)
-        Dim Old_Name As String = CStr(CrmHarness.Scalar("Select IsNull(Titr_Report, '') From S_Setting Where Code_Set = 1"))
+        ' The settings row as the screen's save writes it, put back afterwards.
+        Dim Old As DataRow = UiThread.Setting_Row(E_Data, "S_Setting", "Titr_Report, Company_Desc, Company_ADD, Code_F_Dore, Voip_hostname, Voip_port, Voip_username, Voip_password, Voip_City, Company_Logo")
         Try
             ' The line settings as the settings screen keeps them (password encrypted); with an
             ' extension its save connects the main window's line.
@@ -181,7 +182,7 @@ Public Class CrmCommsTests
                                   F.Close()
                               Next
                           End Sub)
-            CrmHarness.Exec("Update S_Setting Set Titr_Report = N'" & Old_Name.Replace("'", "''") & "', Voip_hostname = Null, Voip_port = Null, Voip_username = Null, Voip_password = Null Where Code_Set = 1")
+            UiThread.Put_Back(E_Data, "S_Setting", Old)
             Ami.Stop()
         End Try
     End Sub

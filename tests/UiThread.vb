@@ -20,6 +20,19 @@ Public Class UiThread
                       End Sub)
     End Sub
 
+    ''' <summary>Reads the columns of a settings row (Code_Set = 1) that a test's screen writes, on that thread.</summary>
+    Public Shared Function Setting_Row(ByVal Data As RALVELIN.Data.Databank, ByVal Table As String, ByVal Columns As String) As DataRow
+        Return CType(Form().Invoke(Function() Data.ExecuteDataTable("Select " & Columns & " From " & Table & " Where Code_Set = 1")), DataTable).Rows(0)
+    End Function
+    ''' <summary>Puts that row back as it was read, its values as parameters.</summary>
+    Public Shared Sub Put_Back(ByVal Data As RALVELIN.Data.Databank, ByVal Table As String, ByVal Old As DataRow)
+        Dim P As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
+        For Each C As DataColumn In Old.Table.Columns
+            P.Add("@" & C.ColumnName, If(C.DataType Is GetType(Byte()), SqlDbType.VarBinary, If(C.DataType Is GetType(String), SqlDbType.NVarChar, SqlDbType.Int)), Old(C))
+        Next
+        Form().Invoke(Sub() Data.ExecuteNonquery(Nothing, "Update " & Table & " Set " & String.Join(", ", Old.Table.Columns.Cast(Of DataColumn).Select(Function(C) C.ColumnName & " = @" & C.ColumnName)) & " Where Code_Set = 1", P, False))
+    End Sub
+
     ''' <summary>A form of that thread to Invoke on; the thread is started by the first call.</summary>
     Public Shared Function Form() As Form
         SyncLock Gate
