@@ -1050,6 +1050,18 @@ CREATE TABLE [Email_Recive] (
     [Mail_Data] VARBINARY(MAX) NULL
 )
 GO
+-- Sent e-mail (Z_Email.Send keeps each mail it sends), shaped as Email_Recive.
+CREATE TABLE [Email_Send] (
+    [Code_Mail] INT IDENTITY(1,1) PRIMARY KEY,
+    [From_Mail] NVARCHAR(100) NULL,
+    [Name_Mail] NVARCHAR(100) NULL,
+    [To_Mail] NVARCHAR(250) NULL,
+    [Subject_Mail] NVARCHAR(250) NULL,
+    [Mail_Copy] NVARCHAR(50) NULL,
+    [Date_Mail] DATETIME NULL,
+    [Mail_Data] VARBINARY(MAX) NULL
+)
+GO
 -- 014 Cls_Email_Server (columns named as its properties and as Cls_Email_User names them).
 CREATE TABLE [Email_Server] (
     [ID_S_Email] INT NOT NULL PRIMARY KEY,

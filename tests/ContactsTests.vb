@@ -377,4 +377,34 @@ Public Class ContactsTests
                                    End Sub)
         Assert.Equal("نظر سنج 09120009602 4 3 5", Scalar_Text("Select Concat(Name_C_Survey, ' ', Mobile, ' ', Rate_1, ' ', Rate_2, ' ', Rate_3) From C_Survey Where Code_Contacts = 9602"))
     End Sub
+    <Fact>
+    Public Sub The_address_tree_from_its_menu_adds_renames_and_deletes_nodes_but_no_empty_name()
+        Cleanup.Add("Delete From ST_ADD Where Name_ST_ADD In (N'آزمون تهران', N'ونک', N'ونک شمالی')")
+        Dim Count As Func(Of Integer) = Function() CInt(CrmHarness.Scalar("Select Count(*) From ST_ADD"))
+        Dim Before As Integer = Count()
+        Dim After_Empty As Integer, Path As String = Nothing
+        On_Dialog(Of RALVELIN.Tools.Zd_Groh)(Sub() CrmHarness.Main_Form().Mt_S_ADD_Edit.PerformClick(),
+                                             Sub(Frm)
+                                                 Dim Tree As TreeView = Frm.Controls.OfType(Of TreeView).Single
+                                                 Dim Edit = Sub(Cmd As String, Name As String)
+                                                                Frm.Controls.Find("txtName", True)(0).Text = Name
+                                                                CType(Frm.Controls.Find(Cmd, True)(0), System.Windows.Forms.Button).PerformClick()
+                                                            End Sub
+                                                 Tree.SelectedNode = Nothing
+                                                 Edit("cmdNew", " ")
+                                                 After_Empty = Count()
+                                                 Edit("cmdNew", "آزمون تهران")
+                                                 Edit("cmdNew", "ونک")
+                                                 Edit("cmdRename", "ونک شمالی")
+                                                 Path = Scalar_Text("Select dbo.Get_ADD(" & CInt(Tree.SelectedNode.Tag) & ", '', 0, 0)")
+                                                 Dim Root As TreeNode = Tree.SelectedNode.Parent
+                                                 Edit("cmdDelete", "")
+                                                 Tree.SelectedNode = Root
+                                                 Edit("cmdDelete", "")
+                                                 Frm.Close()
+                                             End Sub)
+        Assert.Equal(Before, After_Empty)
+        Assert.Equal("آزمون تهران/ونک شمالی", Path)
+        Assert.Equal(Before, Count())
+    End Sub
 End Class

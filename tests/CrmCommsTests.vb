@@ -187,7 +187,7 @@ Public Class CrmCommsTests
     End Sub
 
     <Fact>
-    Public Sub An_e_mail_sent_from_the_menu_reaches_the_mail_server()
+    Public Sub An_e_mail_sent_from_the_menu_reaches_the_mail_server_and_shows_in_the_sent_list()
         Dim Server As New MailServer.MailServer
         Server.Start(IPAddress.Loopback, 0, 0)
         Try
@@ -209,8 +209,17 @@ Public Class CrmCommsTests
                               Frm.cmdSend_Click(Nothing, EventArgs.Empty)
                           End Sub)
             Assert.Single(Server.Mailbox("customer@test.local"))
+            Menu_Click(Function(M) M.Mt_Email_Send_List)
+            Dim List As RALVELIN.Email.frm_Email_Recive_List = Open_Form(Of RALVELIN.Email.frm_Email_Recive_List)()
+            Dim Subjects As String() = CrmHarness.UI(Function()
+                                                         Dim R = CType(List.Controls.Find("DGW", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells("موضوع").Value)).ToArray
+                                                         List.Close()
+                                                         Return R
+                                                     End Function)
+            Assert.Equal({"از منو"}, Subjects)
         Finally
             CrmHarness.Exec("Delete From Email_User Where Code_User = 1")
+            CrmHarness.Exec("Delete From Email_Send Where Mail_Copy = '1'")
             Server.Stop()
         End Try
     End Sub

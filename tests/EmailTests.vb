@@ -37,6 +37,7 @@ Public Class EmailTests
         P.Add("@Mail_Copy", SqlDbType.NVarChar, CStr(Code_User))
         E_Data.ExecuteNonquery(Nothing, "DELETE FROM Email_User WHERE Code_User = @Code_User", P)
         E_Data.ExecuteNonquery(Nothing, "DELETE FROM Email_Recive WHERE Mail_Copy = @Mail_Copy", P)
+        E_Data.ExecuteNonquery(Nothing, "DELETE FROM Email_Send WHERE Mail_Copy = @Mail_Copy", P)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -86,16 +86,21 @@ Partial Public Class MdiMainForm
         Mdls_Amval.F_Refresh_OLTP(Me)
         E_Public.Mdl_Wait_Remove(Me)
     End Sub
+    ''' <summary>"مدیریت آدرسها": the address tree ST_ADD, to add, rename and delete its nodes.</summary>
+    Private Sub Mt_S_ADD_Edit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Mt_S_ADD_Edit.Click
+        RALVELIN.Tools.Zd_Groh.Show_Tree(Me, Mt_S_ADD_Edit.Text, "ST_ADD", "Code_ST_GH")
+    End Sub
     Private Sub Mt_SMS_Recive_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Mt_SMS_Recive.Click
         Z_SMS1.Recive_SMS()
     End Sub
     Private Sub Mt_Email_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Mt_Email_User.Click, Mt_Email_Recive.Click,
-            Mt_Email_Send.Click, Mt_Email_Reciv_List.Click
+            Mt_Email_Send.Click, Mt_Email_Reciv_List.Click, Mt_Email_Send_List.Click
         Select Case sender.Name
             Case Mt_Email_User.Name : MDL_Form_Load(Me, New RALVELIN.Email.frm_ST_User_Email(Z_Email1), True, True)
             Case Mt_Email_Recive.Name : MDL_Form_Load(Me, New RALVELIN.Email.frm_Email_Recive(Z_Email1), True, True)
             Case Mt_Email_Send.Name : MDL_Form_Load(Me, New RALVELIN.Email.frm_Email_Send(Z_Email1), True, True)
             Case Mt_Email_Reciv_List.Name : MDL_Form_Load(Me, New RALVELIN.Email.frm_Email_Recive_List(Z_Email1), True, True)
+            Case Mt_Email_Send_List.Name : MDL_Form_Load(Me, New RALVELIN.Email.frm_Email_Recive_List(Z_Email1, "Email_Send") With {.Text = Mt_Email_Send_List.Text}, True, True)
         End Select
     End Sub
     ''' <summary>The SMS panel's one-second tick (made in Load_Oject_Setting when the panel is shown).</summary>

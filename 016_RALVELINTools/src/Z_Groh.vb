@@ -113,17 +113,15 @@ Public Class Z_Groh
 
     Private Sub Select_Groh()
         If zName_Table = Nothing OrElse zCode_C_GH = Nothing Then Return
-        Dim Tree As DataTable = Zd_Groh.Load_Tree(Me, zName_Table, zCode_C_GH)
-        If Tree Is Nothing Then Return
-        Using xFrm As New Zd_Groh(Caption, Tree, CInt(Val(xID)))
-            If xFrm.ShowDialog(Me.FindForm) = DialogResult.OK Then ID = xFrm.Code
-        End Using
+        Dim Code As Integer = Zd_Groh.Show_Tree(Me.FindForm, Caption, zName_Table, zCode_C_GH, CInt(Val(xID)))
+        If Code <> 0 Then ID = Code
     End Sub
 End Class
 
 ''' <summary>
 ''' The tree of groups to choose one from: each row (code, name, parent's code) hangs under its
-''' parent; rows whose parent is 0 or missing are roots.
+''' parent; rows whose parent is 0 or missing are roots. Its bar edits the tree table: the name typed
+''' is added under the chosen group (a root with none chosen) or given to it; or the group is deleted.
 ''' </summary>
 Public Class Zd_Groh
     Inherits System.Windows.Forms.Form
@@ -135,9 +133,13 @@ Public Class Zd_Groh
     End Enum
 
     Private ReadOnly TRV As New TreeView
+    Private ReadOnly txtName As New System.Windows.Forms.TextBox With {.Name = "txtName", .Dock = DockStyle.Fill}
+    Private ReadOnly Name_Table As String, Code_Parent As String
     Friend Code As Integer
 
-    Friend Sub New(ByVal Caption As String, ByVal Tree As DataTable, ByVal Selected_Code As Integer)
+    Friend Sub New(ByVal Caption As String, ByVal Tree As DataTable, ByVal Selected_Code As Integer, ByVal Name_Table As String, ByVal Code_Parent As String)
+        Me.Name_Table = Name_Table
+        Me.Code_Parent = Code_Parent
         Me.Text = Caption
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.RightToLeftLayout = True
@@ -146,6 +148,15 @@ Public Class Zd_Groh
         TRV.Dock = DockStyle.Fill
         TRV.HideSelection = False
         Me.Controls.Add(TRV)
+        Dim Bar As New Panel With {.Dock = DockStyle.Bottom, .Height = 26}
+        Bar.Controls.Add(txtName)
+        For Each Cmd As String() In {({"cmdDelete", "حذف"}), ({"cmdRename", "تغییر نام"}), ({"cmdNew", "جدید"})}
+            Dim Kind As String = Cmd(0)
+            Dim B As New Button With {.Name = Kind, .Text = Cmd(1), .Dock = DockStyle.Right, .Width = 70}
+            AddHandler B.Click, Sub(s, e) Edit_Node(Kind)
+            Bar.Controls.Add(B)
+        Next
+        Me.Controls.Add(Bar)
         Dim Nodes As New Dictionary(Of Integer, TreeNode)
         For Each Row As DataRow In Tree.Rows
             Dim N As New TreeNode(Row(1).ToString) With {.Tag = CInt(Row(0))}
@@ -173,6 +184,45 @@ Public Class Zd_Groh
         Code = CInt(N.Tag)
         Me.DialogResult = DialogResult.OK
     End Sub
+
+    ''' <summary>cmdNew, cmdRename or cmdDelete on the chosen group; an empty name is refused.</summary>
+    Private Sub Edit_Node(ByVal Kind As String)
+        Dim N As TreeNode = TRV.SelectedNode
+        If Kind <> "cmdDelete" AndAlso txtName.Text.Trim = "" Then Empty_Field(txtName, "نام") : Return
+        If Kind <> "cmdNew" AndAlso N Is Nothing Then Return
+        Dim T As String = Name_Table
+        Dim Params As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
+        Dim xCode As Integer = If(N Is Nothing, 0, CInt(N.Tag))
+        Dim SQL As String = "Delete From " & T & " Where Code_" & T & " = @Code"
+        If Kind = "cmdRename" Then SQL = "Update " & T & " Set Name_" & T & " = @Name Where Code_" & T & " = @Code"
+        If Kind = "cmdNew" Then
+            Params.Add("@Parent", SqlDbType.Int, xCode)
+            xCode = CInt(Mdl_Public.E_Data.Max_Data(Me, T, "Code_" & T))
+            SQL = "Insert Into " & T & " (Code_" & T & ", Name_" & T & ", " & Code_Parent & ") Values (@Code, @Name, @Parent)"
+        End If
+        Params.Add("@Code", SqlDbType.Int, xCode)
+        If Kind <> "cmdDelete" Then Params.Add("@Name", SqlDbType.NVarChar, txtName.Text.Trim)
+        If Not Mdl_Public.E_Data.ExecuteNonquery(Me, SQL, Params) Then Return
+        If Kind = "cmdDelete" Then N.Remove() : Return
+        If Kind = "cmdRename" Then N.Text = txtName.Text.Trim : Return
+        Dim Added As New TreeNode(txtName.Text.Trim) With {.Tag = xCode}
+        If N Is Nothing Then TRV.Nodes.Add(Added) Else N.Nodes.Add(Added)
+        TRV.SelectedNode = Added
+    End Sub
+
+    ''' <summary>
+    ''' Shows the tree of Name_Table (parent's code in Code_Parent) with Selected_Code chosen; gives the
+    ''' code of the group taken, 0 for none.
+    ''' </summary>
+    Public Shared Function Show_Tree(ByVal Owner As Control, ByVal Caption As String, ByVal Name_Table As String, ByVal Code_Parent As String,
+                                     Optional ByVal Selected_Code As Integer = 0) As Integer
+        Dim Tree As DataTable = Load_Tree(Owner, Name_Table, Code_Parent)
+        If Tree Is Nothing Then Return 0
+        Using xFrm As New Zd_Groh(Caption, Tree, Selected_Code, Name_Table, Code_Parent)
+            If xFrm.ShowDialog(Owner) = DialogResult.OK Then Return xFrm.Code
+        End Using
+        Return 0
+    End Function
 
     ''' <summary>The rows of the tree table: code, name, parent's code.</summary>
     Friend Shared Function Load_Tree(ByVal Sender As Control, ByVal Name_Table As String, ByVal Code_Parent As String) As DataTable

@@ -9,8 +9,8 @@ Imports RALVELIN.Tools
 
 Namespace RALVELIN.Email
 ''' <summary>
-''' The e-mail panel of the main window. It sends through the signed-in user's SMTP server and takes
-''' the user's mail from the POP3 server into Email_Recive; the servers, ports and login are the
+''' The e-mail panel of the main window. It sends through the signed-in user's SMTP server, keeping
+''' what it sends in Email_Send, and takes the user's mail from the POP3 server into Email_Recive; the servers, ports and login are the
 ''' user's e-mail settings (Email_User, 014 Cls_Email_User). Its bars show the progress of the last
 ''' receive and send (-1 hides a bar). The forms of the e-mail menus take this panel.
 ''' </summary>
@@ -110,7 +110,8 @@ Public Class Z_Email
     ''' <summary>
     ''' Sends Mail through the user's SMTP server: to each address of Mail_Add (split at ";", "," or a
     ''' line end), from Mail_Sender or else the user's address, with the files Mail_Atach and the
-    ''' streams Mail_Stream (named Mail_Stream_Names). False, with the error shown, when it fails.
+    ''' streams Mail_Stream (named Mail_Stream_Names), and keeps it in Email_Send. False, with the
+    ''' error shown, when it fails.
     ''' </summary>
     Public Function Send(ByVal MeForm As Form, ByVal Mail As ZE_Mail) As Boolean
         Dim Setting As Cls_Email_User = Setting_Or_Message(MeForm, True)
@@ -145,6 +146,10 @@ Public Class Z_Email
                         Client.Credentials = New NetworkCredential(CStr(Setting.Email_User.Value_NotNull), CStr(Setting.Email_Pass.Value_NotNull))
                     End If
                     Client.Send(Msg)
+                End Using
+                Using MS As New IO.MemoryStream
+                    MimeKit.MimeMessage.CreateFromMailMessage(Msg).WriteTo(MS)
+                    Recive_Save(MeForm, MS.ToArray, "Email_Send")
                 End Using
             End Using
             Z_Progress_Value_Send = 100
@@ -199,7 +204,8 @@ Public Class Z_Email
         Return Codes
     End Function
 
-    Private Function Recive_Save(ByVal MeForm As Form, ByVal Data() As Byte) As Long
+    ''' <summary>Keeps the message Data as a row of Table (Email_Recive, or Email_Send for a sent one).</summary>
+    Private Function Recive_Save(ByVal MeForm As Form, ByVal Data() As Byte, Optional ByVal Table As String = "Email_Recive") As Long
         Dim Msg As MimeKit.MimeMessage = EMail.Load(Data)
         Dim Sender As MimeKit.MailboxAddress = Msg.From.Mailboxes.FirstOrDefault
         Dim From_Mail As String = If(Sender Is Nothing, "", Sender.Address)
@@ -222,26 +228,26 @@ Public Class Z_Email
         Params.Add("@Date_Mail", SqlDbType.DateTime, If(Msg.Date = DateTimeOffset.MinValue, Now, Msg.Date.LocalDateTime))
         Params.Add("@Mail_Data", SqlDbType.VarBinary, Zip.ZipByte(Encript_Atach))
         Dim Code As Long
-        If Not E_Data.ExecuteNonquery(MeForm, "INSERT INTO Email_Recive (From_Mail, Name_Mail, To_Mail, Subject_Mail, Mail_Copy, Date_Mail, Mail_Data) " &
+        If Not E_Data.ExecuteNonquery(MeForm, "INSERT INTO " & Table & " (From_Mail, Name_Mail, To_Mail, Subject_Mail, Mail_Copy, Date_Mail, Mail_Data) " &
                                       "VALUES (@From_Mail, @Name_Mail, @To_Mail, @Subject_Mail, @Mail_Copy, @Date_Mail, @Mail_Data)",
                                       CommandType.Text, Params.Params, True, Code) Then Return 0
         Return Code
     End Function
 
-    ''' <summary>The received e-mail kept under Code_Mail; Nothing when there is none.</summary>
-    Public Function Email_Load(ByVal MeForm As Form, ByVal Code_Mail As Long) As EMail
+    ''' <summary>The e-mail kept under Code_Mail in Table; Nothing when there is none.</summary>
+    Public Function Email_Load(ByVal MeForm As Form, ByVal Code_Mail As Long, Optional ByVal Table As String = "Email_Recive") As EMail
         Dim Params As New RALVELIN_ParametrCollection
         Params.Add("@Code_Mail", SqlDbType.Int, Code_Mail)
-        Dim Data As Object = E_Data.Find_Data(MeForm, "SELECT Mail_Data FROM Email_Recive WHERE Code_Mail = @Code_Mail", Params.Params)
+        Dim Data As Object = E_Data.Find_Data(MeForm, "SELECT Mail_Data FROM " & Table & " WHERE Code_Mail = @Code_Mail", Params.Params)
         If Not TypeOf Data Is Byte() Then Return Nothing
         Dim Zip As New Z_Atach.File_Atach
         Zip.UnZipByte(Data, Encript_Atach)
         Return New EMail(EMail.Load(Zip.FileByte))
     End Function
 
-    ''' <summary>Shows the received e-mail kept under Code_Mail (from an event or the list).</summary>
-    Public Sub Email_Recive_Show(ByVal MeForm As Form, ByVal Code_Mail As Long)
-        Using Frm As New frm_Email_Recive(Me, Code_Mail)
+    ''' <summary>Shows the e-mail kept under Code_Mail in Table (from an event or the list).</summary>
+    Public Sub Email_Recive_Show(ByVal MeForm As Form, ByVal Code_Mail As Long, Optional ByVal Table As String = "Email_Recive")
+        Using Frm As New frm_Email_Recive(Me, Code_Mail, Table)
             Frm.ShowDialog(MeForm)
         End Using
     End Sub

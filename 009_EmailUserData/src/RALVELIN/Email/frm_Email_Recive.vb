@@ -4,17 +4,19 @@ Namespace RALVELIN.Email
 ''' <summary>
 ''' Received e-mail (menu "دریافت ایمیلها از سرور", 482 frm_Email_Recive): without a code it takes the
 ''' user's mail from the server and lists what came; with one (Z_Email.Email_Recive_Show) it shows
-''' that kept e-mail. The chosen e-mail shows with its attachments and can be made an incoming letter.
+''' that kept e-mail (of Table: Email_Recive, or Email_Send for a sent one). The chosen e-mail shows with its attachments and can be made an incoming letter.
 ''' </summary>
 Public Class frm_Email_Recive
     Private ReadOnly Z As Z_Email
     Private ReadOnly Code_Mail As Long
+    Private ReadOnly Table As String
     Private ReadOnly Mails As New List(Of EMail)
 
-    Public Sub New(ByVal Z As Z_Email, Optional ByVal Code_Mail As Long = 0)
+    Public Sub New(ByVal Z As Z_Email, Optional ByVal Code_Mail As Long = 0, Optional ByVal Table As String = "Email_Recive")
         InitializeComponent()
         Me.Z = Z
         Me.Code_Mail = Code_Mail
+        Me.Table = Table
     End Sub
 
     Private Sub frm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
@@ -25,7 +27,7 @@ Public Class frm_Email_Recive
             Codes = Z.Recive(Me)
         End If
         For Each Code As Long In Codes
-            Dim Mail As EMail = Z.Email_Load(Me, Code)
+            Dim Mail As EMail = Z.Email_Load(Me, Code, Table)
             If Mail Is Nothing Then Continue For
             Mails.Add(Mail)
             LST.Items.Add(Mail.From & " - " & Mail.Subject)
