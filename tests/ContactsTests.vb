@@ -205,18 +205,26 @@ Public Class ContactsTests
     End Sub
 
     <Fact>
-    Public Sub A_call_with_a_referral_is_logged_and_the_referral_comes_back_as_it_was_given()
+    Public Sub A_call_referred_to_another_user_is_on_their_desktop_and_pop_up_and_is_signed_off()
         Dim Tel As String = "021" & Now.ToString("HHmmssf")
+        Dim Text As String = "پیش فاکتور " & Tel
+        ' The user referred to: 9603, password "pw", hashed as the user form saves it.
+        CrmHarness.Exec("Delete From User_Setting Where Code_User = 9603")
+        CrmHarness.Exec("Insert Into User_Setting (Code_User, Name_User, Pass) Values (9603, N'کارشناس', 'P9603')")
+        CrmHarness.UI(Sub() CrmHarness.Exec_Param("Update User_Setting Set ID_S = HASHBYTES('SHA1', Pass + @A) Where Code_User = 9603", "pw"))
+        Cleanup.AddRange({"Delete From C_Paraf Where Code_C_Tamas_Erja In (Select Code_C_Tamas_Erja From C_Tamas_Erja Where Code_User = 9603)",
+                          "Delete From C_Tamas_Erja Where Code_User = 9603", "Delete From Tbl_C_Event Where Code_User = 9603",
+                          "Delete From User_Setting Where Code_User = 9603", "Delete From S_C_Tamas Where Tel_C_Tamas = '" & Tel & "'"})
         Dim Call_Form As frm_C_Tamas = CrmHarness.UI(Function()
                                                          Dim F As New frm_C_Tamas()
                                                          F.Show()
                                                          F.Tel_C_Tamas.Text = Tel
-                                                         F.Matn_C_Tamas.Text = "درخواست پیش فاکتور"
+                                                         F.Matn_C_Tamas.Text = Text
                                                          Return F
                                                      End Function)
         Try
             Dim Erja As Action(Of frm_C_Erja) = Sub(Dialog)
-                                                    Dialog.Z_Users.ID = 1
+                                                    Dialog.Z_Users.ID = 9603
                                                     Dialog.Z_Mozo.ID = 1
                                                     Dialog.COM_Mahr.SelectedIndex = 2
                                                     Dialog.COM_Fori.SelectedIndex = 1
@@ -224,22 +232,48 @@ Public Class ContactsTests
                                                 End Sub
             On_Dialog(Sub() Call_Form.cmdErja.PerformClick(), Erja)
             ' Opened again, the referral shows what was given: security 2, urgency 1.
-            Dim Shown As Integer() = Nothing
+            Dim Shown_Again As Integer() = Nothing
             On_Dialog(Of frm_C_Erja)(Sub() Call_Form.cmdErja.PerformClick(),
                                      Sub(Dialog)
-                                         Shown = {Dialog.COM_Mahr.SelectedIndex, Dialog.COM_Fori.SelectedIndex}
+                                         Shown_Again = {Dialog.COM_Mahr.SelectedIndex, Dialog.COM_Fori.SelectedIndex}
                                          Dialog.CmdExit.PerformClick()
                                      End Sub)
-            Assert.Equal({2, 1}, Shown)
+            Assert.Equal({2, 1}, Shown_Again)
             CrmHarness.UI(Sub() Call_Form.CmdSave.PerformClick())
             Assert.Equal(DialogResult.Yes, CrmHarness.UI(Function() Call_Form.DialogResult))
         Finally
             CrmHarness.UI(Sub() Call_Form.Dispose())
         End Try
         Dim Code As Long = CLng(CrmHarness.Scalar("Select Code_C_Tamas From S_C_Tamas Where Tel_C_Tamas = '" & Tel & "'"))
-        Assert.Equal("2 1", Scalar_Text("Select Concat(Security_Erja, ' ', Fori_Erja) From R_Erja Where Code_IT = " & Code))
+        Dim Referral As String = Scalar_Text("Select Code_C_Tamas_Erja From C_Tamas_Erja Where Code_C_Tamas = " & Code)
+        ' To 9603 from user 1, security 2, urgency 1.
+        Assert.Equal("9603 1 2 1", Scalar_Text("Select Concat(Code_User, ' ', Code_User_Tamas_Erja, ' ', Security_C_Tamas_Erja, ' ', Fori_C_Tamas_Erja) From C_Tamas_Erja Where Code_C_Tamas_Erja = " & Referral))
         ' The call's viewer (the desktop's call pop-up) reads it back.
         Assert.Equal(Tel, On_Form(Function() New frm_E_Tamas(0, 0, Code), Function(Frm) Frm.lblTel.Text))
+        Try
+            Assert.True(CrmHarness.UI(Function() MdlUser.Mdl_UserCheck(Nothing, 9603, "pw")))
+            CrmHarness.UI(Sub() Main_RENMENO_Erja(False))
+            Assert.Contains(Referral, First_Column(CrmHarness.Main_Form().DGW_Erja))
+            CrmHarness.UI(Sub() Mdls_Event.MDL_Event_Load(CrmHarness.Main_Form()))
+            Dim Popup As frm_E_Event_Show = CrmHarness.UI(Function() Application.OpenForms.OfType(Of frm_E_Event_Show).First(Function(F) F.lblSubject.Text = Text))
+            ' The pop-up opens the referral, whose sign-off closes it.
+            Dim Shown As frm_E_Tamas_Erja = Opened(Of frm_E_Tamas_Erja)(Sub() Popup.cmdContact.PerformClick())
+            Assert.Equal("مدیر سیستم", CrmHarness.UI(Function() Shown.lblUser.Text))
+            Dim Paraf As frm_C_Paraf = Opened(Of frm_C_Paraf)(Sub() Shown.cmdParaf.PerformClick())
+            CrmHarness.UI(Sub()
+                              Paraf.txtMatn.Text = "پیگیری شد"
+                              Paraf.CmdSave.PerformClick()
+                          End Sub)
+            Assert.True(CrmHarness.Wait(Function() Not Paraf.Visible))
+            CrmHarness.UI(Sub()
+                              Shown.CmdExit.PerformClick()
+                              Popup.Dispose()
+                          End Sub)
+            Assert.DoesNotContain(Referral, First_Column(CrmHarness.Main_Form().DGW_Erja))
+        Finally
+            CrmHarness.UI(Sub() CrmHarness.Login_1())
+        End Try
+        Assert.Equal("2 3", Scalar_Text("Select Concat(BGS, ' ', Status) From C_Tamas_Erja Where Code_C_Tamas_Erja = " & Referral))
     End Sub
 
     <Fact>
@@ -359,7 +393,9 @@ Public Class ContactsTests
         End Try
     End Sub
     <Fact>
-    Public Sub A_survey_of_a_contact_entered_from_the_menu_takes_the_contacts_name_and_mobile()
+    Public Sub A_survey_of_a_contact_entered_from_the_menu_takes_the_contacts_name_and_mobile_with_no_error_box()
+        Dim Log As String = CrmHarness.UI(Function() E_Public.Dir_Error)
+        Dim Before As Integer = If(IO.File.Exists(Log), IO.File.ReadAllLines(Log).Length, 0)
         CrmHarness.Exec("Delete From C_Contacts Where Code_Contacts = 9602")
         CrmHarness.Exec("Insert Into C_Contacts (Code_Contacts, Onvan, Name_Contacts, Fame_Contacts, Mobile) Values (9602, N'آقای', N'نظر', N'سنج', '09120009602')")
         Cleanup.Add("Delete From C_Survey Where Code_Contacts = 9602")
@@ -376,5 +412,25 @@ Public Class ContactsTests
                                        If Frm.Visible Then Frm.Dispose()
                                    End Sub)
         Assert.Equal("نظر سنج 09120009602 4 3 5", Scalar_Text("Select Concat(Name_C_Survey, ' ', Mobile, ' ', Rate_1, ' ', Rate_2, ' ', Rate_3) From C_Survey Where Code_Contacts = 9602"))
+        Assert.DoesNotContain(If(IO.File.Exists(Log), IO.File.ReadAllLines(Log), {}).Skip(Before), Function(L) L.Contains("MsgBox"))
+    End Sub
+
+    <Fact>
+    Public Sub A_meeting_at_the_contact_takes_the_contacts_address()
+        CrmHarness.Exec("Delete From C_Contacts Where Code_Contacts = 9604")
+        CrmHarness.Exec("Insert Into C_Contacts (Code_Contacts, Onvan, Name_Contacts, Fame_Contacts, ADD_Contacts, ADD_Dtl_Contacts, ADD_Pelak_Contacts, ADD_Vahed_Contacts) Values (9604, N'آقای', N'میزبان', N'جلسه', 12, N'خیابان آزادی', N'7', 3)")
+        CrmHarness.Exec("Delete From SUB_Child Where ID_SC = 1003001")
+        CrmHarness.Exec("Insert Into SUB_Child (ID_SC, Code_SC, Noe_SC, Name_SC) Values (1003001, 1, 1003, N'حضوری')")
+        Cleanup.AddRange({"Delete From MA_C_Meeting Where Code_Contacts = 9604", "Delete From C_Contacts Where Code_Contacts = 9604", "Delete From SUB_Child Where ID_SC = 1003001"})
+        Assert.Equal(DialogResult.Yes, On_Form(Function() New frm_C_Meeting(),
+                                               Function(Frm)
+                                                   Frm.Code_Contacts.Value = 9604
+                                                   Frm.Code_User_Meeting.Value = 1
+                                                   Frm.Code_SL_Meeting.ID = 1003001
+                                                   Frm.Noe_Makan.SelectedIndex = 1
+                                                   Frm.CmdSave.PerformClick()
+                                                   Return Frm.DialogResult
+                                               End Function))
+        Assert.Equal("12-خیابان آزادی-7-3", Scalar_Text("Select ADD_C_Meeting From MA_C_Meeting Where Code_Contacts = 9604"))
     End Sub
 End Class

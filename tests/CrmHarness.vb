@@ -145,7 +145,7 @@ Public Class CrmHarness
                    En(0), En(1), En(2), En(3), En(4), E_Public.Mdl_EncryptStr("1", Key))
     End Sub
     ''' <summary>Runs SQL with the values as nvarchar parameters @A, @B ...</summary>
-    Private Shared Sub Exec_Param(ByVal SQL As String, ByVal ParamArray Values() As String)
+    Public Shared Sub Exec_Param(ByVal SQL As String, ByVal ParamArray Values() As String)
         Dim P As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
         For I As Integer = 0 To Values.Length - 1
             P.Add("@" & ChrW(AscW("A"c) + I), SqlDbType.NVarChar, Values(I))

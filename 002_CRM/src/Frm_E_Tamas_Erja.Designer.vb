@@ -280,7 +280,7 @@ Partial Class frm_E_Tamas_Erja
     End Sub
     Friend WithEvents ToltHelp As ToolTip
     Friend WithEvents GroupBox1 As GroupBox
-    Friend WithEvents CmdExit As Button
+    Friend WithEvents CmdExit As System.Windows.Forms.Button
     Friend WithEvents Label4 As Label
     Friend WithEvents Label2 As Label
     Friend WithEvents GroupBox3 As GroupBox
@@ -293,8 +293,8 @@ Partial Class frm_E_Tamas_Erja
     Friend WithEvents lblTime As Label
     Friend WithEvents lblSecur As Label
     Friend WithEvents lblFori As Label
-    Friend WithEvents cmdTamas As Button
-    Friend WithEvents cmdParaf As Button
+    Friend WithEvents cmdTamas As System.Windows.Forms.Button
+    Friend WithEvents cmdParaf As System.Windows.Forms.Button
     Friend WithEvents lblMatn As RALVELIN.Tools.Textbox
-    Friend WithEvents cmdListParaf As Button
+    Friend WithEvents cmdListParaf As System.Windows.Forms.Button
 End Class

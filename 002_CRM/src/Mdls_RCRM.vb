@@ -9,24 +9,31 @@ Module Mdls_RCRM
     Public Pass_Atach As String = "CHANGE_ME"
 
     Public Function MDL_CRM_SAVE_Erja(ByVal Meform As Form, ByVal Code_IT As Long) As Boolean
-        Dim SQL As String = ""
-
+        ' The call's referral (frm_C_Erja's SQL_Erja) is a C_Tamas_Erja row: Code_User is the user
+        ' it is referred to (the desktop list and the event), Code_User_Tamas_Erja the one referring.
         If SQL_Erja(2) <> Nothing Then
-            Dim Code_N As Long
-            Code_N = RALVELIN_Data.Max_Data(Meform, "R_Erja", "Code_Erja", 1)
-            SQL = SQL & " INSERT INTO R_Erja (Code_Erja,Code_IT, Code_User, Code_C_Mozo, Security_Erja, Fori_Erja, Matn_Erja,Date_Erja,Code_User_S,Is_Read, BGN,BGS) VALUES ("
-            SQL = SQL & Code_N
-            SQL = SQL & "," & RALVELIN_Public.Null_Save(Code_IT)
-            SQL = SQL & "," & SQL_Erja(2)
-            SQL = SQL & "," & SQL_Erja(3)
-            SQL = SQL & "," & SQL_Erja(4)
-            SQL = SQL & "," & SQL_Erja(5)
-            SQL = SQL & ",'" & Replace(SQL_Erja(6), "'", "''") & "'"
-            SQL = SQL & ",'" & MeDate & "'"
-            SQL = SQL & "," & RALVELIN_User.z_User.Code_User
-            SQL = SQL & ",0,1,1)"
+            Dim Erja As New Cls_Tamas_Erja
+            Dim Code_N As Long = E_Data_Max(Meform, Erja)
+            Dim P As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
+            With Erja
+                .Code_C_Tamas_Erja.Set_Param(P, Code_N)
+                .Date_C_Tamas_Erja.Set_Param(P, MeDate)
+                .Code_SL_Note_Mozo.Set_Param(P, SQL_Erja(3))
+                .Security_C_Tamas_Erja.Set_Param(P, SQL_Erja(4))
+                .Fori_C_Tamas_Erja.Set_Param(P, SQL_Erja(5))
+                .Matn_C_Tamas_Erja.Set_Param(P, SQL_Erja(6))
+                .Code_User_Tamas_Erja.Set_Param(P, RALVELIN_User.z_User.Code_User)
+                .Code_C_Tamas.Set_Param(P, Code_IT)
+                .is_Read.Set_Param(P, 0)
+                .BGS.Set_Param(P, 0)
+                .Status.Set_Param(P, 1)
+                .Code_User.Set_Param(P, SQL_Erja(2))
+                .Code_Shobe.Set_Param(P, Mdls_Amval.Code_Shobe)
+                .Save_Setting.Set_Param(P, Mdls_Amval.Save_Setting())
+            End With
+            If Not E_Data.ExecuteNonquery(Meform, Erja.Data_Save_SQL(0, Nothing), CommandType.Text, P.Params, True) Then Return False
 
-            If RALVELIN_Data.Sql_Command(Meform, SQL) = False Then Return False
+            Mdls_Event.Event_Save(Meform, Event_Class.Event_Type.ET_Tamas_Erja, Code_N)
 
             Return True
         Else

@@ -173,7 +173,7 @@ Public Class Cls_Contacts : Inherits MVC_Classes
     ''' this line for the same initialization-order reason as the totals.
     ''' </summary>
     Public Property ADD_Text() As V_Object = _
-     New V_Object("" & ADD_Contacts.DB_Name & "+(N'-'+" & ADD_Dtl_Contacts.DB_Name & "+(N'-'+" & ADD_Pelak_Contacts.DB_Name & "+(N'-'+" & ADD_Vahed_Contacts.DB_Name & "", ("متن آدرس"), V_Object.DataType.STR, , , V_Object.List_View_Type.View_4_Group)
+     New V_Object("" & ADD_Contacts.DB_Name & "+(N'-'+" & ADD_Dtl_Contacts.DB_Name & "+(N'-'+" & ADD_Pelak_Contacts.DB_Name & "+(N'-'+" & ADD_Vahed_Contacts.DB_Name & ")))", ("متن آدرس"), V_Object.DataType.STR, , , V_Object.List_View_Type.View_4_Group)
 
     Public Property Level_U() As V_Object = _
                        New V_Object("Level_U", _

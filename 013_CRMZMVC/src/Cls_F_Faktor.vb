@@ -9,12 +9,12 @@ Public Class Cls_F_Faktor
         MyBase.New()
         ' Price_Mande reads this column's DB_Name further down, so this assignment has to stay
         ' ahead of it.
-        Code_F_Faktor = New V_Object("", "", V_Object.DataType.Code, 0, True, V_Object.List_View_Type.Search_Full_Input)
-        Date_F_Faktor = New V_Object("تاریخ صدور فاکتور", "تاریخ", V_Object.DataType.Date_Miladi, 10, True, V_Object.List_View_Type.Search_Full_Input)
+        Code_F_Faktor = New V_Object("Code_F_Faktor", "", V_Object.DataType.Code, 0, True, V_Object.List_View_Type.Search_Full_Input)
+        Date_F_Faktor = New V_Object("Date_F_Faktor", "تاریخ", V_Object.DataType.Date_Miladi, 10, True, V_Object.List_View_Type.Search_Full_Input)
         SN_F_Faktor = New V_Object("شماره سریال فاکتور", "شماره سریال", V_Object.DataType.String_Unlimited, 12, True, V_Object.List_View_Type.Normal)
-        Name_F_Faktor = New V_Object("نام فاکتور", "نام فاکتور", V_Object.DataType.String_Unlimited, 50, True, V_Object.List_View_Type.Search_Full_Input)
+        Name_F_Faktor = New V_Object("Name_F_Faktor", "نام فاکتور", V_Object.DataType.String_Unlimited, 50, True, V_Object.List_View_Type.Search_Full_Input)
         Tavasot = New V_Object("", "", V_Object.DataType.String_Unlimited, 50, True, V_Object.List_View_Type.Normal)
-        Tel_F_Faktor = New V_Object("شماره همراه", "تلفن", V_Object.DataType.Tel, 0, True, V_Object.List_View_Type.Search_Full_Input)
+        Tel_F_Faktor = New V_Object("Tel_F_Faktor", "تلفن", V_Object.DataType.Tel, 0, True, V_Object.List_View_Type.Search_Full_Input)
         Code_Contacts = New V_Object("", "", True, 100, V_Object.List_View_Type.Search_Full_Input, True)
         ' The caption embeds Code_Contacts.DB_Name, so Code_Contacts must be assigned on the line
         ' above. Moving it later would throw a NullReferenceException here.
@@ -30,7 +30,7 @@ Public Class Cls_F_Faktor
         Afzayesh_Darsad = New V_Object("افزایش درصد", "افزایش درصد", V_Object.DataType.Double, 0, False, V_Object.List_View_Type.Normal)
         BGM = New V_Object("", "", V_Object.DataType.Combo, 0, True, V_Object.List_View_Type.Search_Full_Input)
         Noe_F_Faktor = New V_Object("", "", V_Object.DataType.Combo, 0, True, V_Object.List_View_Type.Non_Grid)
-        IS_Mal = New V_Object("مالیات", "اعمال مالیات", V_Object.DataType.Checkbox, 0, True, V_Object.List_View_Type.Normal)
+        IS_Mal = New V_Object("IS_Mal", "اعمال مالیات", V_Object.DataType.Checkbox, 0, True, V_Object.List_View_Type.Normal)
         Price_Kol = New V_Object("قیمت کل", "قیمت کل", V_Object.DataType.Decimal, 0, True, V_Object.List_View_Type.Search_Full_Input)
         Matn_F_Faktor = New V_Object("متن فاکتور", "متن", V_Object.DataType.String_Unlimited, 200, True, V_Object.List_View_Type.Search_Full_Input)
         ' Remaining balance is an SQL expression: Price_Kol minus the TBL_Pardakht.Price whose
@@ -40,7 +40,7 @@ Public Class Cls_F_Faktor
                                    "-(Select dbo.TBL_Pardakht.Price from dbo.TBL_Pardakht where dbo.TBL_Pardakht." & Code_F_Faktor.DB_Name &
                                    "=dbo.TBL_F_Faktor." & Code_F_Faktor.DB_Name &
                                    ")", "مبلغ مانده", V_Object.DataType.Decimal, 0, True, V_Object.List_View_Type.PluS_Nmenu_Dynamic_shart)
-        Takhfif_F_Faktor = New V_Object("تخفیف", "تخفیف فاکتور", V_Object.DataType.Decimal, 0, True, V_Object.List_View_Type.Normal)
+        Takhfif_F_Faktor = New V_Object("Takhfif_F_Faktor", "تخفیف فاکتور", V_Object.DataType.Decimal, 0, True, V_Object.List_View_Type.Normal)
         Price_Bon = New V_Object("مبلغ بن کارت", "مبلغ بن کارت", V_Object.DataType.Decimal, 0, True, V_Object.List_View_Type.Normal)
         Price_Mal = New V_Object("مبلغ مالیات", "مبلغ مالیات", V_Object.DataType.Decimal, 0, True, V_Object.List_View_Type.Normal)
         Code_F_Dore = New V_Object("", "", False, 145, V_Object.List_View_Type.Normal, False)
@@ -50,16 +50,16 @@ Public Class Cls_F_Faktor
         ' SQL CASE on the BGM column: 217 gives 'POI', anything else gives 'POR'. It needs BGM to
         ' be built first.
         BGM_Type = New V_Object("Def_BGM=case dbo." & BGM.DB_Name & " when 217 then 'POI'ELse 'POR' end", "وضعیت", V_Object.DataType.String_Unlimited, 50, True, V_Object.List_View_Type.PluS_Nmenu_Dynamic_shart)
-        Level_U = New V_Object("سطح", "سطح", V_Object.DataType.Combo, 0, True, V_Object.List_View_Type.Non_Grid)
-        Status = New V_Object("وضعیت", "وضعیت", V_Object.DataType.Combo, 0, True, V_Object.List_View_Type.Normal)
-        Code_User = New V_Object("کاربر", "", True, 200, V_Object.List_View_Type.Normal, True)
-        Code_Shobe = New V_Object("شعبه", "شعبه", True, 202, V_Object.List_View_Type.Normal, False)
+        Level_U = New V_Object("Level_U", "سطح", V_Object.DataType.Combo, 0, True, V_Object.List_View_Type.Non_Grid)
+        Status = New V_Object("Status", "وضعیت", V_Object.DataType.Combo, 0, True, V_Object.List_View_Type.Normal)
+        Code_User = New V_Object("Code_User", "", True, 200, V_Object.List_View_Type.Normal, True)
+        Code_Shobe = New V_Object("Code_Shobe", "شعبه", True, 202, V_Object.List_View_Type.Normal, False)
         Date_Update = New V_Object("تاریخ آخرین ویرایش", "", V_Object.DataType.Datetime, 0, True, V_Object.List_View_Type.Normal)
         Save_Setting = New V_Object("تنظیمات ذخیره شده", "تنظیمات ذخیره شده", V_Object.DataType.String_Unlimited, 50, True, V_Object.List_View_Type.Normal)
         Z_Type = Table_Type.F_Faktor
         Z_Caption = ""
-        Z_Name_Table = ""
-        Z_Name_PK = ""
+        Z_Name_Table = "TBL_F_Faktor"
+        Z_Name_PK = "Code_F_Faktor"
         Z_Name_Caption = ""
         Z_Name_Form = ""
         IS_Identity = False

@@ -63,9 +63,9 @@ Public Class Cls_Tamas_Erja
     ''' Builds the query that feeds a single referral into event notifications.
     ''' </summary>
     Function Event_SQL(Noe_Event As Integer) As String
-        ' Column order is fixed: recipient user, the event type passed in as a literal value,
-        ' referral code, priority, a constant title text, then the referral text. The caller must
-        ' bind @Code_C_Tamas_Erja, or the query cannot run.
-        Return "Select " & Me.Code_User_Tamas_Erja.DB_Name & ", " & Noe_Event & ", " & Me.Code_C_Tamas_Erja.DB_Name & ", " & Me.Fori_C_Tamas_Erja.DB_Name & ", ""عنوان"", " & Me.Matn_C_Tamas_Erja.DB_Name & " From " & Me.Z_Name_Table & " Where " & Me.Code_C_Tamas_Erja.DB_Name & " = @Code_C_Tamas_Erja"
+        ' One row for the user the referral @STID is referred to (Code_User), in the column order
+        ' of Cls_C_Event.Save_Event_SQL: user, event number (a literal), referral code, urgency,
+        ' status 1, date, time and text.
+        Return "Select " & Me.Code_User.DB_Name & ", " & Noe_Event & ", " & Me.Code_C_Tamas_Erja.DB_Name & ", " & Me.Fori_C_Tamas_Erja.DB_Name & ",1,@MeDate,GetDate(), " & Me.Matn_C_Tamas_Erja.DB_Name & " From " & Me.Z_Name_Table & " Where " & Me.Code_C_Tamas_Erja.DB_Name & " = @STID"
     End Function
 End Class
