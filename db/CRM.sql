@@ -169,6 +169,7 @@ CREATE TABLE [Inf_Visitor] (
     [Location_Visitor] NVARCHAR(100) NULL,
     [Level_U] TINYINT NOT NULL DEFAULT 1,
     [Status] TINYINT NOT NULL DEFAULT 1,
+    [BGN] TINYINT NOT NULL DEFAULT 1,
     [Code_User] INT NULL,
     [Code_Shobe] INT NULL,
     [Date_Update] DATETIME NOT NULL DEFAULT GETDATE(),
@@ -297,6 +298,7 @@ CREATE TABLE [C_Contacts] (
     [Stars] TINYINT NOT NULL DEFAULT 0,
     [Level_U] TINYINT NOT NULL DEFAULT 1,
     [Status] TINYINT NOT NULL DEFAULT 1,
+    [BGN] TINYINT NOT NULL DEFAULT 1,
     [Code_User] INT NULL,
     [Code_Shobe] INT NULL,
     [Date_Update] DATETIME NOT NULL DEFAULT GETDATE(),
@@ -395,6 +397,7 @@ CREATE TABLE [MA_C_Meeting] (
     [BGM] TINYINT NOT NULL DEFAULT 0,
     [Level_U] TINYINT NOT NULL DEFAULT 1,
     [Status] TINYINT NOT NULL DEFAULT 1,
+    [BGN] TINYINT NOT NULL DEFAULT 1,
     [Code_User] INT NULL,
     [Code_Shobe] INT NULL,
     [Date_Update] DATETIME NOT NULL DEFAULT GETDATE(),
@@ -488,6 +491,7 @@ CREATE TABLE [C_Notes] (
     [is_Read] INT NOT NULL DEFAULT 0,
     [BGS] INT NOT NULL DEFAULT 0,
     [Status] INT NOT NULL DEFAULT 1,
+    [BGN] TINYINT NOT NULL DEFAULT 1,
     [Code_User] INT NULL,
     [Code_Shobe] INT NULL,
     [Date_Update] DATETIME NOT NULL DEFAULT GETDATE(),
@@ -555,6 +559,7 @@ CREATE TABLE [C_Andicator_Recive] (
     [Code_SL_Noe_Send] INT NULL,
     [Level_U] INT NOT NULL DEFAULT 1,
     [Status] INT NOT NULL DEFAULT 1,
+    [BGN] TINYINT NOT NULL DEFAULT 1,
     [Code_User] INT NULL,
     [Code_Shobe] INT NULL,
     [Date_Update] DATETIME NOT NULL DEFAULT GETDATE(),
@@ -580,6 +585,7 @@ CREATE TABLE [C_Andicator_Send] (
     [Code_SL_Noe_Send] INT NULL,
     [Level_U] INT NOT NULL DEFAULT 1,
     [Status] INT NOT NULL DEFAULT 1,
+    [BGN] TINYINT NOT NULL DEFAULT 1,
     [Code_User] INT NULL,
     [Code_Shobe] INT NULL,
     [Date_Update] DATETIME NOT NULL DEFAULT GETDATE(),
@@ -646,7 +652,8 @@ CREATE TABLE [F_Bank] (
     [Code_F_Bank] INT NOT NULL PRIMARY KEY,
     [Name_F_Bank] NVARCHAR(50) NOT NULL,
     [Code_F_Dore] INT NULL,
-    [Status] TINYINT NOT NULL DEFAULT 1
+    [Status] TINYINT NOT NULL DEFAULT 1,
+    [BGN] TINYINT NOT NULL DEFAULT 1
 )
 GO
 -- Goods of the sales invoices (013 Cls_F_Kala; frm_F_Faktor_DTL reads them as V_F_Kala).
@@ -845,6 +852,7 @@ CREATE TABLE [K_Kala] (
     [Price_K_Kala_3] MONEY NOT NULL DEFAULT 0,
     [Level_U] TINYINT NOT NULL DEFAULT 1,
     [Status] TINYINT NOT NULL DEFAULT 1,
+    [BGN] TINYINT NOT NULL DEFAULT 1,
     [Code_User] INT NULL,
     [Code_Shobe] INT NULL,
     [Date_Update] DATETIME NOT NULL DEFAULT GETDATE(),
@@ -866,6 +874,7 @@ CREATE TABLE [K_Nobat] (
     [Code_K_Khadamat] INT NULL,
     [Level_U] TINYINT NOT NULL DEFAULT 1,
     [Status] TINYINT NOT NULL DEFAULT 1,
+    [BGN] TINYINT NOT NULL DEFAULT 1,
     [Code_User] INT NULL,
     [Code_Shobe] INT NULL,
     [Date_Update] DATETIME NOT NULL DEFAULT GETDATE(),
@@ -906,6 +915,7 @@ CREATE TABLE [K_Khadamat] (
     [Code_F_Dore] INT NULL,
     [Level_U] TINYINT NOT NULL DEFAULT 1,
     [Status] TINYINT NOT NULL DEFAULT 1,
+    [BGN] TINYINT NOT NULL DEFAULT 1,
     [Code_User] INT NULL,
     [Code_Shobe] INT NULL,
     [Date_Update] DATETIME NOT NULL DEFAULT GETDATE(),
@@ -959,7 +969,8 @@ CREATE TABLE [SMS_Receive] (
     [Time_Receive___] DATETIME NULL,
     [Code_Namad] INT NULL,
     [Code_______SMS] BIGINT NULL,
-    [SMS_____Copy____] NVARCHAR(50) NULL
+    [SMS_____Copy____] NVARCHAR(50) NULL,
+    [BGN] TINYINT NOT NULL DEFAULT 1
 )
 GO
 -- Received messages as the CRM forms read them (Mdls.Event_Save, frm_E_Event_Show).
@@ -981,7 +992,8 @@ CREATE TABLE [SMS_Panel] (
     [Proxy_____Pass] NVARCHAR(50) NULL,
     [BGN__] BIT NOT NULL DEFAULT 1,
     [NO___Namad] BIT NOT NULL DEFAULT 0,
-    [Length_IPn______] MONEY NULL
+    [Length_IPn______] MONEY NULL,
+    [BGN] TINYINT NOT NULL DEFAULT 1
 )
 GO
 -- 014 Cls_SMS_I_Setting
@@ -1106,6 +1118,7 @@ CREATE TABLE [Monasebat] (
     [Name_Noe_Tatil] NVARCHAR(50) NULL,
     [Matn_S_Monasebat] NVARCHAR(50) NULL,
     [Status] INT NOT NULL DEFAULT 1,
+    [BGN] TINYINT NOT NULL DEFAULT 1,
     [Code_User] INT NULL
 )
 GO

@@ -156,6 +156,22 @@ Public Class CallerTests
     End Sub
 
     <Fact>
+    Public Sub The_bar_stays_usable_after_the_settings_windows_backup_and_restore_dialogs_exit()
+        H.UI(Sub() H.Main_Form.cmdMain.PerformClick())
+        Dim Mdi = H.Opened(Of MdiMainForm)()
+        ' Both dispose of themselves from their exit buttons: a RALVELIN.Tools.Form and a WinForms Form.
+        H.UI_Post(Sub() Mdi.MDL_Short_Run("frm_ST_Back_Up"))
+        Dim Back = H.Opened(Of frm_ST_Back_Up)()
+        H.UI(Sub() Back.CmdExit_Click(Nothing, Nothing))
+        Assert.True(H.Wait(Function() H.Main_Form.Enabled AndAlso Mdi.Enabled), "the backup dialog left the bar disabled")
+        H.UI_Post(Sub() Mdi.MDL_Short_Run("MD_Restore_Data"))
+        Dim Restore = H.Opened(Of RALVELIN.Data.frm_ST_Restore)()
+        H.UI(Sub() Restore.CmdExit_Click(Nothing, Nothing))
+        Assert.True(H.Wait(Function() H.Main_Form.Enabled AndAlso Mdi.Enabled), "the restore dialog left the bar disabled")
+        H.UI(Sub() Mdi.Close())
+    End Sub
+
+    <Fact>
     Public Sub The_phone_book_of_the_other_software_is_shown_and_changed()
         Dim Soft = H.UI(Function() New frm_T_Soft)
         H.UI(Sub() Soft.Show())

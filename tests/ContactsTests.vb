@@ -323,8 +323,27 @@ Public Class ContactsTests
                           End Sub)
             Assert.Equal({"9601"}, Printed)
         Finally
-            ' Closed as its exit button closes it: a modal window disposed while shown leaves the main window disabled under Mono.
+            ' Closed as its exit button closes it, by disposing of the modal window.
             CrmHarness.UI(Sub() Report.CmdExit.PerformClick())
+        End Try
+        Assert.True(CrmHarness.Wait(Function() CrmHarness.Main_Form().Enabled), "the report left the main window disabled")
+    End Sub
+
+    <Fact>
+    Public Sub A_contact_archived_from_its_list_leaves_the_active_list_and_shows_under_archived()
+        Dim Code As String = New_Contact("بایگانی", "").ToString
+        CrmHarness.UI(Sub() CrmHarness.Main_Form().MT_C_Contacts_List.PerformClick())
+        Dim List As frm_MSH = CrmHarness.UI(Function() CrmHarness.Main_Form().Controls.OfType(Of frm_MSH).First)
+        Dim Codes = Function() CrmHarness.UI(Function() List.MSH.Rows.Select(Function(R) CStr(R.Cells(0).Value)).ToArray)
+        Try
+            CrmHarness.UI(Sub() List.MSH.CurrentRowIndex = Array.IndexOf(Codes(), Code))
+            Dim Archive As frm_BGN = Opened(Of frm_BGN)(Sub() List.CmdBGN.PerformClick())
+            CrmHarness.UI(Sub() Archive.AcceptButton.PerformClick())
+            Assert.True(CrmHarness.Wait(Function() Not Codes().Contains(Code)), "the archived contact stayed in the active list")
+            CrmHarness.UI(Sub() List.MSH.BGN.SelectedIndex = 2)
+            Assert.Contains(Code, Codes())
+        Finally
+            CrmHarness.UI(Sub() List.Dispose())
         End Try
     End Sub
 

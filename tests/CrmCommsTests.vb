@@ -68,9 +68,12 @@ Public Class CrmCommsTests
     Public Sub Receive_menu_lists_an_incoming_message_under_the_contacts_name()
         Dim Matn As String = "ورودی " & Guid.NewGuid.ToString("N")
         SmsTests.Server.Deliver("3000101", Mobile, Matn)
+        ' One from an unknown number, read right after it, stays without a contact.
+        SmsTests.Server.Deliver("3000101", "09129999301", Matn & "?")
         CrmHarness.UI(Sub() CrmHarness.Main_Form().Mt_SMS_Recive.PerformClick())
-        Dim First As String = CrmHarness.UI(Function() Part(Of ListBox)(CrmHarness.Main_Form().Z_SMS1, "lst_SMS").Items(0).ToString)
-        Assert.Equal("آقای رضا پیامکی: " & Matn, First)
+        Dim Items As String() = CrmHarness.UI(Function() Part(Of ListBox)(CrmHarness.Main_Form().Z_SMS1, "lst_SMS").Items.Cast(Of Object).Take(2).Select(Function(X) X.ToString).ToArray)
+        Assert.Equal({"09129999301: " & Matn & "?", "آقای رضا پیامکی: " & Matn}, Items)
+        Assert.Equal(1, CInt(CrmHarness.Scalar("Select Count(*) From SMS_Receive Where Matn_Receiv_____ = N'" & Matn & "?' And IsNull(Code_______SMS, 0) = 0")))
     End Sub
 
     <Fact>

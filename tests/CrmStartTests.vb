@@ -140,6 +140,8 @@ Public Class CrmStartTests
                               MdlsBackUP.MDL_Back_UP_Setting()
                           End Sub)
             Assert.Equal("واحد پشتیبان", CStr(CrmHarness.Scalar("Select Name_G_Vahed From G_Vahed Where Code_G_Vahed = 99")))
+            ' The open dialog the restore shows (frm_ST_Open) ends by disposing of itself.
+            Assert.True(CrmHarness.UI(Function() CrmHarness.Main_Form().Enabled), "the restore left the main window disabled")
         Finally
             ' Whatever happened, the session goes on in RALVELIN_CRM for the tests after this one.
             CrmHarness.UI(Sub()

@@ -98,6 +98,24 @@ Public Class CrmViewsTests
     End Sub
 
     <Fact>
+    Public Sub The_about_box_and_the_dial_box_leave_the_main_window_usable_after_their_exit_button()
+        ' Both are WinForms Forms shown as dialogs that dispose of themselves from their exit buttons.
+        Dim Main As MdiMainForm = CrmHarness.Main_Form()
+        Dim About As RALVELIN.Tools.frm_About = Opened(Of RALVELIN.Tools.frm_About)(Sub() Main.Mt_ST_About.PerformClick())
+        CrmHarness.UI(Sub() About.CmdExit_Click(Nothing, Nothing))
+        Assert.True(CrmHarness.Wait(Function() Main.Enabled), "the about box left the main window disabled")
+        CrmHarness.Exec("Delete From C_Contacts Where Code_Contacts = 9701")
+        CrmHarness.Exec("Insert Into C_Contacts (Code_Contacts, Name_Contacts, Tel1) Values (9701, N'تماس', '22334455')")
+        Try
+            Dim Dial As RALVELIN.VOIP.frm_Call = Opened(Of RALVELIN.VOIP.frm_Call)(Sub() Mdls_Voip.Voip_Call(Z_MVC.MVC_Classes.Table_Type.C_Contacts, 9701))
+            CrmHarness.UI(Sub() Dial.CmdExit_Click(Nothing, Nothing))
+            Assert.True(CrmHarness.Wait(Function() Main.Enabled), "the dial box left the main window disabled")
+        Finally
+            CrmHarness.Exec("Delete From C_Contacts Where Code_Contacts = 9701")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub The_contact_filters_map_stays_closed_without_the_GIS_licence()
         Dim Log As String = CrmHarness.UI(Function() MdlsPoblic.E_Public.Dir_Error)
         Dim Before As Integer = If(IO.File.Exists(Log), IO.File.ReadAllLines(Log).Length, 0)

@@ -128,11 +128,16 @@ Public Class LettersTests
                                    Function(Frm)
                                        Fill_Send(Frm, "رونوشت")
                                        Add_Staff_Copy(Copy_Table(Frm), "پیگیری")
-                                       Dim List As New frm_AN_Copy(Copy_Table(Frm))
-                                       List.Show()
-                                       Assert.Equal(1, List.MSH_U.RowCount)
-                                       Assert.Equal(0, List.MSH_C.RowCount)
-                                       List.Dispose()
+                                       ' The letter's button shows the list as a dialog; its OK disposes of it.
+                                       Dim Rows As String = Nothing
+                                       Frm.BeginInvoke(New Action(Sub()
+                                                                      Dim List As frm_AN_Copy = Application.OpenForms.OfType(Of frm_AN_Copy).Single
+                                                                      Rows = List.MSH_U.RowCount & "|" & List.MSH_C.RowCount
+                                                                      List.cmdOK.PerformClick()
+                                                                  End Sub))
+                                       Frm.cmd_Ronevesht.PerformClick()
+                                       Assert.Equal("1|0", Rows)
+                                       Assert.True(Frm.Enabled)
                                        Frm.CmdSave.PerformClick()
                                        Assert.Equal(DialogResult.Yes, Frm.DialogResult)
                                        Return CLng(Frm.txtCode.Text)

@@ -42,7 +42,7 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
 
         Me.SQL_Filter = SQL_Filter
         Select Case Noe_Table
-                
+            Case MVC_Classes.Table_Type.C_Contacts : CmdBGN.Visible = True ' the designer hides the archive button
         End Select
 
         ' Starts on archive filter index 1. Only index 2 switches CmdBGN to reactivation.
@@ -377,8 +377,9 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
     End Sub
     ''' <summary>
     ''' Reloads the grid and rebuilds the form from the class object filled by RENMENO_Classes.
-    ''' MainTableName, MainCodeName and the button visibility stay unset until the first successful
-    ''' reload, which the constructor performs.
+    ''' MainCodeName and the button visibility stay unset until the first successful reload, which
+    ''' the constructor performs; MainTableName is set first, as Filter_SQL's archive choice names it.
+    ''' The sent messages' BGN is their delivery state (005), not an archive mark: they skip the choice.
     ''' </summary>
     Public Sub RENMENO()
         Dim X_Pag As Integer
@@ -388,9 +389,9 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
         Try
             ' Ordering is set back to index 1 on every reload.
             MSH.Order_Sel.SelectedIndex = 1
-            MDL_RENMENO.RENMENO_Classes(Me, MSH, Noe_Table, xCls_Object, xCode_Data, True, Nothing, SQL_Filter)
+            MainTableName = Load_Class(Noe_Table).Z_Name_Table
+            MDL_RENMENO.RENMENO_Classes(Me, MSH, Noe_Table, xCls_Object, xCode_Data, True, Nothing, Filter_SQL(False, False, If(Noe_Table = MVC_Classes.Table_Type.SMS_Send, "-1", Nothing)))
 
-            MainTableName = xCls_Object.Z_Name_Table
             MainCodeName = xCls_Object.Z_Name_PK
             Me.Text = xCls_Object.Z_Caption
             MainName = xCls_Object.Z_Name_Form

@@ -228,7 +228,7 @@ Public Class Z_SMS
             Return 0
         End Try
         For i As Integer = 0 To N - 1
-            Dim Code_SMS As Long
+            Dim Code_SMS As Long = 0
             Dim Name As String = Find_Name(Mobiles(i), Code_SMS)
             Dim Max_ID, ID As Long
             If Save_Recive(frm, Mobiles(i), Matns(i), If(Dates(i) = Nothing, Now, Dates(i)), Code, Code_SMS, Max_ID, ID) = False Then Return i

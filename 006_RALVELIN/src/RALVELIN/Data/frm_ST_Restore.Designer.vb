@@ -6,6 +6,8 @@ Partial Class frm_ST_Restore
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' Modal and disposing of itself (its exit button): closed first, so its owner is enabled again.
+        If disposing AndAlso Modal AndAlso Visible Then Close()
         Try
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
