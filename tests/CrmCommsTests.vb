@@ -28,7 +28,7 @@ Public Class CrmCommsTests
         Return CType(Owner.GetType.GetProperty(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(Owner), T)
     End Function
     ''' <summary>Clicks a main-window menu item without waiting: the item may open a modal dialog.</summary>
-    Private Shared Sub Menu_Click(ByVal Item As Func(Of MdiMainForm, ToolStripMenuItem))
+    Private Shared Sub Menu_Click(ByVal Item As Func(Of MdiMainForm, ToolStripItem))
         Dim Main As MdiMainForm = CrmHarness.Main_Form()
         Main.BeginInvoke(New Action(Sub() Item(Main).PerformClick()))
     End Sub
@@ -145,6 +145,75 @@ Public Class CrmCommsTests
             CrmHarness.Exec("Delete From SMS_Setting_Send Where ID_SSS = 9301")
             CrmHarness.Exec("Delete From MA_C_Meeting Where Code_Contacts = 9301")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub The_birthday_label_sends_to_the_contact_whose_birthday_is_today()
+        Dim Matn As String = "تولد " & Guid.NewGuid.ToString("N")
+        ' A contact report closed before its timer's first tick (frm_RPT_S) makes its view, of the same name, after it.
+        CrmHarness.Exec("Exec Del_Filde " & MdlsPoblic.E_Public.Get_TMP_Name("C_Rpt_", False))
+        CrmHarness.Exec("Update C_Contacts Set Date_Tavalod = '1360/" & Strings.Right(MeDate, 5) & "' Where Code_Contacts = 9301")
+        Try
+            CrmHarness.UI(Sub() MdiMainForm_Events.Main_SMS_Date(CrmHarness.Main_Form().Tsl_Tavalod_KH))
+            Menu_Click(Function(M) M.Tsl_Tavalod_KH)
+            Dim All As RALVELIN.SMS.frm_SMS_All = Open_Form(Of RALVELIN.SMS.frm_SMS_All)()
+            CrmHarness.UI(Sub()
+                              Part(Of TextBox)(All, "txt_Matn").Text = Matn
+                              Part(Of System.Windows.Forms.Button)(All, "cmd_Send").PerformClick()
+                          End Sub)
+            Dim Msg As SmsProviders.Message = Sent(Matn)
+            Assert.NotNull(Msg)
+            Assert.Equal(Mobile, Msg.To)
+        Finally
+            CrmHarness.Exec("Update C_Contacts Set Date_Tavalod = Null Where Code_Contacts = 9301")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub The_modem_settings_menu_lists_the_modem_settings()
+        CrmHarness.Exec("Insert Into SMS_Setting (ID_Setting, SendTimeout, CM_Protocol, CM_Port, PINCode) Values (9301, 30, 1, 7, '4321')")
+        Try
+            Dim Lists = Function() CrmHarness.Main_Form().Controls.OfType(Of frm_MSH).ToList
+            Dim Before = CrmHarness.UI(Lists)
+            CrmHarness.UI(Sub() CrmHarness.Main_Form().Mt_SMS_Modem_Setting.PerformClick())
+            Dim Texts As String() = CrmHarness.UI(Function()
+                                                      Dim F As frm_MSH = Lists().Except(Before).Single
+                                                      Dim R = F.MSH.Rows.Select(Function(x) String.Join("|", x.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value & "")))).ToArray
+                                                      F.Close()
+                                                      Return R
+                                                  End Function)
+            Assert.Single(Texts, Function(x) x.Contains("4321"))
+        Finally
+            CrmHarness.Exec("Delete From SMS_Setting Where ID_Setting = 9301")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub The_excel_menu_sends_to_the_numbers_of_the_file_and_refuses_a_file_without_one()
+        Dim Matn As String = "اکسل " & Guid.NewGuid.ToString("N")
+        Dim Empty_File As String = IO.Path.Combine(IO.Path.GetTempPath(), "sms_empty.xlsx"), Full_File As String = IO.Path.Combine(IO.Path.GetTempPath(), "sms_full.xlsx")
+        ToolsScreensTests.Write_Sheet(Empty_File, "Sheet1", {"شماره", "نام"})
+        ToolsScreensTests.Write_Sheet(Full_File, "Sheet1", {"شماره", "نام"}, {"09123009311", "علی"}, {"09123009312"})
+        Dim Log As String = CrmHarness.UI(Function() MdlsPoblic.E_Public.Dir_Error)
+        Dim Before As Integer = If(IO.File.Exists(Log), IO.File.ReadAllLines(Log).Length, 0)
+        Menu_Click(Function(M) M.Mt_SMS_Send_All)
+        Dim Frm As frm_SMS_Send_Excell = Open_Form(Of frm_SMS_Send_Excell)()
+        CrmHarness.UI(Sub()
+                          Frm.txt_File.Text = Empty_File
+                          Frm.cmd_Send.PerformClick()
+                      End Sub)
+        Assert.Contains(IO.File.ReadAllLines(Log).Skip(Before), Function(L) L.Contains("فایل اکسلی با شماره همراه برگزینید"))
+        Frm.BeginInvoke(New Action(Sub()
+                                       Frm.txt_File.Text = Full_File
+                                       Frm.cmd_Send.PerformClick()
+                                   End Sub))
+        Dim All As RALVELIN.SMS.frm_SMS_All = Open_Form(Of RALVELIN.SMS.frm_SMS_All)()
+        CrmHarness.UI(Sub()
+                          Part(Of TextBox)(All, "txt_Matn").Text = Matn
+                          Part(Of System.Windows.Forms.Button)(All, "cmd_Send").PerformClick()
+                      End Sub)
+        Assert.True(CrmHarness.Wait(Function() Frm.DialogResult = DialogResult.Yes))
+        Assert.Equal({"09123009311", "09123009312"}, SmsTests.Server.Sent.Where(Function(m) m.Text = Matn).Select(Function(m) m.To).OrderBy(Function(m) m).ToArray)
     End Sub
 
     <Fact>

@@ -92,7 +92,7 @@ Public Class ToolsScreensTests
     End Sub
 
     ''' <summary>A one-sheet .xlsx workbook (Code, Name) written with DotNetZip.</summary>
-    Private Shared Sub Write_Sheet(Path As String, Sheet As String, ParamArray Rows()() As Object)
+    Friend Shared Sub Write_Sheet(Path As String, Sheet As String, ParamArray Rows()() As Object)
         Const Rel As String = "http://schemas.openxmlformats.org/officeDocument/2006/relationships"
         Dim Cells = Rows.Select(Function(R, I) "<row r=""" & (I + 1) & """>" & String.Concat(R.Select(Function(V) If(TypeOf V Is String,
             "<c t=""inlineStr""><is><t>" & V & "</t></is></c>", "<c><v>" & V & "</v></c>"))) & "</row>")

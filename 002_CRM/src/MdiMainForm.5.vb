@@ -14,7 +14,7 @@ Partial Public Class MdiMainForm
             Mt_AN_Note.Click, MT_C_Meeting.Click, MT_C_Survery.Click, Mt_AN_Recive.Click, Mt_AN_Send.Click, Mt_Report_Contact.Click,
             Mt_Report_Faktor.Click, Mt_Report_Naghd_D.Click, Mt_Report_Tamas.Click, Mt_Report_Dashboard.Click, Mt_S_ADD_Convert.Click,
             Mt_S_Sanad.Click, TSL_Calender.Click, Mt_SMS_Setting.Click, Mt_SMS_SendOne.Click, Mt_SMS_SendList.Click, Mt_SMS_SendBGN.Click,
-            Mt_SMS_Recive_List.Click, Mt_SMS_G_Send.Click
+            Mt_SMS_Recive_List.Click, Mt_SMS_G_Send.Click, Mt_SMS_Modem_Setting.Click, Mt_SMS_Send_All.Click
         Select Case sender.Name
             Case MT_C_Contacts.Name : MDL_Short_Run("frm_C_Contacts")
             Case MT_F_Faktor.Name : MDL_Short_Run("frm_F_Faktor")
@@ -43,6 +43,8 @@ Partial Public Class MdiMainForm
             Case Mt_SMS_SendBGN.Name : MDL_Short_Run("frm_SMS_Status")
             Case Mt_SMS_Recive_List.Name : MDL_Short_Run("frm_SMS_Recive_List")
             Case Mt_SMS_G_Send.Name : MDL_Short_Run("frm_SMS_G_Send")
+            Case Mt_SMS_Modem_Setting.Name : MDL_Short_Run("frm_SMS_Setting")
+            Case Mt_SMS_Send_All.Name : MDL_Short_Run("frm_SMS_Send_Excell")
         End Select
     End Sub
 
@@ -85,6 +87,10 @@ Partial Public Class MdiMainForm
         E_Public.Mdl_Wait(Me)
         Mdls_Amval.F_Refresh_OLTP(Me)
         E_Public.Mdl_Wait_Remove(Me)
+    End Sub
+    ''' <summary>The birthdays' status label: the group send to the contacts whose birthday is today.</summary>
+    Private Sub Tsl_Tavalod_KH_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tsl_Tavalod_KH.Click
+        Mdl_SMS_Date_Send(Me, Table_Type.C_Contacts, Strings.Right(MeDate, 5))
     End Sub
     Private Sub Mt_SMS_Recive_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Mt_SMS_Recive.Click
         Z_SMS1.Recive_SMS()

@@ -159,6 +159,10 @@ Module Mdls_Amval
                 If E_User.Mdl_User_FormS(NameForm, True) Then E_Error.MDL_MsgBox("وضعیت تحویل " & MdiMainForm.Z_SMS1.Check_Delivery() & " پیامک روشن شد", RALVELIN.Error.RALVELIN_Error.Noe_Msgbox.Information, "پیامک")
             Case "frm_SMS_G_Send"
                 If E_User.Mdl_User_FormS(NameForm, True) Then Mdls_SMS.SMS_Send_Report(MdiMainForm, "SMS_Send")
+            Case "frm_SMS_Setting" ' تنظیمات مودم: the list of the GSM modem settings
+                If E_User.Mdl_User_FormS(NameForm, True) Then MDL_Form_RENMENO(MdiMainForm, Table_Type.SMS_Setting)
+            Case "frm_SMS_Send_Excell"
+                MDL_Form_Load(MdiMainForm, New frm_SMS_Send_Excell, True, IS_Modal, NameForm)
 
             Case "frm_C_Andicator_Recive" ' incoming letters: frm_AN_Recive is their screen
                 MDL_Form_Load(MdiMainForm, New frm_AN_Recive, True, IS_Modal, NameForm)
