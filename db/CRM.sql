@@ -1021,7 +1021,8 @@ CREATE TABLE [SMS_Setting] (
     [CM_Port] INT NULL,
     [Parameter] NVARCHAR(MAX) NULL,
     [RequestDeliveryReport] INT NULL,
-    [PINCode] NVARCHAR(15) NULL
+    [PINCode] NVARCHAR(15) NULL,
+    [BGN] TINYINT NOT NULL DEFAULT 1
 )
 GO
 -- 014 Cls_SMS_Template
