@@ -436,21 +436,30 @@ Public Class ContactsTests
 
     <Fact>
     Public Sub A_meeting_at_the_contact_takes_the_contacts_address()
-        CrmHarness.Exec("Delete From C_Contacts Where Code_Contacts = 9604")
-        CrmHarness.Exec("Insert Into C_Contacts (Code_Contacts, Onvan, Name_Contacts, Fame_Contacts, ADD_Contacts, ADD_Dtl_Contacts, ADD_Pelak_Contacts, ADD_Vahed_Contacts) Values (9604, N'آقای', N'میزبان', N'جلسه', 12, N'خیابان آزادی', N'7', 3)")
         CrmHarness.Exec("Delete From SUB_Child Where ID_SC = 1003001")
         CrmHarness.Exec("Insert Into SUB_Child (ID_SC, Code_SC, Noe_SC, Name_SC) Values (1003001, 1, 1003, N'حضوری')")
-        Cleanup.AddRange({"Delete From MA_C_Meeting Where Code_Contacts = 9604", "Delete From C_Contacts Where Code_Contacts = 9604", "Delete From SUB_Child Where ID_SC = 1003001"})
+        CrmHarness.Exec("Delete From ST_ADD Where Code_ST_ADD = 9604")
+        CrmHarness.Exec("Insert Into ST_ADD (Code_ST_ADD, Name_ST_ADD, Code_ST_GH) Values (9604, N'تهران', 0)")
+        ' The address as the contact form's Z_ADD takes it: the tree's node, details, plate and unit.
+        Dim Code As Long = On_Form(Function() New frm_C_Contacts(),
+                                   Function(Frm)
+                                       Frm.Name_Contacts.Text = "میزبان"
+                                       Frm.Z_ADD1.Value = 9604 : Frm.Z_ADD1.ADD_Desc = "خیابان آزادی" : Frm.Z_ADD1.ADD_Pelak = 7 : Frm.Z_ADD1.ADD_Vahed = 3
+                                       Frm.CmdSave.PerformClick()
+                                       Return CLng(Frm.Code_Contacts.Value)
+                                   End Function)
+        Cleanup.AddRange({"Delete From MA_C_Meeting Where Code_Contacts = " & Code, "Delete From C_Contacts Where Code_Contacts = " & Code,
+                          "Delete From SUB_Child Where ID_SC = 1003001", "Delete From ST_ADD Where Code_ST_ADD = 9604"})
         Assert.Equal(DialogResult.Yes, On_Form(Function() New frm_C_Meeting(),
                                                Function(Frm)
-                                                   Frm.Code_Contacts.Value = 9604
+                                                   Frm.Code_Contacts.Value = Code
                                                    Frm.Code_User_Meeting.Value = 1
                                                    Frm.Code_SL_Meeting.ID = 1003001
                                                    Frm.Noe_Makan.SelectedIndex = 1
                                                    Frm.CmdSave.PerformClick()
                                                    Return Frm.DialogResult
                                                End Function))
-        Assert.Equal("12-خیابان آزادی-7-3", Scalar_Text("Select ADD_C_Meeting From MA_C_Meeting Where Code_Contacts = 9604"))
+        Assert.Equal("9604-خیابان آزادی-7-3", Scalar_Text("Select ADD_C_Meeting From MA_C_Meeting Where Code_Contacts = " & Code))
     End Sub
     <Fact>
     Public Sub The_address_tree_from_its_menu_adds_renames_and_deletes_nodes_but_no_empty_name()

@@ -35,8 +35,7 @@ Partial Class frm_C_Contacts
         Me.Tel2 = New RALVELIN.Tools.Textbox
         Me.Label_Email = New System.Windows.Forms.Label
         Me.Email_Contacts = New RALVELIN.Tools.Textbox
-        Me.Label_ADD = New System.Windows.Forms.Label
-        Me.ADD_Dtl_Contacts = New RALVELIN.Tools.Textbox
+        Me.Z_ADD1 = New Z_ADD
         Me.Code_SL_City = New CRM.Z_Select
         Me.Code_SL_Madrak = New CRM.Z_Select
         Me.Code_SL_Jop = New CRM.Z_Select
@@ -153,14 +152,10 @@ Partial Class frm_C_Contacts
         Me.Email_Contacts.Name = "Email_Contacts"
         Me.Email_Contacts.Size = New System.Drawing.Size(188, 26)
         '
-        Me.Label_ADD.Location = New System.Drawing.Point(512, 216)
-        Me.Label_ADD.Size = New System.Drawing.Size(100, 26)
-        Me.Label_ADD.Text = "آدرس:"
-        '
-        Me.ADD_Dtl_Contacts.Location = New System.Drawing.Point(12, 216)
-        Me.ADD_Dtl_Contacts.MaxLength = 150
-        Me.ADD_Dtl_Contacts.Name = "ADD_Dtl_Contacts"
-        Me.ADD_Dtl_Contacts.Size = New System.Drawing.Size(496, 26)
+        Me.Z_ADD1.Location = New System.Drawing.Point(12, 214)
+        Me.Z_ADD1.Name = "Z_ADD1"
+        Me.Z_ADD1.Noe_Map = CRM.Z_MVC.MVC_Classes.Table_Type.C_Contacts
+        Me.Z_ADD1.Size = New System.Drawing.Size(600, 30)
         '
         Me.Code_SL_City.Caption = "شهر:"
         Me.Code_SL_City.Location = New System.Drawing.Point(312, 250)
@@ -267,7 +262,7 @@ Partial Class frm_C_Contacts
         Me.CancelButton = Me.CmdExit
         Me.ClientSize = New System.Drawing.Size(620, 584)
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Z_User_Combo1, Me.Label_Code, Me.Code_Contacts, Me.Label_Onvan, Me.Onvan, Me.Label_Name, Me.Name_Contacts, Me.Label_Fame, Me.Fame_Contacts, Me.Label_Company, Me.Name_Company, Me.Label_Date,
-            Me.Date_Tavalod, Me.Label_Mobile, Me.Mobile, Me.Label_Tel1, Me.Tel1, Me.Label_Tel2, Me.Tel2, Me.Label_Email, Me.Email_Contacts, Me.Label_ADD, Me.ADD_Dtl_Contacts, Me.Code_SL_City, Me.Code_SL_Madrak, Me.Code_SL_Jop, Me.Code_SL_Grade, Me.Code_SL_First_C, Me.Code_SL_Tamas_C, Me.Label_Noe, Me.Noe_Price, Me.Label_Etebar, Me.Price_Etebar, Me.Label_Meli, Me.Code_Meli, Me.Code_Contacts_Moaref, Me.Label_Matn, Me.Matn_Contacts, Me.CmdSave, Me.CmdExit, Me.cmdProfile})
+            Me.Date_Tavalod, Me.Label_Mobile, Me.Mobile, Me.Label_Tel1, Me.Tel1, Me.Label_Tel2, Me.Tel2, Me.Label_Email, Me.Email_Contacts, Me.Z_ADD1, Me.Code_SL_City, Me.Code_SL_Madrak, Me.Code_SL_Jop, Me.Code_SL_Grade, Me.Code_SL_First_C, Me.Code_SL_Tamas_C, Me.Label_Noe, Me.Noe_Price, Me.Label_Etebar, Me.Price_Etebar, Me.Label_Meli, Me.Code_Meli, Me.Code_Contacts_Moaref, Me.Label_Matn, Me.Matn_Contacts, Me.CmdSave, Me.CmdExit, Me.cmdProfile})
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Name = "frm_C_Contacts"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
@@ -297,8 +292,7 @@ Partial Class frm_C_Contacts
     Friend WithEvents Tel2 As RALVELIN.Tools.Textbox
     Friend WithEvents Label_Email As System.Windows.Forms.Label
     Friend WithEvents Email_Contacts As RALVELIN.Tools.Textbox
-    Friend WithEvents Label_ADD As System.Windows.Forms.Label
-    Friend WithEvents ADD_Dtl_Contacts As RALVELIN.Tools.Textbox
+    Friend WithEvents Z_ADD1 As Z_ADD
     Friend WithEvents Code_SL_City As CRM.Z_Select
     Friend WithEvents Code_SL_Madrak As CRM.Z_Select
     Friend WithEvents Code_SL_Jop As CRM.Z_Select

@@ -3,10 +3,10 @@ Imports RALVELIN.EMVC
 
 ''' <summary>
 ''' A contact (Cls_Contacts, C_Contacts): title, name, company, birth date, phones, e-mail,
-''' address, lists (city, degree, job, grade, first contact, relation), price tier, credit, national
-''' code, referrer and notes. Saving warns of another contact with the same mobile
-''' (Cls_Contacts.Check_Mobile). Only the columns on the form are written, so an edit keeps the
-''' others (picture, place on the map, stars ...).
+''' address (Z_ADD: the ST_ADD node, details, plate, unit and place on the map), lists (city, degree,
+''' job, grade, first contact, relation), price tier, credit, national code, referrer and notes. Saving
+''' warns of another contact with the same mobile (Cls_Contacts.Check_Mobile). Only the columns on the
+''' form are written, so an edit keeps the others (picture, stars ...).
 ''' </summary>
 Public Class frm_C_Contacts
     Private TableCode As Long
@@ -58,7 +58,11 @@ Public Class frm_C_Contacts
                 Tel1.Value = .Tel1.Value
                 Tel2.Value = .Tel2.Value
                 Email_Contacts.Value = .Email_Contacts.Value
-                ADD_Dtl_Contacts.Value = .ADD_Dtl_Contacts.Value
+                Z_ADD1.Value = .ADD_Contacts.Value
+                Z_ADD1.ADD_Desc = .ADD_Dtl_Contacts.Value
+                Z_ADD1.ADD_Pelak = Val(E_Public.Null_Load(.ADD_Pelak_Contacts.Value))
+                Z_ADD1.ADD_Vahed = Val(E_Public.Null_Load(.ADD_Vahed_Contacts.Value))
+                Z_ADD1.L_Data(.Location_Contacts.Value)
                 Code_SL_City.Value = .Code_SL_City.Value_NotNull
                 Code_SL_Madrak.Value = .Code_SL_Madrak.Value_NotNull
                 Code_SL_Jop.Value = .Code_SL_Jop.Value_NotNull
@@ -82,7 +86,7 @@ Public Class frm_C_Contacts
         Dim SQL As String
         With xCls_Object
             SQL = .Data_Save_SQL(TableCode, {.Code_Contacts, .Onvan, .Name_Contacts, .Fame_Contacts, .Name_Company, .Date_Tavalod, .Mobile, .Tel1, .Tel2,
-                                            .Email_Contacts, .ADD_Dtl_Contacts, .Code_SL_City, .Code_SL_Madrak, .Code_SL_Jop, .Code_SL_Grade, .Code_SL_First_C,
+                                            .Email_Contacts, .ADD_Contacts, .ADD_Dtl_Contacts, .ADD_Pelak_Contacts, .ADD_Vahed_Contacts, .Location_Contacts, .Code_SL_City, .Code_SL_Madrak, .Code_SL_Jop, .Code_SL_Grade, .Code_SL_First_C,
                                             .Code_SL_Tamas_C, .Noe_Price, .Price_Etebar, .Code_Meli, .Code_Contacts_Moaref, .Matn_Contacts, .Status,
                                             .Level_U, .Code_User, .Code_Shobe, .Date_Update, .Save_Setting})
             .Code_Contacts.Set_Param(P, Code_Contacts.Value)
@@ -95,7 +99,11 @@ Public Class frm_C_Contacts
             .Tel1.Set_Param(P, Tel1.Value)
             .Tel2.Set_Param(P, Tel2.Value)
             .Email_Contacts.Set_Param(P, Email_Contacts.Value)
-            .ADD_Dtl_Contacts.Set_Param(P, ADD_Dtl_Contacts.Value)
+            .ADD_Contacts.Set_Param(P, Z_ADD1.Value, Z_ADD1.Value = 0)
+            .ADD_Dtl_Contacts.Set_Param(P, Z_ADD1.ADD_Desc)
+            .ADD_Pelak_Contacts.Set_Param(P, Z_ADD1.ADD_Pelak)
+            .ADD_Vahed_Contacts.Set_Param(P, Z_ADD1.ADD_Vahed)
+            Z_ADD1.Save_Location(P, "@Location_Contacts")
             .Code_SL_City.Set_Param(P, Code_SL_City.Value, Code_SL_City.Value = 0)
             .Code_SL_Madrak.Set_Param(P, Code_SL_Madrak.Value, Code_SL_Madrak.Value = 0)
             .Code_SL_Jop.Set_Param(P, Code_SL_Jop.Value, Code_SL_Jop.Value = 0)
