@@ -1,4 +1,4 @@
-﻿Imports Amval
+Imports Amval
 Imports Xunit
 
 ' Amval behind its licence check (AmvalHarness) on the SQL Server stand-in: one test per job, through

@@ -1,4 +1,4 @@
-﻿Imports CallerID
+Imports CallerID
 Imports Xunit
 Imports H = Tests.CallerHarness
 

@@ -1,4 +1,4 @@
-﻿Imports CRM.Z_MVC.MVC_Classes
+Imports CRM.Z_MVC.MVC_Classes
 
 Partial Public Class MdiMainForm
     Inherits RALVELIN.Tools.Form

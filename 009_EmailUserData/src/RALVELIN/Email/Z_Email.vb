@@ -10,9 +10,9 @@ Imports RALVELIN.Tools
 Namespace RALVELIN.Email
 ''' <summary>
 ''' The e-mail panel of the main window. It sends through the signed-in user's SMTP server, keeping
-''' what it sends in Email_Send, and takes the user's mail from the POP3 server into Email_Recive; the servers, ports and login are the
-''' user's e-mail settings (Email_User, 014 Cls_Email_User). Its bars show the progress of the last
-''' receive and send (-1 hides a bar). The forms of the e-mail menus take this panel.
+''' what it sends in Email_Send, and takes the user's mail from the POP3 server into Email_Recive;
+''' the servers, ports and login are the user's e-mail settings (Email_User, 014 Cls_Email_User). Its
+''' bars show the progress of the last receive and send (-1 hides a bar). The forms of the e-mail menus take this panel.
 ''' </summary>
 Public Class Z_Email
 

@@ -4,7 +4,8 @@ Namespace RALVELIN.Email
 ''' <summary>
 ''' Received e-mail (menu "دریافت ایمیلها از سرور", 482 frm_Email_Recive): without a code it takes the
 ''' user's mail from the server and lists what came; with one (Z_Email.Email_Recive_Show) it shows
-''' that kept e-mail (of Table: Email_Recive, or Email_Send for a sent one). The chosen e-mail shows with its attachments and can be made an incoming letter.
+''' that kept e-mail (of Table: Email_Recive, or Email_Send for a sent one). The chosen e-mail shows
+''' with its attachments and can be made an incoming letter.
 ''' </summary>
 Public Class frm_Email_Recive
     Private ReadOnly Z As Z_Email
