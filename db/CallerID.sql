@@ -98,11 +98,12 @@ CREATE TABLE [Call_Event] (
     [Matn] NVARCHAR(250) NULL,
     [Code_User] INT NULL
 )
-GO
 -- The phone book the caller names come from. frm_T_Soft shows the text after its first line and
 -- saves it back with ALTER VIEW, so the user points it at the contact lists of other programs;
--- it starts empty, with the columns the code reads.
-CREATE View List_Tel as
+-- it starts empty, with the columns the code reads. Its first line ends as frm_T_Soft's ALTER
+-- writes it (a space, CR LF), so that the screen's strip of that line matches.
+GO
+CREATE View List_Tel as 
 SELECT 0 AS [Code_T], N'' AS [Soft], N'' AS [Onvan], N'' AS [Name_T], N'' AS [Fame_T], N'' AS [Company], N'' AS [Tel] WHERE 1 = 0
 GO
 -- As the 1392/03/30 upgrade leaves it (its ALTER needs the function to exist).

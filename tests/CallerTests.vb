@@ -173,15 +173,26 @@ Public Class CallerTests
 
     <Fact>
     Public Sub The_phone_book_of_the_other_software_is_shown_and_changed()
-        Dim Soft = H.UI(Function() New frm_T_Soft)
-        H.UI(Sub() Soft.Show())
-        Assert.Contains("Karimi", H.UI(Function() Soft.txtName.Text))
+        H.UI(Sub() H.Main_Form.cmdMain.PerformClick())
+        Dim Mdi = H.Opened(Of MdiMainForm)()
+        H.UI_Post(Sub() Mdi.MDL_Short_Run("frm_T_Soft"))
+        Dim Soft = H.Opened(Of frm_T_Soft)()
+        ' The screen shows the view's SELECT alone (the harness's ALTER, given back as its CREATE); a row added to it is saved.
+        Assert.Equal(H.Contacts, H.UI(Function() Soft.txtName.Text))
+        Const Row As String = " Union All Select 9, N'CRM', N'', N'Sara', N'Ahmadi', N'Pars', N'0311'"
         H.UI(Sub()
-                 Soft.txtName.Text = H.Contacts & " Union All Select 9, N'CRM', N'', N'Sara', N'Ahmadi', N'Pars', N'0311'"
+                 Soft.txtName.Text &= Row
                  Soft.CmdSave_Click(Nothing, Nothing)
-                 Soft.Close()
              End Sub)
+        Assert.True(H.Wait(Function() Not Soft.Visible), "the saved screen stays open")
         Assert.Equal("Sara Ahmadi - Pars - CRM", H.Scalar("Select dbo.Get_Name('0311')"))
+        H.UI_Post(Sub() Mdi.MDL_Short_Run("frm_T_Soft"))
+        Dim Again = H.Opened(Of frm_T_Soft)(Function(F) F IsNot Soft)
+        Assert.Equal(H.Contacts & Row, H.UI(Function() Again.txtName.Text))
+        H.UI(Sub()
+                 Again.Close()
+                 Mdi.Close()
+             End Sub)
     End Sub
 
     <Fact>

@@ -75,6 +75,12 @@ public static class Backup
         using (var rd2 = cmd2.ExecuteReader())
             while (rd2.Read())
                 sw.WriteLine("REPLACE INTO _standin.tvf (db, name, params, body) VALUES (DATABASE(), " + Expr.Lit(rd2.GetString(0)) + ", " + Expr.Lit(rd2.GetString(1)) + ", " + Expr.Lit(rd2.GetString(2)) + ");");
+        using var cmd3 = new MySqlCommand("SELECT name, text FROM _standin.view_text WHERE db = @d", s.My);
+        cmd3.Parameters.AddWithValue("@d", db);
+        using (var rd3 = cmd3.ExecuteReader())
+            while (rd3.Read())
+                sw.WriteLine("REPLACE INTO _standin.view_text (db, name, text) VALUES (DATABASE(), " + Expr.Lit(rd3.GetString(0)) + ", CONVERT(FROM_BASE64('" +
+                    Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(rd3.GetString(1))) + "') USING utf8mb4));");   // the client would drop the text's CRs
         sw.Flush();
         long pages = new FileInfo(path).Length;
         s.Info(4035, "Processed " + pages / 8192 + " pages for database '" + db + "'. BACKUP DATABASE successfully processed.");
@@ -150,6 +156,7 @@ public static class Backup
         s.Exec("CREATE DATABASE " + Expr.Q(db));
         s.Exec("DELETE FROM _standin.proc_defaults WHERE db = @d", new MySqlParameter("@d", db));
         s.Exec("DELETE FROM _standin.tvf WHERE db = @d", new MySqlParameter("@d", db));
+        s.Exec("DELETE FROM _standin.view_text WHERE db = @d", new MySqlParameter("@d", db));
         RunTool("mariadb", db, path, null);
         if (current) s.My.ChangeDatabase(db);
         s.Info(3014, "RESTORE DATABASE successfully processed.");

@@ -358,7 +358,7 @@ public static class Expr
             case "master_files":
                 return "(SELECT CRC32(LOWER(SCHEMA_NAME)) AS database_id, 1 AS file_id, SCHEMA_NAME AS name, CONCAT('" + dir + "/', SCHEMA_NAME, '.mdf') AS physical_name, 'ROWS' AS type_desc, 0 AS type FROM information_schema.SCHEMATA WHERE " + userDbs + ")";
             case "syscomments":
-                return "(SELECT CRC32(LOWER(ROUTINE_NAME)) AS id, ROUTINE_DEFINITION AS text FROM information_schema.ROUTINES WHERE ROUTINE_SCHEMA = DATABASE() UNION ALL SELECT CRC32(LOWER(TABLE_NAME)), VIEW_DEFINITION FROM information_schema.VIEWS WHERE TABLE_SCHEMA = DATABASE())";
+                return "(SELECT CRC32(LOWER(ROUTINE_NAME)) AS id, ROUTINE_DEFINITION AS text FROM information_schema.ROUTINES WHERE ROUTINE_SCHEMA = DATABASE() UNION ALL SELECT CRC32(LOWER(TABLE_NAME)), COALESCE((SELECT v.text FROM _standin.view_text v WHERE v.db = DATABASE() AND v.name = LOWER(TABLE_NAME)), VIEW_DEFINITION) FROM information_schema.VIEWS WHERE TABLE_SCHEMA = DATABASE())";
             case "schemas":
                 return "(SELECT 'dbo' AS name, 1 AS schema_id)";
         }

@@ -152,7 +152,7 @@ public static class Lexer
     {
         var batches = new List<string>();
         var sb = new StringBuilder();
-        foreach (var raw in script.Replace("\r\n", "\n").Split('\n'))
+        foreach (var raw in script.Split('\n'))   // a line keeps its CR: a view's text stays as written
         {
             var t = raw.Trim();
             if (t.Equals("GO", StringComparison.OrdinalIgnoreCase) || t.StartsWith("GO ", StringComparison.OrdinalIgnoreCase) && t.Substring(3).Trim().All(char.IsDigit))

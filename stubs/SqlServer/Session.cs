@@ -27,6 +27,7 @@ public sealed class Session : IDisposable
     int lastErrNum;
     string lastErrMsg;
     bool inRpc;
+    string batchText;
     bool fmtOnly;                 // SET FMTONLY ON: result sets carry their columns only
     string bulkTable;             // INSERT BULK t: the table the next BULK LOAD message fills
     List<MySqlParameter> curParams = new();
@@ -135,6 +136,8 @@ public sealed class Session : IDisposable
             "CREATE DATABASE IF NOT EXISTS _standin",
             "CREATE TABLE IF NOT EXISTS _standin.proc_defaults (db VARCHAR(64) NOT NULL, proc VARCHAR(64) NOT NULL, param VARCHAR(128) NOT NULL, def TEXT, PRIMARY KEY (db, proc, param))",
             "CREATE TABLE IF NOT EXISTS _standin.tvf (db VARCHAR(64) NOT NULL, name VARCHAR(64) NOT NULL, params TEXT, body LONGTEXT, PRIMARY KEY (db, name))",
+            // a view's T-SQL as it was written, which syscomments gives back
+            "CREATE TABLE IF NOT EXISTS _standin.view_text (db VARCHAR(64) NOT NULL, name VARCHAR(64) NOT NULL, text LONGTEXT, PRIMARY KEY (db, name))",
             "CREATE OR REPLACE FUNCTION _standin.to_int(x DECIMAL(65,10)) RETURNS INT DETERMINISTIC RETURN TRUNCATE(x, 0)",
             "CREATE OR REPLACE FUNCTION _standin.to_smallint(x DECIMAL(65,10)) RETURNS SMALLINT DETERMINISTIC RETURN TRUNCATE(x, 0)",
             "CREATE OR REPLACE FUNCTION _standin.to_tinyint(x DECIMAL(65,10)) RETURNS TINYINT UNSIGNED DETERMINISTIC RETURN TRUNCATE(x, 0)",
@@ -536,6 +539,7 @@ public sealed class Session : IDisposable
     {
         scopeIdentity = null;
         if (!inRpc) ctx.VarTypes.Clear();
+        batchText = text;
         RunGuarded(() =>
         {
             var stmts = Parser.ParseBatch(Lexer.Lex(text));
@@ -591,10 +595,24 @@ public sealed class Session : IDisposable
                 return;
             case SK.Routine:
                 foreach (var a in Routines.Create(s.Toks, ctx)) DoAct(a);
+                SaveViewText(s.Toks);
                 return;
         }
         if (Verbose) Console.Error.WriteLine("T-SQL: " + string.Join(" ", s.Toks.Select(t => t.Text)));
         foreach (var a in Translator.Simple(s.Toks, ctx)) DoAct(a);
+    }
+
+    /// <summary>CREATE/ALTER VIEW, the first statement of its batch: keeps the batch's text, a leading
+    /// ALTER as CREATE, as SQL Server's syscomments holds it.</summary>
+    void SaveViewText(List<Tok> t)
+    {
+        int k = t[1].Is("OR") ? 3 : 1;
+        if (!t[k].Is("VIEW")) return;
+        int j = k + 1;
+        while (j + 2 < t.Count && t[j + 1].Kind == TK.Dot) j += 2;   // [db.][dbo.]name
+        string name = t[j].Text;
+        string text = System.Text.RegularExpressions.Regex.Replace(batchText, @"^((?>\s+|--[^\n]*|/\*[\s\S]*?\*/)*)ALTER\b", "${1}CREATE", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
+        Exec("REPLACE INTO _standin.view_text (db, name, text) VALUES (DATABASE(), LOWER(@n), @t)", new MySqlParameter("@n", name), new MySqlParameter("@t", text));
     }
 
     bool Cond(List<Tok> cond)
@@ -649,6 +667,7 @@ public sealed class Session : IDisposable
                         foreach (var (name, value, _) in a.Args.Skip(1))
                             if (name != null) Exec("SET " + name + " = " + (value ?? "NULL"));
                     }
+                    batchText = text;
                     var stmts = Parser.ParseBatch(Lexer.Lex(text));
                     Run(stmts);
                     curParams = saved;
