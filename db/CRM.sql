@@ -710,6 +710,7 @@ CREATE TABLE [F_Faktor] (
     [Code_F_Dore] INT NULL,
     [Level_U] TINYINT NOT NULL DEFAULT 1,
     [Status] TINYINT NOT NULL DEFAULT 1,
+    [BGN] TINYINT NOT NULL DEFAULT 1,
     [Code_User] INT NULL,
     [Code_Shobe] INT NULL,
     [Date_Update] DATETIME NOT NULL DEFAULT GETDATE(),

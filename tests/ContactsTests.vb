@@ -491,4 +491,24 @@ Public Class ContactsTests
         Assert.Equal("آزمون تهران/ونک شمالی", Path)
         Assert.Equal(Before, Count())
     End Sub
+    <Fact>
+    Public Sub The_address_picker_of_the_contact_form_picks_a_node_and_shows_no_edit_bar()
+        CrmHarness.Exec("Delete From ST_ADD Where Code_ST_ADD = 9605")
+        CrmHarness.Exec("Insert Into ST_ADD (Code_ST_ADD, Name_ST_ADD, Code_ST_GH) Values (9605, N'شیراز', 0)")
+        Cleanup.Add("Delete From ST_ADD Where Code_ST_ADD = 9605")
+        Dim Frm As frm_C_Contacts = CrmHarness.UI(Function() New frm_C_Contacts())
+        CrmHarness.UI(Sub() Frm.Show())
+        Dim Bar_Shown As Boolean = True
+        On_Dialog(Of RALVELIN.Tools.Zd_Groh)(Sub() Frm.Z_ADD1.Controls.OfType(Of RALVELIN.Tools.Z_Groh).Single.Controls.OfType(Of System.Windows.Forms.Button).Single.PerformClick(),
+                                             Sub(Picker)
+                                                 Bar_Shown = Picker.Controls.Find("txtName", True)(0).Visible
+                                                 Dim Tree As TreeView = Picker.Controls.OfType(Of TreeView).Single
+                                                 Dim Node As TreeNode = Tree.Nodes.Cast(Of TreeNode).First(Function(N) CInt(N.Tag) = 9605)
+                                                 GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                                     Invoke(Tree, {New TreeNodeMouseClickEventArgs(Node, MouseButtons.Left, 2, 0, 0)})
+                                             End Sub)
+        Assert.False(Bar_Shown)
+        Assert.Equal(9605, CrmHarness.UI(Function() CInt(Frm.Z_ADD1.Value)))
+        CrmHarness.UI(Sub() Frm.Dispose())
+    End Sub
 End Class

@@ -90,7 +90,7 @@ Partial Public Class MdiMainForm
     End Sub
     ''' <summary>"مدیریت آدرسها": the address tree ST_ADD, to add, rename and delete its nodes.</summary>
     Private Sub Mt_S_ADD_Edit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Mt_S_ADD_Edit.Click
-        RALVELIN.Tools.Zd_Groh.Show_Tree(Me, Mt_S_ADD_Edit.Text, "ST_ADD", "Code_ST_GH")
+        RALVELIN.Tools.Zd_Groh.Show_Tree(Me, Mt_S_ADD_Edit.Text, "ST_ADD", "Code_ST_GH", Editable:=True)
     End Sub
     ''' <summary>The birthdays' status label: the group send to the contacts whose birthday is today.</summary>
     Private Sub Tsl_Tavalod_KH_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tsl_Tavalod_KH.Click

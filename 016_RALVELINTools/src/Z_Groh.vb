@@ -120,8 +120,9 @@ End Class
 
 ''' <summary>
 ''' The tree of groups to choose one from: each row (code, name, parent's code) hangs under its
-''' parent; rows whose parent is 0 or missing are roots. Its bar edits the tree table: the name typed
-''' is added under the chosen group (a root with none chosen) or given to it; or the group is deleted.
+''' parent; rows whose parent is 0 or missing are roots. Its bar, shown where the tree is opened to be
+''' edited, edits the tree table: the name typed is added under the chosen group (a root with none
+''' chosen) or given to it; or the group is deleted.
 ''' </summary>
 Public Class Zd_Groh
     Inherits System.Windows.Forms.Form
@@ -137,7 +138,7 @@ Public Class Zd_Groh
     Private ReadOnly Name_Table As String, Code_Parent As String
     Friend Code As Integer
 
-    Friend Sub New(ByVal Caption As String, ByVal Tree As DataTable, ByVal Selected_Code As Integer, ByVal Name_Table As String, ByVal Code_Parent As String)
+    Friend Sub New(ByVal Caption As String, ByVal Tree As DataTable, ByVal Selected_Code As Integer, ByVal Name_Table As String, ByVal Code_Parent As String, ByVal Editable As Boolean)
         Me.Name_Table = Name_Table
         Me.Code_Parent = Code_Parent
         Me.Text = Caption
@@ -148,7 +149,7 @@ Public Class Zd_Groh
         TRV.Dock = DockStyle.Fill
         TRV.HideSelection = False
         Me.Controls.Add(TRV)
-        Dim Bar As New Panel With {.Dock = DockStyle.Bottom, .Height = 26}
+        Dim Bar As New Panel With {.Dock = DockStyle.Bottom, .Height = 26, .Visible = Editable}
         Bar.Controls.Add(txtName)
         For Each Cmd As String() In {({"cmdDelete", "حذف"}), ({"cmdRename", "تغییر نام"}), ({"cmdNew", "جدید"})}
             Dim Kind As String = Cmd(0)
@@ -212,13 +213,13 @@ Public Class Zd_Groh
 
     ''' <summary>
     ''' Shows the tree of Name_Table (parent's code in Code_Parent) with Selected_Code chosen; gives the
-    ''' code of the group taken, 0 for none.
+    ''' code of the group taken, 0 for none. Editable shows the bar that edits the tree.
     ''' </summary>
     Public Shared Function Show_Tree(ByVal Owner As Control, ByVal Caption As String, ByVal Name_Table As String, ByVal Code_Parent As String,
-                                     Optional ByVal Selected_Code As Integer = 0) As Integer
+                                     Optional ByVal Selected_Code As Integer = 0, Optional ByVal Editable As Boolean = False) As Integer
         Dim Tree As DataTable = Load_Tree(Owner, Name_Table, Code_Parent)
         If Tree Is Nothing Then Return 0
-        Using xFrm As New Zd_Groh(Caption, Tree, Selected_Code, Name_Table, Code_Parent)
+        Using xFrm As New Zd_Groh(Caption, Tree, Selected_Code, Name_Table, Code_Parent, Editable)
             If xFrm.ShowDialog(Owner) = DialogResult.OK Then Return xFrm.Code
         End Using
         Return 0
