@@ -36,6 +36,18 @@ Public Class CrmCommsTests
         Assert.True(CrmHarness.Wait(Function() Application.OpenForms.OfType(Of F).Any))
         Return CrmHarness.UI(Function() Application.OpenForms.OfType(Of F).First)
     End Function
+    ''' <summary>Clicks a list item of the main menu and gives the rows of the list it opens (cells joined by "|"), closing it.</summary>
+    Private Shared Function List_Rows(ByVal Item As ToolStripMenuItem) As String()
+        Dim Lists = Function() CrmHarness.Main_Form().Controls.OfType(Of frm_MSH).ToList
+        Dim Before = CrmHarness.UI(Lists)
+        CrmHarness.UI(Sub() Item.PerformClick())
+        Return CrmHarness.UI(Function()
+                                 Dim F As frm_MSH = Lists().Except(Before).Single
+                                 Dim R = F.MSH.Rows.Select(Function(x) String.Join("|", x.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value & "")))).ToArray
+                                 F.Close()
+                                 Return R
+                             End Function)
+    End Function
     Private Shared Function Sent(ByVal Matn As String) As SmsProviders.Message
         Dim Until As Date = Now.AddSeconds(10)
         Do
@@ -104,15 +116,7 @@ Public Class CrmCommsTests
         Dim Matn As String = "صندوق " & Guid.NewGuid.ToString("N")
         CrmHarness.Exec("Insert Into SMS_Send (Code_SMS, Mobile, Matn_Send, Code_IPn, BGN) Values (9301, '" & Mobile & "', N'" & Matn & "', 1, 0)")
         Try
-            Dim Lists = Function() CrmHarness.Main_Form().Controls.OfType(Of frm_MSH).ToList
-            Dim Before = CrmHarness.UI(Lists)
-            CrmHarness.UI(Sub() CrmHarness.Main_Form().Mt_SMS_SendList.PerformClick())
-            Dim Texts As String() = CrmHarness.UI(Function()
-                                                      Dim F As frm_MSH = Lists().Except(Before).Single
-                                                      Dim R = F.MSH.Rows.Select(Function(x) String.Join("|", x.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value & "")))).ToArray
-                                                      F.Close()
-                                                      Return R
-                                                  End Function)
+            Dim Texts As String() = List_Rows(CrmHarness.Main_Form().Mt_SMS_SendList)
             Assert.Single(Texts, Function(x) x.Contains(Matn))
             Assert.DoesNotContain(Texts, Function(x) x.Contains("منو "))
         Finally
@@ -176,15 +180,7 @@ Public Class CrmCommsTests
     Public Sub The_modem_settings_menu_lists_the_modem_settings()
         CrmHarness.Exec("Insert Into SMS_Setting (ID_Setting, SendTimeout, CM_Protocol, CM_Port, PINCode) Values (9301, 30, 1, 7, '4321')")
         Try
-            Dim Lists = Function() CrmHarness.Main_Form().Controls.OfType(Of frm_MSH).ToList
-            Dim Before = CrmHarness.UI(Lists)
-            CrmHarness.UI(Sub() CrmHarness.Main_Form().Mt_SMS_Modem_Setting.PerformClick())
-            Dim Texts As String() = CrmHarness.UI(Function()
-                                                      Dim F As frm_MSH = Lists().Except(Before).Single
-                                                      Dim R = F.MSH.Rows.Select(Function(x) String.Join("|", x.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value & "")))).ToArray
-                                                      F.Close()
-                                                      Return R
-                                                  End Function)
+            Dim Texts As String() = List_Rows(CrmHarness.Main_Form().Mt_SMS_Modem_Setting)
             Assert.Single(Texts, Function(x) x.Contains("4321"))
         Finally
             CrmHarness.Exec("Delete From SMS_Setting Where ID_Setting = 9301")
