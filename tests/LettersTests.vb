@@ -75,11 +75,17 @@ Public Class LettersTests
     <Fact>
     Public Sub An_outgoing_letter_from_the_menu_screen_keeps_its_copies_and_tells_its_users()
         Dim Dabir As String = Nothing
+        Dim File_Path As String = Path.Combine(Path.GetTempPath, "Letter_Atach.txt")
+        File.WriteAllText(File_Path, "پیوست")
         Dim Code As Long = On_Form(Function() New frm_C_Andicator_Send(),
                                    Function(Frm)
                                        Frm.Z_Contact.Value = 9101
                                        Frm.Code_User_SC.Value = 1 : Frm.Code_User_SC2.Value = 1
                                        Frm.Code_SL_Mozo.Value = 1012001 : Frm.Code_SL_Noe_Send.Value = 1013001
+                                       Frm.KeyMatn_SC.Value = "قرارداد خرید"
+                                       Dim F As New RALVELIN.Tools.Z_Atach.File_Atach
+                                       F.Load("پیوست.txt", File_Path, 0, True)
+                                       Frm.Z_Atach1.File_Atachs.Add(F)
                                        Frm.cmdDaftar.PerformClick()
                                        Add_Staff_Copy(Copy_Table(Frm), "جهت اطلاع")
                                        ' The copy list (a SELECT INTO copy of the letter's copies) keys each copy, as its edit and delete need.
@@ -92,8 +98,9 @@ Public Class LettersTests
         Assert.Equal(1, Count("From C_Andicator_Copy Where Code_C_Andicator_Send = " & Code & " And Code_User = 1"))
         ' The requester, the signer and the copy each get the event of the sent letter.
         Assert.Equal(3, Count("From Tbl_C_Event Where Noe_C_Event = 35 And Code_User = 1 And Code_C_Andicator_Send = " & Code))
-        Dim Reloaded As String = On_Form(Function() New frm_C_Andicator_Send(Code), Function(Frm) Frm.Code_SC_Dabir.Text & "|" & Frm.cmd_Ronevesht.Text)
-        Assert.Equal(Dabir & "|رونوشتها (1)", Reloaded)
+        Dim Reloaded As String = On_Form(Function() New frm_C_Andicator_Send(Code), Function(Frm) Frm.Code_SC_Dabir.Text & "|" & Frm.cmd_Ronevesht.Text &
+                                             "|" & Frm.KeyMatn_SC.Value & "|" & Frm.Z_Atach1.File_Atachs.Single.FileName)
+        Assert.Equal(Dabir & "|رونوشتها (1)|قرارداد خرید|پیوست.txt", Reloaded)
     End Sub
 
     <Fact>
@@ -155,7 +162,7 @@ Public Class LettersTests
                                    Function(Frm)
                                        Fill_Send(Frm, "پیوست")
                                        Dim F As New RALVELIN.Tools.Z_Atach.File_Atach
-                                       F.Load("Letter_Atach.txt", File_Path, 0, True)
+                                       F.Load("پیوست.txt", File_Path, 0, True)
                                        Frm.Z_Atach1.File_Atachs.Add(F)
                                        Frm.Z_Office1.Load_From_Byte(Doc)
                                        Frm.Z_Office1.Read_Pass = "r1" : Frm.Z_Office1.Write_Pass = "w1"
@@ -166,7 +173,7 @@ Public Class LettersTests
         On_Form(Function() New frm_AN_Send(Code),
                 Function(Frm)
                     Dim Atach As RALVELIN.Tools.Z_Atach.File_Atach = Frm.Z_Atach1.File_Atachs.Single
-                    Assert.Equal("Letter_Atach.txt", Atach.FileName)
+                    Assert.Equal("پیوست.txt", Atach.FileName)
                     Assert.Equal(File.ReadAllBytes(File_Path), Atach.FileByte)
                     Assert.Equal(Doc, Frm.Z_Office1.Save_Byte)
                     Assert.Equal("r1|w1", Frm.Z_Office1.Read_Pass & "|" & Frm.Z_Office1.Write_Pass)
@@ -218,7 +225,7 @@ Public Class LettersTests
         Msg.From.Add(New MimeKit.MailboxAddress("Sender", "sender@letters.test"))
         Msg.Subject = "درخواست " & Now.Ticks
         Dim Body As New MimeKit.BodyBuilder With {.TextBody = "متن نامه"}
-        Body.Attachments.Add("Request.txt", New Byte() {65, 66, 67})
+        Body.Attachments.Add("پیوست.txt", New Byte() {65, 66, 67})
         Msg.Body = Body.ToMessageBody
         Dim Code As Long = On_Form(Function() New frm_AN_Recive(New RALVELIN.Email.EMail(Msg)),
                                    Function(Frm)
@@ -231,6 +238,6 @@ Public Class LettersTests
                                        Return New_Code
                                    End Function)
         Assert.Equal(Msg.Subject, CStr(CrmHarness.Scalar("Select KeyMatn From AN_Recive Where Code_ANR = " & Code)))
-        Assert.Equal(1, Count("From E_Atachment.dbo.E_Atach Where Table_Name = 'AN_Recive' And FileName = 'Request.txt' And ID_Data = " & Code))
+        Assert.Equal(1, Count("From E_Atachment.dbo.E_Atach Where Table_Name = 'AN_Recive' And FileName = N'پیوست.txt' And ID_Data = " & Code))
     End Sub
 End Class

@@ -392,7 +392,7 @@ Partial Class frm_C_Andicator_Send
         Me.KeyMatn_SC.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.KeyMatn_SC.IS_NextFocus = True
         Me.KeyMatn_SC.IS_No_Clear = False
-        Me.KeyMatn_SC.IS_Number = RALVELIN.Tools.Textbox.Noe_Text.Number
+        Me.KeyMatn_SC.IS_Number = RALVELIN.Tools.Textbox.Noe_Text.Text
         Me.KeyMatn_SC.IS_Validate = False
         Me.KeyMatn_SC.Location = New System.Drawing.Point(613, 272)
         Me.KeyMatn_SC.MaxLength = 150

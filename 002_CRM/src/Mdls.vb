@@ -26,7 +26,7 @@ Module Mdls_Andikator
             Params.Add("@ID_Soft", SqlDbType.SmallInt, 50)
             Params.Add("@Table_Name", SqlDbType.VarChar, Table)
             Params.Add("@ID_Data", SqlDbType.Int, ID_Data)
-            Params.Add("@FileName", SqlDbType.VarChar, File_Atach.FileName)
+            Params.Add("@FileName", SqlDbType.NVarChar, File_Atach.FileName)
             Params.Add("@Data", SqlDbType.VarBinary, File_Atach.ZipByte(Encript_Atach))
             Params.Add("@NoeFile", SqlDbType.TinyInt, File_Atach.FileType)
             Params.Add("@ISK", SqlDbType.VarChar, ISK)

@@ -261,7 +261,7 @@ Module Mdls_RCRM
         Dim SQLStr As String = "insert into E_Atachment.dbo.E_Atach (ID_Soft,Table_Name,ID_Data,FileName,Data,NoeFile, ISK,DateFile) values (50,'" & Table & "'," & ID_Data & ",@Name, @Data," & Noe_File & ",'" & MyPass & "',getdate())"
 
         Dim insertCommand As New SqlCommand(SQLStr)
-        insertCommand.Parameters.Add("@Name", SqlDbType.VarChar).Value = FileName
+        insertCommand.Parameters.Add("@Name", SqlDbType.NVarChar).Value = FileName
         insertCommand.Parameters.Add("@Data", SqlDbType.Binary).Value = GetFile
         insertCommand.CommandType = CommandType.Text
         insertCommand.Connection = RALVELIN_Data.Con
