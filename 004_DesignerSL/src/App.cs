@@ -12,7 +12,7 @@ namespace Designer.SL
             // Startup is wired before InitializeComponent so the handler is in place before any
             // XAML-driven work runs.
             this.Startup += this.ApplicationStartup;
-            this.UnhandledException += this.ApplicationUnhandledException;
+            this.UnhandledException += ApplicationUnhandledException;
             
             this.InitializeComponent();
         }
