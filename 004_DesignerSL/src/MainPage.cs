@@ -184,8 +184,8 @@ namespace Designer.SL
             
             WebClient webClient = new WebClient();
             webClient.UploadStringCompleted += WebClientLoadConfigurationUploadStringCompleted;
-            // The report GUID is posted unencoded here, whereas GetReportFromServer encodes it.
-            webClient.UploadStringAsync(new Uri(this.designer.WebUri + "LoadConfiguration"), this.ReportGuid);
+            // The report GUID is posted encoded, as in GetReportFromServer; a single space stands for no report.
+            webClient.UploadStringAsync(new Uri(this.designer.WebUri + "LoadConfiguration"), StiParseResultsHelper.EncodeString(this.ReportGuid ?? " "));
         }
 
         private void WebClientLoadConfigurationUploadStringCompleted(object sender, UploadStringCompletedEventArgs e)
@@ -804,8 +804,8 @@ namespace Designer.SL
                 }
             }
 
-            // The loop ends on the Restrictions end tag without reading past it, unlike the other
-            // Build methods.
+            // Moves past the Restrictions end tag, like the other Build methods.
+            tr.Read();
             this.designer.Restrictions = restrictions;
         }
 
