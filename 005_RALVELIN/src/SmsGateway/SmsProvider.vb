@@ -1,4 +1,4 @@
-Namespace ExYP5rBnutlltU5s4x
+Namespace SmsGateway
 ''' <summary>
 ''' All members share one service client. The account, domain, timeout and proxy set here apply to
 ''' every call made through this module.

@@ -1,4 +1,4 @@
-Namespace xPyUIYFW6DTQF5vECX
+Namespace SmsGateway
 Module SmsModule
 
     Public SmsInfo As String

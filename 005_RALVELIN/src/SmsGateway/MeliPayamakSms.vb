@@ -1,4 +1,4 @@
-Namespace Kibu6o2hGFIIEamgY5
+Namespace SmsGateway
 
 	Module MeliPayamakSms
 #Region " Read Only static Variables "

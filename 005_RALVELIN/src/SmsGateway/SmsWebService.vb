@@ -1,4 +1,4 @@
-Namespace m2IdVYlUMpcMG2abjJ
+Namespace SmsGateway
 Module SmsWebService
 
 

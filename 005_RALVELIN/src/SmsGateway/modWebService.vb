@@ -10,7 +10,7 @@ Imports RALVELIN.SMS.WS_Rahyab
 Imports System.IO
 Imports System.Xml
 
-Namespace XcJf8FkvfadlankRbH
+Namespace SmsGateway
 Module modWebService
 
     Public StatusMessage As String

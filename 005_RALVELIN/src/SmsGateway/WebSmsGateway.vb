@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Imports System.Net
-Namespace ioJfGsthC4In0Kj5uS
+Namespace SmsGateway
 Module WebSmsGateway
     ''' <summary>
     ''' One shared instance, so the timeout, credentials and proxy set here apply to every later
