@@ -54,7 +54,7 @@ Public Class frm_T_Personel
             New RALVELIN_Parametr("@Date_End", SqlDbType.NVarChar, Z_Date2.Text),
             New RALVELIN_Parametr("@Code_Personeli", SqlDbType.NVarChar, txtCode_Personeli.Text.Trim),
             New RALVELIN_Parametr("@Code_Shobe", SqlDbType.SmallInt, Z_Shobe.Val_ID),
-            New RALVELIN_Parametr("@Code_ACC", SqlDbType.NVarChar, CStr(Z_ACC1.ID)),
+            New RALVELIN_Parametr("@Code_ACC", SqlDbType.NVarChar, Z_ACC1.ID),
             New RALVELIN_Parametr("@Code_User", SqlDbType.Int, RALVELIN_User.z_User.Code_User),
             New RALVELIN_Parametr("@TableCode", SqlDbType.Int, TableCode)}
         Dim Sql As String

@@ -59,8 +59,7 @@ Public Class Z_Date
     ''' </summary>
     Public Property Value As String
         Get
-            Dim D As String = Date_Format(txt_Date.Text)
-            Return If(D, "")
+            Return If(Date_Format(txt_Date.Text), "")
         End Get
         Set(ByVal value As String)
             If value = Nothing OrElse value.Trim = "" Then txt_Date.Text = "" : Return

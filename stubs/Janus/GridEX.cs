@@ -57,8 +57,7 @@ namespace Janus.Windows.GridEX
             set
             {
                 if (value != ColumnType.CheckBox || Column is DataGridViewCheckBoxColumn || Column.DataGridView == null) return;
-                var grid = (GridEX)Column.DataGridView;
-                grid.ToCheckBox(Column.Index);
+                ((GridEX)Column.DataGridView).ToCheckBox(Column.Index);
             }
         }
         /// <summary>A selector column stays editable while the rest of the grid is read-only.</summary>

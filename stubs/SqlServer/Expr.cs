@@ -295,7 +295,7 @@ public static class Expr
                 if (view != null)
                 {
                     l.RemoveRange(i, 3);
-                    l.Insert(i, Node.R(view + AliasFor(l, i, l.Count > i ? "x" : "x", "sys_" + "v")));
+                    l.Insert(i, Node.R(view + AliasFor(l, i, null, "sys_v")));
                     continue;
                 }
             }
@@ -490,8 +490,8 @@ public static class Expr
                     return CastTo(a[0], A(a[1], c), a.Count > 2 ? A(a[2], c).Trim() : null, c);
                 }
         }
-        if (n.T.Kind == TK.Word && StringFuncs.Contains(name)) { var r = Node.R(EmitNode(n, c), true); return r; }
-        if (n.T.Kind == TK.Word && IntFuncs.Contains(name)) { var r = Node.R(EmitNode(n, c), false, true); return r; }
+        if (n.T.Kind == TK.Word && StringFuncs.Contains(name)) return Node.R(EmitNode(n, c), true);
+        if (n.T.Kind == TK.Word && IntFuncs.Contains(name)) return Node.R(EmitNode(n, c), false, true);
         return null;
     }
 

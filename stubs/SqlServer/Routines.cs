@@ -43,11 +43,10 @@ public static class Routines
             string cols = "";
             if (toks[i].Kind == TK.LP)
             {
-                int d = 0; var cl = new List<string>();
+                var cl = new List<string>();
                 for (i++; i < toks.Count; i++) { if (toks[i].Kind == TK.RP) break; if (toks[i].IsName) cl.Add(Expr.Q(toks[i].Text)); }
                 i++;
                 cols = " (" + string.Join(", ", cl) + ")";
-                _ = d;
             }
             while (i < toks.Count && !toks[i].Is("AS")) i++;
             var viewBody = toks.GetRange(i + 1, toks.Count - i - 1);

@@ -756,7 +756,7 @@ public sealed class Session : IDisposable
             if (ins.LastInsertedId > 0) { scopeIdentity = ins.LastInsertedId; lastIdentity = ins.LastInsertedId; }
         }
         lastRowCount = rows.Count;
-        w?.Done(inRpc ? (byte)0xFF : (byte)0xFD, (ushort)(TdsWriter.DoneMore | TdsWriter.DoneCount), 0xC3, rows.Count);
+        w?.Done(inRpc ? (byte)0xFF : (byte)0xFD, TdsWriter.DoneMore | TdsWriter.DoneCount, 0xC3, rows.Count);
     }
 
     /// <summary>SELECT .. INTO: an identity column of the source selected as it is stays an identity column of the new table.</summary>
@@ -816,7 +816,7 @@ public sealed class Session : IDisposable
             lastIdentity = cmd.LastInsertedId;
         }
         if (w != null && (!any || !send))
-            w.Done(inRpc ? (byte)0xFF : (byte)0xFD, (ushort)(TdsWriter.DoneMore | TdsWriter.DoneCount), 0xC3, rows);
+            w.Done(inRpc ? (byte)0xFF : (byte)0xFD, TdsWriter.DoneMore | TdsWriter.DoneCount, 0xC3, rows);
     }
 
     public void Info(int number, string msg) => w?.Info(number, msg);
@@ -827,7 +827,7 @@ public sealed class Session : IDisposable
         w.B(0xD1);
         for (int i = 0; i < cols.Count; i++) w.Value(cols[i], vals[i]);
     }
-    public void SendDone(long rows) => w?.Done(inRpc ? (byte)0xFF : (byte)0xFD, (ushort)(TdsWriter.DoneMore | TdsWriter.DoneCount), 0xC1, rows);
+    public void SendDone(long rows) => w?.Done(inRpc ? (byte)0xFF : (byte)0xFD, TdsWriter.DoneMore | TdsWriter.DoneCount, 0xC1, rows);
 
     long SendResult(MySqlDataReader rd)
     {
@@ -883,7 +883,7 @@ public sealed class Session : IDisposable
             for (int i = 0; i < cols.Count; i++) w.Value(cols[i], vals[i]);
             rows++;
         }
-        w.Done(inRpc ? (byte)0xFF : (byte)0xFD, (ushort)(TdsWriter.DoneMore | TdsWriter.DoneCount), 0xC1, rows);
+        w.Done(inRpc ? (byte)0xFF : (byte)0xFD, TdsWriter.DoneMore | TdsWriter.DoneCount, 0xC1, rows);
         return rows;
     }
 

@@ -197,7 +197,7 @@ public sealed class TdsWriter
                 return;
             case TdsType.FltN:
                 if (v == null) { B(0); return; }
-                if (c.Len == 4) { B(4); var f = BitConverter.GetBytes(Convert.ToSingle(v)); Bytes(f); }
+                if (c.Len == 4) { B(4); Bytes(BitConverter.GetBytes(Convert.ToSingle(v))); }
                 else { B(8); Bytes(BitConverter.GetBytes(Convert.ToDouble(v))); }
                 return;
             case TdsType.DecimalN:

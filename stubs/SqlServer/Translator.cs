@@ -98,7 +98,7 @@ public static class Translator
                 {
                     if (h2 == "LOG") { acts.Add(new Act { Kind = "noop" }); return acts; }
                     var file = toks.FirstOrDefault(t => t.Kind == TK.Str);
-                    acts.Add(new Act { Kind = "backup", A1 = toks.Count > 2 ? (toks[2].Kind == TK.Var ? toks[2].Text : toks[2].Text) : null, A2 = file?.Text });
+                    acts.Add(new Act { Kind = "backup", A1 = toks.Count > 2 ? toks[2].Text : null, A2 = file?.Text });
                     return acts;
                 }
             case "RESTORE":
@@ -120,7 +120,7 @@ public static class Translator
             case "CREATE":
                 if (h2 == "DATABASE")
                 {
-                    if (toks.Any(t => t.Is("ATTACH") || t.Is("FOR") && false))
+                    if (toks.Any(t => t.Is("ATTACH")))
                         acts.Add(new Act { Kind = "error", Num = 1813, Sql = "Could not open new database '" + toks[2].Text + "'. CREATE DATABASE is aborted. (attaching .MDF files is not supported here)" });
                     else acts.Add(new Act { Sql = "CREATE DATABASE " + Expr.Q(toks[2].Text) });
                     return acts;
@@ -661,7 +661,7 @@ public static class Translator
         // the name was a call node: t(cols)
         var last = d[k - 1];
         string cols = last.G != null ? Cols(new Node { G = last.G }, c) : (k < d.Count && d[k].IsGroup ? Cols(d[k++], c) : "");
-        var sb = "REFERENCES " + tbl + " " + cols;
+        var clause = "REFERENCES " + tbl + " " + cols;
         for (; k < d.Count; k++)
         {
             if (d[k].IsWord("ON") && k + 1 < d.Count)
@@ -671,11 +671,11 @@ public static class Translator
                 int m = k + 2;
                 while (m < d.Count && (d[m].IsWord("CASCADE") || d[m].IsWord("NO") || d[m].IsWord("ACTION") || d[m].IsWord("SET") || d[m].IsWord("NULL") || d[m].IsWord("DEFAULT")))
                 { act += " " + d[m].T.Up; m++; }
-                sb += " ON " + ev + act;
+                clause += " ON " + ev + act;
                 k = m - 1;
             }
         }
-        return sb;
+        return clause;
     }
 
     static string Column(List<Node> d, Ctx c, TableDef td)

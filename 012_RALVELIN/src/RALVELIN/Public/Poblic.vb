@@ -65,8 +65,7 @@ Public Class Poblic
 
     Public ReadOnly Property Version As String
         Get
-            Dim Asm = If(Reflection.Assembly.GetEntryAssembly(), Reflection.Assembly.GetExecutingAssembly())
-            Return Asm.GetName().Version.ToString
+            Return If(Reflection.Assembly.GetEntryAssembly(), Reflection.Assembly.GetExecutingAssembly()).GetName().Version.ToString
         End Get
     End Property
     ''' <summary>نسخه "1.2.3.4" را عددی قابل مقایسه می کند (هر بخش چهار رقم): 1000200030004.</summary>

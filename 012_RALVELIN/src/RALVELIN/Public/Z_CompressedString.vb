@@ -44,8 +44,7 @@ Public Class Z_CompressedString
         Using Aes As New AesManaged, Sha As New SHA256Managed
             Aes.Key = Sha.ComputeHash(Enc.GetBytes(Passphrase))
             Aes.IV = New Byte(15) {}
-            Dim T = If(IsEncrypt, Aes.CreateEncryptor, Aes.CreateDecryptor)
-            Return T.TransformFinalBlock(Data, 0, Data.Length)
+            Return If(IsEncrypt, Aes.CreateEncryptor, Aes.CreateDecryptor).TransformFinalBlock(Data, 0, Data.Length)
         End Using
     End Function
 End Class
