@@ -3,7 +3,7 @@ Public Class Cls_F_Hesab_Bank
     Inherits MVC_Classes
     Sub New()
         MyBase.new()
-        Z_Type = CType(152, Table_Type)
+        Z_Type = Table_Type.F_Hesab_Bank
         Z_Caption = ""
         Z_Name_Table = "TM_F_Hesab"
         ' The key and display column name the Code_F_Hesab and SN_F_Hesab properties declared

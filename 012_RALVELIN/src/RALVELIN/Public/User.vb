@@ -80,7 +80,7 @@ Public Class User
     ''' <summary>فهرست سطح ها: همه (Is_All) یا از سطح کاربر به پایین؛ اندیس 0 سطح اول فهرست است.</summary>
     Public Sub Mdl_Lelvel_Local(ByVal Cmb As ComboBox, Optional ByVal Is_All As Boolean = True)
         Cmb.Items.Clear()
-        Dim First As Integer = If(Is_All, 1, Math.Max(1, z_User.Level_User))
+        Dim First As Integer = If(Is_All, ZS_User_Levle.Sath_1, Math.Max(ZS_User_Levle.Sath_1, z_User.Level_User))
         For I As Integer = First To ZS_User_Levle.Sath_5
             Cmb.Items.Add("سطح " & I)
         Next
