@@ -28,14 +28,14 @@ Public Class frm_SMS_Send_Excell
     End Sub
 
     Private Sub cmd_Send_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Rows As New DataTable
-        Rows.Columns.Add("Mobile")
-        Rows.Columns.Add("Name_SMS")
+        Dim DT_Mobile As New DataTable
+        DT_Mobile.Columns.Add("Mobile")
+        DT_Mobile.Columns.Add("Name_SMS")
         Try
             If IO.File.Exists(txt_File.Text) Then
                 Using Stream As IO.Stream = IO.File.OpenRead(txt_File.Text), Reader As ExcelDataReader.IExcelDataReader = ExcelDataReader.ExcelReaderFactory.CreateReader(Stream)
                     While Reader.Read()
-                        If IsNumeric(Reader.GetValue(0)) Then Rows.Rows.Add(Reader.GetValue(0).ToString, If(Reader.FieldCount > 1, Reader.GetValue(1), Nothing))
+                        If IsNumeric(Reader.GetValue(0)) Then DT_Mobile.Rows.Add(Reader.GetValue(0).ToString, If(Reader.FieldCount > 1, Reader.GetValue(1), Nothing))
                     End While
                 End Using
             End If
@@ -43,12 +43,12 @@ Public Class frm_SMS_Send_Excell
             E_Error.Error_Box(ex, Me)
             Exit Sub
         End Try
-        If Rows.Rows.Count = 0 Then
+        If DT_Mobile.Rows.Count = 0 Then
             E_Error.MDL_MsgBox("فایل اکسلی با شماره همراه برگزینید", RALVELIN.Error.RALVELIN_Error.Noe_Msgbox.Exclamation, Text)
             Exit Sub
         End If
         Dim TMP_Name As String = E_Public.Get_TMP_Name("TMP_SMS_Excell", False)
-        If E_Data.Table_To_SQL(Me, TMP_Name & "_T", Rows) AndAlso E_Data.Sql_Command(Me, " Create View " & TMP_Name & " AS Select 0 as Code_SMS, N'' as Onvan, Name_SMS, Mobile From " & TMP_Name & "_T", True, "", Nothing) Then
+        If E_Data.Table_To_SQL(Me, TMP_Name & "_T", DT_Mobile) AndAlso E_Data.Sql_Command(Me, " Create View " & TMP_Name & " AS Select 0 as Code_SMS, N'' as Onvan, Name_SMS, Mobile From " & TMP_Name & "_T", True, "", Nothing) Then
             If MDL_Form_Load(Me, New RALVELIN.SMS.frm_SMS_All(TMP_Name, MdiMainForm.Z_SMS1, Nothing, Nothing, Nothing), True, True, Nothing) = DialogResult.Yes Then DialogResult = DialogResult.Yes
         End If
         E_Data.Sql_Command(Me, " Del_Filde " & TMP_Name, True, "", Nothing)

@@ -159,8 +159,8 @@ Namespace AxMapWinGIS
                 Return (_extents.xMax - _extents.xMin) * 111320 * Math.Cos(lat * Math.PI / 180) / (Math.Max(1, Width) / 96.0 * 0.0254)
             End Get
             Set(ByVal value As Double)
-                Dim now = CurrentScale
-                If now > 0 AndAlso value > 0 Then ZoomBy(value / now, (_extents.xMin + _extents.xMax) / 2, (_extents.yMin + _extents.yMax) / 2)
+                Dim current = CurrentScale
+                If current > 0 AndAlso value > 0 Then ZoomBy(value / current, (_extents.xMin + _extents.xMax) / 2, (_extents.yMin + _extents.yMax) / 2)
             End Set
         End Property
 

@@ -82,8 +82,8 @@ public static class Backup
                 sw.WriteLine("REPLACE INTO _standin.view_text (db, name, text) VALUES (DATABASE(), " + Expr.Lit(rd3.GetString(0)) + ", CONVERT(FROM_BASE64('" +
                     Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(rd3.GetString(1))) + "') USING utf8mb4));");   // the client would drop the text's CRs
         sw.Flush();
-        long pages = new FileInfo(path).Length;
-        s.Info(4035, "Processed " + pages / 8192 + " pages for database '" + db + "'. BACKUP DATABASE successfully processed.");
+        long bytes = new FileInfo(path).Length;
+        s.Info(4035, "Processed " + bytes / 8192 + " pages for database '" + db + "'. BACKUP DATABASE successfully processed.");
     }
 
     static string[] Header(string file, out string path)
