@@ -1,5 +1,5 @@
-' frm_D_Designer's InitializeComponent was missing (its designer files hold only field declarations):
-' this builds the dashboard designer surface and the view page its constructors show.
+' frm_D_Designer's InitializeComponent (its designer files hold only field declarations): it builds
+' the dashboard designer surface and the view page its constructors show.
 Partial Public Class frm_D_Designer
 
     <System.Diagnostics.DebuggerStepThrough()>
