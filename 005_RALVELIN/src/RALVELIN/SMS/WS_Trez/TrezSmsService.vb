@@ -2,6 +2,8 @@ Imports System.ComponentModel
 Imports System.Web.Services
 Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
+Imports System
+Imports System.Diagnostics
 
 Namespace RALVELIN.SMS.WS_Trez
     
@@ -635,5 +637,512 @@ Namespace RALVELIN.SMS.WS_Trez
             End If
         End Function
     End Class
+    
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class SendMessageCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    ''' <summary>
+    ''' Holds the values returned by the SOAP call. Element 0 is the method's return value. The
+    ''' field stays Nothing when the constructor receives no array.
+    ''' </summary>
+    Private results() As Object
+    
+    ''' <summary>
+    ''' Friend, so only code in this assembly can build these args. The error, the cancel flag and
+    ''' the user state go to the base class, which Result checks before reading anything.
+    ''' </summary>
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        ' A null array is skipped rather than stored. This lets a failed or cancelled call still
+        ' be reported through the base class.
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As Long()
+        Get
+            ' This check must come before the read. A failed call throws a
+            ' TargetInvocationException wrapping its error, and a cancelled one throws
+            ' InvalidOperationException. Either case stops before results, which may be Nothing
+            ' then, is indexed.
+            Me.RaiseExceptionIfNecessary
+            ' CType turns a Nothing element into a Nothing array, so callers cannot assume an
+            ' array came back.
+            Return CType(Me.results(0),Long())
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class SendMessageWithUDHCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    ''' <summary>
+    ''' Same layout as SendMessageCompletedEventArgs: the results array, with the return value at
+    ''' index 0.
+    ''' </summary>
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As Long()
+        Get
+            ' Throws the call's error or the cancel before the array is read.
+            Me.RaiseExceptionIfNecessary
+            Return CType(Me.results(0),Long())
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class SendMessagesWithUDHCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    ''' <summary>
+    ''' Same layout as the other send results, with the Long array at index 0.
+    ''' </summary>
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As Long()
+        Get
+            ' Throws the call's error or the cancel before the array is read.
+            Me.RaiseExceptionIfNecessary
+            Return CType(Me.results(0),Long())
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class SendMultiMessageCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As Long()
+        Get
+            ' Throws the call's error or the cancel before the array is read.
+            Me.RaiseExceptionIfNecessary
+            Return CType(Me.results(0),Long())
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class SendMessageForPhpCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    ''' <summary>
+    ''' The results array, with the Long array return value at index 0.
+    ''' </summary>
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As Long()
+        Get
+            ' Throws the call's error or the cancel before the array is read.
+            Me.RaiseExceptionIfNecessary
+            Return CType(Me.results(0),Long())
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class SendOneMessageCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As Long
+        Get
+            Me.RaiseExceptionIfNecessary
+            ' With Option Strict Off, CType turns a Nothing element into 0. A zero here cannot be
+            ' told apart from an absent value.
+            Return CType(Me.results(0),Long)
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class GetMessageStatusCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As Integer()
+        Get
+            Me.RaiseExceptionIfNecessary
+            ' A Nothing element converts to a Nothing array, not an empty one.
+            Return CType(Me.results(0),Integer())
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class SendSchaduleMessageCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As String
+        Get
+            ' Throws the call's error or the cancel before the string is read.
+            Me.RaiseExceptionIfNecessary
+            ' A Nothing element stays Nothing, so an absent value is not an empty string.
+            Return CType(Me.results(0),String)
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class SendSchaduleMessageForPhpCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As String
+        Get
+            ' Throws the call's error or the cancel before the string is read.
+            Me.RaiseExceptionIfNecessary
+            Return CType(Me.results(0),String)
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class SendCourseMessageCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As String
+        Get
+            ' Throws the call's error or the cancel before the string is read.
+            Me.RaiseExceptionIfNecessary
+            Return CType(Me.results(0),String)
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class GetCreditCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As Long
+        Get
+            Me.RaiseExceptionIfNecessary
+            ' A Nothing element converts to 0, the same as a zero credit.
+            Return CType(Me.results(0),Long)
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class GetSmsPriceCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As Integer()
+        Get
+            Me.RaiseExceptionIfNecessary
+            ' A Nothing element converts to a Nothing array, so check it before indexing.
+            Return CType(Me.results(0),Integer())
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class SaveContactCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As Boolean
+        Get
+            Me.RaiseExceptionIfNecessary
+            ' A Nothing element converts to False, so an absent value reads as a failed save.
+            Return CType(Me.results(0),Boolean)
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class GetReciveMessageCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As String
+        Get
+            Me.RaiseExceptionIfNecessary
+            ' A Nothing element stays Nothing, so an absent value is not an empty string.
+            Return CType(Me.results(0),String)
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class GetUnReciveMessageCountCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As Integer
+        Get
+            Me.RaiseExceptionIfNecessary
+            ' A Nothing element converts to 0, the same as a zero count.
+            Return CType(Me.results(0),Integer)
+        End Get
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Partial Public Class SendOneMessageQuicklyCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        If (Not (results) Is Nothing) Then
+            Me.results = results
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public ReadOnly Property Result() As Long
+        Get
+            Me.RaiseExceptionIfNecessary
+            ' A Nothing element converts to 0, the same as a returned zero.
+            Return CType(Me.results(0),Long)
+        End Get
+    End Property
+End Class
+
+    
+    ''' <summary>
+    ''' Each delegate here gives the handler signature for one operation's completion event. Its
+    ''' second parameter is tied to that operation's own args type.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub SendMessageCompletedEventHandler(ByVal sender As Object, ByVal e As SendMessageCompletedEventArgs)
+    
+    ''' <summary>
+    ''' Schadule and, further down, Recive are part of the type names. Handlers and event
+    ''' declarations must use these spellings unchanged.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub SendSchaduleMessageCompletedEventHandler(ByVal sender As Object, ByVal e As SendSchaduleMessageCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub SendOneMessageCompletedEventHandler(ByVal sender As Object, ByVal e As SendOneMessageCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub SendOneMessageQuicklyCompletedEventHandler(ByVal sender As Object, ByVal e As SendOneMessageQuicklyCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub SendMultiMessageCompletedEventHandler(ByVal sender As Object, ByVal e As SendMultiMessageCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub GetUnReciveMessageCountCompletedEventHandler(ByVal sender As Object, ByVal e As GetUnReciveMessageCountCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub GetReciveMessageCompletedEventHandler(ByVal sender As Object, ByVal e As GetReciveMessageCompletedEventArgs)
+    
+    ''' <summary>
+    ''' The same name is declared in WS_SmsApp, so an unqualified reference is ambiguous where both
+    ''' are imported.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub GetMessageStatusCompletedEventHandler(ByVal sender As Object, ByVal e As GetMessageStatusCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub SendCourseMessageCompletedEventHandler(ByVal sender As Object, ByVal e As SendCourseMessageCompletedEventArgs)
+    
+    ''' <summary>
+    ''' This name repeats in WS_SmsApp and WS_linepayamak, and as getCredit in WS_Sepahan. Each is a
+    ''' distinct type.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub GetCreditCompletedEventHandler(ByVal sender As Object, ByVal e As GetCreditCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub GetSmsPriceCompletedEventHandler(ByVal sender As Object, ByVal e As GetSmsPriceCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub SaveContactCompletedEventHandler(ByVal sender As Object, ByVal e As SaveContactCompletedEventArgs)
+    
+    ''' <summary>
+    ''' The ForPhp variants have delegates and args types apart from SendSchaduleMessage and
+    ''' SendMessage. Handling one completion does not handle the other.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub SendSchaduleMessageForPhpCompletedEventHandler(ByVal sender As Object, ByVal e As SendSchaduleMessageForPhpCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub SendMessageForPhpCompletedEventHandler(ByVal sender As Object, ByVal e As SendMessageForPhpCompletedEventArgs)
+    
+    ''' <summary>
+    ''' SendMessageWithUDH and SendMessagesWithUDH differ by a single letter yet are separate types.
+    ''' Binding a handler to the wrong one compiles only if its signature still fits.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub SendMessageWithUDHCompletedEventHandler(ByVal sender As Object, ByVal e As SendMessageWithUDHCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub SendMessagesWithUDHCompletedEventHandler(ByVal sender As Object, ByVal e As SendMessagesWithUDHCompletedEventArgs)
     
 End Namespace
