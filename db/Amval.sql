@@ -1,7 +1,7 @@
 -- =====================================================================================
--- Fixed-assets database (007_Amval), in plain T-SQL.
+-- Fixed-assets database (Amval), in plain T-SQL.
 -- The Amval code never names its database: subMain opens the one named by the fifth field of
--- DB.DB (006 Databank.Dir_Server). It is called RALVELIN_Amval here, after the CRM's
+-- DB.DB (RALVELIN.Data Databank.Dir_Server). It is called RALVELIN_Amval here, after the CRM's
 -- "RALVELIN_CRM"; DB.DB must carry the same name.
 -- Tables, views and functions are in the state Mdls_Update.Mdl_Setting_Update_Master leaves
 -- them after its last step (1399/05/10); the base tables it never creates follow the forms' SQL.

@@ -1,5 +1,5 @@
 -- =====================================================================================
--- CRM database (002_CRM), in plain T-SQL.
+-- CRM database (CRM), in plain T-SQL.
 -- The program names this database "RALVELIN_CRM" (MdiMainForm.2.vb: New Databank("RALVELIN_CRM", ...));
 -- the DB.DB file's fifth field gives the same name to Dir_Server. The same file also
 -- creates the attachment databases the CRM code reaches by three-part names:
@@ -44,7 +44,7 @@ CREATE TABLE [S_Setting] (
 )
 GO
 
--- Users. 013 Cls_User_Setting names the table User_Setting (key Code_User, not identity);
+-- Users. CRM.Z_MVC Cls_User_Setting names the table User_Setting (key Code_User, not identity);
 -- the older forms (frm_ST_User) add Tel_User..Code_SL_Vahed, EN_H/EN_M; the SMS user list
 -- reads BGN. Pass holds the user's GUID and ID_S = HASHBYTES('SHA1', Pass + password)
 -- (frm_S_User.S_Data), so ID_S is binary.
@@ -109,7 +109,7 @@ CREATE TABLE [User_Opr] (
     [Noe_SU] INT NULL
 )
 GO
--- 013 Cls_S_User_Event (identity key ID_S_Event).
+-- CRM.Z_MVC Cls_S_User_Event (identity key ID_S_Event).
 CREATE TABLE [Tb_S_User_Event] (
     [ID_S_Event] INT IDENTITY(1,1) PRIMARY KEY,
     [Noe_Event] INT NULL,
@@ -151,7 +151,7 @@ CREATE TABLE [S_Shobe] (
 )
 GO
 
--- Visitors / collectors (013 Cls_Visitor).
+-- Visitors / collectors (CRM.Z_MVC Cls_Visitor).
 CREATE TABLE [Inf_Visitor] (
     [Code_Visitor] INT NOT NULL PRIMARY KEY,
     [Name_Visitor] NVARCHAR(50) NOT NULL,
@@ -177,7 +177,7 @@ CREATE TABLE [Inf_Visitor] (
 )
 GO
 
--- Fiscal periods. Z_Dore lists Code_F_Dore; 013 Cls_F_Dore's properties name the rest;
+-- Fiscal periods. Z_Dore lists Code_F_Dore; CRM.Z_MVC Cls_F_Dore's properties name the rest;
 -- the upgrade adds Darad_Maliat.
 CREATE TABLE [F_Dore] (
     [Code_F_Dore] INT NOT NULL PRIMARY KEY,
@@ -258,7 +258,7 @@ GO
 
 -- ------------------------------------------------------------------ contacts (new forms)
 -- C_Contacts: the forms' SQL (frm_G_Contacts, Mdls_SMS, PR_VOIP_Name, Get_A_Price_DTL) and the
--- upgrade (Code_Meli, Code_Sabt, Code_Eghtasad) name it; columns follow 013 Cls_Contacts.
+-- upgrade (Code_Meli, Code_Sabt, Code_Eghtasad) name it; columns follow CRM.Z_MVC Cls_Contacts.
 CREATE TABLE [C_Contacts] (
     [Code_Contacts] INT NOT NULL PRIMARY KEY,
     [Onvan] NVARCHAR(50) NULL,
@@ -305,7 +305,7 @@ CREATE TABLE [C_Contacts] (
     [Save_Setting] NVARCHAR(50) NULL
 )
 GO
--- 013 Cls_Contacts.Z_Name_Table
+-- CRM.Z_MVC Cls_Contacts.Z_Name_Table
 CREATE VIEW [Contacts] AS SELECT * FROM [C_Contacts]
 GO
 
@@ -380,7 +380,7 @@ CREATE TABLE [C_Tags] (
     [Save_Setting] NVARCHAR(50) NULL
 )
 GO
--- 013 Cls_C_Meeting (MA_C_Meeting).
+-- CRM.Z_MVC Cls_C_Meeting (MA_C_Meeting).
 CREATE TABLE [MA_C_Meeting] (
     [Code_C_Meeting] INT IDENTITY(1,1) PRIMARY KEY,
     [Date_C_Meeting] NVARCHAR(10) NULL,
@@ -428,11 +428,11 @@ CREATE TABLE [C_Survey] (
     [Save_Setting] NVARCHAR(50) NOT NULL DEFAULT ''
 )
 GO
--- 013 Cls_C_Survey.Z_Name_Table
+-- CRM.Z_MVC Cls_C_Survey.Z_Name_Table
 CREATE VIEW [CRM_Survey_Header] AS SELECT * FROM [C_Survey]
 GO
 
--- Calls (013 Cls_Tamas, table S_C_Tamas; Code_KH, Code_S, Code_M: the calls report, Mdls_Report.MDL_Report_S_Tamas).
+-- Calls (CRM.Z_MVC Cls_Tamas, table S_C_Tamas; Code_KH, Code_S, Code_M: the calls report, Mdls_Report.MDL_Report_S_Tamas).
 CREATE TABLE [S_C_Tamas] (
     [Code_C_Tamas] INT NOT NULL PRIMARY KEY,
     [Date_C_Tamas] NVARCHAR(10) NULL,
@@ -458,7 +458,7 @@ CREATE TABLE [S_C_Tamas] (
     [Save_Setting] NVARCHAR(50) NULL
 )
 GO
--- Call referrals; 013 Cls_Tamas_Erja reads/writes them through V_C_Tamas_Erja.
+-- Call referrals; CRM.Z_MVC Cls_Tamas_Erja reads/writes them through V_C_Tamas_Erja.
 CREATE TABLE [C_Tamas_Erja] (
     [Code_C_Tamas_Erja] BIGINT NOT NULL PRIMARY KEY,
     [Date_C_Tamas_Erja] NVARCHAR(10) NULL,
@@ -479,7 +479,7 @@ CREATE TABLE [C_Tamas_Erja] (
 GO
 CREATE VIEW [V_C_Tamas_Erja] AS SELECT * FROM [C_Tamas_Erja]
 GO
--- Notes (013 Cls_C_Notes: "dbo.C_Notes").
+-- Notes (CRM.Z_MVC Cls_C_Notes: "dbo.C_Notes").
 CREATE TABLE [C_Notes] (
     [Code_C_Notes] INT NOT NULL PRIMARY KEY,
     [Date_C_Notes] NVARCHAR(10) NULL,
@@ -498,7 +498,7 @@ CREATE TABLE [C_Notes] (
     [Save_Setting] NVARCHAR(50) NULL
 )
 GO
--- Approvals on notes and referrals (013 Cls_Paraf: C_Paraf; frm_C_Paraf updates BGS/Status).
+-- Approvals on notes and referrals (CRM.Z_MVC Cls_Paraf: C_Paraf; frm_C_Paraf updates BGS/Status).
 CREATE TABLE [C_Paraf] (
     [Code_C_Paraf] INT NOT NULL PRIMARY KEY,
     [Date_C_Paraf] NVARCHAR(10) NULL,
@@ -514,7 +514,7 @@ CREATE TABLE [C_Paraf] (
     [Save_Setting] NVARCHAR(50) NULL
 )
 GO
--- Pop-up events (013 Cls_C_Event, identity key; read at start by MDL_Event_Load).
+-- Pop-up events (CRM.Z_MVC Cls_C_Event, identity key; read at start by MDL_Event_Load).
 CREATE TABLE [Tbl_C_Event] (
     [Code_C_Event] INT IDENTITY(1,1) PRIMARY KEY,
     [Noe_C_Event] INT NULL,
@@ -594,7 +594,7 @@ CREATE TABLE [C_Andicator_Send] (
     [Date_Y] NVARCHAR(10) NULL
 )
 GO
--- Copies of a letter (013 Cls_C_Andicator_Copy, identity key; Frm_C_Andicator_Send copies rows
+-- Copies of a letter (CRM.Z_MVC Cls_C_Andicator_Copy, identity key; Frm_C_Andicator_Send copies rows
 -- into a temporary table with SELECT * INTO).
 CREATE TABLE [C_Andicator_Copy] (
     [Code_C_Andicator_Copy] INT IDENTITY(1,1) PRIMARY KEY,
@@ -647,7 +647,7 @@ CREATE TABLE [TM_F_Hesab] (
     [BGN] TINYINT NOT NULL
 )
 GO
--- Bank records of 013 Cls_F_Bank.
+-- Bank records of CRM.Z_MVC Cls_F_Bank.
 CREATE TABLE [F_Bank] (
     [Code_F_Bank] INT NOT NULL PRIMARY KEY,
     [Name_F_Bank] NVARCHAR(50) NOT NULL,
@@ -656,7 +656,7 @@ CREATE TABLE [F_Bank] (
     [BGN] TINYINT NOT NULL DEFAULT 1
 )
 GO
--- Goods of the sales invoices (013 Cls_F_Kala; frm_F_Faktor_DTL reads them as V_F_Kala).
+-- Goods of the sales invoices (CRM.Z_MVC Cls_F_Kala; frm_F_Faktor_DTL reads them as V_F_Kala).
 CREATE TABLE [F_Kala] (
     [Code_F_Kala] BIGINT NOT NULL PRIMARY KEY,
     [Name_F_Kala] NVARCHAR(70) NOT NULL,
@@ -681,7 +681,7 @@ GO
 CREATE VIEW [V_F_Vahed_K] AS SELECT NULL AS [Code_KVH], NULL AS [Code_F_Kala], NULL AS [Name_VH], NULL AS [Code_F_Vahed], NULL AS [Num_KVH], NULL AS [Zarib], NULL AS [Tolerans], NULL AS [BGN], 0 AS [Code_F_Dore]
 GO
 
--- Sales invoices (013 Cls_F_Faktor; the upgrade adds Afzayesh_Price/Afzayesh_Darsad).
+-- Sales invoices (CRM.Z_MVC Cls_F_Faktor; the upgrade adds Afzayesh_Price/Afzayesh_Darsad).
 CREATE TABLE [F_Faktor] (
     [Code_F_Faktor] INT NOT NULL PRIMARY KEY,
     [Date_F_Faktor] NVARCHAR(10) NOT NULL,
@@ -743,7 +743,7 @@ GO
 CREATE VIEW [V_F_Faktor_DTL] AS SELECT * FROM [F_Faktor_DTL]
 GO
 
--- Receipts and payments in cash/cheque/transfer (frm_ACC_Sanad, UC_RPT_Naghd; 013 Cls_F_Naghd).
+-- Receipts and payments in cash/cheque/transfer (frm_ACC_Sanad, UC_RPT_Naghd; CRM.Z_MVC Cls_F_Naghd).
 CREATE TABLE [F_Naghd] (
     [Code_F_Naghd] INT NOT NULL PRIMARY KEY,
     [Date_F_Naghd] NVARCHAR(10) NOT NULL,
@@ -777,10 +777,10 @@ CREATE TABLE [F_Naghd] (
     [Save_Setting] NVARCHAR(50) NULL
 )
 GO
--- 013 Cls_F_Naghd.Z_Name_Table
+-- CRM.Z_MVC Cls_F_Naghd.Z_Name_Table
 CREATE VIEW [zh_F_Naghd_Detail] AS SELECT * FROM [F_Naghd]
 GO
--- Amount paid per invoice (013 Cls_F_Faktor.Price_Mande reads dbo.TBL_Pardakht.Price by Code_F_Faktor).
+-- Amount paid per invoice (CRM.Z_MVC Cls_F_Faktor.Price_Mande reads dbo.TBL_Pardakht.Price by Code_F_Faktor).
 CREATE VIEW [TBL_Pardakht] AS SELECT [Code_F_Faktor], SUM([Price_F_Naghd]) AS [Price] FROM [F_Naghd] WHERE [Code_F_Faktor] IS NOT NULL GROUP BY [Code_F_Faktor]
 GO
 -- Payments, as the 1397/05/01 upgrade creates them.
@@ -837,7 +837,7 @@ CREATE TABLE [F_Hazine] (
     [Save_Setting] NVARCHAR(50) NOT NULL DEFAULT ''
 )
 GO
--- 013 Cls_F_Hazine.Z_Name_Table
+-- CRM.Z_MVC Cls_F_Hazine.Z_Name_Table
 CREATE VIEW [Tbl_F_Hazine] AS SELECT * FROM [F_Hazine]
 GO
 
@@ -860,7 +860,7 @@ CREATE TABLE [K_Kala] (
     [Save_Setting] NVARCHAR(50) NULL
 )
 GO
--- 013 Cls_K_Kala.Z_Name_Table
+-- CRM.Z_MVC Cls_K_Kala.Z_Name_Table
 CREATE VIEW [V_K_Kala] AS SELECT * FROM [K_Kala]
 GO
 -- Appointments (Code_SL_Reserv as the 1395/12/09 upgrade renames it).
@@ -890,7 +890,7 @@ CREATE TABLE [K_Nobat_DTL] (
     CONSTRAINT [FK_K_Nobat_DTL_K_Nobat] FOREIGN KEY ([Code_K_Nobat]) REFERENCES [K_Nobat] ([Code_K_Nobat]) ON UPDATE CASCADE ON DELETE CASCADE
 )
 GO
--- Service invoices (013 Cls_K_Khadamat; the upgrade adds Code_K_Nobat).
+-- Service invoices (CRM.Z_MVC Cls_K_Khadamat; the upgrade adds Code_K_Nobat).
 CREATE TABLE [K_Khadamat] (
     [Code_K_Khadamat] INT NOT NULL PRIMARY KEY,
     [Date_K_Khadamat] NVARCHAR(10) NOT NULL,
@@ -923,7 +923,7 @@ CREATE TABLE [K_Khadamat] (
     [Save_Setting] NVARCHAR(50) NULL
 )
 GO
--- 013 Cls_K_Khadamat.Z_Name_Table
+-- CRM.Z_MVC Cls_K_Khadamat.Z_Name_Table
 CREATE VIEW [tb_K_Khadamat] AS SELECT * FROM [K_Khadamat]
 GO
 CREATE TABLE [K_Khadamat_DTL] (
@@ -940,7 +940,7 @@ CREATE TABLE [K_Khadamat_DTL] (
 GO
 
 -- ------------------------------------------------------------------ SMS, e-mail, FTP, holidays
--- Sent messages: 002 (Mdls.Event_Save, frm_Prv) says SMS_Send, 014 Cls_SMS_Send says Tbl_SMS_Send
+-- Sent messages: CRM (Mdls.Event_Save, frm_Prv) says SMS_Send, RALVELIN.EMVC.Subs Cls_SMS_Send says Tbl_SMS_Send
 -- (identity ID_Send; Mdl_SMS reads Max(ID_Send) and sets Time_Delivery).
 CREATE TABLE [SMS_Send] (
     [ID_Send] INT IDENTITY(1,1) PRIMARY KEY,
@@ -961,7 +961,7 @@ CREATE TABLE [SMS_Send] (
 GO
 CREATE VIEW [Tbl_SMS_Send] AS SELECT * FROM [SMS_Send]
 GO
--- Received messages of 014 Cls_SMS_Recive (table SMS_Receive; the column names are the class's own).
+-- Received messages of RALVELIN.EMVC.Subs Cls_SMS_Recive (table SMS_Receive; the column names are the class's own).
 CREATE TABLE [SMS_Receive] (
     [Code_____SMSr] INT IDENTITY(1,1) PRIMARY KEY,
     [Mobile_______] NVARCHAR(15) NULL,
@@ -979,7 +979,7 @@ CREATE VIEW [SMS_Recive] AS SELECT [Code_____SMSr] AS [ID_RCV], [Code_______SMS]
     [Matn_Receiv_____] AS [Matn_Rcv], [Date_Receive____] AS [Date_Rcv], [Time_Receive___] AS [Time_Rcv],
     [Code_Namad] AS [Code_IPn], [SMS_____Copy____] AS [SMS_Copy] FROM [SMS_Receive]
 GO
--- SMS provider accounts (014 Cls_SMS_Panel, key Code_Namad).
+-- SMS provider accounts (RALVELIN.EMVC.Subs Cls_SMS_Panel, key Code_Namad).
 CREATE TABLE [SMS_Panel] (
     [Code_Namad] INT NOT NULL PRIMARY KEY,
     [Name_____Namad] NVARCHAR(50) NULL,
@@ -997,7 +997,7 @@ CREATE TABLE [SMS_Panel] (
     [BGN] TINYINT NOT NULL DEFAULT 1
 )
 GO
--- 014 Cls_SMS_I_Setting
+-- RALVELIN.EMVC.Subs Cls_SMS_I_Setting
 CREATE TABLE [SMS_I_Setting] (
     [Code_I_Setting] INT NOT NULL PRIMARY KEY,
     [Code_IPn] INT NULL,
@@ -1007,7 +1007,7 @@ CREATE TABLE [SMS_I_Setting] (
     [IS_Timer] INT NULL
 )
 GO
--- 014 Cls_SMS_Setting (GSM modem settings)
+-- RALVELIN.EMVC.Subs Cls_SMS_Setting (GSM modem settings)
 CREATE TABLE [SMS_Setting] (
     [ID_Setting] INT NOT NULL PRIMARY KEY,
     [SendTimeout] INT NULL,
@@ -1026,7 +1026,7 @@ CREATE TABLE [SMS_Setting] (
     [BGN] TINYINT NOT NULL DEFAULT 1
 )
 GO
--- 014 Cls_SMS_Template
+-- RALVELIN.EMVC.Subs Cls_SMS_Template
 CREATE TABLE [SMS_Template] (
     [Code_SMS_Template] INT NOT NULL PRIMARY KEY,
     [Name_SMS_Template] NVARCHAR(50) NULL,
@@ -1049,7 +1049,7 @@ CREATE TABLE [SMS_Setting_Send] (
     [Level_U] TINYINT NOT NULL DEFAULT 1
 )
 GO
--- 013 Cls_SMS_Setting_Send names the table Tbl_SMS_Setting_Send and the flag IS_SMS_Auto.
+-- CRM.Z_MVC Cls_SMS_Setting_Send names the table Tbl_SMS_Setting_Send and the flag IS_SMS_Auto.
 CREATE VIEW [Tbl_SMS_Setting_Send] AS SELECT [ID_SSS], [Noe_Form], [Name_SS], [IS_SMS] AS [IS_SMS_Auto], [Noe_Send], [Matn_SMS], [Code_Shobe], [Code_User], [BGN], [Date_Update], [Save_Setting], [Level_U] FROM [SMS_Setting_Send]
 GO
 -- Received e-mail (Mdls.Event_Save, frm_E_Event_Show).
@@ -1076,7 +1076,7 @@ CREATE TABLE [Email_Send] (
     [Mail_Data] VARBINARY(MAX) NULL
 )
 GO
--- 014 Cls_Email_Server (columns named as its properties and as Cls_Email_User names them).
+-- RALVELIN.EMVC.Subs Cls_Email_Server (columns named as its properties and as Cls_Email_User names them).
 CREATE TABLE [Email_Server] (
     [ID_S_Email] INT NOT NULL PRIMARY KEY,
     [Email_Add] NVARCHAR(50) NULL,
@@ -1090,7 +1090,7 @@ CREATE TABLE [Email_Server] (
     [Code_User] INT NULL
 )
 GO
--- 014 Cls_Email_User (identity ID_U_Email); 009 reads it by @Code_User.
+-- RALVELIN.EMVC.Subs Cls_Email_User (identity ID_U_Email); RALVELIN.Email reads it by @Code_User.
 CREATE TABLE [Email_User] (
     [ID_U_Email] INT IDENTITY(1,1) PRIMARY KEY,
     [Code_User] INT NULL,
@@ -1106,7 +1106,7 @@ CREATE TABLE [Email_User] (
     [Email_Port_pop3] INT NULL
 )
 GO
--- 014 Cls_FTP_Server (columns named as its properties).
+-- RALVELIN.EMVC.Subs Cls_FTP_Server (columns named as its properties).
 CREATE TABLE [FTP_Server] (
     [Code_FTP] SMALLINT NOT NULL PRIMARY KEY,
     [Name_FTP] NVARCHAR(50) NULL,
@@ -1121,7 +1121,7 @@ CREATE TABLE [FTP_Server] (
     [BeginFlag] BIT NOT NULL DEFAULT 1
 )
 GO
--- Holidays and occasions (014 CLs_S_Monasebat, identity ID_S_Monasebat; Date 'mm/dd').
+-- Holidays and occasions (RALVELIN.EMVC.Subs CLs_S_Monasebat, identity ID_S_Monasebat; Date 'mm/dd').
 CREATE TABLE [Monasebat] (
     [ID_S_Monasebat] INT IDENTITY(1,1) PRIMARY KEY,
     [Noe_S_Monasebat] INT NULL,
@@ -1137,7 +1137,7 @@ CREATE TABLE [Monasebat] (
 )
 GO
 
--- ------------------------------------------------------------------ form maker (016)
+-- ------------------------------------------------------------------ form maker (RALVELIN.Tools)
 -- FM_View_List reads FM_Object at start (IS_Tree=1 And IS_DELETE=0; Name_Table_Parent; Name_Tree; Name).
 -- A designed table's fields are its IS_Tree=0 rows: Name, JSON_Object (a JSON FM_Object), View_Index
 -- (frm_FM_Filde.Save_Column writes them; frm_FM_Table, frm_FM_New and FM_View_List read them).
@@ -1663,7 +1663,7 @@ BEGIN
     RETURN @Name
 END
 GO
--- A contact's totals (013 Cls_Contacts: Price_Kol, Price_Bedehi, Last_Faktor): what it was invoiced
+-- A contact's totals (CRM.Z_MVC Cls_Contacts: Price_Kol, Price_Bedehi, Last_Faktor): what it was invoiced
 -- (V_Hesab), that less what it paid (as PR_VOIP_Name), and its last invoice date.
 CREATE FUNCTION [Get_Price_Kol] (@Code_Contacts INT) RETURNS MONEY AS
 BEGIN
@@ -1837,7 +1837,7 @@ BEGIN
     RETURN @Result
 END
 GO
--- Names the record classes use for the same words (013 Cls_F_Faktor, Cls_K_Khadamat).
+-- Names the record classes use for the same words (CRM.Z_MVC Cls_F_Faktor, Cls_K_Khadamat).
 CREATE FUNCTION [Fun_Convert_Number_To_Alphabet] (@Number BIGINT) RETURNS NVARCHAR(1000) AS
 BEGIN
     RETURN [dbo].[DigitToPersianWord](@Number)
@@ -1854,7 +1854,7 @@ BEGIN
     RETURN [dbo].[DigitToPersianWord](@Number) + N' ' + @Vahed
 END
 GO
--- Invoice total after its lines are merged (013 Cls_F_Faktor_DTL.Merg_SQL).
+-- Invoice total after its lines are merged (CRM.Z_MVC Cls_F_Faktor_DTL.Merg_SQL).
 CREATE FUNCTION [CalePriceEndF] (@Code_F_Faktor INT) RETURNS MONEY AS
 BEGIN
     DECLARE @Price MONEY

@@ -1,7 +1,7 @@
 -- =====================================================================================
--- Caller-ID database (001_CallerID), in plain T-SQL.
+-- Caller-ID database (CallerID), in plain T-SQL.
 -- The CallerID code never names its database: its start opens the one named by the fifth
--- field of DB.DB (006 Databank.Dir_Server). It is called RALVELIN_CallerID here, after the CRM's
+-- field of DB.DB (RALVELIN.Data Databank.Dir_Server). It is called RALVELIN_CallerID here, after the CRM's
 -- "RALVELIN_CRM"; DB.DB must carry the same name.
 -- Call_Event is written by the caller-ID server, never by the client.
 -- Seed values marked 'IHC997rd+EY=' must be replaced with Poblic.Mdl_EncryptStr(plain, key).

@@ -5,7 +5,7 @@ Imports RALVELIN.VOIP
 Imports RALVELIN.Chat
 
 ''' <summary>
-''' The phone line (010), chat (011) and Telegram (003) parts against their stand-ins, each started
+''' The phone line (RALVELIN.VOIP), chat (RALVELIN.Chat) and Telegram (RALVELIN.Telegram) parts against their stand-ins, each started
 ''' in-process on a free 127.0.0.1 port (stubs/Asterisk, stubs/ChatServer) or kept locally (stubs/TLSharp).
 ''' </summary>
 Public Class CommsTests

@@ -4,7 +4,7 @@ Imports RALVELIN.Email
 Imports Xunit
 
 ''' <summary>
-''' E-mail (009 RALVELIN.Email) against the mail stand-in (stubs/MailServer, started here on free
+''' E-mail (RALVELIN.Email) against the mail stand-in (stubs/MailServer, started here on free
 ''' 127.0.0.1 ports) and the CRM database on the SQL Server stand-in: the user's settings, sending,
 ''' the list of received mail, and a received e-mail handed on for an incoming letter.
 ''' </summary>

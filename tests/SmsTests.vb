@@ -5,7 +5,7 @@ Imports RALVELIN.Data
 Imports RALVELIN.SMS
 
 ''' <summary>
-''' The SMS jobs (005 RALVELIN.SMS) through the providers' stand-in (stubs/SmsProviders, started here on
+''' The SMS jobs (RALVELIN.SMS) through the providers' stand-in (stubs/SmsProviders, started here on
 ''' a free 127.0.0.1 port; the web-service URL settings point at it) and the SQL Server stand-in
 ''' (127.0.0.1, port STANDIN_PORT or 1433, with db/CRM.sql loaded), after the start's set-up: database
 ''' open, user 1 logged in, panels 1-3 (SmsApp, Sepahan, PayamKotah) with panel 1 the default.

@@ -183,7 +183,7 @@ Public Class ToolsScreensTests
 
     <Fact>
     Public Sub Support_request_reaches_the_support_service()
-        ' 012's support client takes its address from appSettings, read-only once loaded. Under Mono the
+        ' RALVELIN.Public's support client takes its address from appSettings, read-only once loaded. Under Mono the
         ' collection keeps a value set in it only once a web service client has put System.Web's
         ' configuration system in place (before that each read is a fresh copy): one is made first.
         Call New RALVELIN.Public.WSDL_Support.Support().Dispose()

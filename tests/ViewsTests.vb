@@ -8,7 +8,7 @@ Imports RALVELIN.Dashboard
 Imports RALVELIN.GIS
 
 ''' <summary>
-''' The dashboard viewer and designer, the resource scheduler (017) and the map layers (008), on the
+''' The dashboard viewer and designer, the resource scheduler (RALVELIN.Dashboard) and the map layers (RALVELIN.GIS), on the
 ''' DevExpress and MapWinGIS stand-ins.
 ''' </summary>
 Public Class ViewsTests

@@ -1,8 +1,8 @@
 -- =====================================================================================
 -- Stand-in for the accounting program's databases, which are outside this product: the fixed-assets
--- program (007_Amval) reads account names and the next voucher number from them and posts its
+-- program (Amval) reads account names and the next voucher number from them and posts its
 -- vouchers into them (Mdls_Amval.Dore_Select, frm_Sanad, procedure PR_Sanad in db/Amval.sql); the
--- CRM (002) posts its sales invoices and receipts into its period's database (F_Dore.Name_F_DB,
+-- The CRM posts its sales invoices and receipts into its period's database (F_Dore.Name_F_DB,
 -- frm_ACC_Sanad, procedures PR_ACC_* in db/CRM.sql).
 -- RENBEBEX_Setting.E_Dore names the company of each period; RENBEBEX_Maly_<company>_<period> holds
 -- that company's accounts (HS_Hesab), vouchers (HS_Sanad) and voucher lines (HS_Sanad_Dtl).

@@ -1,5 +1,5 @@
 // Stand-in for AsterNET's manager actions and response (the AsterNET library is not served): only the
-// actions 010_RALVELINVOIP sends (Login and Logoff inside ManagerConnection, Originate, Monitor).
+// actions RALVELIN.VOIP sends (Login and Logoff inside ManagerConnection, Originate, Monitor).
 using System;
 using System.Collections.Generic;
 

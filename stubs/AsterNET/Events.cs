@@ -1,5 +1,5 @@
 // Stand-in for AsterNET's manager events (the AsterNET library is not served): only the events and
-// fields 010_RALVELINVOIP reads. Each event keeps every "Key: Value" of its packet in Attributes.
+// fields RALVELIN.VOIP reads. Each event keeps every "Key: Value" of its packet in Attributes.
 using System.Collections.Generic;
 
 namespace AsterNET.Manager.Event

@@ -1,5 +1,5 @@
 // Stand-in for AsterNET's ManagerConnection (the AsterNET library is not served): only the members
-// 010_RALVELINVOIP calls. It speaks Asterisk's manager protocol (AMI) over TCP for real: after the
+// RALVELIN.VOIP calls. It speaks Asterisk's manager protocol (AMI) over TCP for real: after the
 // "Asterisk Call Manager/x.y" banner every packet is "Key: Value" lines ended by a blank line; actions
 // carry an ActionID that their response repeats; packets with an "Event" key are events.
 using System;

@@ -1,4 +1,4 @@
-' Stand-in for the caller-ID server (not in the repo) that owns the caller-ID device and that 001_CallerID's
+' Stand-in for the caller-ID server (not in the repo) that owns the caller-ID device and that CallerID's
 ' Caller_Client connects to. Wire format (Caller_Client.vb): TCP, UTF-8, no framing, so each message is one
 ' write, spaced apart. The client sends "CI<TAB>CON" after it connects; the server answers with the device
 ' state "CI<TAB>OK" and then sends "CI<TAB><code>[<TAB><line>[<TAB><number>[<TAB><ID_Call>]]]" with the codes

@@ -1,4 +1,4 @@
-// Stand-in for the chat server that 011_RALVELINChat's Chat_Client connects to (the server is not in the
+// Stand-in for the chat server that RALVELIN.Chat's Chat_Client connects to (the server is not in the
 // repo). It speaks Chat_Client's wire format: TCP, UTF-8, each message "ا" + event digit + software digit,
 // then fields each after "،", every field ciphered with Poblic.Mdl_EncryptStr(value, "^").
 // Events: 1 login, 2 logout, 3 send (fields: sender code, sender name, receivers "c1-c2" or "" for all,

@@ -1,7 +1,7 @@
 // Stand-in for the dongle SDKs NovinAfzar (USB HID lock), NovinAfzar1 (network lock shell), TINYLib
 // (TinyPlus) and ARM, which can't be had. Each is a device with no dongle attached: every lookup finds
 // none, every read, write or query fails with "no lock found", and nothing is ever written. Only the
-// members 015_RALVELINHardLock calls are here. ARM_Class is the ARM SDK's reply helper that goes with it.
+// members RALVELIN.HardLock calls are here. ARM_Class is the ARM SDK's reply helper that goes with it.
 using System;
 using System.Linq;
 using System.Text;

@@ -1,4 +1,4 @@
-// Stand-in for the outside mail servers the e-mail part (RALVELIN.Email, 009) talks to, which are not to be
+// Stand-in for the outside mail servers the e-mail part (RALVELIN.Email) talks to, which are not to be
 // had here: a plain SMTP server and a POP3 server on 127.0.0.1 (or the address given). The SMTP side takes
 // EHLO/HELO, AUTH PLAIN/LOGIN, MAIL FROM, RCPT TO, DATA, RSET, NOOP and QUIT and files each message, as
 // sent, in the mailbox of every recipient. The POP3 side logs a mailbox in with USER/PASS (the login is the

@@ -1,7 +1,7 @@
 ' Stand-in for AxMapWinGIS (the ActiveX map control of MapWinGIS; not served): a panel that draws its
 ' shapefile layers (polygons, lines, points, labels) and the drawings put on it, maps pixels to map units
 ' through its extents, and pans or zooms with the mouse by cursor mode. No tile servers are reached, and
-' map units are taken to be degrees. Only the members 008_RALVELIN calls.
+' map units are taken to be degrees. Only the members RALVELIN.GIS calls.
 Imports System.Drawing.Drawing2D
 Imports MapWinGIS
 

@@ -1,6 +1,6 @@
 ' Stand-in for MapWinGIS (not served): its enums, points, shapes, fields, drawing settings, labels and
 ' categories, and the shapefile held in memory that reads and writes ESRI .shp/.shx/.dbf files (text in
-' UTF-8). Only the members 008_RALVELIN calls.
+' UTF-8). Only the members RALVELIN.GIS calls.
 Imports System.IO
 Imports System.Globalization
 Imports System.Text

@@ -1,4 +1,4 @@
-// Stand-in for the SMS providers' web services that 005_RALVELIN's built drivers call (the real ones are
+// Stand-in for the SMS providers' web services that RALVELIN.SMS's built drivers call (the real ones are
 // outside servers that can't be had here). One HTTP server on 127.0.0.1 answers SOAP 1.1 for three
 // providers, chosen by the file name of the request path, which is the real service's file name:
 //   .../v2.asmx                        SmsApp v2 (tempuri.org): SendSMS, GetMessageStatus, GetReceiveMessages, GetCredit

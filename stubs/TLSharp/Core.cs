@@ -1,5 +1,5 @@
 // Stand-in for TLSharp.Core (TLSharp is not served, and Telegram's servers can't be reached from here):
-// only the members 003_RALVELINTelegram calls. Nothing is faked as coming from Telegram: the session file
+// only the members RALVELIN.Telegram calls. Nothing is faked as coming from Telegram: the session file
 // "<session user id>.dat" keeps the signed-in user and what this client gave the service (imported
 // contacts, sent messages), and every answer is read back from it. The sign-in code the service would
 // send to the phone is written to "<phone>.code" in the working folder.

@@ -1,5 +1,5 @@
 // Stand-in for TLSharp's TeleSharp.TL types (TLSharp is not served): only the types and fields that
-// 003_RALVELINTelegram uses, as plain data holders.
+// RALVELIN.Telegram uses, as plain data holders.
 using System.Collections.Generic;
 
 namespace TeleSharp.TL

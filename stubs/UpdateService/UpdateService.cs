@@ -5,8 +5,8 @@
 //                          program it was given and its download link ("" for a program it doesn't know)
 //   .../Support.asmx       Support: Send_Request(Noe, Name, Code_Customer, Matn, Files) -> a reply text and
 //                          the request's number; the request and its files are kept (Requests)
-// The programs reach it by their URL settings: 016's My.MySettings RALVELIN_Tools_ir_sytetia_update_Update_WSDL
-// and 012's appSettings key WSDL_Support, e.g. http://127.0.0.1:8096/Support.asmx.
+// The programs reach it by their URL settings: RALVELIN.Tools's My.MySettings RALVELIN_Tools_ir_sytetia_update_Update_WSDL
+// and RALVELIN.Public's appSettings key WSDL_Support, e.g. http://127.0.0.1:8096/Support.asmx.
 // Usage: mono UpdateService.exe [--address 127.0.0.1] [--port 8096] --version SOFT=1.2.3.4[=LINK] ...
 using System;
 using System.Collections.Generic;
