@@ -136,7 +136,7 @@ Public Class Caller_Client
     ''' <remarks></remarks>
     Private Sub Start()
         ' The new socket replaces the old reference before connecting. If Connect fails, the error
-        ' is logged rather than thrown, and the unconnected socket stays assigned.
+        ' is logged rather than thrown, and the unconnected socket is closed and cleared.
         Me.m_Socket = New System.Net.Sockets.Socket(Me.m_EndPoint.AddressFamily, System.Net.Sockets.SocketType.Stream, System.Net.Sockets.ProtocolType.Tcp) ' socket initialiseren
         Try
             Me.m_Socket.Connect(Me.m_EndPoint) ' connect met de server (Socket.EndPoint)
@@ -148,6 +148,10 @@ Public Class Caller_Client
             m_Thread_read.Start(Nothing) ' Starten!
         Catch ex As Exception
             Error_Save(ex, "Enabled")
+            If Me.m_Socket IsNot Nothing AndAlso Not Me.m_Socket.Connected Then
+                Me.m_Socket.Close()
+                Me.m_Socket = Nothing
+            End If
         End Try
     End Sub
     Private Sub [Stop]()
