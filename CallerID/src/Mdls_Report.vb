@@ -9,6 +9,7 @@ Module Mdls_Report
     Public Function Mdl_Reprot_Load(ByVal Meform As Form, ByVal Rpt_Dataset As DataSet, ByVal Rpt_Name As String, ByVal Report_Caption As String, Optional ByVal Print_Filter_String As String = "", Optional ByVal IS_Preview As Boolean = True) As Boolean
         If Not RALVELIN_User.Mdl_User_Report Then Return False
         frm_Main.TopMost = False
+        Try
         Dim DA As New SqlClient.SqlDataAdapter
         DA.SelectCommand = New SqlClient.SqlCommand("Select @User_Key as [كليد كاربري],@Print_Date as [تاريخ چاپ], @Company_Name as [نام شركت] ,@Company_Desc as [توضيحات شركت],@Company_ADD as [آدرس شركت], @Print_Filter as [فيلترها], Company_Logo as [آرم شرکت],@Report_Caption As [عنوان] From Setting", RALVELIN_Data.Con)
         With DA.SelectCommand.Parameters
@@ -34,7 +35,9 @@ Module Mdls_Report
         Call RALVELIN_Public.User_Log(RALVELIN.Public.User.ZS_User_Log.zUL_Print, Nothing, Meform.Text)
         Dim DO_Report As New RALVELIN.Tools.Report(Dir_Report)
         Mdl_Reprot_Load = DO_Report.Reprot_Load(Meform, Rpt_Dataset, Rpt_Name, Report_Caption, Print_Filter_String)
-        frm_Main.TopMost = True
+        Finally
+            frm_Main.TopMost = True
+        End Try
     End Function
 
     Public Sub MDL_Chart_Load(ByVal Meform As Form, ByVal Chart_SQL_String As String, ByVal is_Price As Boolean, ByVal Report_Caption As String)
