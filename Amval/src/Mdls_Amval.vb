@@ -425,7 +425,9 @@ Module Mdls_Amval
         End If
         Dim Frm = New frm_MSH(cNoe_Form, Main_IS_Select, SQL_Filter)
         MSH_Code = Nothing
-        If Frm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+        Dim R_Dlg As System.Windows.Forms.DialogResult = Frm.ShowDialog()
+        Frm.Dispose()
+        If R_Dlg = System.Windows.Forms.DialogResult.OK Then
             Dim Code_TMP As Long = MSH_Code
             MSH_Code = Nothing
             Return Code_TMP

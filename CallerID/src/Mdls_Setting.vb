@@ -230,7 +230,9 @@ Module Mdls_CallerID
         ' MSH_Code is reset before the dialog opens, so a code left by an earlier call cannot be
         ' returned. VariantType.Empty is 0, so OK with no code set also returns 0.
         MSH_Code = VariantType.Empty
-        If MSH.ShowDialog = Windows.Forms.DialogResult.OK Then
+        Dim R_Dlg As Windows.Forms.DialogResult = MSH.ShowDialog
+        MSH.Dispose()
+        If R_Dlg = Windows.Forms.DialogResult.OK Then
             Dim R_MSH_Code As VariantType = MSH_Code
             ' Cleared again after reading, so the next caller starts from Empty.
             MSH_Code = VariantType.Empty
