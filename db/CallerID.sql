@@ -107,7 +107,7 @@ CREATE View List_Tel as
 SELECT 0 AS [Code_T], N'' AS [Soft], N'' AS [Onvan], N'' AS [Name_T], N'' AS [Fame_T], N'' AS [Company], N'' AS [Tel] WHERE 1 = 0
 GO
 -- As the 1392/03/30 upgrade leaves it (its ALTER needs the function to exist).
-CREATE FUNCTION [dbo].[Get_Name] (@Number varchar(15)) RETURNS varchar(100)AS BEGIN declare @Name varchar(50) Select Top 1 @Name = Name_T + ' ' + Fame_T + ' - ' + Company + ' - ' + Soft From List_Tel Where Tel <> '' AND  Tel = @Number Return @Name End
+CREATE FUNCTION [dbo].[Get_Name] (@Number varchar(15)) RETURNS varchar(100)AS BEGIN declare @Name varchar(100) Select Top 1 @Name = Name_T + ' ' + Fame_T + ' - ' + Company + ' - ' + Soft From List_Tel Where Tel <> '' AND  Tel = @Number Return @Name End
 GO
 -- Title of a logged operation (frm_Prv). The numbers are Poblic.User.ZS_User_Log values.
 CREATE FUNCTION [Get_User_OP] (@Noe_SU INT) RETURNS NVARCHAR(50) AS

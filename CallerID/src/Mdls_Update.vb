@@ -20,7 +20,7 @@ Module Mdls_Update
         ' The dates are compared as strings, which orders them correctly only while every date
         ' keeps the fixed yyyy/mm/dd width.
         If Update_Date < "1392/03/30" Then
-            RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER FUNCTION [dbo].[Get_Name] (@Number varchar(15)) RETURNS varchar(100)AS BEGIN declare @Name varchar(50) Select Top 1 @Name = Name_T + ' ' + Fame_T + ' - ' + Company + ' - ' + Soft From List_Tel Where Tel <> '' AND  Tel = @Number Return @Name End", True, "", Nothing)
+            RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER FUNCTION [dbo].[Get_Name] (@Number varchar(15)) RETURNS varchar(100)AS BEGIN declare @Name varchar(100) Select Top 1 @Name = Name_T + ' ' + Fame_T + ' - ' + Company + ' - ' + Soft From List_Tel Where Tel <> '' AND  Tel = @Number Return @Name End", True, "", Nothing)
         End If
         Update_Develop = "1392/03/30"
         Dim SW_Ver As Long
