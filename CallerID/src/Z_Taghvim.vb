@@ -54,6 +54,8 @@ Public Class Z_Taghvim
         If zTooltTip <> "" Then
             ToltHelp.ToolTipTitle = Tool_Tatil
             ToltHelp.SetToolTip(sender, "-------------------------" & vbCrLf & zTooltTip)
+        Else
+            ToltHelp.SetToolTip(sender, "")
         End If
         Me.BackColor = System.Drawing.Color.LightSlateGray
     End Sub
