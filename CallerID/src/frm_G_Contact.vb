@@ -88,11 +88,17 @@ Public Class frm_G_Contact
             ' This view reads from the first one, so it has to be dropped before the first one is.
             SQL = SQL & "From " & NameTable0 & " "
 
-            If RALVELIN_Data.Sql_Command(Me, SQL, True, "", Nothing) = False Then Exit Sub
+            If RALVELIN_Data.Sql_Command(Me, SQL, True, "", Nothing) = False Then
+                Call RALVELIN_Data.Sql_Command(Me, " Del_Filde " & NameTable0, True, "", Nothing)
+                Exit Sub
+            End If
 
             MDL_Chart_Load(Me, NameTable, False, "تماس")
 
-            If RALVELIN_Data.Sql_Command(Me, " Del_Filde " & NameTable, True, "", Nothing) = False Then Exit Sub
+            If RALVELIN_Data.Sql_Command(Me, " Del_Filde " & NameTable, True, "", Nothing) = False Then
+                Call RALVELIN_Data.Sql_Command(Me, " Del_Filde " & NameTable0, True, "", Nothing)
+                Exit Sub
+            End If
         End If
 
         Call RALVELIN_Data.Sql_Command(Me, " Del_Filde " & NameTable0, True, "", Nothing)
