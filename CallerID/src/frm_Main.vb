@@ -103,12 +103,12 @@ Public Class frm_Main
 
 #Region " click "
     ''' <summary>
-    ''' This exits through End directly, so the logout log and backup in FormClosed do not run on
+    ''' This exits by closing the form, so the logout log and backup in FormClosed run on
     ''' this path.
     ''' </summary>
     Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles cmdExit.Click
-        End
+        Me.Close()
     End Sub
 
 
