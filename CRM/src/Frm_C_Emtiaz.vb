@@ -144,7 +144,11 @@ Public Class frm_C_Emtiaz
         xCls_Object.Noe_C_Emtiaz.Set_Param(MyPC, Noe_C_Emtiaz.Value, False)
         xCls_Object.Price_C_Emtiaz.Set_Param(MyPC, Price_C_Emtiaz.Value, False)
 
-        xCls_Object.Code_Campaign.Set_Param(MyPC, Code_Campaign.Value, True)
+        If CHB_Camp.Checked Then
+            xCls_Object.Code_Campaign.Set_Param(MyPC, Code_Campaign.Value, True)
+        Else
+            xCls_Object.Code_Campaign.Set_Param(MyPC, Nothing, True)
+        End If
         xCls_Object.Code_SL_Bon.Set_Param(MyPC, Code_SL_Bon.Value, False)
 
 

@@ -169,7 +169,7 @@ Public Class frm_C_Meeting
             .Matn_C_Meeting.Set_Param(P, Matn_C_Meeting.Value, False)
             .Code_SL_Meeting.Set_Param(P, Code_SL_Meeting.Value, False)
 
-            .Code_Campaign.Set_Param(P, Code_Campaign.Value, True)
+            .Code_Campaign.Set_Param(P, If(CHB_Camp.Checked, Code_Campaign.Value, Nothing), True)
 
 
             .Noe_Makan.Set_Param(P, Noe_Makan.Value, False)
