@@ -32,7 +32,7 @@ Public Class frm_E_Tamas_Erja
             lblUser.Text = MDL_MVC.Get_Name_User(Me, .Code_User_Tamas_Erja.Value)
             lblMozo.Text = MDL_MVC.E_Get_Child(Me, .Code_SL_Note_Mozo.Value)
             lblDate.Text = .Date_C_Tamas_Erja.Value
-            lblTime.Text = Format(.Date_Update.Value, "hh:mm")
+            lblTime.Text = Format(.Date_Update.Value, "HH:mm")
             ' Stored urgency and security values are shown plus one, so a stored 0 appears as 1.
             lblFori.Text = .Fori_C_Tamas_Erja.Value + 1
             lblSecur.Text = .Security_C_Tamas_Erja.Value + 1

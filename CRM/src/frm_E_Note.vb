@@ -34,9 +34,9 @@ Public Class frm_E_Note
             lblUser.Text = Get_Name_User(Me, .Code_User_Notes.Value)
             ' When it was written (Date_Update), then the date and time it is for.
             lblDate.Text = E_Date.Mdl_Date_Load(.Date_Update.Value)
-            lblTime.Text = Format(.Date_Update.Value, "hh:mm")
+            lblTime.Text = Format(.Date_Update.Value, "HH:mm")
             lblDate2.Text = .Date_C_Notes.Value
-            lblTime2.Text = Format(.Time_C_Notes.Value, "hh:mm")
+            lblTime2.Text = Format(.Time_C_Notes.Value, "HH:mm")
             ' Stored values are shown one higher, e.g. a stored 0 appears as 1.
             lblFori.Text = .Fori_C_Notes.Value + 1
             lblSecur.Text = .Security_C_Notes.Value + 1
