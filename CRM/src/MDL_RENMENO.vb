@@ -158,7 +158,7 @@ Module MDL_RENMENO
         If Not IS_Refresh Then
             Dim Schd As New RALVELIN.Dashboard.frm_Scheduler(Resources_list, Appointments_list)
             AddHandler Schd.Z_Jop_Click, AddressOf Scheduler_Nobat_Edit
-            AddHandler Schd.Z_Notes_Click, AddressOf Scheduler_Notes_Edit
+            AddHandler Schd.Z_Notes_Click, AddressOf Scheduler_Nobat_Notes_Edit
             ' ShowDialog blocks until the scheduler closes. The edit handlers run while it is
             ' open.
             Schd.ShowDialog(Meform)
@@ -311,5 +311,18 @@ Module MDL_RENMENO
         End If
     End Sub
 
+
+    Private Sub Scheduler_Nobat_Notes_Edit(ByVal Sender As Object, ByVal _Appointment As RALVELIN.Dashboard.frm_Scheduler.Z_Appointment, ByRef IS_Save As Boolean)
+        Dim x_Resources As Object = Nothing
+        Dim x_Appointments As Object = Nothing
+
+        Dim Mfrm As New CRM.frm_C_Notes(Nothing, _Appointment.ID, True, _Appointment.ResourceId, _Appointment.Start)
+        If Mfrm.ShowDialog = Windows.Forms.DialogResult.Yes Then
+            Load_Scheduler_Nobat(Sender, True, x_Resources, x_Appointments)
+            Sender._Resources = x_Resources
+            Sender._Appointments = x_Appointments
+            IS_Save = True
+        End If
+    End Sub
 
 End Module
