@@ -266,8 +266,12 @@ Partial Public Class MdiMainForm
 
         ' Buttons from the previous load carry the "BTN_" name prefix, which is how they are found
         ' and removed before rebuilding.
-        For Each xOBJ In MyBase.Controls
-            If Mid(xOBJ.Name, 1, 4) = "BTN_" Then MyBase.Controls.Remove(xOBJ)
+        For i As Integer = MyBase.Controls.Count - 1 To 0 Step -1
+            Dim xOBJ As Control = MyBase.Controls(i)
+            If Mid(xOBJ.Name, 1, 4) = "BTN_" Then
+                MyBase.Controls.Remove(xOBJ)
+                xOBJ.Dispose()
+            End If
         Next
         With _DT
             ' With no rows the old buttons are already gone, so the user ends up with no shortcut
