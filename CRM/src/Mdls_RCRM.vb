@@ -156,7 +156,7 @@ Module Mdls_RCRM
         If RALVELIN_Data.Open_Data(Meform, Data, "Select R_Gharar.Code_CRM,Mobile,Date_Gharar,Time_Gharar,Matn_Gharar,Makan_Gharar,ADD_Gharar,C_Contact.Add_CRM,Name_CRM + ' ' + Fame_CRM as Name_CRM,Onvan,dbo.Get_Name_User(R_Gharar.Code_User) as Name_User From R_Gharar Inner Join C_Contact On R_Gharar.Code_CRM = C_Contact.Code_CRM Where Code_Gharar= " & Code_Gharar, True) = False Then Exit Sub
         If Data.Rows.Count = 0 Then Exit Sub
         Code_CRM = Data.Rows(0)("Code_CRM")
-        F_Mobile = Data.Rows(0)("Mobile")
+        F_Mobile = Data.Rows(0)("Mobile").ToString
         If F_Mobile = Nothing Then Exit Sub
 
         F_Text_SMS = Replace(F_Text_SMS, "@CODE@", Code_CRM)
@@ -200,7 +200,7 @@ Module Mdls_RCRM
         For i = 0 To Data.Rows.Count - 1
             F_Text_SMS = F_Text_Template
             Code_CRM = Data.Rows(i)("Code_CRM")
-            F_Mobile = Data.Rows(i)("Mobile")
+            F_Mobile = Data.Rows(i)("Mobile").ToString
             If F_Mobile = Nothing Then Continue For
 
             F_Text_SMS = Replace(F_Text_SMS, "@CODE@", Code_CRM)
