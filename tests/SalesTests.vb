@@ -270,6 +270,7 @@ Public Class SalesTests
     <Fact>
     Public Sub The_contact_report_filtered_by_name_lists_the_matching_contacts_and_prints_them()
         Seed_Service(0)
+        Dim Old_Name As String = Nothing
         Try
             Dim Report As frm_RPT_S = Opened(Of frm_RPT_S)(Sub() CrmHarness.Main_Form().Mt_Report_Contact.PerformClick())
             Dim Codes As String() = CrmHarness.UI(Function()
@@ -279,7 +280,10 @@ Public Class SalesTests
                                                       Return CType(Report.MSH.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray
                                                   End Function)
             Assert.Equal({"9501"}, Codes)
-            ' The print preview (RALVELIN.Tools.Report) shows the report's view.
+            ' The print preview (RALVELIN.Tools.Report) shows the report's view, also for a company
+            ' name with an apostrophe.
+            Old_Name = CrmHarness.UI(Function() MdlsPoblic.E_Public.Company_Name)
+            CrmHarness.UI(Sub() MdlsPoblic.E_Public.Company_Name = "Sara's Co")
             Dim Preview As Form = Opened(Of Form)(Sub() Report.cmdPrint.PerformClick(), "frm_Report")
             Dim Printed As Integer = CrmHarness.UI(Function()
                                                        Dim Rows As Integer = Preview.Controls.OfType(Of TabControl).Single().TabPages(0).Controls.OfType(Of DataGridView).Single().Rows.Count
@@ -289,6 +293,7 @@ Public Class SalesTests
             CrmHarness.UI(Sub() Report.Close())
             Assert.Equal(1, Printed)
         Finally
+            If Old_Name IsNot Nothing Then CrmHarness.UI(Sub() MdlsPoblic.E_Public.Company_Name = Old_Name)
             Clean_Service()
         End Try
     End Sub

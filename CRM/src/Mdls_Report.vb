@@ -19,7 +19,7 @@ Module Mdls_Report
             End If
 
             Dim My_Adapter As New SqlDataAdapter
-            My_Adapter.SelectCommand = New SqlClient.SqlCommand("Select '" & E_User.z_User.Code_User & " " & Now.ToString & "' as [كليد كاربري],'" & MeDate & "' as [تاريخ چاپ], '" & E_Public.Company_Name & "' as [نام شركت] ,'" & E_Public.Company_Desc & "' as [توضيحات شركت],'" & E_Public.Company_ADD & "' as [آدرس شركت], '" & Replace(Print_Filter_String, "'", "''") & "' as [فيلترها], Company_Logo as [آرم شرکت],'" & Replace(Report_Caption, "'", "''") & "' As [عنوان] From S_Setting", E_Data.Con)
+            My_Adapter.SelectCommand = New SqlClient.SqlCommand("Select '" & E_User.z_User.Code_User & " " & Now.ToString & "' as [كليد كاربري],'" & MeDate & "' as [تاريخ چاپ], '" & Replace(E_Public.Company_Name, "'", "''") & "' as [نام شركت] ,'" & Replace(E_Public.Company_Desc, "'", "''") & "' as [توضيحات شركت],'" & Replace(E_Public.Company_ADD, "'", "''") & "' as [آدرس شركت], '" & Replace(Print_Filter_String, "'", "''") & "' as [فيلترها], Company_Logo as [آرم شرکت],'" & Replace(Report_Caption, "'", "''") & "' As [عنوان] From S_Setting", E_Data.Con)
             My_Adapter.Fill(Rpt_Dataset, "تنظيمات")
             E_Public.User_Log(User.ZS_User_Log.Print, Nothing, MeForm.Text)
             Dim MdlsReport As New RALVELIN.Tools.Report(Dir_Report)
@@ -36,8 +36,8 @@ Module Mdls_Report
                 List_Types(0) = Noe_Table
             End If
             Dim MyCO As RALVELIN.EMVC.EMVC = Load_Class(Noe_Table)
-            If Name_tmp_G_Report <> Nothing Then MyCO.Z_Name_Table = Name_tmp_G_Report & " AS " & MyCO.Z_Name_Table
             If MyCO Is Nothing Then Return Nothing
+            If Name_tmp_G_Report <> Nothing Then MyCO.Z_Name_Table = Name_tmp_G_Report & " AS " & MyCO.Z_Name_Table
 
             If Filter_SQL <> Nothing Then Filter_SQL = Filter_SQL.Replace("XXXPX", MyCO.Z_Name_PK)
 
@@ -58,9 +58,9 @@ Module Mdls_Report
                                     Find_type = True
                                     Dim MyC As RALVELIN.EMVC.EMVC = Load_Class(List_Types(II))
                                     If MyC Is Nothing Then Return Nothing
-                                    Filter_SQL = " AND XXXPX in(Select " & My_Objects(I).DB_Name & " From " & MyCO.Z_Name_Table & " Where  " & MyCO.Z_Name_PK & "> 0 " & Filter_SQL & ")"
-                                    If Filter_SQL <> Nothing Then Filter_SQL = Filter_SQL.Replace("XXXPX", MyC.Z_Name_PK)
-                                    My_SQL = MyC.RENMENO_Report(Filter_SQL)
+                                    Dim Filter_SQL_Link As String = " AND XXXPX in(Select " & My_Objects(I).DB_Name & " From " & MyCO.Z_Name_Table & " Where  " & MyCO.Z_Name_PK & "> 0 " & Filter_SQL & ")"
+                                    If Filter_SQL_Link <> Nothing Then Filter_SQL_Link = Filter_SQL_Link.Replace("XXXPX", MyC.Z_Name_PK)
+                                    My_SQL = MyC.RENMENO_Report(Filter_SQL_Link)
                                     Table_SQL.Add(Table_SQL.Count, New Table_SQL_Class(Noe_Table, MyC.Z_Name_Table, MyC.Z_Caption, My_SQL))
                                     Exit For
                                 End If
@@ -69,8 +69,8 @@ Module Mdls_Report
 
                                 ReDim Preserve List_Types(List_Types.Length)
                                 List_Types(List_Types.Length - 1) = My_Objects(I).Z_Type
-                                Filter_SQL = " AND XXXPX in(Select " & My_Objects(I).DB_Name & " From " & MyCO.Z_Name_Table & " Where  " & MyCO.Z_Name_PK & "> 0 " & Filter_SQL & ")"
-                                My_SQL = Report_Class(Meform, My_Objects(I).Z_Type, Rpt_Dataset, List_Types, Filter_SQL)
+                                Dim Filter_SQL_Link As String = " AND XXXPX in(Select " & My_Objects(I).DB_Name & " From " & MyCO.Z_Name_Table & " Where  " & MyCO.Z_Name_PK & "> 0 " & Filter_SQL & ")"
+                                My_SQL = Report_Class(Meform, My_Objects(I).Z_Type, Rpt_Dataset, List_Types, Filter_SQL_Link)
                             End If
                         Case Else
 
@@ -81,7 +81,7 @@ Module Mdls_Report
             Return My_SQL
         Catch ex As Exception
             E_Error.Error_Box(ex, Meform)
-            Return False
+            Return Nothing
         End Try
     End Function
     Public Sub Report_ALL_Form(ByVal Meform As Form, ByVal Noe_Table As Table_Type, Optional ByVal Code_Data As Long = 0, Optional ByVal Filter_SQL As String = Nothing, Optional ByVal Name_tmp_G_Report As String = Nothing, Optional ByVal Name_Report As String = Nothing)
@@ -138,7 +138,7 @@ Module Mdls_Report
         Dim My_Adapter As New SqlDataAdapter
         Dim Chart_datatable As New DataTable("تنظیمات")
         Dim Print_Filter_String As String = ""
-        Dim My_SQL As String = "Select '" & E_User.z_User.Code_User & " " & Now.ToString & "' as [كليد كاربري],'" & MeDate & "' as [تاريخ چاپ], '" & E_Public.Company_Name & "' as [نام شركت] ,'" & E_Public.Company_Desc & "' as [توضيحات شركت],'" & E_Public.Company_ADD & "' as [آدرس شركت], '" & Print_Filter_String & "' as [فيلترها], Company_Logo as [آرم شرکت],'" & Replace(Report_Caption, "'", "''") & "' As [عنوان] From S_Setting"
+        Dim My_SQL As String = "Select '" & E_User.z_User.Code_User & " " & Now.ToString & "' as [كليد كاربري],'" & MeDate & "' as [تاريخ چاپ], '" & Replace(E_Public.Company_Name, "'", "''") & "' as [نام شركت] ,'" & Replace(E_Public.Company_Desc, "'", "''") & "' as [توضيحات شركت],'" & Replace(E_Public.Company_ADD, "'", "''") & "' as [آدرس شركت], '" & Print_Filter_String & "' as [فيلترها], Company_Logo as [آرم شرکت],'" & Replace(Report_Caption, "'", "''") & "' As [عنوان] From S_Setting"
         If E_Data.Open_Data(MeForm, Chart_datatable, My_SQL, True) = False Then
             Exit Sub
         End If
@@ -165,7 +165,7 @@ Module Mdls_Report
         For I As Integer = 0 To MyTabel.Rows.Count - 1
             Mylist &= ", " & MyTabel.Rows(I).Item(0).ToString
         Next
-        If Mylist <> "" Then Mylist = Mid(Mylist, 3)
+        If Mylist <> "0" Then Mylist = Mid(Mylist, 3)
         Get_Groh_List = Mylist
     End Function
     Public Function Get_Groh_List_Kala(ByVal Meform As Form, ByVal Code_Groh As Long) As String
@@ -188,7 +188,7 @@ Module Mdls_Report
         For I As Integer = 0 To MyTabel.Rows.Count - 1
             Mylist &= ", " & MyTabel.Rows(I).Item(0).ToString
         Next
-        If Mylist <> "" Then Mylist = Mid(Mylist, 3)
+        If Mylist <> "0" Then Mylist = Mid(Mylist, 3)
         Get_Groh_List_Kala = Mylist
     End Function
     Public Function MDL_Report_S_Tamas(ByVal Meform As Form, ByVal IS_Report As Boolean, ByVal Filter_C_Tamas As String, Optional ByVal Table_C_Tamas As String = "C_Tamas", Optional ByVal Code_MA As String = " >0 ", Optional ByVal C_Tamas_R As String = "C_Tamas") As String
