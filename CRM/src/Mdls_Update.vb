@@ -164,7 +164,7 @@ Module Mdls_Update
 
         '=============   Update 1396/07/10
         If UD11 < "1396/07/10" Then
-            MdlsPoblic.E_Data.Sql_Command(frm_ST_Load, "Create V_F_Vahed as SELECT Code_SC as [Code_F_Vahed] ,Name_SC as [Vahed_F_Kala] ,0 as [Code_F_Dore] ,1 as [BGN] FROM SUB_Child Where Noe_SC = 154", True, "")
+            MdlsPoblic.E_Data.Sql_Command(frm_ST_Load, "Create View V_F_Vahed as SELECT Code_SC as [Code_F_Vahed] ,Name_SC as [Vahed_F_Kala] ,0 as [Code_F_Dore] ,1 as [BGN] FROM SUB_Child Where Noe_SC = 154", True, "")
         End If
 
 
