@@ -90,7 +90,7 @@ Public Class UC_RPT_Faktor
                     Dim SQL_Chart As String = " Alter View " & Tmp_K_G_Report & " As Select " & xCls_Object_F.Price_Kol.DB_Name & " As Price, " & xCls_Object_F.Date_F_Faktor.DB_Name & " As Date_Chart "
                     SQL_Chart &= xCls_Object_C.Code_SL_First_C.DB_Name_Child(",") & xCls_Object_C.Stars.DB_Name_Cpation(",") & xCls_Object_C.Code_SL_City.DB_Name_Child(",") & xCls_Object_C.Code_SL_Grade.DB_Name_Child(",") & xCls_Object_C.Code_SL_Jop.DB_Name_Child(",") & xCls_Object_C.Code_SL_Madrak.DB_Name_Child(",") & xCls_Object_C.Code_SL_Tamas_C.DB_Name_Child(",")
                     SQL_Chart &= xCls_Object_F.Code_SL_Tasvie.DB_Name_Child(",")
-                    SQL_Chart &= SQL_Main
+                    SQL_Chart &= " from " & xCls_Object_F.Z_Name_Table & " Where " & xCls_Object_F.Code_F_Faktor.DB_Name & " In (Select T1." & xCls_Object_F.Code_F_Faktor.DB_Name & SQL_Main & ")"
                     Return E_Data.Sql_Command(Me.ParentForm, SQL_Chart, True, "", Nothing)
             End Select
 
