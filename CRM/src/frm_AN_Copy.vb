@@ -30,6 +30,7 @@ Public Class frm_AN_Copy
         If xFrm.ShowDialog(Me) = Windows.Forms.DialogResult.Yes Then
             RENMENO()
         End If
+        xFrm.Dispose()
     End Sub
 
     Private Sub cmdSNew2_Click(sender As Object, e As EventArgs) Handles cmdSNew2.Click
@@ -39,6 +40,7 @@ Public Class frm_AN_Copy
         If xFrm.ShowDialog(Me) = Windows.Forms.DialogResult.Yes Then
             RENMENO()
         End If
+        xFrm.Dispose()
     End Sub
 
     Private Sub cmdSEdit_Click(sender As Object, e As EventArgs) Handles cmdSEdit.Click
@@ -52,6 +54,7 @@ Public Class frm_AN_Copy
             If xFrm.ShowDialog(Me) = Windows.Forms.DialogResult.Yes Then
                 RENMENO()
             End If
+            xFrm.Dispose()
         End If
     End Sub
 
@@ -64,6 +67,7 @@ Public Class frm_AN_Copy
             If xFrm.ShowDialog(Me) = Windows.Forms.DialogResult.Yes Then
                 RENMENO()
             End If
+            xFrm.Dispose()
         End If
     End Sub
 
