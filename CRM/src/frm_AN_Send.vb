@@ -136,7 +136,7 @@ Public Class frm_AN_Send
 
                 RALVELIN_Public.Mdl_Wait(Me, "لطفا چند لحظه صبر كنيد...")
                 Dim Dtb_Atach As New DataTable
-                If Not RALVELIN_Data.Open_Data(Me, Dtb_Atach, "Select Data,G_ID from AN_Docs Where Code_ANS = " & Val(TableCode), True) Then Exit Sub
+                If Not RALVELIN_Data.Open_Data(Me, Dtb_Atach, "Select Data,G_ID from AN_Docs Where Code_ANS = " & Val(TableCode), True) Then RALVELIN_Public.Mdl_Wait_Remove(Me) : Exit Sub
 
                 If Dtb_Atach.Rows.Count > 0 Then
                     ' If the decrypted G_ID has no second part, id(1) fails and Resume Next skips
@@ -145,6 +145,7 @@ Public Class frm_AN_Send
                     Dim id() As String = Split(RALVELIN_Public.Mdl_DecryptStr(Dtb_Atach.Rows(0)("G_ID"), Encrypt_Word), vbCrLf)
                     Z_Office1.Read_Pass = id(0)
                     Z_Office1.Write_Pass = id(1)
+                    On Error GoTo L0
                     Z_Office1.Load_From_Byte(Dtb_Atach.Rows(0).Item(0))
                 End If
 
@@ -154,7 +155,7 @@ Public Class frm_AN_Send
             End If
         End With
         Exit Sub
-L0:     RALVELIN_Error.Error_Box(Err, Me, "L_Data_" & Me.Text)
+L0:     RALVELIN_Error.Error_Box(Err, Me, "L_Data_" & Me.Text) : RALVELIN_Public.Mdl_Wait_Remove(Me)
     End Sub
 
     Private Function S_Data() As Boolean
