@@ -53,7 +53,7 @@ Public Class frm_C_Erja
             Case Z_Users.Name
                 If e.KeyChar = Chr(13) Then Z_Mozo.Focus()
             Case Z_Mozo.Name
-                If e.KeyChar = Chr(13) Then Focus_(txtMatn)
+                If e.KeyChar = Chr(13) Then Focus_(COM_Mahr)
             Case COM_Mahr.Name
                 If e.KeyChar = Chr(13) Then Focus_(COM_Fori)
             Case COM_Fori.Name
