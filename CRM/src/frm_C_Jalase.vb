@@ -132,7 +132,13 @@ Public Class frm_C_Jalase
 
         ' Load_Jalase fills the shared buffer and both detail arrays. The lines below then read
         ' the buffer either way.
-        If Val(TableCode) > 0 Then Load_Jalase(Me, TableCode)
+        If Val(TableCode) > 0 Then
+            If Not Load_Jalase(Me, TableCode) Then
+                RENMENO(DGW, DBL)
+                RENMENO(DGW2, DBL2)
+                Exit Sub
+            End If
+        End If
 
         Z_Users.ID = SQL_Jalase(2)
         Z_Date1.Text = SQL_Jalase(3)
@@ -217,10 +223,10 @@ L0:
             X(2) = Frm.xName
             X(3) = Frm.xLozom
             X(4) = Frm.xMatn
-            Frm.Dispose()
             DBL.Tables(0).Rows.Add(X)
             RENMENO(DGW, DBL)
         End If
+        Frm.Dispose()
     End Sub
     Private Sub cmdSNew2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSNew2.Click
         Dim Frm As New frm_C_J_Contact
@@ -231,16 +237,15 @@ L0:
             X(2) = Frm.xName
             X(3) = Frm.xLozom
             X(4) = Frm.xMatn
-            Frm.Dispose()
             DBL2.Tables(0).Rows.Add(X)
             RENMENO(DGW2, DBL2)
         End If
+        Frm.Dispose()
     End Sub
     Private Sub cmdSEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSEdit.Click
         If DGW.CurrentRow Is Nothing Then Exit Sub
-        ' The grid index is used directly as the DataTable row index. This holds only while grid
-        ' rows stay in table order.
-        Dim I As Integer = Val(DGW.CurrentRow.Index)
+        ' The DataTable row behind the current grid row is edited, whatever the grid's order.
+        Dim I As Integer = DBL.Tables(0).Rows.IndexOf(DirectCast(DGW.CurrentRow.DataBoundItem, DataRowView).Row)
         Dim X(4) As Object
         Dim Frm As New frm_C_J_User
         X(0) = I
@@ -253,17 +258,17 @@ L0:
             X(2) = Frm.xName
             X(3) = Frm.xLozom
             X(4) = Frm.xMatn
-            Frm.Dispose()
             DBL.Tables(0).Rows(I).Item(1) = X(1)
             DBL.Tables(0).Rows(I).Item(2) = X(2)
             DBL.Tables(0).Rows(I).Item(3) = X(3)
             DBL.Tables(0).Rows(I).Item(4) = X(4)
             RENMENO(DGW, DBL)
         End If
+        Frm.Dispose()
     End Sub
     Private Sub cmdSEdit2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSEdit2.Click
         If DGW2.CurrentRow Is Nothing Then Exit Sub
-        Dim I As Integer = Val(DGW2.CurrentRow.Index)
+        Dim I As Integer = DBL2.Tables(0).Rows.IndexOf(DirectCast(DGW2.CurrentRow.DataBoundItem, DataRowView).Row)
         Dim X(4) As Object
         Dim Frm As New frm_C_J_Contact
         X(0) = I
@@ -276,13 +281,13 @@ L0:
             X(2) = Frm.xName
             X(3) = Frm.xLozom
             X(4) = Frm.xMatn
-            Frm.Dispose()
             DBL2.Tables(0).Rows(I).Item(1) = X(1)
             DBL2.Tables(0).Rows(I).Item(2) = X(2)
             DBL2.Tables(0).Rows(I).Item(3) = X(3)
             DBL2.Tables(0).Rows(I).Item(4) = X(4)
             RENMENO(DGW2, DBL2)
         End If
+        Frm.Dispose()
     End Sub
 
     Private Sub cmdSDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSDelete.Click, cmdSDelete2.Click
@@ -295,12 +300,12 @@ L0:
         Select Case sender.name
             Case cmdSDelete.Name
                 If DGW.CurrentRow Is Nothing Then Exit Sub
-                Dim I As Integer = Val(DGW.CurrentRow.Index)
+                Dim I As Integer = DBL.Tables(0).Rows.IndexOf(DirectCast(DGW.CurrentRow.DataBoundItem, DataRowView).Row)
                 DBL.Tables(0).Rows.RemoveAt(I)
                 RENMENO(DGW, DBL)
             Case cmdSDelete2.Name
                 If DGW2.CurrentRow Is Nothing Then Exit Sub
-                Dim I As Integer = Val(DGW2.CurrentRow.Index)
+                Dim I As Integer = DBL2.Tables(0).Rows.IndexOf(DirectCast(DGW2.CurrentRow.DataBoundItem, DataRowView).Row)
                 DBL2.Tables(0).Rows.RemoveAt(I)
                 RENMENO(DGW2, DBL2)
         End Select

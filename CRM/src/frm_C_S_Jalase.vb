@@ -213,10 +213,10 @@ L0:
             BLF(3) = Frm.xLozom
             BLF(4) = Frm.xMatn
             BLF(5) = Frm.xFori
-            Frm.Dispose()
             DBL.Tables(0).Rows.Add(BLF)
             RENMENO(Me.DGW, DBL)
         End If
+        Frm.Dispose()
     End Sub
     Private Sub cmdSNew2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSNew2.Click
         Dim Frm As New frm_C_S_J_Contact
@@ -228,15 +228,15 @@ L0:
             BLF(3) = Frm.xLozom
             BLF(4) = Frm.xMatn
             BLF(5) = Frm.xFori
-            Frm.Dispose()
             DBL2.Tables(0).Rows.Add(BLF)
             RENMENO(Me.DGW2, DBL2)
         End If
+        Frm.Dispose()
     End Sub
     Private Sub cmdSEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSEdit.Click
         If DGW.CurrentRow Is Nothing Then Exit Sub
-        ' The grid row index is used directly as the row index in the DataTable.
-        Dim I As Integer = Val(DGW.CurrentRow.Index)
+        ' The DataTable row behind the current grid row is edited, whatever the grid's order.
+        Dim I As Integer = DBL.Tables(0).Rows.IndexOf(DirectCast(DGW.CurrentRow.DataBoundItem, DataRowView).Row)
         Dim BLF(5) As Object
         Dim Frm As New frm_C_S_J_User
         BLF(0) = I
@@ -251,7 +251,6 @@ L0:
             BLF(3) = Frm.xLozom
             BLF(4) = Frm.xMatn
             BLF(5) = Frm.xFori
-            Frm.Dispose()
             DBL.Tables(0).Rows(I)(1) = BLF(1)
             DBL.Tables(0).Rows(I)(2) = BLF(2)
             DBL.Tables(0).Rows(I)(3) = BLF(3)
@@ -259,10 +258,11 @@ L0:
             DBL.Tables(0).Rows(I)(5) = BLF(5)
             RENMENO(Me.DGW, DBL)
         End If
+        Frm.Dispose()
     End Sub
     Private Sub cmdSEdit2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSEdit2.Click
         If DGW2.CurrentRow Is Nothing Then Exit Sub
-        Dim I As Integer = Val(DGW2.CurrentRow.Index)
+        Dim I As Integer = DBL2.Tables(0).Rows.IndexOf(DirectCast(DGW2.CurrentRow.DataBoundItem, DataRowView).Row)
         Dim BLF(5) As Object
         Dim Frm As New frm_C_S_J_Contact
         BLF(0) = I
@@ -277,7 +277,6 @@ L0:
             BLF(3) = Frm.xLozom
             BLF(4) = Frm.xMatn
             BLF(5) = Frm.xFori
-            Frm.Dispose()
             DBL2.Tables(0).Rows(I)(1) = BLF(1)
             DBL2.Tables(0).Rows(I)(2) = BLF(2)
             DBL2.Tables(0).Rows(I)(3) = BLF(3)
@@ -285,6 +284,7 @@ L0:
             DBL2.Tables(0).Rows(I)(5) = BLF(5)
             RENMENO(Me.DGW2, DBL2)
         End If
+        Frm.Dispose()
     End Sub
   
     ''' <summary>
@@ -296,12 +296,12 @@ L0:
         Select Case sender.name
             Case cmdSDelete.Name
                 If DGW.CurrentRow Is Nothing Then Exit Sub
-                Dim I As Integer = Val(DGW.CurrentRow.Index)
+                Dim I As Integer = DBL.Tables(0).Rows.IndexOf(DirectCast(DGW.CurrentRow.DataBoundItem, DataRowView).Row)
                 DBL.Tables(0).Rows.RemoveAt(I)
                 RENMENO(Me.DGW, DBL)
             Case cmdSDelete2.Name
                 If DGW2.CurrentRow Is Nothing Then Exit Sub
-                Dim I As Integer = Val(DGW2.CurrentRow.Index)
+                Dim I As Integer = DBL2.Tables(0).Rows.IndexOf(DirectCast(DGW2.CurrentRow.DataBoundItem, DataRowView).Row)
                 DBL2.Tables(0).Rows.RemoveAt(I)
                 RENMENO(Me.DGW2, DBL2)
         End Select
