@@ -365,7 +365,7 @@ Partial Class frm_K_Nobat
         Me.Z_Costume1.Font = New System.Drawing.Font("B Traffic", 12.0!, System.Drawing.FontStyle.Bold)
         Me.Z_Costume1.Location = New System.Drawing.Point(3, 3)
         Me.Z_Costume1.Name = "Z_Costume1"
-        Me.Z_Costume1.Name_Table = "C_Emtiaz"
+        Me.Z_Costume1.Name_Table = "K_Nobat"
         Me.Z_Costume1.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.Z_Costume1.Size = New System.Drawing.Size(835, 225)
         Me.Z_Costume1.TabIndex = 0
