@@ -31,7 +31,7 @@ Public Class frm_E_Tamas
         With _Cls
             lblUser.Text = Get_Name_User(Me, .Code_User.Value)
             lblDate.Text = .Date_C_Tamas.Value
-            lblTime.Text = Format(.Time_C_Tamas.Value, "hh:mm")
+            lblTime.Text = Format(.Time_C_Tamas.Value, "HH:mm")
             ' The stored value is shown one higher, so a stored 0 appears as 1.
             lblFori.Text = .Fori.Value + 1
             lblMatn.Text = .Matn_C_Tamas.Value
