@@ -277,6 +277,7 @@ Public Class frm_F_Faktor
         If sender.visible = False Then Return
         Dim Obj As New frm_F_Faktor_DTL(Me, Noe_F_Faktor, xCls_Contacts, 0, TMP_DTL, TableCode, Date_F_Faktor.Text, Z_Dore1.Code_F_Dore, Code_Contacts.Value)
         Obj.ShowDialog(Me)
+        Obj.Dispose()
     End Sub
     Sub CmdSEdit_Click(sender As Object, e As EventArgs) Handles CmdSEdit.Click
         If sender.visible = False Then Return
@@ -285,6 +286,7 @@ Public Class frm_F_Faktor
         If MSH_Dtl.CurrentValue(0) > 0 Then
             Dim Obj As New frm_F_Faktor_DTL(Me, Noe_F_Faktor, xCls_Contacts, MSH_Dtl.CurrentValue(0), TMP_DTL, TableCode, Date_F_Faktor.Text, Z_Dore1.Code_F_Dore, Code_Contacts.Value)
             Obj.ShowDialog(Me)
+            Obj.Dispose()
         End If
 
     End Sub
@@ -337,7 +339,7 @@ Public Class frm_F_Faktor
         ' recalculation.
         Price_Kala.Value = MSH_Dtl.Grid.GetTotal(col, Janus.Windows.GridEX.AggregateFunction.Sum)
 
-        ' The recalculation sets the discount and voucher Tags to -1. So they are cleared only on
+        ' The recalculation sets the discount, voucher and commission Tags to -1. So they are cleared only on
         ' the first fill, and later line refreshes keep what staff typed.
         If Takhfif_F_Faktor.Tag <> -1 Then Takhfif_F_Faktor.Clear()
         If Price_Bon.Tag <> -1 Then Price_Bon.Clear()
@@ -409,6 +411,7 @@ Public Class frm_F_Faktor
         Price_Kala.Tag = 1
         Takhfif_F_Faktor.Tag = -1
         Price_Bon.Tag = -1
+        Porsant_Price.Tag = -1
 
         ' A percent commission follows the final total. For example, 5% of 1,020,000 is 51,000. In
         ' the other modes the commission amount is left as typed.
@@ -417,7 +420,7 @@ Public Class frm_F_Faktor
         End If
 
         ' The text colour comes from the sender's Tag. The goods total (Tag 1) turns blue,
-        ' discount and voucher (Tag -1) turn red, and any sender with an empty Tag turns black.
+        ' discount, voucher and commission (Tag -1) turn red, and any sender with an empty Tag turns black.
         Select Case Val(Sender.tag)
             Case 0
                 Sender.ForeColor = Color.Black
