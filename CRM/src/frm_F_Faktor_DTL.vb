@@ -46,8 +46,9 @@ Public Class frm_F_Faktor_DTL
 
         If TableCode > 0 Then
             L_Data()
+        Else
+            Me.Z_S_Anbar.Value = F_Setting.Anbar_Default
         End If
-        Me.Z_S_Anbar.Value = F_Setting.Anbar_Default
         ' Focus is set from the timer because controls cannot take focus before the form is shown.
         Me.Timer1.Enabled = True
     End Sub
@@ -168,6 +169,8 @@ Public Class frm_F_Faktor_DTL
 
             Me.cmbVahed.Items.Clear()
             If DT.Tables("DB").Rows.Count > 0 Then
+                Me.CmdSave.Visible = True
+                Me.CmdSave.Enabled = True
                 Dim Kv As Integer
                 ' zVahed is resized to match the unit rows, and each item is added to cmbVahed in
                 ' the same loop, so a combo index is always a valid zVahed index.
@@ -371,8 +374,10 @@ Exit_L:
     End Sub
 
     Private Sub Price_Jame_Z_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Z_Price_Jame.Z_KeyPress
-        ' This works in the opposite direction, from total to unit price: 32400 / 3 = 10800.
-        Me.Z_Price_Vahed.z_Price = Math.Round(Me.Z_Price_Jame.z_Price / Val(Me.txtNUM.Text))
+        ' This works in the opposite direction, from total to unit price: 32400 / 3 / 12 + 100 = 1000.
+        Dim xNum As Double = Val(Me.txtNUM.Text) * Val(txtZarib.Z_Val_Ashar())
+        If xNum = 0 Then Exit Sub
+        Me.Z_Price_Vahed.z_Price = Math.Round(Me.Z_Price_Jame.z_Price / xNum + Me.Z_Price_Takhfif.z_Price)
     End Sub
 
     Private Sub Price_Vahed_Z_KeyLost(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Z_Price_Vahed.Z_KeyLost
