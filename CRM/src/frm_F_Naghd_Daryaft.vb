@@ -217,8 +217,16 @@ Public Class frm_F_Naghd_Daryaft
         xCls_Object.Matn_F_Naghd.Set_Param(PR, Matn_F_Naghd.Value, False)
         xCls_Object.Tavasot.Set_Param(PR, Tavasot.Value, False)
         xCls_Object.Code_Contacts.Set_Param(PR, Code_Contacts.Value, False)
-        xCls_Object.Code_F_Faktor.Set_Param(PR, Z_Code_F_Faktor.Value, True)
-        xCls_Object.Code_K_Khadamat.Set_Param(PR, Z_Code_K_Khadamat.Value, True)
+        If CHB_Faktor.Checked Then
+            xCls_Object.Code_F_Faktor.Set_Param(PR, Z_Code_F_Faktor.Value, True)
+        Else
+            xCls_Object.Code_F_Faktor.Set_Param(PR, Nothing, True)
+        End If
+        If CHB_Khadamat.Checked Then
+            xCls_Object.Code_K_Khadamat.Set_Param(PR, Z_Code_K_Khadamat.Value, True)
+        Else
+            xCls_Object.Code_K_Khadamat.Set_Param(PR, Nothing, True)
+        End If
         xCls_Object.BGM.Set_Param(PR, 1, False)
         xCls_Object.Noe_F_Naghd.Set_Param(PR, MVC_Classes.Table_Type.F_Naghd, False)
         xCls_Object.Price_F_Naghd.Set_Param(PR, Z_Price_F_Naghd.Value, False)
