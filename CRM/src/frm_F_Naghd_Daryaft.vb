@@ -49,9 +49,11 @@ Public Class frm_F_Naghd_Daryaft
             If IS_Faktor Then
                 CHB_Faktor.Checked = True
                 Z_Code_F_Faktor.Value = Code_F_Faktor
+                Z_Code_F_Faktor.Enabled = False
             Else
                 CHB_Khadamat.Checked = True
                 Z_Code_K_Khadamat.Value = Code_F_Faktor
+                Z_Code_K_Khadamat.Enabled = False
             End If
         End If
 

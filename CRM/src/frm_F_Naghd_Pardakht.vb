@@ -57,9 +57,11 @@ Public Class frm_F_Naghd_Pardakht
             If IS_Faktor Then
                 CHB_Faktor.Checked = True
                 Z_Code_F_Faktor.Value = Code_F_Faktor
+                Z_Code_F_Faktor.Enabled = False
             Else
                 CHB_Khadamat.Checked = True
                 Z_Code_K_Khadamat.Value = Code_F_Faktor
+                Z_Code_K_Khadamat.Enabled = False
             End If
         End If
     End Sub
@@ -140,8 +142,8 @@ Public Class frm_F_Naghd_Pardakht
 
         ' The invoice, service invoice and period values pass True as the last argument, unlike
         ' the other fields.
-        xCls_Object.Code_F_Faktor.Set_Param(Parametr, Z_Code_F_Faktor.Value, True)
-        xCls_Object.Code_K_Khadamat.Set_Param(Parametr, Z_Code_K_Khadamat.Value, True)
+        xCls_Object.Code_F_Faktor.Set_Param(Parametr, If(CHB_Faktor.Checked, Z_Code_F_Faktor.Value, 0), True)
+        xCls_Object.Code_K_Khadamat.Set_Param(Parametr, If(CHB_Khadamat.Checked, Z_Code_K_Khadamat.Value, 0), True)
         ' BGM and Status are always saved as 1 from this form.
         xCls_Object.BGM.Set_Param(Parametr, 1, False)
 
