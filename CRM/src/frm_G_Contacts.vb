@@ -139,22 +139,34 @@ Public Class frm_G_Contacts
             strReturn = strReturn & xCls_Object.Code_SL_Madrak.DB_Name_Child(",")
             strReturn = strReturn & xCls_Object.Code_SL_Tamas_C.DB_Name_Child(",")
             strReturn = strReturn & " From " & Str_Create & " As T "
-            If Not E_Data.Sql_Command(Me, strReturn, True, "", Nothing) Then Exit Sub
+            If Not E_Data.Sql_Command(Me, strReturn, True, "", Nothing) Then
+                E_Data.Sql_Command(Me, " Del_Filde " & Str_Create, True, "", Nothing)
+                Exit Sub
+            End If
             If sender.name = Cmd_Chart_P.Name Then
                 MDL_Chart_Load(Me, Chart_Tbl_Name, True, "مخاطبین")
             Else
                 MDL_Chart_Load(Me, Chart_Tbl_Name, False, "مخاطبین")
             End If
-            If Not E_Data.Sql_Command(Me, " Del_Filde " & Chart_Tbl_Name, True, "", Nothing) Then Exit Sub
+            If Not E_Data.Sql_Command(Me, " Del_Filde " & Chart_Tbl_Name, True, "", Nothing) Then
+                E_Data.Sql_Command(Me, " Del_Filde " & Str_Create, True, "", Nothing)
+                Exit Sub
+            End If
         ElseIf Lbl_ = cmd_GIS.Name Then
             MDL_Map.Map_Form_Show(Me, True, Nothing, " AND Code_Point In (Select Code_Contacts From " & Str_Create & ") ", Nothing)
         ElseIf Lbl_ = Me.cmdSMS.Name Then
             Dim SMS_Tbl_Name As String = E_Public.Get_TMP_Name("C_SMS_", False)
             Dim S_SMS As String = "Select " & xCls_Object.Code_Contacts.DB_Name & " As Code_SMS, " & xCls_Object.Onvan.DB_Name & " As Onvan , " & xCls_Object.Name_Contacts.DB_Name & " + ' ' + " & xCls_Object.Fame_Contacts.DB_Name & " as Name_SMS, " & xCls_Object.Mobile.DB_Name & ",Null as Code_SMS2," & Table_Type.Contacts & " as Noe_Form From " & Str_Create & "  Where len(" & xCls_Object.Mobile.DB_Name & ") > 3 "
-            If Not E_Data.Sql_Command(Me, " Create View " & SMS_Tbl_Name & " AS " & S_SMS, True, "", Nothing) Then Exit Sub
+            If Not E_Data.Sql_Command(Me, " Create View " & SMS_Tbl_Name & " AS " & S_SMS, True, "", Nothing) Then
+                E_Data.Sql_Command(Me, " Del_Filde " & Str_Create, True, "", Nothing)
+                Exit Sub
+            End If
             Dim Roye_Hesab() As RALVELIN.Public.Magic_SMS = MDL_SMS_Set_List(Table_Type.Contacts)
             MDL_Form_Load(Me, New RALVELIN.SMS.frm_SMS_All(SMS_Tbl_Name, MdiMainForm.Z_SMS1, Roye_Hesab, Nothing, Nothing), True, True, Nothing)
-            If Not E_Data.Sql_Command(Me, " Del_Filde " & SMS_Tbl_Name, True, "", Nothing) Then Exit Sub
+            If Not E_Data.Sql_Command(Me, " Del_Filde " & SMS_Tbl_Name, True, "", Nothing) Then
+                E_Data.Sql_Command(Me, " Del_Filde " & Str_Create, True, "", Nothing)
+                Exit Sub
+            End If
         End If
         If Not E_Data.Sql_Command(Me, " Del_Filde " & Str_Create, True, "", Nothing) Then
         End If
