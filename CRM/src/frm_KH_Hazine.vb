@@ -52,7 +52,7 @@ L0:
             ' Quotes are doubled so the text stays inside the SQL string literal.
             SqlSTR &= ", Name_FHZ = '" & txtName.Text.Trim.Replace("'", "''") & "'"
             SqlSTR &= ", Ravesh = " & Val(cmbRavesh.SelectedIndex)
-            SqlSTR &= ", Darsad = " & Val(txtCode.Text)
+            SqlSTR &= ", Darsad = " & Val(txtCode.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
             SqlSTR &= ", Noe = " & Val(cmbNoe.SelectedIndex)
             SqlSTR &= "  Where ID_FHZ =" & TableCode
 
@@ -61,7 +61,7 @@ L0:
             SqlSTR &= " " & Val(Z_S_Vizitor.ID)
             SqlSTR &= ", '" & txtName.Text.Trim.Replace("'", "''") & "'"
             SqlSTR &= ", " & Val(cmbRavesh.SelectedIndex)
-            SqlSTR &= ", " & Val(txtCode.Text)
+            SqlSTR &= ", " & Val(txtCode.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
             SqlSTR &= ", " & Val(cmbNoe.SelectedIndex)
             SqlSTR &= ")"
         End If

@@ -135,7 +135,7 @@ L0:     RALVELIN_Error.Error_Box(Err, Me, "L_Data_" & Me.Text, True)
             SQL = " Update " & TableName & " Set "
             SQL &= "  Code_KHS = " & Val(Z_KH_DTL.ID)
             SQL &= ", Sharh = '" & txtSharh.Text.Trim.Replace("'", "''") & "'"
-            SQL &= ", Num_KH = " & Val(txtNUM.Text)
+            SQL &= ", Num_KH = " & Val(txtNUM.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
             SQL &= ", Price = " & Val(Price_Vahed.z_Price)
             SQL &= ", Takhfif = " & Val(Price_Takhfif.z_Price)
             SQL &= ", SN_KHS = '" & txtFild1.Text.Trim.Replace("'", "''") & "'"
@@ -145,7 +145,7 @@ L0:     RALVELIN_Error.Error_Box(Err, Me, "L_Data_" & Me.Text, True)
             SQL = "Insert into " & TableName & " (Code_KHS,Sharh,Num_KH,Price,Takhfif,SN_KHS,SN2_KHS) values("
             SQL &= " " & Val(Z_KH_DTL.ID)
             SQL &= ", '" & txtSharh.Text.Trim.Replace("'", "''") & "'"
-            SQL &= ", " & Val(txtNUM.Text)
+            SQL &= ", " & Val(txtNUM.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
             SQL &= ", " & Val(Price_Vahed.z_Price)
             SQL &= ", " & Val(Price_Takhfif.z_Price)
             SQL &= ", '" & txtFild1.Text.Trim.Replace("'", "''") & "'"

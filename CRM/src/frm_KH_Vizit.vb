@@ -38,9 +38,9 @@ L0:
         Dim SqlSTR As String
         If EditMode = True Then
             SqlSTR = " Update " & TableName & " Set Code_AV = " & Val(Z_S_Vizitor.ID) & ", Ravesh = " & Val(cmbRavesh.SelectedIndex) &
-                     ", Darsad = " & Val(txtCode.Text) & " Where ID_FAV =" & TableCode
+                     ", Darsad = " & Val(txtCode.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & " Where ID_FAV =" & TableCode
         Else
-            SqlSTR = "Insert into " & TableName & " (Code_AV,Ravesh,Darsad) values(" & Val(Z_S_Vizitor.ID) & ", " & Val(cmbRavesh.SelectedIndex) & ", " & Val(txtCode.Text) & ")"
+            SqlSTR = "Insert into " & TableName & " (Code_AV,Ravesh,Darsad) values(" & Val(Z_S_Vizitor.ID) & ", " & Val(cmbRavesh.SelectedIndex) & ", " & Val(txtCode.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
         End If
 
         If RALVELIN_Data.Sql_Command(Me, SqlSTR) = False Then Return False
