@@ -25,7 +25,8 @@ Public Class frm_KH_Khadamat_Dtl
     Handles Price_Jame.z_KeyPress
         ' Works the unit price back from the total; e.g. a total of 3000 with quantity 4 gives
         ' 750.
-        Price_Vahed.z_Price = Math.Round(Price_Jame.z_Price / Val(txtNUM.Text))
+        If Val(txtNUM.Text) = 0 Then Exit Sub
+        Price_Vahed.z_Price = Math.Round(Price_Jame.z_Price / Val(txtNUM.Text) + Price_Takhfif.z_Price)
     End Sub
 
     Private Sub TextBox_KeyPres(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) _
@@ -166,6 +167,7 @@ L0:     RALVELIN_Error.Error_Box(Err, Me, "S_Data_" & Me.Text, True)
 
     Private Sub Empty()
         Z_KH_DTL.Clear()
+        txtSharh.Clear()
         txtNUM.Clear()
         lblHorof.Text = ""
         lblVahed.Text = ""
