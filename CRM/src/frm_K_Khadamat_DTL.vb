@@ -174,6 +174,7 @@ Public Class frm_K_Khadamat_DTL
 
     Private Sub Price_Jame_Z_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Z_Price_Jame.Z_KeyPress
         ' Unit price is worked back from the total, e.g. 570000 / 3 = 190000.
+        If Val(txtNUM.Text) = 0 Then Exit Sub
         Z_Price_Vahed.z_Price = Math.Round(Z_Price_Jame.z_Price / Val(txtNUM.Text))
     End Sub
     Private Sub Price_Vahed_Z_KeyLost(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Z_Price_Vahed.Z_KeyLost
