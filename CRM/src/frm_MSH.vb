@@ -223,6 +223,8 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                                 E_Data.Sql_Command(Me, "Delete from E_Atachment.dbo.E_Atach Where ID_Soft = 50 AND Table_Name = '" & MainTableName & "' AND ID_Data=" & Val(MSH.CurrentDataRow(0)))
 
                         End Select
+                    Else
+                        Exit Sub
                     End If
 
             End Select
@@ -387,8 +389,8 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
         Dim IS_Attach As Boolean = True
         Dim IS_Bank As Boolean = False
         Try
-            ' Ordering is set back to index 1 on every reload.
-            MSH.Order_Sel.SelectedIndex = 1
+            ' Ordering is set to index 1 on the first load only.
+            If IS_First_Load Then MSH.Order_Sel.SelectedIndex = 1
             MainTableName = Load_Class(Noe_Table).Z_Name_Table
             MDL_RENMENO.RENMENO_Classes(Me, MSH, Noe_Table, xCls_Object, xCode_Data, True, Nothing, Filter_SQL(False, False, If(Noe_Table = MVC_Classes.Table_Type.SMS_Send, "-1", Nothing)))
 
@@ -406,10 +408,10 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
 
             IS_First_Load = False
             If MSH.RowCount > 0 Then
-                ' The saved row is restored only when it lies strictly between the first and the
-                ' last row. With 10 rows, saved indexes 1 to 8 are restored, while 0 and 9 leave
+                ' The saved row is restored only when it lies after the first row and within the
+                ' grid. With 10 rows, saved indexes 1 to 9 are restored, while 0 leaves
                 ' the grid's own position.
-                If X_Pag > 0 And X_Pag < (MSH.RowCount - 1) Then
+                If X_Pag > 0 And X_Pag < MSH.RowCount Then
                     MSH.Grid.Row = X_Pag
                 Else
 
@@ -523,7 +525,7 @@ Public Class frm_MSH : Inherits RALVELIN.Tools.Form
                 Ob_Cop.Code_C_Andicator_Send.Set_Param(Param, Val(MSH.CurrentDataRow(0)))
                 ' Only copy rows with a contact code above zero are read.
                 If E_Data.Open_Data(Me, DT, "Select " & Ob_Cop.Code_Contacts.DB_Name & " From " & Ob_Cop.Z_Name_Table & _
-                            " Where " & Ob_Cop.Code_Contacts.DB_Name & " > 0 AND " & Ob_Cop.Code_C_Andicator_Send.DB_Name_Param(, " = ")) = False Then Exit Sub
+                            " Where " & Ob_Cop.Code_Contacts.DB_Name & " > 0 AND " & Ob_Cop.Code_C_Andicator_Send.DB_Name_Param(, " = "), Param.Params) = False Then Exit Sub
 
                 Code_C_Email = Mdls_Andikator.Mdl_Find_Email(Me, Contact_Code, 0)
                 ' Copy recipients are added after the main contact. Each address is separated by
