@@ -40,7 +40,7 @@ Public Class frm_ST_Setting
             Voip_username.Text = Dt.Rows(0)("Voip_username").ToString
             ' This uses the same key as the encryption in S_Data; changing it in only one place
             ' makes stored passwords unreadable.
-            Voip_password.Text = E_Public.Mdl_DecryptStr(CStr(Dt.Rows(0)("Voip_password")), "VOIP_ENCRYPTION_KEY_PLACEHOLDER")
+            Voip_password.Text = If(IsDBNull(Dt.Rows(0)("Voip_password")), "", E_Public.Mdl_DecryptStr(CStr(Dt.Rows(0)("Voip_password")), "VOIP_ENCRYPTION_KEY_PLACEHOLDER"))
             Voip_City.Text = Dt.Rows(0)("Voip_City").ToString
             Z_Pic1.Z_Load_Byte(Dt.Rows(0)("Company_Logo"))
         End If
