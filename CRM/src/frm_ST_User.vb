@@ -81,7 +81,7 @@ Public Class frm_ST_User
 
         If txtPass.Text <> txtPass2.Text Then MdlsPoblic.RALVELIN_Error.MDL_MsgBox("كلمه عبور با تكرار آن يكسان نمي باشد") : Call MouseKeybord.Focus_(txtPass) : Exit Sub
         If Z_Madrak.Text = "" Then MdlsPoblic.RALVELIN_Error.EmptyError(Z_Madrak, Z_Madrak.Caption, "") : Exit Sub
-        If Z_Users.Text = Nothing And CheckBox1.Checked Then MdlsPoblic.RALVELIN_Error.EmptyError(Z_Madrak, Z_Madrak.Caption, "") : Exit Sub
+        If Z_Users.Text = Nothing And CheckBox1.Checked Then MdlsPoblic.RALVELIN_Error.EmptyError(Z_Users, Z_Users.Caption, "") : Exit Sub
         If S_Data() = False Then Call MouseKeybord.Focus_(TextBox1) : Exit Sub
 
         If MdlsPoblic.RALVELIN_User.z_User.Code_User = Val(TextBox1.Text) Then Call MdlUser.Mdl_UserCheck(Me, MdlsPoblic.RALVELIN_User.z_User.Code_User, txtPass.Text, False)
