@@ -267,6 +267,7 @@ Public Class frm_S_Support
 
 
         RALVELIN_Public.Mdl_Wait(Me, "لطفا چند لحظه صبر كنيد...")
+        On Error GoTo L1
         ' Attachments are looked up by TableCode and TableName, so the caller must set both before
         ' an existing request is loaded.
         Dim fs() As Z_Atach.File_Atach = Atach_Load_SQL(Me, TableCode, TableName)
@@ -277,6 +278,8 @@ Public Class frm_S_Support
 
         dt = Nothing
         Exit Sub
+L1:
+        RALVELIN_Public.Mdl_Wait_Remove(Me)
 L0:
         RALVELIN_Error.Error_Box(Err, Me, "L_Data_" & Me.Text)
     End Sub
