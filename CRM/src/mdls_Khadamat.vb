@@ -67,7 +67,7 @@ Module mdls_Khadamat
         Cmd.SelectCommand = New SqlCommand("Select Darsad_Mal as [درصد مالیات],Darsad_Avarez as [درصد عوارض],Cast(Darsad_Mal + Darsad_Avarez as Money) as [مجموع مالیات و عوارض],Dore as [دوره] From KH_Setting Where Dore = " & Dore, RALVELIN_Data.Con)
         Cmd.Fill(DS, "تنظیمات مالیات بر ارزش افزوده")
 
-        Dim Email As String = DS.Tables("مخاطب").Rows(0)("ایمیل")
+        Dim Email As String = DS.Tables("مخاطب").Rows(0)("ایمیل").ToString()
         ' The result is whatever the report loader returns.
         MDL_KH_Print_Faktor = Mdl_Reprot_Load(Meform, DS, DTL_KH_T1, "فاكتور خدمات", True, Email)
     End Function
