@@ -84,6 +84,9 @@ Public Class CommsTests
             Dim Sent = Store.Load(Phone).Messages.Single()
             Assert.Equal("سلام", Sent.message)
             Assert.Equal(2, CType(Sent.to_id, TeleSharp.TL.TLPeerUser).user_id)
+            ' A number that is not a contact yet is imported and gets the message at once.
+            Assert.True(Client.Z_Sent_Message_To_Phone("+989120000003", "درود").Result)
+            Assert.Equal(2, Store.Load(Phone).Messages.Count)
         Finally
             IO.File.Delete(Phone & ".dat")
         End Try

@@ -86,7 +86,7 @@ Public Class Telegram
                     RaiseEvent UserAuthorized(Me)
                 Else
                     ' Register the phone ? 
-                    Call Z_MakeAuth()
+                    Await Z_MakeAuth()
                 End If
                 ' The flag is set after Connected and UserAuthorized are raised, so handlers of
                 ' those events still see IS_Connected as False.
@@ -106,8 +106,8 @@ Public Class Telegram
             Task.Delay(1500)
             ' Val yields 0 for empty or non-numeric input, which cancels authorisation without
             ' raising New_Auth.
-            Dim code As Integer = Val(InputBox("لطفا کد فعال سازی را وارد کنید"))
-            If code = 0 Then Exit Function
+            Dim code As String = InputBox("لطفا کد فعال سازی را وارد کنید")
+            If Val(code) = 0 Then Exit Function
             ' New_Auth is raised before MakeAuthAsync, so handlers see the hash and code even if
             ' sign-in then fails.
             RaiseEvent New_Auth(Me, hash, code)
@@ -131,19 +131,21 @@ Public Class Telegram
             ' compared after normalising both sides.
             If Left(Phone_Number, 1) = "@" Then
                 User_id.user_id = mm.id
+                User_id.access_hash = CLng(mm.access_hash)
                 If UCase("@" & mm.username) = UCase(Phone_Number) Then
                     Return User_id
                 End If
             Else
                 User_id.user_id = mm.id
+                User_id.access_hash = CLng(mm.access_hash)
                 If Fix_Number(mm.phone) = Phone_Number Then
                     Return User_id
                 End If
             End If
         Next
 
-        ' When no contact matches, the number is imported as a new contact, but this call still
-        ' returns Nothing, so senders report False for it.
+        ' When no contact matches, the number is imported as a new contact and the imported user
+        ' is returned; Nothing is returned only if the import yields no user.
         Dim nwcontact As New TeleSharp.TL.TLVector(Of TeleSharp.TL.TLInputPhoneContact)
         Dim ff As New TLInputPhoneContact
         ff.phone = Phone_Number
@@ -153,12 +155,20 @@ Public Class Telegram
         Dim fue As New TeleSharp.TL.Contacts.TLRequestImportContacts
         fue.contacts = nwcontact
         Dim g As TeleSharp.TL.Contacts.TLImportedContacts = Await client.SendRequestAsync(Of TeleSharp.TL.Contacts.TLImportedContacts)(fue)
+        For Each nu As TLAbsUser In g.users.lists
+            Dim nm As TLUser = TryCast(nu, TLUser)
+            If nm IsNot Nothing Then
+                User_id.user_id = nm.id
+                User_id.access_hash = CLng(nm.access_hash)
+                Return User_id
+            End If
+        Next
         Return Nothing
     End Function
     Public Async Function Z_Sent_Message_To_Phone(ByVal Phone_Number As String, ByVal Send_Text As String) As Task(Of Boolean)
         Try
             Dim Send_To As TeleSharp.TL.TLInputPeerUser = Await Get_ID_Contact(Phone_Number)
-            ' False here covers both an unknown contact and one that was only just imported.
+            ' False here covers a number for which no user could be found or imported.
             If Send_To Is Nothing Then Return False
             Await client.SendMessageAsync(Send_To, Send_Text)
             Task.Delay(300)
@@ -204,10 +214,10 @@ Public Class Telegram
             If Mm Is Nothing = False Then
                 Dim Ch As List(Of TLAbsMessage) = Mm.messages.lists
                 For i = 0 To Ch.Count - 1
-                    Dim K As TLMessage = Ch.Item(i)
+                    Dim K As TLMessage = TryCast(Ch.Item(i), TLMessage)
                     ' Only messages with out = False raise Recive_Meesage, so the account's own
                     ' sent messages are not reported.
-                    If K.out = False Then
+                    If K IsNot Nothing AndAlso K.out = False Then
                         RaiseEvent Recive_Meesage(Me, K)
                     End If
                 Next

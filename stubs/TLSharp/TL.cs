@@ -20,6 +20,7 @@ namespace TeleSharp.TL
         public string username { get; set; }
         public string first_name { get; set; }
         public string last_name { get; set; }
+        public long access_hash { get; set; }
     }
 
     public abstract class TLAbsInputPeer : TLObject { }
