@@ -73,7 +73,7 @@ Module SmsDataAccess
     End Function
     Public Function GetPanelName(ByVal frm As Form, ByVal panelCode As Long) As String
         Dim panel As New Subs.Cls_SMS_Panel
-        If LoadEntity(frm, panel, panelCode, Nothing) = False Then Return False
+        If LoadEntity(frm, panel, panelCode, Nothing) = False Then Return Nothing
         Return panel.Name_IPn.Value
     End Function
     Public Function SaveSmsSend(ByVal frm As Form, ByVal sms As RALVELIN.SMS.ZE_SMS, ByVal status As RALVELIN.SMS.SMS_INT.SMS_Status_Delivery, ByRef newId As Long, Optional ByVal sendId As Double = 0) As Boolean
