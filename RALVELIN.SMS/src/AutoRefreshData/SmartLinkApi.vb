@@ -51,7 +51,7 @@ Module SmartLinkApi
         Dim j As New DatasJson
         j = Newtonsoft.Json.JsonConvert.DeserializeObject(Of DatasJson)(response.Content)
         ' Val turns a non-numeric code into 0, so it is handled as a failure.
-        If Val(j.code) = 1 Then
+        If j IsNot Nothing AndAlso Val(j.code) = 1 Then
             '获取成功
             If j.datas IsNot Nothing AndAlso j.datas.Length > 0 Then
                 ' A first entry of "noreceive" is reported as 27. status is only changed, to -1,
@@ -135,9 +135,9 @@ Err:
             Next i
             Return 0
         End If
-        Exit Function
+        Return -1
 Err:
-        Return 0
+        Return -1
     End Function
     Public Function AnalyzeValues(ByRef values() As Double, ByRef count As Integer, ByVal size As Long) As Integer()
 
@@ -173,6 +173,7 @@ Err:
             End If
             Return 0
         End If
+        Return -1
 Err:
         MsgBox(Err.Description)
         Return Err.Number
