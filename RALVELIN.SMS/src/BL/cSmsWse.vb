@@ -107,6 +107,7 @@ Catch_:
 ' Also reached when the first id is not positive. In that case the negated first element is
 ' returned as the error code.
 Catch_:
+    If Ret_id Is Nothing Then Return Err.Number
     Return CInt(Ret_id(0) * -1)
   End Function
 
