@@ -119,6 +119,7 @@ sendFailed:
         ' SendMultipleSms is still unassigned here, so success returns 0.
         Return SendMultipleSms
 errHndl:
+        If my_sub_responce Is Nothing Then Return Err.Number
         SendMultipleSms = CInt(my_sub_responce(0))
         Return SendMultipleSms
     End Function
@@ -128,6 +129,7 @@ errHndl:
         Dim resultList() As Integer
         Dim LOOP_NUM As Integer
         Dim msgIds() As Long
+        statusCount = 0
 
         ' An empty messageIds gives UBound -1, so no request is made and an empty array is
         ' returned.
@@ -161,6 +163,7 @@ errHndl:
             If my_sub_responce.Length = 0 Then Return Nothing
             Array.Copy(my_sub_responce, 0, resultList, i, LOOP_NUM)
         Next i
+        statusCount = resultList.Length
         Return resultList
 errHndl:
         ' Errors show a message box and return Nothing; no error code reaches the caller.
@@ -187,7 +190,7 @@ errHndl:
                 ' The date text is converted using the current culture.
                 receiveDates(i) = ReciveSms(i).Split("-"c)(3)
             Next
-            Return ids.Length
+            Return ReciveSms.Length
         Else
             Return 0
         End If
