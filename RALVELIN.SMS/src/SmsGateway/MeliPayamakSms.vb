@@ -172,6 +172,7 @@ ErrEndler:
 			End If
 
 ErrHndl:
+			If SendID Is Nothing Then Return Err.Number
 			SendMulti = CInt(SendID(0))
 		End Function
 
@@ -212,7 +213,7 @@ ErrHndl:
 				Array.Copy(SendID, i, States, 0, ThreadLen)
 				Dim RetStates() As Integer = Nothing
 
-				ReDim RetState(UBound(Str_WorkID))
+				ReDim Preserve RetState(UBound(Str_WorkID))
 
 				Threading.Thread.Sleep(500)
 				If RetStates.Length = 0 Then Return Nothing
