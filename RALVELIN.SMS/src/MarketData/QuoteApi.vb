@@ -101,8 +101,8 @@ Module QuoteApi
             Dim request As New RestRequest(Method.POST)
             request.AddHeader("AppId", AppId)
             request.AddParameter("DealerCode", DealerCode)
-            request.AddParameter("Series", Join(series, ","))
-            request.AddParameter("ContractDesc", Join(contracts, ","))
+            request.AddParameter("Series", Join(seriesBatch, ","))
+            request.AddParameter("ContractDesc", Join(contractBatch, ","))
             Dim response As IRestResponse = client.Execute(request)
             result = JsonConvert.DeserializeObject(Of ApiResponse)(response.Content)
             If Not result.y5K64quDBo = "Success" Then
@@ -111,12 +111,13 @@ Module QuoteApi
                 ' Each successful batch waits 2000 ms, so n batches take at least 2n seconds.
                 System.Threading.Thread.Sleep(2000)
                 ReDim Preserve collected(collected.Length + size - 1)
+                resultBatch = Split(result.x2A6NkaOeM, ",")
                 Array.Copy(resultBatch, 0, collected, index, size)
             End If
         Next
         ReDim Preserve values(collected.Length - 1)
-        For index = 0 To resultBatch.Length - 1
-            values(index) = Val(resultBatch(index))
+        For index = 0 To collected.Length - 1
+            values(index) = Val(collected(index))
         Next
         ' Nothing converts to 0 for an Integer, so success returns 0.
         Return Nothing
@@ -153,7 +154,7 @@ ErrorHandler:
         Next
         Return Nothing
 ErrorHandler:
-        Return result.bSU6K9XM3D
+        Return Err.Number
     End Function
 
     Function GetMinuteData(ByRef prices() As Double, ByRef count As Integer, ByVal interval As Long) As Integer()
@@ -161,7 +162,7 @@ ErrorHandler:
         Dim ids() As Long = {}
         ' Prices are sent as comma-joined text, so {1.5, 2} becomes "1.5,2".
         Dim instruments = String.Join(",", Array.ConvertAll(Of Double, String)(prices, Function(num) num.ToString()))
-        Dim url = "http://api.marketdata.example/v1/quote/minute?time=30"
+        Dim url = "http://api.marketdata.example/v1/quote/minute?time=" & interval
         Dim client As New RestClient(url)
         Dim request As New RestRequest(Method.POST)
         request.AddHeader("AppId", AppId)
