@@ -126,6 +126,7 @@ Err:
             Exit Function
         End If
 Err:
+        If Err.Number <> 0 Then r = Err.Number
         SendMultiple = r
     End Function
     '------------------------------------------------------
@@ -144,7 +145,7 @@ Err:
         Dim sz() As Long
         Dim iCode() As Long = {}
         For i = 0 To _MessagesId.Length - 1 Step Cnt
-            Dim st() As Integer
+            Dim st() As Long
             Select Case _MessagesId.Length - i
                 Case 0
                 Case Is >= Cnt
@@ -156,8 +157,8 @@ Err:
             Array.Copy(_MessagesId, i, sz, 0, Cnt)
 
             st = Nothing
-            ReDim iCode(UBound(MessagesId))
-            Cnt1 = Service.getMessageStatuses(_Username, _Password, sz, iCode)
+            ReDim st(Cnt - 1)
+            Cnt1 = Service.getMessageStatuses(_Username, _Password, sz, st)
             Thread.Sleep(500)
 
             ReDim Preserve iCode(iCode.Length + Cnt - 1)
@@ -178,7 +179,7 @@ Err:
         Dim I As Integer
         Dim R As Integer = Service.getMessages(_Username, _Password, 0, True, "", SenderNumber, a1, a2)
 
-        If R > 0 Then Return 0
+        If R > 0 Then Return R
         ' With no messages, the output arrays stay as passed in.
         If a2.Length > 0 Then
             ReDim Messages(a2.Length - 1)
