@@ -114,7 +114,8 @@ Module AlmasGateway
             Array.Copy(Senders, Index, mysenders, 0, mSize)
             Array.Copy(Recipients, Index, myrecipients, 0, mSize)
 
-            SmsService.SendSms(accountUser, accountPass, myrecipients, mysenders, mymides)
+            SendInPackages = SmsService.SendSms(accountUser, accountPass, myrecipients, mysenders, mymides)
+            If SendInPackages <> 0 Then Exit Function
 
             ' A two-second pause between packages paces the calls to the service.
             System.Threading.Thread.Sleep(2000)
@@ -268,7 +269,8 @@ ErrorHandler:
     Function GetCreditAmount() As Long
 
         Dim mcredit As Long = 0
-        GetCreditAmount = SmsService.GetCredit(accountUser, accountPass, mcredit)
+        SmsService.GetCredit(accountUser, accountPass, mcredit)
+        GetCreditAmount = mcredit
 
     End Function
     Public Function SetProxy(ByVal sProxy As Net.WebProxy) As Boolean

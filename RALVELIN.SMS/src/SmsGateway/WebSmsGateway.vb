@@ -108,7 +108,8 @@ Module WebSmsGateway
             ' Err.Number is returned.
             Array.Copy(messageTexts, offset, batchTexts, 0, currentBatch)
 
-            webService.multiSend(userName, userPassword, batchRecipients, Originator, batchTexts, batchResults, batchIds)
+            SendMultipleInBatches = webService.multiSend(userName, userPassword, batchRecipients, Originator, batchTexts, batchResults, batchIds)
+            If SendMultipleInBatches <> 0 Then Exit Function
             ' The two-second pause runs after every batch, so three batches take at least six
             ' seconds.
             System.Threading.Thread.Sleep(2000)
