@@ -194,7 +194,8 @@ ErrHandle:
 
         Return RetS
 ErrHandle:
-        ' Errors here show a message box and return Nothing. Ret is never set.
+        ' Errors here show a message box, report the code through Ret and return Nothing.
+        Ret = Err.Number
         MsgBox(Err.Description)
         Exit Function
     End Function
