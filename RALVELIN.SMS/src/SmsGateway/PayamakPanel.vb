@@ -165,6 +165,7 @@ L1:
             Return result
 ' On any error a message box is shown and the function returns Nothing.
 L0:
+            status = Err.Number
             MsgBox(Err.Description)
         End Function
 
