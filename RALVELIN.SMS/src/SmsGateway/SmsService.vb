@@ -149,7 +149,7 @@ Block:
         For i = 0 To SMSArray.Length - 1
             PMNumber(i) = SMSArray(i).Sender
             SMSCcontent(i) = SMSArray(i).SMSPM
-            DateTime(i) = Format(SMSArray(i).TimeStamp, "yyyy/MM/d - HH:mm:ss")
+            DateTime(i) = CDate(SMSArray(i).TimeStamp)
         Next
         GetSMS = 1
         Exit Function
