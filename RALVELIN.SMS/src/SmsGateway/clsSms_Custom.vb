@@ -178,7 +178,7 @@ ErrorHandler:     SendBatches = Err.Number() : Exit Function
             End If
 
 ErrorHandler:
-            SendMany = oo(0)
+            If oo Is Nothing Then SendMany = Err.Number Else SendMany = oo(0)
 
         End Function
 
@@ -243,7 +243,8 @@ ErrorHandler:
             Exit Function
 
 
-ErrorHandler:         MsgBox(Err.Description)
+ErrorHandler:         s = Err.Number
+            MsgBox(Err.Description)
 
         End Function
 
@@ -264,9 +265,8 @@ ErrorHandler:         MsgBox(Err.Description)
                     oo(j) = e(j).ReceiveDate
                 Next
 
-                ' This returns the caller's array length, which can exceed the number of messages
-                ' filled.
-                ReceiveMessages = o.Length
+                ' This returns the number of messages filled.
+                ReceiveMessages = e.Length
 
             Else
 
