@@ -142,7 +142,10 @@ Module modWebService
             For flagIndex As Integer = 0 To batchReceivers.Length - 1
                 flags(flagIndex) = True
             Next
-            smsService.doSendArraySMS(userName, password, SenderNumber, batchReceivers, batchTexts, flags)
+            Dim batchResults() As String = smsService.doSendArraySMS(userName, password, SenderNumber, batchReceivers, batchTexts, flags)
+            For resultIndex As Integer = 0 To Math.Min(batchResults.Length, count) - 1
+                batchIds(resultIndex) = ParseLong(batchResults(resultIndex))
+            Next
             ' Each batch adds at least two seconds, so 10 batches take 20 seconds or more.
             System.Threading.Thread.Sleep(2000)
             ' Growing by count keeps allIds exactly index + count long, so the copy at offset
