@@ -177,7 +177,7 @@ err:
         Exit Function
 
 err:
-        GetStates = if2(0)
+        GetStates = Err.Number
     End Function
 
 
@@ -216,9 +216,8 @@ err:
 
             Dim TN() As Integer
             TN = Nothing
-            ReDim CU2(0 To UBound(messageIds))
 
-            CU2 = WebService.GetMessageState(UserName, Password, CU)
+            TN = WebService.GetMessageState(UserName, Password, CU)
 
             System.Threading.Thread.Sleep(500)
 
@@ -258,7 +257,7 @@ err:
                 messageIds(i) = co(i).MessageID
                 receiveDates(i) = co(i).ReceiveDate
             Next i
-            ReceiveMessages = messageIds.Length
+            ReceiveMessages = co.Length
             Exit Function
         Else
             ReceiveMessages = 0
