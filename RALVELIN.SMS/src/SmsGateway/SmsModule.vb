@@ -84,7 +84,8 @@ Module SmsModule
             Array.Copy(destnumArr, j, Strings, 0, BulkSms)
             Array.Copy(textArr, j, Strings2, 0, BulkSms)
 
-            PartCounter = smsService.SendSMS(smsUser, smsPass, SenderNumber, Strings, Strings2(j), numSendedArr)
+            PartCounter = smsService.SendSMS(smsUser, smsPass, SenderNumber, Strings, Strings2(0), LongParam)
+            If PartCounter <> 0 Then Return PartCounter
             ' Waits 2000 ms after each batch, so three batches add about 6 seconds.
             Threading.Thread.Sleep(2000)
             ReDim Preserve numSendedArr(numSendedArr.Length + BulkSms - 1)
