@@ -48,6 +48,8 @@ Public Class BackUP
             cConnection.Dispose()
             Return True
         Else
+            cConnection.Close()
+            cConnection.Dispose()
             Return False
         End If
     End Function
@@ -66,7 +68,7 @@ Public Class BackUP
         End If
         If BackUp_Dir(meform, sDBName, BackName & ".bak") = True Then
             If Back_UP_Enc = True Then
-                If Mdl_Zip(Back_Dir, Name_File, Back_UP_Pass, False) = True Then
+                If Mdl_Zip(Back_Dir, Name_File, Back_UP_Pass, True) = True Then
                     ' The plain .bak is removed only after the archive was written, so a failed
                     ' zip keeps the unzipped backup.
                     Kill_File(BackName & ".bak")
@@ -132,10 +134,10 @@ Public Class BackUP
         ' same stem with .Zip.
         Back_File = Dir_Name & ".bak"
         PublicTools.Mdl_Wait(Meform, "در حال تهیه فایل پشتیبان")
-        Back_Data(Meform, DataBase_Name, Dir_Name, is_Msgbox)
+        Dim Bk As Boolean = Back_Data(Meform, DataBase_Name, Dir_Name, is_Msgbox)
         PublicTools.Mdl_Wait_Remove(Meform)
-        ' Callers get True whatever Back_Data returned.
-        Return True
+        ' Callers get the result of Back_Data.
+        Return Bk
     End Function
     Function Restore_Data(ByVal E_Data As Databank) As Boolean
         Dim Fr As New frm_ST_Restore(E_Data)
@@ -152,12 +154,14 @@ Public Class BackUP
         MkDir("C:/Dadeha")
         MkDir("C:/Dadeha/AutoBack")
         MkDir(NewFull)
+        If RALVELIN_Data.IS_Server = False Then RALVELIN_Data.ExecuteNonquery(Meform, "EXEC master.dbo.xp_create_subdir @Dir", CommandType.Text, {New Databank.RALVELIN_Parametr("@Dir", SqlDbType.NVarChar, NewFull)})
         ' Single-user with ROLLBACK IMMEDIATE drops other sessions before the safety copy is
         ' taken, so nothing writes between this backup and the restore.
         sSQL = "Use Master " & _
                "Alter database " & Quote_Name(sDBFile) & " set single_user with ROLLBACK IMMEDIATE " & _
                "Backup Database " & Quote_Name(sDBFile) & " To Disk = '" & Replace(NewFull & "\" & sDBFile & "_" & Format(Now, "yyyy-MM-dd  hh-mm-ss"), "'", "''") & ".bak' With Stats = 10"
         If RALVELIN_Data.Sql_Command(Meform, sSQL, True, "", Nothing) = False Then
+            RALVELIN_Data.Sql_Command(Meform, "Alter database " & Quote_Name(sDBFile) & " set multi_user", True, "", Nothing)
         Else
             ' RESTORE cannot run while this connection is still using the target database, so it
             ' is closed and the session reopens on Master.
@@ -169,7 +173,12 @@ Public Class BackUP
             sSQL = "IF  EXISTS (SELECT name FROM sys.databases WHERE name = N'" & Replace(sDBFile, "'", "''") & "')" & _
             " ALTER DATABASE [" & Replace(sDBFile, "]", "]]") & "] SET OFFLINE WITH ROLLBACK IMMEDIATE " & _
              "RESTORE DATABASE " & Quote_Name(sDBFile) & " FROM DISK='" & Replace(sBakDir, "'", "''") & "' WITH REPLACE"
-            If RALVELIN_Data.Sql_Command(Meform, sSQL, True, "", Nothing) = False Then Exit Function
+            If RALVELIN_Data.Sql_Command(Meform, sSQL, True, "", Nothing) = False Then
+                RALVELIN_Data.Sql_Command(Meform, "Alter database " & Quote_Name(sDBFile) & " set online Alter database " & Quote_Name(sDBFile) & " set multi_user", True, "", Nothing)
+                RALVELIN_Data.Database_Open(sDBFile, sDBFile, "DB_Manage")
+                PublicTools.Mdl_Wait_Remove(Meform)
+                Return False
+            End If
             PublicTools.Mdl_Wait_Remove(Meform)
             ErrorHandler.MDL_MsgBox("عملیات بازگردانی با موفقیت انجام گرفت", Noe_Msgbox.Info, "", Noe_Button.Yes)
             ' Runs only after a successful restore and lifts the single-user mode set before the
