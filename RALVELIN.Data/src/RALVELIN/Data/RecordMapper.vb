@@ -93,6 +93,7 @@ Public Class RecordMapper
             Me.Obj = Obj
             If Obj Is Nothing Then
             Else
+                If TypeOf Obj Is System.Windows.Forms.TextBox Then Obj.MaxLength = Max_Len
                 Select Case Obj.ToString
                     Case "System.Windows.Forms.TextBox"
                         Obj.MaxLength = Max_Len
@@ -247,7 +248,7 @@ r_:
             Dim xV As V_Object = p.GetValue(Me, Nothing)
             Qm = Qm & ",[" & xV.DB_Name & "]"
         Next
-        Return "select " & Mid(Qm, 2) & " from " & Z_Name_Table & " where " & Z_Name_PK & "=@" & Z_Name_PK & " TSQL"
+        Return "select " & Mid(Qm, 2) & " from " & Z_Name_Table & " where " & Z_Name_PK & "=@" & Z_Name_PK & ""
     End Function
     Public Function Create_Table(Z_Name_Table As String) As String
         Dim Qm As String = "", Qm2, Qm3 As String
