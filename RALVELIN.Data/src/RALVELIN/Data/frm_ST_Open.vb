@@ -39,6 +39,10 @@ Public Class frm_ST_Open
 
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(e As Object, o As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        If o.Error IsNot Nothing Then
+            G_IS_TRUE = False
+            Global.AppGlobals.AppGlobals2.ErrorHandler.Error_Box(o.Error, Me, True, "DB")
+        End If
         ' Disposing closes the modal dialog; without this, ShowDialog in New never returns.
         Me.Dispose()
     End Sub
