@@ -41,7 +41,7 @@ Public Class frm_T_Ravesh
 
     End Sub
 
-    Private Sub RadioButton3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RB_No.KeyPress, RB_Most.KeyPress, RB_Nozol.KeyPress
+    Private Sub RadioButton3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RB_No.KeyPress, RB_Most.KeyPress, RB_Nozol.KeyPress, RB_Sood.KeyPress
         If e.KeyChar = Chr(13) Then
             Select Case sender.name
                 Case RB_Most.Name
@@ -54,14 +54,14 @@ Public Class frm_T_Ravesh
                     If sender.Checked = True Then
                         txtVahed.Focus()
                     Else
+                        RB_Sood.Focus()
                     End If
-                    RB_Sood.Focus()
                 Case RB_Sood.Name
                     If sender.Checked = True Then
                         txtVahed.Focus()
                     Else
+                        RB_No.Focus()
                     End If
-                    RB_No.Focus()
                 Case RB_No.Name
                     CmdSave.Focus()
             End Select
