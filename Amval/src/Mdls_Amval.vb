@@ -453,7 +453,9 @@ Module Mdls_Amval
         Dim MY_Pic As Image
 
         Try
-            MY_Pic = Image.FromFile(P_Name)
+            Using Src As Image = Image.FromFile(P_Name)
+                MY_Pic = New Bitmap(Src)
+            End Using
             Return MY_Pic
         Catch ex As System.IO.FileNotFoundException
             Return Nothing
@@ -613,19 +615,28 @@ L0:
                 For Each theEntry As ZipEntry In zipFile.Entries
                     Dim FileSyst As String = Now.ToFileTime & ".txt"
                     Dim Fs As New System.IO.FileStream(FileSyst, IO.FileMode.CreateNew)
-                    theEntry.Extract(Fs)
-                    Fs.Close()
-                    FileOpen(100, FileSyst, OpenMode.Input)
-                    Dim TXT(0) As String
-                    Dim i As Integer
-                    While Not EOF(100)
-                        ReDim Preserve TXT(i)
-                        TXT(i) = LineInput(100)
-                        i = i + 1
-                    End While
-                    FileClose(100)
-                    Kill(FileSyst)
-                    Return Join(TXT, vbCrLf)
+                    Try
+                        Try
+                            theEntry.Extract(Fs)
+                        Finally
+                            Fs.Close()
+                        End Try
+                        FileOpen(100, FileSyst, OpenMode.Input)
+                        Try
+                            Dim TXT(0) As String
+                            Dim i As Integer
+                            While Not EOF(100)
+                                ReDim Preserve TXT(i)
+                                TXT(i) = LineInput(100)
+                                i = i + 1
+                            End While
+                            Return Join(TXT, vbCrLf)
+                        Finally
+                            FileClose(100)
+                        End Try
+                    Finally
+                        Kill(FileSyst)
+                    End Try
                 Next
             Else
                 Return Nothing
