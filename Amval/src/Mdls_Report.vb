@@ -92,7 +92,7 @@ Module Mdls_Report
       Code_Gozaresh = "A_Enteghal"
       dsTMP.SelectCommand = New SqlClient.SqlCommand("SELECT ID_THE as [کد] ,Code_Enteghal as [شماره سند] ,Code_Amval as [کد اموال] ,SN1 as [فیلد 1] ,SN2 as [فیلد 2],Pelak_N as [پلاک قدیم] FROM A_Enteghal_Dtl " & Filter_SQL, RALVELIN_Data.Con)
       dsTMP.Fill(Rpt_Dataset, "اقلام انتقالی")
-      dsTMP.SelectCommand = New SqlClient.SqlCommand("SELECT * FROM A_Estehlak Where Code_Enteghal = " & Code_F, RALVELIN_Data.Con)
+      dsTMP.SelectCommand = New SqlClient.SqlCommand("SELECT * FROM A_Estehlak " & Filter_SQL, RALVELIN_Data.Con)
       dsTMP.Fill(Rpt_Dataset, "استهلاک")
       Dim s_Amval As String = " AT_Amval Inner Join A_Enteghal_Dtl On AT_Amval.Code_Amval = A_Enteghal_Dtl.Code_Amval " & Filter_SQL
       Return Mdl_Reprot_Load(Meform, Rpt_Dataset, Code_Gozaresh, "انتقال اموال", "0", , True, s_Amval, "0")
@@ -121,9 +121,9 @@ Module Mdls_Report
       Dim Filter_SQL As String = ""
       If Code_F > 0 Then Filter_SQL = " Where Code_Forosh = " & Code_F
       Dim dsTMP As New SqlClient.SqlDataAdapter
-      If RALVELIN_Data.Open_Data(Meform, Rpt_Dataset, "SELECT Code_Forosh as [کد فاکتور] ,Date_Forosh as [تاریخ] ,SN_Forosh  as [سریال],Code_T_Forosh as [کد خریدار] ,A_Forosh.Code_Amval as [کد اموال],dbo.Get_Name_Forosh(Code_T_Forosh) as [خریدار] ,Matn_Forosh as [توضیحات], Price_Forosh as [مبلغ],dbo.Get_AH_Harf(Price_Forosh,'ریال') as [مبلغ به حروف] ,Code_User as [کد کاربر] ,Date_Update as [آخرین تغییرات] ,Code_S as [کد سند] FROM " & TMP_Table & Filter_SQL, , "فروش اموال") = False Then Return False
+      If RALVELIN_Data.Open_Data(Meform, Rpt_Dataset, "SELECT Code_Forosh as [کد فاکتور] ,Date_Forosh as [تاریخ] ,SN_Forosh  as [سریال],Code_T_Forosh as [کد خریدار] ," & TMP_Table & ".Code_Amval as [کد اموال],dbo.Get_Name_Forosh(Code_T_Forosh) as [خریدار] ,Matn_Forosh as [توضیحات], Price_Forosh as [مبلغ],dbo.Get_AH_Harf(Price_Forosh,'ریال') as [مبلغ به حروف] ,Code_User as [کد کاربر] ,Date_Update as [آخرین تغییرات] ,Code_S as [کد سند] FROM " & TMP_Table & Filter_SQL, , "فروش اموال") = False Then Return False
       Code_Gozaresh = "A_Forosh"
-      Dim s_Amval As String = " AT_Amval Inner Join " & TMP_Table & " On AT_Amval.Code_Amval = A_Forosh.Code_Amval " & Filter_SQL
+      Dim s_Amval As String = " AT_Amval Inner Join " & TMP_Table & " On AT_Amval.Code_Amval = " & TMP_Table & ".Code_Amval " & Filter_SQL
       Return Mdl_Reprot_Load(Meform, Rpt_Dataset, Code_Gozaresh, "فروش اموال", "0", , True, s_Amval, "-1")
    End Function
    Function MDL_Print_Zayeat(ByVal Meform As Form, ByVal Code_F As Long, Optional ByVal TMP_Table As String = "A_Zayeat") As Boolean
@@ -134,7 +134,7 @@ Module Mdls_Report
       Dim dsTMP As New SqlClient.SqlDataAdapter
       If RALVELIN_Data.Open_Data(Meform, Rpt_Dataset, "SELECT Code_Zayeat as [کد سند],Date_Zayeat as [تاریخ],dbo.Get_Last_Person_Code(Code_Amval) as [کد جمعدار],SN_Zayeat as [سریال],Code_Amval as [کد اموال],Price_Zayeat as [مبلغ],Matn_Zayeat as [توضیحات] ,Code_Anbar as [کد انبار] ,dbo.Get_Name_AN(Code_Anbar) as [انبار],Code_User as [کد کاربر],Date_Update as [تاریخ آخرین تغییرات],Code_S as [شماره سند]  FROM " & TMP_Table & Filter_SQL, , "اسقاط کالا") = False Then Return False
       Code_Gozaresh = "A_Zayeat"
-      Dim s_Amval As String = " AT_Amval Inner Join " & TMP_Table & " On AT_Amval.Code_Amval = A_Zayeat.Code_Amval " & Filter_SQL
+      Dim s_Amval As String = " AT_Amval Inner Join " & TMP_Table & " On AT_Amval.Code_Amval = " & TMP_Table & ".Code_Amval " & Filter_SQL
       Return Mdl_Reprot_Load(Meform, Rpt_Dataset, Code_Gozaresh, "اسقاط اموال", "0", , True, s_Amval, "0")
    End Function
 
