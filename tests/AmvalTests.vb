@@ -198,7 +198,13 @@ Public Class AmvalTests
                                                                                           Assert.Equal(2000000.0, D.Z_Price1.z_Price)
                                                                                           D.CmdSave_Click(D.CmdSave, EventArgs.Empty)
                                                                                       End Sub)
+        ' The line opened again keeps its own asset, so the change to it is saved.
+        Dialog(Of frm_A_Tahvil_Dtl)(Sub() F.CmdSEdit_Click(F.CmdSEdit, EventArgs.Empty), Sub(D)
+                                                                                            D.txtFild1.Text = "SN-111"
+                                                                                            D.CmdSave_Click(D.CmdSave, EventArgs.Empty)
+                                                                                        End Sub)
         UI(Sub() F.CmdSave_Click(F.CmdSave, EventArgs.Empty))
+        Assert.Equal("SN-111", Scalar("Select SN1 From A_Tahvil_Dtl Where Code_Amval = 111"))
         Assert.Equal(Plate, Scalar("Select Pelak From AT_Amval Where Code_Amval = 111"))
         Assert.Equal("1", Scalar("Select ltrim(Code_Personel) From V_Jamdar Where Code_Amval = 111"))
     End Sub

@@ -21,11 +21,11 @@ Public Class frm_A_Tahvil_Dtl
 
         If Parent_Code > 0 Then
             ' Lists only assets bought for this warehouse, minus any asset already in another
-            ' handover or in TableName. A positive Parent_Code keeps that handover's own rows
+            ' handover or in another line of TableName. A positive Parent_Code keeps that handover's own rows
             ' pickable, so editing an existing handover can still show its assets.
-            Z_KH_DTL.SQL = " AND Code_Amval in(Select Code_Amval From AT_Faktor_DTL D inner Join AT_Faktor F On D.Code_F = F.Code_F Where Code_Anbar=" & Code_Anbar & ") AND Code_Amval Not IN (Select Code_Amval From A_Tahvil_Dtl Where Code_Tahvil <>" & Parent_Code & " Union Select Code_Amval From " & TableName & ")"
+            Z_KH_DTL.SQL = " AND Code_Amval in(Select Code_Amval From AT_Faktor_DTL D inner Join AT_Faktor F On D.Code_F = F.Code_F Where Code_Anbar=" & Code_Anbar & ") AND Code_Amval Not IN (Select Code_Amval From A_Tahvil_Dtl Where Code_Tahvil <>" & Parent_Code & " Union Select Code_Amval From " & TableName & " Where ID_TH <> " & TableCode & ")"
         Else
-            Z_KH_DTL.SQL = " AND Code_Amval in(Select Code_Amval From AT_Faktor_DTL D inner Join AT_Faktor F On D.Code_F = F.Code_F Where Code_Anbar=" & Code_Anbar & ") AND Code_Amval Not IN (Select Code_Amval From A_Tahvil_Dtl Union Select Code_Amval From " & TableName & ")"
+            Z_KH_DTL.SQL = " AND Code_Amval in(Select Code_Amval From AT_Faktor_DTL D inner Join AT_Faktor F On D.Code_F = F.Code_F Where Code_Anbar=" & Code_Anbar & ") AND Code_Amval Not IN (Select Code_Amval From A_Tahvil_Dtl Union Select Code_Amval From " & TableName & " Where ID_TH <> " & TableCode & ")"
         End If
         lbl_Fild_1.Text = Tahvil_Filde_1
         lbl_Fild_2.Text = Tahvil_Filde_2
@@ -111,6 +111,7 @@ L0:
         Z_Price1.Clear()
         txtPelak.Clear()
         txtPelak_Old.Clear()
+        Z_KH_DTL.SQL = Replace(Z_KH_DTL.SQL, " Where ID_TH <> " & TableCode & ")", " Where ID_TH <> 0)")
         TableCode = 0
         EditMode = False
     End Sub

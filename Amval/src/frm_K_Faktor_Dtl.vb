@@ -15,9 +15,9 @@ Public Class frm_K_Faktor_Dtl
         If Parent_Code > 0 Then
             ' Lists only assets not already on another invoice and not already in this table. With
             ' Parent_Code above zero, lines of that same invoice stay selectable.
-            Z_Amval.SQL = " AND Code_Amval Not IN (Select Code_Amval From AT_Faktor_DTL Where Code_F <>" & Parent_Code & " Union Select Code_Amval From " & TableName & ")"
+            Z_Amval.SQL = " AND Code_Amval Not IN (Select Code_Amval From AT_Faktor_DTL Where Code_F <>" & Parent_Code & " Union Select Code_Amval From " & TableName & " Where ID_FF <> " & TableCode & ")"
         Else
-            Z_Amval.SQL = " AND Code_Amval Not IN (Select Code_Amval From AT_Faktor_DTL Union Select Code_Amval From " & TableName & ")"
+            Z_Amval.SQL = " AND Code_Amval Not IN (Select Code_Amval From AT_Faktor_DTL Union Select Code_Amval From " & TableName & " Where ID_FF <> " & TableCode & ")"
         End If
     End Sub
 
@@ -132,6 +132,7 @@ L0:
         Price_Takhfif.Clear()
         Price_Jame.Clear()
 
+        Z_Amval.SQL = Replace(Z_Amval.SQL, " Where ID_FF <> " & TableCode & ")", " Where ID_FF <> 0)")
         TableCode = 0
 
         EditMode = False
