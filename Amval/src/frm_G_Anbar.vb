@@ -75,7 +75,11 @@ Public Class frm_G_Anbar
             S1 = RALVELIN_Data.Find_Data(Me, "Select NG From AT_Makan Where Code_AT_Makan = " & Val(Z_Groh1.ID))
             ' This matches every location whose NG starts with the NG of Z_Groh1. For example, NG
             ' "0103" gives LEFT(NG,4) = '0103', which also matches "010305".
-            SQL_Where &= " AND V_Jamdar.Code_AT_Makan in(Select Code_AT_Makan From AT_Makan Where LEFT(NG," & S1.Length & ") = '" & Replace(S1, "'", "''") & "')"
+            If String.IsNullOrEmpty(S1) Then
+                SQL_Where &= " AND 1 = 0"
+            Else
+                SQL_Where &= " AND V_Jamdar.Code_AT_Makan in(Select Code_AT_Makan From AT_Makan Where LEFT(NG," & S1.Length & ") = '" & Replace(S1, "'", "''") & "')"
+            End If
         End If
         If CHB_Dore.Checked = True Then ' سال مالی
             ' VALUES is not part of the view. Only the depreciation report receives it.

@@ -104,7 +104,11 @@ Public Class frm_G_Enteghal
             ' Matches the chosen location and every location under it: rows whose NG starts with
             ' the chosen NG. For example, NG "0102" gives LEFT(NG,4) = '0102', which matches
             ' "0102" and "010205".
-            StrReport = StrReport & " AND A_Enteghal.Code_AT_Makan in(Select Code_AT_Makan From AT_Makan Where LEFT(" & "NG," & NG.Length & ") = '" & Replace(NG, "'", "''") & "')"
+            If String.IsNullOrEmpty(NG) Then
+                StrReport &= " AND 1 = 0"
+            Else
+                StrReport = StrReport & " AND A_Enteghal.Code_AT_Makan in(Select Code_AT_Makan From AT_Makan Where LEFT(" & "NG," & NG.Length & ") = '" & Replace(NG, "'", "''") & "')"
+            End If
         End If
         Dim StrDelete As String = RALVELIN_Public.Get_TMP_Name("CR_Rpt_", False)
         Dim strsql As String = " SELECT Distinct A_Enteghal_DTL.*,dbo.Get_Name_Shobe(Code_Shobe) as Name_Shobe,Date_Enteghal,SN_Enteghal,Code_AT_Hazine,Sharh_Enteghal,A_Enteghal.Code_Personel_V,A_Enteghal.Code_Personel,Code_AT_Makan,Matn_Enteghal,A_Enteghal.Level_U,A_Enteghal.Code_User,A_Enteghal.Date_Update FROM A_Enteghal "

@@ -79,7 +79,11 @@ Public Class frm_G_Tahvil
             ' Matches every location whose NG begins with the NG of the location picked in
             ' Z_Groh1, so its sub-locations are included. For example, NG "0102" gives LEFT(NG,4)
             ' = '0102', which matches "0102" and "010203".
-            SQL_Query = SQL_Query & " AND A_Tahvil.Code_AT_Makan in(Select Code_AT_Makan From AT_Makan Where LEFT(NG," & Namegh.Length & ") = '" & Replace(Namegh, "'", "''") & "')"
+            If String.IsNullOrEmpty(Namegh) Then
+                SQL_Query &= " AND 1 = 0"
+            Else
+                SQL_Query = SQL_Query & " AND A_Tahvil.Code_AT_Makan in(Select Code_AT_Makan From AT_Makan Where LEFT(NG," & Namegh.Length & ") = '" & Replace(Namegh, "'", "''") & "')"
+            End If
         End If
 
         ' Index 0 adds no condition. Index 1 keeps assets never listed in A_Enteghal_Dtl, and
