@@ -10,10 +10,13 @@ Partial Public Class frm_K_Faktor
 
 #Region "Form_Event"
     Private Sub frmClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If Name_TMP_Data <> Nothing Then RALVELIN_Data.Sql_Command(Me, "Del_Filde '" & Name_TMP_Data & "'", True, "", Nothing)
+        Name_TMP_Data = Nothing
         Me.DialogResult = Back_RENMENO
     End Sub
     Public Sub CmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdExit.Click
         RALVELIN_Data.Sql_Command(Me, "Del_Filde '" & Name_TMP_Data & "'", True, "", Nothing)
+        Name_TMP_Data = Nothing
         Me.DialogResult = Back_RENMENO
     End Sub
     Public Sub New(Optional ByVal TableCode As Int64 = 0)
