@@ -104,7 +104,8 @@ Public Class frm_MSH
         RENMENO()
         ' RENMENO runs first so the list matches the new selection. Index 2 is the view in which
         ' CmdBGN reactivates.
-        If BGN = 2 Then
+        If Noe_form = Z_SH.Noe_RENMENO.A_Faktor Then
+        ElseIf BGN = 2 Then
             CmdBGN.Text = "فعال سازی"
         Else
             CmdBGN.Text = "بایگانی"
@@ -785,6 +786,7 @@ eRR:
     End Sub
 
     Public Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
+        If MSH.RowCount < 1 Then Exit Sub
         ' The ID comes from column 0, the record code.
         Dim Active_ID As Long = Val(MSH.CurrentDataRow(0))
         Dim DS As New DataSet

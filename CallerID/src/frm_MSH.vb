@@ -198,6 +198,7 @@ Public Class frm_MSH
     End Sub
     '-----------------------------------------------------------------------------------
     Public Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
+        If MSH.RowCount < 1 Then : Exit Sub : End If
         Dim Code As Long = Val(MSH.CurrentDataRow.Item(0))
 
         Dim Da As SqlClient.SqlDataAdapter
