@@ -30,7 +30,7 @@ Public Class frm_S_Estehlak
         ' An empty string also counts as Nothing here, so then neither the year limit nor
         ' Condition is applied; Condition must begin with its own connective.
         If Condition <> Nothing Then
-            xWhere = " AND left(Date_F,4) <= '" & Val(cmbDore.Text) & "'" & Condition & ""
+            xWhere = " AND left(Date_F,4) <= '" & Get_Date_Estehlak().Substring(0, 4) & "'" & Condition & ""
         End If
 
         Dim Sql As String
