@@ -243,7 +243,7 @@ L0:
                    " Select " & txtCode.Z_Val + i & ",Sharh_AJ,Num_AJ,Code_AT_Vahed,Date_AJ,Mant_AJ" & _
                    " From " & Name_TMP_Data
             If RALVELIN_Data.Sql_Command(Me, SQL, True, "", Nothing) = False Then GoTo L0
-            RALVELIN_Data.Sql_Command(Me, "Del_Filde '" & Name_TMP_Data & "'", True, "", Nothing)
+            If i = xNum - 1 Then RALVELIN_Data.Sql_Command(Me, "Del_Filde '" & Name_TMP_Data & "'", True, "", Nothing)
         Next
         RALVELIN_Data.Commit_Transaction("BT")
         Return True
