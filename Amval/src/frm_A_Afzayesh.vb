@@ -97,7 +97,7 @@ ERR_L:
         With MdlsPoblic.RALVELIN_Data
 
             'Check Code
-            .Get_Code_Tekrar(Me, txtCode.Text, "A_Afzayesh", "Code_Afzayesh", TableCode)
+            If Not .Get_Code_Tekrar(Me, txtCode.Text, "A_Afzayesh", "Code_Afzayesh", TableCode) Then Return False
             Dim FInal_Price As Double
             Dim FInal_Noe As Integer
             If RadioButton1.Checked Then

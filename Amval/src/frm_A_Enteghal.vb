@@ -274,7 +274,7 @@ err_Lenavar:
 
     '-----------------------------------------------------------Save Data-------------------------------------------------------------------
     Public Function S_Data() As Boolean
-        RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "A_Enteghal", "Code_Enteghal", TableCode)
+        If Not RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "A_Enteghal", "Code_Enteghal", TableCode) Then Return False
 
         Dim I_Size As Integer = 100
         Dim I_Data As String = ""

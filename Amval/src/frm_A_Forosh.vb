@@ -72,7 +72,7 @@ ErrLoop:
     End Sub
     Public Function S_Data() As Boolean
 
-        RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "A_Forosh", "Code_Forosh", TableCode)
+        If Not RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "A_Forosh", "Code_Forosh", TableCode) Then Return False
 
         Dim Sql1 As String = ""
         Dim Sql2 As String = ""

@@ -76,7 +76,7 @@ ErorHand:
     End Sub
 
     Function S_Data() As Boolean
-        MdlsPoblic.RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "A_Tamir", "Code_Tamir", TableCode)
+        If Not MdlsPoblic.RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "A_Tamir", "Code_Tamir", TableCode) Then Return False
         Dim Str_Up As String = "", Str_Tabdil As String = "", Str_INSERT As String = ""
         '----------  InSert Command  ------------
         If TableCode = 0 Then

@@ -77,7 +77,7 @@ Err_Renamed:
         RALVELIN_Error.Error_Box(Err, Me, "L_Data_" & Me.Text, True, "")
     End Sub
     Public Function S_Data() As Boolean
-        RALVELIN_Data.Get_Code_Tekrar(Me, Me.txtCode.Text, "A_Zayeat", "Code_Zayeat", TableCode)
+        If Not RALVELIN_Data.Get_Code_Tekrar(Me, Me.txtCode.Text, "A_Zayeat", "Code_Zayeat", TableCode) Then Return False
         Dim Mablagh As Double = Me.Price_Vahed.z_Price
         Dim Sh1 As String = ""
         Dim Sh2 As String = ""

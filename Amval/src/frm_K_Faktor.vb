@@ -298,7 +298,7 @@ Err_Section:
         RALVELIN_Error.Error_Box(Err, Me, "L_Data_" & Me.Text)
     End Sub
     Function S_Data() As Boolean
-        RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "AT_Faktor", "Code_F", TableCode)
+        If Not RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "AT_Faktor", "Code_F", TableCode) Then Return False
         Dim SqlStr As String = ""
         Dim Avarez_Mal, Avarez_Av As Double
         Avarez_Mal = 0

@@ -155,7 +155,7 @@ L0:
         Return Value.Replace("'", "''")
     End Function
     Private Function S_Data(ByVal xNum As Integer) As Boolean
-        RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "AT_Amlak", "Code_Amlak", TableCode)
+        If Not RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "AT_Amlak", "Code_Amlak", TableCode) Then Return False
         RALVELIN_Data.Begin_Transaction("BT")
         For i As Integer = 0 To xNum - 1
             Dim SQL As String = ""

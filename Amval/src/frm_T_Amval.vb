@@ -176,7 +176,7 @@ L0:
     End Sub
 
     Private Function S_Data(ByVal xNum As Integer) As Boolean
-        RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "AT_Amval", "Code_Amval", TableCode)
+        If Not RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "AT_Amval", "Code_Amval", TableCode) Then Return False
         RALVELIN_Data.Begin_Transaction("BT")
         On Error GoTo L0
         For n As Integer = 0 To xNum - 1

@@ -50,7 +50,7 @@ Err:    RALVELIN_Error.Error_Box(Err, Me, "L_Data_" & Me.Text, True, "")
 
 
     Private Function S_Data() As Boolean
-        RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "AT_Kala", "Code_Kala", TableCode)
+        If Not RALVELIN_Data.Get_Code_Tekrar(Me, txtCode.Text, "AT_Kala", "Code_Kala", TableCode) Then Return False
         Dim Sql As String = ""
         If EditMode Then
             Sql = " Update AT_Kala Set "
