@@ -89,6 +89,10 @@ Namespace AxMapWinGIS
             Layers.RemoveAll(Function(l) l.Handle = layerHandle)
             Invalidate()
         End Sub
+        Public Sub RemoveAllLayers()
+            Layers.Clear()
+            Invalidate()
+        End Sub
         Public ReadOnly Property LayerHandle(ByVal layerPosition As Integer) As Integer
             Get
                 Return If(layerPosition >= 0 AndAlso layerPosition < Layers.Count, Layers(layerPosition).Handle, -1)

@@ -341,6 +341,11 @@ Namespace MapWinGIS
             Return True
         End Function
 
+        ''' <summary>Drops what is held in memory; the files are not held open.</summary>
+        Public Function Close() As Boolean
+            Return CreateNew("", ShpfileType.SHP_NULLSHAPE)
+        End Function
+
         ' Editing mode is not tracked: edits are taken at any time.
         Public Function StartEditingShapes(ByVal startEditTable As Boolean) As Boolean
             Return True

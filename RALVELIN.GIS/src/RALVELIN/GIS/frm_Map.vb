@@ -182,10 +182,9 @@ Public Class frm_Map
         End If
         ShapeArray = Z_Map.Convert_TO_Shape()
 
-        For i As Integer = 0 To TS_Layers.DropDownItems.Count - 1
+        For i As Integer = TS_Layers.DropDownItems.Count - 1 To 0 Step -1
             If TS_Layers.DropDownItems(i).Tag = "ADD" Then
                 TS_Layers.DropDownItems.RemoveAt(i)
-                Exit For
             End If
         Next
 
@@ -383,7 +382,7 @@ Public Class frm_Map
 
         For i As Integer = 0 To AxMap1.NumLayers - 1
             Dim Theme As String = Path.GetFileNameWithoutExtension(UCase(AxMap1.LayerFilename(i)))
-            If UCase(sender.Name) Like Theme Then AxMap1.LayerVisible(i) = sender.Checked
+            If UCase(sender.Name) Like "THEME" & Theme Then AxMap1.LayerVisible(i) = sender.Checked
 
             If Theme = Nothing Then AxMap1.LayerVisible(AxMap1.NumLayers - 1) = sender.Checked
         Next
@@ -584,7 +583,7 @@ Public Class frm_Map
 
         ' Handle of the shapefile is needed for PointInShape function
         Dim layerHandle As Integer
-        ' Assumes layer 0 exists and is a shapefile.
+        ' Layer 0, when present, is taken to be a shapefile.
         layerHandle = AxMap1.LayerHandle(0)
 
         ' getting current shapefile
@@ -592,8 +591,13 @@ Public Class frm_Map
         sf = AxMap1.GetObject(layerHandle)
         ' Determine mouse position in map units
         AxMap1.PixelToProj(e.x, e.y, mapX, mapY)
-        If sf.PointInShape(layerHandle, mapX, mapY) Then
-            AxMap1.ShowToolTip("aaa", 2000)
+        If sf IsNot Nothing Then
+            For k As Integer = 0 To sf.NumShapes - 1
+                If sf.PointInShape(k, mapX, mapY) Then
+                    AxMap1.ShowToolTip("aaa", 2000)
+                    Exit For
+                End If
+            Next
         End If
 
         ' Show coordinates of mouse pointer
@@ -637,6 +641,7 @@ Public Class frm_Map
                myExtents,
                0, MapWinGIS.SelectMode.INTERSECTION,
                selectedIndices)
+        If selectedIndices Is Nothing Then selectedIndices = New Integer() {}
 
         Dim NewSF As New MapWinGIS.Shapefile()
 
@@ -667,7 +672,7 @@ Public Class frm_Map
 
 
             For q As Integer = 0 To numFields
-                If UCase(E_Public.Null_Load(_Shape.Field(q).Name)) = "App_UTF8_" Then
+                If UCase(E_Public.Null_Load(_Shape.Field(q).Name)) = "APP_UTF8_" Then
                     NewSF.EditCellValue(q, j, E_Public.BinaryUTF8ToString(_Shape.CellValue(q, selectedIndices(j))))
                 Else
                     NewSF.EditCellValue(q, j, _Shape.CellValue(q, selectedIndices(j)))
@@ -677,6 +682,7 @@ Public Class frm_Map
 
         Next
         startedEdit = NewSF.StopEditingShapes(True, True)
+        NewSF.Close()
         Return startedEdit
     End Function
 
@@ -702,6 +708,10 @@ Public Class frm_Map
 
     Private Sub cmd_Refresh_Click(sender As Object, e As EventArgs) Handles cmd_Refresh.Click
         ' Reloads the disk layers, then adds the Z_Map layers again.
+        AxMap1.RemoveAllLayers()
+        For i As Integer = TS_Layers.DropDownItems.Count - 1 To 0 Step -1
+            If TS_Layers.DropDownItems(i).Name.StartsWith("Theme") Then TS_Layers.DropDownItems.RemoveAt(i)
+        Next
         RENMENO_Shape()
         Timer2_Tick(Nothing, e)
 
