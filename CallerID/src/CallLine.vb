@@ -117,7 +117,7 @@ Public Class CallLine
         Status = CallerEventArgs.Status_Line.Call_Out
     End Sub
     Sub L_Data(Number As String)
-        If Number < 4 Then Exit Sub
+        If Val(Number) < 4 Then Exit Sub
 
         ' Quotes are doubled so the number can sit inside the SQL string literals below.
         Dim Tel As String = Replace(Number, "'", "''")

@@ -207,11 +207,11 @@ Public Class CallLine
             Return Nothing
         End If
         '98
-        If Strings.Left(Tel, 3) = "982" Then
-            Tel = "0" & Mid(Tel, 4)
-        End If
         If Strings.Left(Tel, 4) = "9821" Then
             Tel = "0" & Mid(Tel, 5)
+        End If
+        If Strings.Left(Tel, 3) = "982" Then
+            Tel = "0" & Mid(Tel, 4)
         End If
         ' An international "0098" prefix becomes "98", e.g. "00989121234567" becomes
         ' "989121234567".
@@ -412,9 +412,8 @@ Public Class CallLine
 
 #Region "Tools"
     Private Sub FindContactName(ByVal Tel_Number As String, ByVal CalleID_Name As String, Optional ByVal IsRing As Boolean = True)
-        ' The string is compared as a number, so it must hold digits only; Nothing counts as 0 and
-        ' skips the lookup.
-        If Tel_Number < 4 Then Exit Sub
+        ' A number below 4, non-numeric text, or Nothing skips the lookup.
+        If Val(Tel_Number) < 4 Then Exit Sub
 
         Dim cnt As New Z_Contact(Tel_Number)
         RaiseEvent Find_Number(Me.ParentForm, cnt)
