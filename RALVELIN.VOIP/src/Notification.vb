@@ -18,7 +18,7 @@ Public Class Notification
         InitializeComponent()
         ' 60000 ms is one minute before Tick closes the form.
         lifeTimer.Interval = 60000
-        Me.Opacity = 80
+        Me.Opacity = 0.8
         Z_Star1.Stars = MyContact.Stars
         Me.lblCode.Text = MyContact.Code_CRM
         Me.lbl_Tel.Text = MyContact.TelNumber
