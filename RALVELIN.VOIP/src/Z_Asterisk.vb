@@ -162,9 +162,9 @@ Public Class Z_Asterisk
 
             Case Else
                 If AttachedLineNum = Line_Number Then
-                    ' The raw CallerIdNum, AttachedLineNum and CallerIDName fill Number, Name_Ext
+                    ' The raw CallerIdNum, CallerIDName and the event's UniqueId fill Number, Name_Ext
                     ' and UniqueId, in that order.
-                    RaiseEvent Z_Call_Ring_IN(Me, e.CallerIdNum, AttachedLineNum, CallerIDName)
+                    RaiseEvent Z_Call_Ring_IN(Me, e.CallerIdNum, CallerIDName, e.UniqueId)
                 End If
         End Select
 
@@ -187,7 +187,8 @@ Public Class Z_Asterisk
         Dim response As ManagerResponse
         Try
             response = Me.Asterisk.SendAction(originateAction, originateAction.Timeout)
-            ' True means only that SendAction did not throw. The response is not inspected.
+            ' True means SendAction did not throw and the server did not answer with an error.
+            If Not response.IsSuccess() Then Return False
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -198,7 +199,7 @@ Public Class Z_Asterisk
     Public Function Z_Monitor(ByVal Distination As String) As Boolean
         Dim call_Act As MonitorAction
         call_Act = New MonitorAction
-        call_Act.Channel = "SIP/2022-0000000a"
+        call_Act.Channel = Distination
         Dim response As ManagerResponse
         Try
             response = Me.Asterisk.SendAction(call_Act)
