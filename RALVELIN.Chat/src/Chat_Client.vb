@@ -84,6 +84,7 @@ Public Class Chat_Client
                 If Enabled = value Then Return
                 If value Then
                     OpenConnection()
+                    If Not Enabled Then Return
 
                     Send("", nameUserValue & " Connect Chat", Noe_Event_Chat.Chat_Login)
 
@@ -129,7 +130,8 @@ Public Class Chat_Client
         Me.Name_User = Name_User
 
         Dim Ip_Tmp() As String = Split(IP, ".")
-        If Ip_Tmp.Length <> 4 Then
+        Dim parsedIp As IPAddress = Nothing
+        If Ip_Tmp.Length <> 4 OrElse Not IPAddress.TryParse(IP, parsedIp) Then
             Dim ips As IPAddress() = System.Net.Dns.GetHostAddresses(IP)
             EndPoint = New IPEndPoint(ips(0), Port)
         Else
@@ -143,6 +145,7 @@ Public Class Chat_Client
     ''' این تابع کار باز کردن سوکت را انجام میدهد
     ''' </summary>
     Private Sub OpenConnection()
+        If serverEndPoint Is Nothing Then Return
         clientSocket = New Socket(serverEndPoint.AddressFamily, SocketType.Stream, ProtocolType.Tcp)
         Try
             clientSocket.Connect(serverEndPoint)
@@ -152,6 +155,7 @@ Public Class Chat_Client
             receiveThread.Start(Nothing)
         Catch ex As System.Exception
             AppState.LogException(ex)
+            CloseConnection()
         End Try
     End Sub
     Private Sub CloseConnection()
@@ -186,6 +190,12 @@ Public Class Chat_Client
                 bytesRead = clientSocket.Receive(receiveBuffer, 8192, SocketFlags.None)
             Catch
                 bytesRead = 0
+                SyncLock lockObject
+                    If clientSocket IsNot Nothing AndAlso Not clientSocket.Connected Then
+                        CloseConnection()
+                        RaiseEvent EnabledChange(Me, EventArgs.Empty)
+                    End If
+                End SyncLock
             End Try
             If Enabled = False Then Exit Do
 
