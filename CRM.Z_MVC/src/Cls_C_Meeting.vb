@@ -40,7 +40,7 @@ Public Class Cls_C_Meeting
         ' Code_Contacts must already be assigned when this line runs, because its DB_Name is read
         ' into this query text; moving this line above that assignment throws a
         ' NullReferenceException.
-        Name_Contacts = New V_Object("SELECT FROM[dbo].[MA_Contacts] WHERE[MA_Contacts].[Code_Contacts] = '" & Code_Contacts.DB_Name & "'", "Namer", V_Object.DataType.Text, 50, True, V_Object.List_View_Type.Coding)
+        Name_Contacts = New V_Object("SELECT [MA_Contacts].[Name_Contacts] FROM [dbo].[MA_Contacts] WHERE [MA_Contacts].[Code_Contacts] = [MA_C_Meeting].[" & Code_Contacts.DB_Name & "]", "Namer", V_Object.DataType.Text, 50, True, V_Object.List_View_Type.Coding)
         Matn_C_Meeting = New V_Object(F_Matn_C_Meeting, "Subject", V_Object.DataType.Text, 200, True, V_Object.List_View_Type.Field)
         Code_SL_Meeting = New V_Object(F_Code_SL_Meeting, "Status View", True, Noe_Child.MeetingS, V_Object.List_View_Type.Field)
         Code_Campaign = New V_Object(F_Code_Campaign, "Category", False, 101, V_Object.List_View_Type.View, False)
@@ -77,10 +77,9 @@ Public Class Cls_C_Meeting
         ' The inner query reads Z_Name_Table, so it depends on the table name set in the
         ' constructor.
         Return " WHERE " & Code_C_Meeting.DB_Name & _
-              " IN (SELECT " & Date_C_Meeting.DB_Name & _
-              Matn_C_Meeting.DB_Name_Cpation(",") & Fori_C_Meeting.DB_Name_Cpation(",") & _
+              " IN (SELECT " & Code_C_Meeting.DB_Name & _
               " FROM  " & Z_Name_Table & "  WHERE   " & Code_Contacts.DB_Name & _
-              "=" & xCode_Contacts
+              "=" & xCode_Contacts & ")"
 
     End Function
 
