@@ -125,7 +125,7 @@ Public Class Cls_C_Notes
         Me.Z_Name_Table = "dbo.C_Notes" 'نام دیتا بیس
         ' Must match the DB name given to Code_C_Notes above.
         Me.Z_Name_PK = "Code_C_Notes" 'PK
-        Me.Z_Name_Caption = "متن یاد داشت" 'کپشن
+        Me.Z_Name_Caption = "Matn_C_Notes" 'کپشن
         Me.Z_Name_Form = "ComponentNotes"
         IS_Identity = False
     End Sub
