@@ -33,11 +33,11 @@ Public Class Cls_F_Faktor
         IS_Mal = New V_Object("IS_Mal", "اعمال مالیات", V_Object.DataType.Checkbox, 0, True, V_Object.List_View_Type.Normal)
         Price_Kol = New V_Object("قیمت کل", "قیمت کل", V_Object.DataType.Decimal, 0, True, V_Object.List_View_Type.Search_Full_Input)
         Matn_F_Faktor = New V_Object("متن فاکتور", "متن", V_Object.DataType.String_Unlimited, 200, True, V_Object.List_View_Type.Search_Full_Input)
-        ' Remaining balance is an SQL expression: Price_Kol minus the TBL_Pardakht.Price whose
-        ' invoice code matches this row's code. It reads Price_Kol.DB_Name and
+        ' Remaining balance is an SQL expression: Price_Kol minus the sum of TBL_Pardakht.Price whose
+        ' invoice code matches this row's code (zero if none). It reads Price_Kol.DB_Name and
         ' Code_F_Faktor.DB_Name, so both must be built before this line.
         Price_Mande = New V_Object(Price_Kol.DB_Name &
-                                   "-(Select dbo.TBL_Pardakht.Price from dbo.TBL_Pardakht where dbo.TBL_Pardakht." & Code_F_Faktor.DB_Name &
+                                   "-(Select isnull(sum(dbo.TBL_Pardakht.Price),0) from dbo.TBL_Pardakht where dbo.TBL_Pardakht." & Code_F_Faktor.DB_Name &
                                    "=dbo.TBL_F_Faktor." & Code_F_Faktor.DB_Name &
                                    ")", "مبلغ مانده", V_Object.DataType.Decimal, 0, True, V_Object.List_View_Type.PluS_Nmenu_Dynamic_shart)
         Takhfif_F_Faktor = New V_Object("Takhfif_F_Faktor", "تخفیف فاکتور", V_Object.DataType.Decimal, 0, True, V_Object.List_View_Type.Normal)
