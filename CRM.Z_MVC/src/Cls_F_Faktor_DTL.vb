@@ -49,7 +49,7 @@ Public Class Cls_F_Faktor_DTL
         Price_Kol = New V_Object("((" & Price_Kala.DB_Name & " - " & Takhfif_Kala.DB_Name & ") * " & Zarib_Kala.DB_Name & " * " & Num_Kala.DB_Name & ")", Get_Lang("Price_Kol"), V_Object.DataType.Decimal, , True, V_Object.List_View_Type.Last_Cel)
         Takhfif_Kala_P = New V_Object("Takhfif_Kala_P", Get_Lang("Takhfif_Kala_P"), V_Object.DataType.Decimal, , True, V_Object.List_View_Type.Main)
         Noe_F_Faktor_DTL = New V_Object("Noe_F_Faktor_DTL", Get_Lang("Noe_F_Faktor_DTL"), V_Object.DataType.Number, , True, V_Object.List_View_Type.Hide)
-        Prcie_Mosavab = New V_Object("SUM(" & Code_F_Faktor_DTL.DB_Name & ")", Get_Lang("Prcie_Mosavab"), V_Object.DataType.Decimal, , False, V_Object.List_View_Type.Last_Cel)
+        Prcie_Mosavab = New V_Object("SUM(" & Price_Kol.DB_Name & ")", Get_Lang("Prcie_Mosavab"), V_Object.DataType.Decimal, , False, V_Object.List_View_Type.Last_Cel)
 
         ''''''''''Set Table Options''''''''''
         Me.Z_Type = Table_Type.F_Faktor_DTL
@@ -103,7 +103,7 @@ using " & Name_TMP & " as s
         ' The ON clause also carries the invoice condition, so its parameter must be bound for the
         ' merge to run.
         Sql += "on (T." & Code_F_Faktor_DTL.DB_Name & " = s." & Code_F_Faktor_DTL.DB_Name & "
- and " & Code_F_Faktor.DB_Name_Param(, )
+ and T." & Code_F_Faktor.DB_Name_Param(, )
         Sql += ")
  "
         Sql += "WHEN MATCHED then
