@@ -41,7 +41,7 @@ Public Class Cls_F_Naghd
     Public Property [Save_Setting] As V_Object
     ''' <summary>
     ''' Order matters here. Name_Contacts reads Code_Contacts.DB_Name, Price_Horof reads
-    ''' Price_F_Naghd.DB_Name, and the table settings below read Noe_F_Naghd and Price_F_Naghd. Any
+    ''' Code_F_Naghd.DB_Name, and the table settings below read Noe_F_Naghd and Price_F_Naghd. Any
     ''' of these read before its field is assigned is still Nothing and throws
     ''' NullReferenceException.
     ''' </summary>
@@ -65,7 +65,7 @@ Public Class Cls_F_Naghd
         ' that one.
         Noe_F_Naghd = New V_Object("Noe_F_Naghd", _Dic("Noe_F_Naghd"), V_Object.DataType.Bit, 0, True, V_Object.List_View_Type.Tolid)
 
-        ' Price_Horof and Z_Bes_Price both read this field, so it must stay above them.
+        ' Z_Bes_Price reads this field, so it must stay above it.
         Price_F_Naghd = New V_Object("Price_F_Naghd", _Dic("Price_F_Naghd"), V_Object.DataType.Price, 0, True, V_Object.List_View_Type.Khali)
         Matn_F_Naghd = New V_Object("Matn_F_Naghd", _Dic("Matn_F_Naghd"), V_Object.DataType.NVarChar, 200, True, V_Object.List_View_Type.Khali)
         '==============================================
@@ -89,7 +89,7 @@ Public Class Cls_F_Naghd
 
         '==============================================
         '==============================================
-        Price_Horof = New V_Object("[Dbo].[zh_F_Naghd_View] where [Code_F_Naghd]=" & Price_F_Naghd.DB_Name, _Dic("Price_Horof"), V_Object.DataType.NVarChar, 50, True, V_Object.List_View_Type.Caption)
+        Price_Horof = New V_Object("[Dbo].[zh_F_Naghd_View] where [Code_F_Naghd]=" & Code_F_Naghd.DB_Name, _Dic("Price_Horof"), V_Object.DataType.NVarChar, 50, True, V_Object.List_View_Type.Caption)
 
         Level_U = New V_Object("Level_U", "Level_U", V_Object.DataType.Bit, 0, True, V_Object.List_View_Type.Tolid)
         Status = New V_Object("Status", _Dic("Status"), V_Object.DataType.Bit, 0, True, V_Object.List_View_Type.Hide)
