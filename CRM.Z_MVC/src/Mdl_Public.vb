@@ -321,6 +321,7 @@ Public Class MVC_Classes
       ' With & concatenation, a Nothing detail from the base becomes empty text, so the fixed
       ' heading still shows.
       Str_Out = "خطا در ثبت سند دریافت وپرداخت" & vbNewLine & vbNewLine & Str_Out & ""
+      MsgBox(Str_Out, MsgBoxStyle.Critical)
       Return False
     End If
   End Function
