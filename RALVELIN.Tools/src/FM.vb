@@ -66,6 +66,7 @@ Public Class FM_View_List
         ' Tree rows are copied into a temporary table, so the root loop and the child lookups all
         ' read the same set of rows.
         If Not Mdl_Public.E_Data.ExecuteNonquery(Me.MeForm, "Select * into [" & Name_Table & "] From [FM_Object] Where IS_Tree=1 And IS_DELETE=0", True) Then Exit Sub
+        Try
         If Not Mdl_Public.E_Data.Open_Data(Me.MeForm, xTable, "Select * From " & Name_Table, True) Then Exit Sub
         If xTable.Rows.Count = 0 Then Exit Sub
         For I = 0 To xTable.Rows.Count - 1
@@ -82,10 +83,12 @@ Public Class FM_View_List
                 Root.DropDownItems.Add(ChildeMenu)
             Next
         Next
+        Finally
         Mdl_Public.E_Data.ExecuteNonquery(Me.MeForm, "Drop Table " & Name_Table, True)
+        End Try
     End Sub
     Private Sub Menu_Click_B(sender As Object, e As EventArgs)
-        Dim Name_Tab As String = Replace(sender.Name, "M_", "")
+        Dim Name_Tab As String = Mid(CStr(sender.Name), 3)
         Load_Object(Name_Tab)
         Dim frm As New frm_MSH(Me.MeForm, Me, Name_Tab, False, "", 0)
     End Sub
