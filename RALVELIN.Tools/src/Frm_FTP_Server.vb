@@ -41,14 +41,20 @@ Public Class frm_FTP_Server
     End Sub
 
     Public Sub CmdSave_Click(sender As System.Object, e As System.EventArgs) Handles CmdSave.Click
-        ' The first failed check stops the save; PreWord and the zip passwords are not checked
-        ' here.
+        ' The first failed check stops the save; PreWord is not checked here, and the zip
+        ' password must be filled in and match its confirmation when CHB_Enc is checked.
         If Not Me.TXTCode.Check_Validate Then Exit Sub
         If Not Me.TXTName.Check_Validate Then Exit Sub
 
         If Not Me.FTP_Address.Check_Validate Then Exit Sub
         If Not Me.TXTUser.Check_Validate Then Exit Sub
         If Not Me.TXTPass.Check_Validate Then Exit Sub
+
+        If Me.CHB_Enc.Checked AndAlso (Me.TXT_ENC1.Text = "" OrElse Me.TXT_ENC1.Text <> Me.TXT_ENC2.Text) Then
+            Windows.Forms.MessageBox.Show("The zip password must not be empty and must match its confirmation.", Me.Text)
+            Me.TXT_ENC1.Focus()
+            Exit Sub
+        End If
 
         ' DialogResult becomes Yes only after a successful save.
         If S_Data() Then Me.DialogResult = Windows.Forms.DialogResult.Yes
