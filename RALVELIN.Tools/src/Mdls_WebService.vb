@@ -53,7 +53,9 @@ Module Mdls_WebService
             End If
         Else
             ServerError = Mdl_DecryptStr(ServerError, KeyWord)
-            Mdl_Public.E_Error.MDL_MsgBox(ServerError, RALVELIN.Error.RALVELIN_Error.Noe_Msgbox.error_Msg, "خطا", RALVELIN.Error.RALVELIN_Error.Noe_Button.Ok_Only)
+            If IS_Error_Box Then
+                Mdl_Public.E_Error.MDL_MsgBox(ServerError, RALVELIN.Error.RALVELIN_Error.Noe_Msgbox.error_Msg, "خطا", RALVELIN.Error.RALVELIN_Error.Noe_Button.Ok_Only)
+            End If
             Return False
         End If
     End Function
@@ -91,6 +93,7 @@ Module Mdls_WebService
             Data_Set.Tables.Add(Data_Table)
             Return True
         Else
+            ServerError = Mdl_DecryptStr(ServerError, KeyWord)
             Mdl_Public.E_Error.MDL_MsgBox(ServerError, RALVELIN.Error.RALVELIN_Error.Noe_Msgbox.error_Msg, "خطا", RALVELIN.Error.RALVELIN_Error.Noe_Button.Ok_Only)
             Return False
         End If
@@ -150,12 +153,14 @@ Module Mdls_WebService
         End If
 
         Result = WS_Data.WS_Find_Data(NameForm, QueryString, JsonParams, Result_True, Server_Error)
+        If Not String.IsNullOrEmpty(Server_Error) Then ErrorMessage = New Exception(Mdl_DecryptStr(Server_Error, KeyWord))
         If ErrorMessage Is Nothing Then
             If Result_True = Nothing Then
                 Return Nothing
             End If
             Result_True = Mdl_DecryptStr(Result_True, KeyWord)
             Dim items As JArray = JsonConvert.DeserializeObject(Result_True)
+            If Results Is Nothing Then Results = New List(Of Object)
             For i = 0 To items.Count - 1
                 Results.Add(items.Item(i))
             Next
