@@ -96,7 +96,7 @@ Partial Class Z_Cart
         Me.TXT1.Name = "TXT1"
         Me.TXT1.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.TXT1.Size = New System.Drawing.Size(51, 29)
-        Me.TXT1.TabIndex = 6
+        Me.TXT1.TabIndex = 0
         Me.TXT1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'Z_Cart
