@@ -109,9 +109,8 @@ Public Class Z_Cart
     End Property
     Public Overrides Property Text() As String
         Get
-            ' Only the last group decides emptiness. Val is 0 for "", "0000" or non-digits, so
-            ' "1234/5678/9012/" reads back as Nothing.
-            If Val(TXT4.Text) = 0 Then
+            ' The value is empty only when all four groups are empty.
+            If TXT1.Text = "" And TXT2.Text = "" And TXT3.Text = "" And TXT4.Text = "" Then
                 Return Nothing
             End If
             Return TXT1.Text & "/" & TXT2.Text & "/" & TXT3.Text & "/" & TXT4.Text
@@ -123,10 +122,10 @@ Public Class Z_Cart
             If value = "" Then
                 TXT1.Clear() : TXT2.Clear() : TXT3.Clear() : TXT4.Clear()
             Else
-                ' The value needs at least four "/"-separated parts and extra parts are ignored.
-                ' With fewer parts, IndexOutOfRangeException is raised after the earlier groups
-                ' are already filled.
+                ' The value is split on "/" and extra parts are ignored. Missing parts leave
+                ' their groups empty.
                 Dim Split_Text() As String = Split(value, "/")
+                If UBound(Split_Text) < 3 Then ReDim Preserve Split_Text(3)
                 TXT1.Text = Split_Text(0) : TXT_LostFocus(TXT1, Nothing)
                 TXT2.Text = Split_Text(1) : TXT_LostFocus(TXT2, Nothing)
                 TXT3.Text = Split_Text(2) : TXT_LostFocus(TXT3, Nothing)
