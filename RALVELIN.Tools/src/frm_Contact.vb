@@ -95,22 +95,26 @@ Public Class frm_Contact
     Dim zstr_Error As String = Mdl_Public.E_Public.Dir_Error
 
     If CHB_Error.Checked Then
-      Dim tmpAtach As Z_Atach.File_Atach
-      tmpAtach = New Z_Atach.File_Atach
       ' The log file must exist, because reading its length fails otherwise.
-      tmpAtach.Load(My.Computer.FileSystem.GetFileInfo(zstr_Error).Name, zstr_Error, My.Computer.FileSystem.GetFileInfo(zstr_Error).Length, False)
-      tmpAtach.FileType = Z_Atach.Noe_Type.Other
-      Me.Z_Atach1.File_Atachs.Add(tmpAtach)
-      Me.Z_Atach1.Load_Atach(Nothing)
+      If My.Computer.FileSystem.FileExists(zstr_Error) Then
+        Dim tmpAtach As Z_Atach.File_Atach
+        tmpAtach = New Z_Atach.File_Atach
+        tmpAtach.Load(My.Computer.FileSystem.GetFileInfo(zstr_Error).Name, zstr_Error, My.Computer.FileSystem.GetFileInfo(zstr_Error).Length, False)
+        tmpAtach.FileType = Z_Atach.Noe_Type.Other
+        Me.Z_Atach1.File_Atachs.Add(tmpAtach)
+        Me.Z_Atach1.Load_Atach(Nothing)
+      End If
 
       ' The XML file shares the log's path, for example Error.log becomes Error.xml.
       zstr_Error = Replace(Mdl_Public.E_Public.Dir_Error, ".log", ".xml")
-      Dim tmpErrorXML As Z_Atach.File_Atach
-      tmpErrorXML = New Z_Atach.File_Atach
-      tmpErrorXML.Load(My.Computer.FileSystem.GetFileInfo(zstr_Error).Name, zstr_Error, My.Computer.FileSystem.GetFileInfo(zstr_Error).Length, False)
-      tmpErrorXML.FileType = Z_Atach.Noe_Type.Other
-      Me.Z_Atach1.File_Atachs.Add(tmpErrorXML)
-      Me.Z_Atach1.Load_Atach(Nothing)
+      If My.Computer.FileSystem.FileExists(zstr_Error) Then
+        Dim tmpErrorXML As Z_Atach.File_Atach
+        tmpErrorXML = New Z_Atach.File_Atach
+        tmpErrorXML.Load(My.Computer.FileSystem.GetFileInfo(zstr_Error).Name, zstr_Error, My.Computer.FileSystem.GetFileInfo(zstr_Error).Length, False)
+        tmpErrorXML.FileType = Z_Atach.Noe_Type.Other
+        Me.Z_Atach1.File_Atachs.Add(tmpErrorXML)
+        Me.Z_Atach1.Load_Atach(Nothing)
+      End If
     End If
   End Sub
 End Class
