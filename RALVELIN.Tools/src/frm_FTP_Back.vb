@@ -8,7 +8,7 @@ Public Class frm_FTP_Back
     Public Prefix As String
     Dim Ext_File As String
     Public Sub CmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
     Sub New(ByVal Prefix As String)
         Me.Prefix = Prefix
