@@ -222,7 +222,7 @@ Partial Public Class frm_MSH
       Case TMI_New.Name
         CmdNew_Click(CmdEdit, e)
       Case TMI_Print.Name
-        cmdPrint_Click(CmdEdit, e)
+        cmdPrint_Click(cmdPrint, e)
     End Select
   End Sub
   ''' <summary>
@@ -265,13 +265,18 @@ Partial Public Class frm_MSH
   ''' <remarks></remarks>
   Public Sub SMN(Optional ByVal Edit_Code As Long = 0, Optional ByVal IS_Copy As Boolean = False)
     Mdl_Public.E_Public.Mdl_Wait(Me, "لطفا منتظر باشید ...")
-    Dim xSMN As frm_FM_New = New frm_FM_New(Name_Table, Edit_Code, xView_Object.Encript_Pass, xView_Object.Pass_Atach, IS_Copy)
-    ' The list reloads only when the entry form returns Yes; any other result leaves the grid as
-    ' it is.
-    If xSMN.ShowDialog = DialogResult.Yes Then
-      RENMENO()
-    End If
-    Mdl_Public.E_Public.Mdl_Wait_Remove(Me)
+    Dim xSMN As frm_FM_New = Nothing
+    Try
+      xSMN = New frm_FM_New(Name_Table, Edit_Code, xView_Object.Encript_Pass, xView_Object.Pass_Atach, IS_Copy)
+      ' The list reloads only when the entry form returns Yes; any other result leaves the grid as
+      ' it is.
+      If xSMN.ShowDialog = DialogResult.Yes Then
+        RENMENO()
+      End If
+    Finally
+      If xSMN IsNot Nothing Then xSMN.Dispose()
+      Mdl_Public.E_Public.Mdl_Wait_Remove(Me)
+    End Try
   End Sub
   ''' <summary>
   ''' نمایش اطلاعات جدول در لیست
