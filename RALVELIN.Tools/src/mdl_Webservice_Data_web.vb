@@ -59,7 +59,7 @@ Module Mdl_Webservice_Data_Web
             results = UnCompressD_Data(results)
             results = DeCryptoEnD(results, s_key)
             If results.StartsWith("{}RV2:") = True Then
-                results = Mid(results, 6)
+                results = Mid(results, 7)
                 Data_Table = JsonConvert.DeserializeObject(Of DataTable)(results)
                 ' Delete only marks the first row as Deleted. It stays in Rows until AcceptChanges
                 ' is called.
@@ -73,7 +73,7 @@ Module Mdl_Webservice_Data_Web
         End If
 
         ErrorString = DeCryptoEnD(ErrorString, s_key)
-        E_Error.MDL_MsgBox(ErrorString, Noe_Msgbox.Error_, "خطا", Noe_Button.OK)
+        If IS_Error_Box = True Then E_Error.MDL_MsgBox(ErrorString, Noe_Msgbox.Error_, "خطا", Noe_Button.OK)
         Return False
     End Function
     ''' <summary>
@@ -106,7 +106,7 @@ Module Mdl_Webservice_Data_Web
             results = UnCompressD_Data(results)
             results = DeCryptoEnD(results, s_key)
             If results.StartsWith("{}RV2:") = True Then
-                results = Mid(results, 6)
+                results = Mid(results, 7)
                 Data_Table = JsonConvert.DeserializeObject(Of DataTable)(results)
                 Data_Table.Rows(0).Delete()
             Else
@@ -119,6 +119,7 @@ Module Mdl_Webservice_Data_Web
             Return True
         End If
 
+        ErrorString = DeCryptoEnD(ErrorString, s_key)
         E_Error.MDL_MsgBox(ErrorString, Noe_Msgbox.Error_, "خطا", Noe_Button.OK)
         Return False
     End Function
@@ -192,7 +193,7 @@ Module Mdl_Webservice_Data_Web
             ' Every array element is appended to Results, so callers expecting rows must pass a
             ' list.
             For I As Integer = 0 To xL.Count - 1
-                Results.Add(xL(I))
+                If Results IsNot Nothing Then Results.Add(xL(I))
             Next
             Return DeCryptoEnD(Run_QueryResult, s_key)
         End If
