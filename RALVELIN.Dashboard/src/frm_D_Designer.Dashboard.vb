@@ -8,7 +8,6 @@ Partial Public Class frm_D_Designer
     Private Sub frm_D_Designer_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Returns the save marker rather than whatever result the close produced.
         MyBase.DialogResult = _dialogResult
-        MyBase.Dispose()
     End Sub
 
     Public Sub New(ByVal Name_Dash As String, ByVal MySQL_Conn As Poblic.SQL_Conn)
@@ -89,7 +88,7 @@ Partial Public Class frm_D_Designer
 
 
     Private Sub Z_Dashboard_ConfigureDataConnection(sender As Object, e As DevExpress.DashboardCommon.DashboardConfigureDataConnectionEventArgs) Handles Z_Dashboard.ConfigureDataConnection
-        Dim connectionParameters As MsSqlConnectionParameters = e.ConnectionParameters
+        Dim connectionParameters As MsSqlConnectionParameters = TryCast(e.ConnectionParameters, MsSqlConnectionParameters)
 
         ' Credentials are filled in only for the source created by Connection_Set_SQL; any other
         ' data source in a loaded file keeps whatever parameters it carries.
