@@ -52,7 +52,7 @@ Public Class frm_Scheduler
         SchedulerControl1.Start = Start_Date
         SchedulerControl1.OptionsView.FirstDayOfWeek = DevExpress.XtraScheduler.FirstDayOfWeek.Saturday
         SchedulerControl1.OptionsView.EnableAnimation = True
-        SchedulerControl1.DayView.TimeScale = New TimeSpan(10, 0, 0)
+        SchedulerControl1.DayView.TimeScale = New TimeSpan(0, 10, 0)
         ' With ShowWorkTimeOnly, the day view shows only 07:00 to midnight.
         SchedulerControl1.DayView.WorkTime = New TimeOfDayInterval(New TimeSpan(7, 0, 0), New TimeSpan(24, 0, 0))
         SchedulerControl1.DayView.ShowWorkTimeOnly = True
