@@ -136,7 +136,7 @@ Public Class Chat_Client
             EndPoint = New IPEndPoint(ips(0), Port)
         Else
             'IP address
-            EndPoint = New IPEndPoint(IPAddress.Parse(IP), Port)
+            EndPoint = New IPEndPoint(parsedIp, Port)
         End If
 
     End Sub
