@@ -301,4 +301,22 @@ Public Class CallerTests
             Chat.Stop()
         End Try
     End Sub
+
+    ''' <summary>A form with a save handler and no save button.</summary>
+    Public Class No_Button_Form
+        Inherits Form
+        Public Saved As Boolean
+        Public Sub cmdSave_Click(ByVal sender As Object, ByVal e As EventArgs)
+            Saved = True
+        End Sub
+    End Class
+    <Fact>
+    Public Sub Ctrl_S_saves_nothing_on_a_form_without_a_save_button()
+        Assert.False(H.UI(Function()
+                              Using F As New No_Button_Form
+                                  MouseKeybord.MDL_Hot_key(F, New KeyEventArgs(Keys.Control Or Keys.S))
+                                  Return F.Saved
+                              End Using
+                          End Function))
+    End Sub
 End Class

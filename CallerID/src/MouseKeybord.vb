@@ -32,7 +32,7 @@ Module MouseKeybord
     Private oHK_Meform As Windows.Forms.Form
     Private oHK_Keycode As Integer
     Public Sub MDL_Hot_key(ByVal sender As Object, ByVal KeyCode As KeyEventArgs)
-        ' Any error, such as a button or click handler this form lacks, continues at the next
+        ' Any error, such as a click handler this form lacks, continues at the next
         ' statement instead of reaching the caller.
         On Error Resume Next
         ' F12 works on its own. Every other key, Enter and Back included, needs Ctrl held.
@@ -42,7 +42,7 @@ Module MouseKeybord
             If KeyCode.KeyCode = Keys.ControlKey Then Exit Sub
             Select Case KeyCode.KeyCode
                 Case Keys.S
-                    If sender.Controls("cmdSave").CanFocus = True Then
+                    If sender.Controls("cmdSave") IsNot Nothing AndAlso sender.Controls("cmdSave").CanFocus = True Then
                         sender.Controls("cmdSave").Focus()
                         ' The handler is found by name at run time because sender is Object. The
                         ' Nothing event argument means handlers must not read e.
@@ -50,95 +50,94 @@ Module MouseKeybord
                     End If
                     ' This is not an ElseIf, so one Ctrl+S can run both Save and Send when both
                     ' can take focus.
-                    If sender.Controls("cmdSend").CanFocus = True Then
+                    If sender.Controls("cmdSend") IsNot Nothing AndAlso sender.Controls("cmdSend").CanFocus = True Then
                         sender.Controls("cmdSend").Focus()
                         sender.cmdSend_Click(sender, Nothing)
                     End If
                 Case Keys.A
-                    If sender.Controls("CmdDeffult").CanFocus Then
+                    If sender.Controls("CmdDeffult") IsNot Nothing AndAlso sender.Controls("CmdDeffult").CanFocus Then
                         sender.Controls("CmdDeffult").Focus()
                         sender.CmdDeffult_Click(sender, Nothing)
                     End If
                 Case Keys.M
-                    If sender.Controls("CmdMore").CanFocus Then
+                    If sender.Controls("CmdMore") IsNot Nothing AndAlso sender.Controls("CmdMore").CanFocus Then
                         sender.Controls("CmdMore").Focus()
                         sender.CmdMore_Click(sender, Nothing)
                     End If
                 Case Keys.N
-                    If sender.Controls("cmdNew").CanFocus Then
+                    If sender.Controls("cmdNew") IsNot Nothing AndAlso sender.Controls("cmdNew").CanFocus Then
                         sender.Controls("cmdNew").Focus()
                         sender.cmdnew_Click(sender, Nothing)
                     Else
-                        If sender.Controls("cmdSNew").CanFocus Then
+                        If sender.Controls("cmdSNew") IsNot Nothing AndAlso sender.Controls("cmdSNew").CanFocus Then
                             sender.Controls("cmdSNew").Focus()
                             sender.CmdSNew_Click(sender, Nothing)
                         End If
                         ' When cmdNew cannot take focus, both SNew and NO may run.
-                        If sender.Controls("cmdNO").CanFocus Then
+                        If sender.Controls("cmdNO") IsNot Nothing AndAlso sender.Controls("cmdNO").CanFocus Then
                             sender.Controls("cmdNO").Focus()
                             sender.cmdNo_Click(sender, Nothing)
                         End If
                     End If
                 Case Keys.E
-                    If sender.Controls("cmdEdit").CanFocus Then
+                    If sender.Controls("cmdEdit") IsNot Nothing AndAlso sender.Controls("cmdEdit").CanFocus Then
                         sender.Controls("cmdEdit").Focus()
                         sender.cmdEdit_Click(sender, Nothing)
-                    ElseIf sender.Controls("cmdSEdit").CanFocus Then
+                    ElseIf sender.Controls("cmdSEdit") IsNot Nothing AndAlso sender.Controls("cmdSEdit").CanFocus Then
                         sender.Controls("cmdSEdit").Focus()
                         sender.cmdSedit_Click(sender, Nothing)
                     End If
                 Case Keys.D
-                    If sender.Controls("cmdDelete").CanFocus Then
+                    If sender.Controls("cmdDelete") IsNot Nothing AndAlso sender.Controls("cmdDelete").CanFocus Then
                         sender.Controls("cmdDelete").Focus()
                         sender.cmddelete_Click(sender, Nothing)
-                    ElseIf sender.Controls("cmdSDelete").CanFocus Then
+                    ElseIf sender.Controls("cmdSDelete") IsNot Nothing AndAlso sender.Controls("cmdSDelete").CanFocus Then
                         sender.Controls("cmdSDelete").Focus()
                         sender.cmdSdelete_Click(sender, Nothing)
                     End If
                 Case Keys.Enter
-                    If sender.Controls("cmdSelect").CanFocus Then
+                    If sender.Controls("cmdSelect") IsNot Nothing AndAlso sender.Controls("cmdSelect").CanFocus Then
                         sender.Controls("cmdSelect").Focus()
                         sender.cmdSelect_Click(sender, Nothing)
                     End If
-                    ' Only cmdOK is checked for existence first. Up to three handlers can run for
-                    ' one Ctrl+Enter.
+                    ' Up to three handlers can run for one Ctrl+Enter.
                     If sender.Controls.IndexOfKey("cmdOK") > -1 Then
                         If sender.Controls("cmdOK").CanFocus Then
                             sender.Controls("cmdOK").Focus()
                             sender.cmdOK_Click(sender, Nothing)
                         End If
                     End If
-                    If sender.Controls("CmdReport").CanFocus Then
+                    If sender.Controls("CmdReport") IsNot Nothing AndAlso sender.Controls("CmdReport").CanFocus Then
                         sender.Controls("CmdReport").Focus()
                         sender.CmdReport_Click(sender, Nothing)
                     End If
                 Case Keys.P
-                    If sender.Controls("cmdPrint").CanFocus Then
+                    If sender.Controls("cmdPrint") IsNot Nothing AndAlso sender.Controls("cmdPrint").CanFocus Then
                         sender.Controls("cmdPrint").Focus()
                         sender.cmdPrint_Click(sender, Nothing)
                     End If
                 Case Keys.F
-                    If sender.Controls("cmdFind").CanFocus Then
+                    If sender.Controls("cmdFind") IsNot Nothing AndAlso sender.Controls("cmdFind").CanFocus Then
                         sender.Controls("cmdFind").Focus()
                         sender.cmdFind_Click(sender, Nothing)
                     End If
                 Case Keys.K
-                    If sender.Controls("cmdKardex").CanFocus Then
+                    If sender.Controls("cmdKardex") IsNot Nothing AndAlso sender.Controls("cmdKardex").CanFocus Then
                         sender.Controls("cmdKardex").Focus()
                         sender.cmdKardex_Click(sender, Nothing)
                     End If
                 Case Keys.Back
-                    If sender.Controls("cmdPer").CanFocus Then
+                    If sender.Controls("cmdPer") IsNot Nothing AndAlso sender.Controls("cmdPer").CanFocus Then
                         sender.Controls("cmdPer").Focus()
                         sender.cmdPer_Click(sender, Nothing)
                     End If
                 Case Keys.F12
-                    If sender.Controls("cmdExit").CanFocus Then
+                    If sender.Controls("cmdExit") IsNot Nothing AndAlso sender.Controls("cmdExit").CanFocus Then
                         sender.Controls("cmdExit").Focus()
                         sender.cmdExit_Click(sender, Nothing)
                     End If
                 Case Keys.T
-                    If sender.Controls("cmdTatbigh").CanFocus Then
+                    If sender.Controls("cmdTatbigh") IsNot Nothing AndAlso sender.Controls("cmdTatbigh").CanFocus Then
                         sender.Controls("cmdTatbigh").Focus()
                         sender.cmdTatbigh_Click(sender, Nothing)
                     End If
