@@ -215,12 +215,20 @@ Public Class AmvalTests
         AmvalHarness.Handed(121, 1)
         Dim F = AmvalHarness.Show(Function() New frm_A_Enteghal(0, Nothing))
         UI(Sub()
-               F.txtCode.Text = "121" : F.Z_Personel_V.ID = 1 : F.Z_Personel_S.ID = 2 : F.Z_Hazine.ID = 1021 : F.Z_Groh_D.ID = 1
+               F.txtCode.Text = "121" : F.Z_Personel_V.ID = 2 : F.Z_Personel_V.ID = 1 : F.Z_Personel_S.ID = 2 : F.Z_Hazine.ID = 1021 : F.Z_Groh_D.ID = 1
            End Sub)
         Dialog(Of frm_A_Enteghal_Dtl)(Sub() F.CmdSNew_Click(F.CmdSNew, EventArgs.Empty), Sub(D)
                                                                                             D.Z_KH_DTL.ID = 121
                                                                                             D.CmdSave_Click(D.CmdSave, EventArgs.Empty)
                                                                                         End Sub)
+        ' The giver chosen on the empty list is the one a declined clear puts back.
+        RALVELIN.Error.RALVELIN_Error.Answer = MsgBoxResult.No
+        Try
+            UI(Sub() F.Z_Personel_V.ID = 2)
+        Finally
+            RALVELIN.Error.RALVELIN_Error.Answer = MsgBoxResult.Yes
+        End Try
+        Assert.Equal(1L, UI(Function() CLng(F.Z_Personel_V.Val_ID)))
         UI(Sub() F.CmdSave_Click(F.CmdSave, EventArgs.Empty))
         Assert.Equal("2", Scalar("Select ltrim(Code_Personel) From V_Jamdar Where Code_Amval = 121"))
         Assert.Equal(6000000, AmvalHarness.Book(121))

@@ -180,6 +180,18 @@ Module Mdls_Update
             RALVELIN_Data.Sql_Command(frm_ST_Load, "Create FUNCTION [dbo].[Get_Child] (@Code_SC int)  RETURNS varchar(50) AS BEGIN Declare @Ret varchar(50) Select @Ret = Name_SC From SUB_Child Where ID_SC = @Code_SC Return (@Ret) END", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "Alter Table AT_Personel Add Code_Shobe smallint Null", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "Alter Table AT_Personel Add Code_ACC Varchar(25) Null", True, "", Nothing)
+            ' Same column layout as AT_Anbar.
+            RALVELIN_Data.Sql_Command(frm_ST_Load, "CREATE TABLE [dbo].[AT_Shobe]([Code_Shobe] [smallint] NOT NULL,[Name_Shobe] [varchar](50) NOT NULL," &
+                                            "[ACC_M] [varchar](30) NOT NULL,[ACC_E] [varchar](30) NOT NULL,[ACC_A] [varchar](30) NOT NULL,[ACC_T] [varchar](30) NOT NULL," &
+                                            "	[ACC_F] [varchar](30) NOT NULL,	[Code_User] [int] NOT NULL,	[Date_Update] [smalldatetime] NOT NULL,	[BGN] [tinyint] NOT NULL," &
+                                            " CONSTRAINT [PK_AT_Shobe] PRIMARY KEY CLUSTERED ([Code_Shobe] ASC)WITH (PAD_INDEX  = OFF, STATISTICS_NORECOMPUTE  = OFF, " &
+                                            "IGNORE_DUP_KEY = OFF, ALLOW_ROW_LOCKS  = ON, ALLOW_PAGE_LOCKS  = ON) ON [PRIMARY], CONSTRAINT [IX_AT_Shobe] UNIQUE NONCLUSTERED ([Name_Shobe] ASC)WITH (PAD_INDEX  = OFF, STATISTICS_NORECOMPUTE  = OFF, " &
+                                            "IGNORE_DUP_KEY = OFF, ALLOW_ROW_LOCKS  = ON, ALLOW_PAGE_LOCKS  = ON) ON [PRIMARY]) ON [PRIMARY]", True, "", Nothing)
+
+            RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER TABLE [dbo].[AT_Shobe]  WITH CHECK ADD  CONSTRAINT [FK_AT_Shobe_User_Setting] FOREIGN KEY([Code_User])" &
+                                                "REFERENCES [dbo].[User_Setting] ([Code_User])ON UPDATE CASCADE", True, "", Nothing)
+            RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER TABLE [dbo].[AT_Shobe] CHECK CONSTRAINT [FK_AT_Shobe_User_Setting]", True, "", Nothing)
+
             RALVELIN_Data.Sql_Command(frm_ST_Load, "INSERT INTO AT_Shobe (Code_Shobe,Name_Shobe,ACC_M,ACC_E,ACC_A,ACC_T,ACC_F,Code_User,Date_Update,BGN)" &
                                               "values (100,'دفتر مرکزی','','','','','',100,GETDATE(),1)", True, "", Nothing)
             ' Every existing person is placed in branch 100 and given an empty Code_ACC, so the
@@ -197,18 +209,6 @@ Module Mdls_Update
             RALVELIN_Data.Sql_Command(frm_ST_Load, "Update AT_Amval Set Code_Anbar =100", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER TABLE dbo.AT_Amval ADD CONSTRAINT FK_AT_Amval_AT_Anbar FOREIGN KEY (Code_Anbar) REFERENCES dbo.AT_Anbar ( Code_Anbar )", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "Alter Table AT_Amval Alter Column Code_Anbar smallint Not Null", True, "", Nothing)
-
-            ' Same column layout as AT_Anbar.
-            RALVELIN_Data.Sql_Command(frm_ST_Load, "CREATE TABLE [dbo].[AT_Shobe]([Code_Shobe] [smallint] NOT NULL,[Name_Shobe] [varchar](50) NOT NULL," &
-                                            "[ACC_M] [varchar](30) NOT NULL,[ACC_E] [varchar](30) NOT NULL,[ACC_A] [varchar](30) NOT NULL,[ACC_T] [varchar](30) NOT NULL," &
-                                            "	[ACC_F] [varchar](30) NOT NULL,	[Code_User] [int] NOT NULL,	[Date_Update] [smalldatetime] NOT NULL,	[BGN] [tinyint] NOT NULL," &
-                                            " CONSTRAINT [PK_AT_Shobe] PRIMARY KEY CLUSTERED ([Code_Shobe] ASC)WITH (PAD_INDEX  = OFF, STATISTICS_NORECOMPUTE  = OFF, " &
-                                            "IGNORE_DUP_KEY = OFF, ALLOW_ROW_LOCKS  = ON, ALLOW_PAGE_LOCKS  = ON) ON [PRIMARY], CONSTRAINT [IX_AT_Shobe] UNIQUE NONCLUSTERED ([Name_Shobe] ASC)WITH (PAD_INDEX  = OFF, STATISTICS_NORECOMPUTE  = OFF, " &
-                                            "IGNORE_DUP_KEY = OFF, ALLOW_ROW_LOCKS  = ON, ALLOW_PAGE_LOCKS  = ON) ON [PRIMARY]) ON [PRIMARY]", True, "", Nothing)
-
-            RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER TABLE [dbo].[AT_Shobe]  WITH CHECK ADD  CONSTRAINT [FK_AT_Shobe_User_Setting] FOREIGN KEY([Code_User])" &
-                                                "REFERENCES [dbo].[User_Setting] ([Code_User])ON UPDATE CASCADE", True, "", Nothing)
-            RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER TABLE [dbo].[AT_Shobe] CHECK CONSTRAINT [FK_AT_Shobe_User_Setting]", True, "", Nothing)
 
         End If
 

@@ -405,9 +405,9 @@ Rollback:
                 Else
                     Z_Personel_V.ID = Z_Jamdar
                 End If
-                ' The baseline follows whatever value the picker holds after the prompt.
-                Z_Jamdar = Z_Personel_V.Val_ID
             End If
+            ' The baseline follows whatever value the picker holds, after any prompt.
+            Z_Jamdar = Z_Personel_V.Val_ID
         End If
     End Sub
 
