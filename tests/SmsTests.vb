@@ -92,6 +92,9 @@ Public Class SmsTests
             Assert.Equal(DialogResult.Yes, F.DialogResult)
             F.Close()
             Assert.Equal({"09120000011", "09120000012"}, Server.Sent.Skip(Before).Select(Function(m) m.To).OrderBy(Function(m) m).ToArray)
+            ' Both forms read as the whole number.
+            Dim Format_Mobile = GetType(frm_SMS_All).Assembly.GetType("RALVELIN.SMS.Mdl_SMS").GetMethod("Format_Mobile")
+            Assert.Equal({"+989120000011", "+989120000011"}, {Format_Mobile.Invoke(Nothing, {"989120000011"}), Format_Mobile.Invoke(Nothing, {"09120000011"})})
         Finally
             Run("Drop View " & View)
         End Try

@@ -211,7 +211,7 @@ ErrHndl:
 
 				ReDim States(ThreadLen - 1)
 				Array.Copy(SendID, i, States, 0, ThreadLen)
-				Dim RetStates() As Integer = Nothing
+				Dim RetStates() As Integer = WSendSMS.GetDeliveries(States, [User], [Pass])
 
 				ReDim Preserve RetState(UBound(Str_WorkID))
 

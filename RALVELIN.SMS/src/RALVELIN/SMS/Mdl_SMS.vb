@@ -15,10 +15,10 @@ Module Mdl_SMS
     Public Function Format_Mobile(Mob As Object) As String
         ' Both checks run in order. A number converted by this first check starts with "+", so the
         ' second check never applies to it again.
-        If Left(Mob, 3) = "989" Then Mob = "+98" & Mid(Mob, 4)
+        If Left(Mob, 3) = "989" Then Mob = "+98" & Mid(Mob, 3)
         ' For example, "09121234567" becomes "+98" & "9121234567" = "+989121234567". Any input
         ' matching neither prefix is returned unchanged.
-        If Left(Mob, 2) = "09" Then Mob = "+98" & Mid(Mob, 3)
+        If Left(Mob, 2) = "09" Then Mob = "+98" & Mid(Mob, 2)
         Return Mob
     End Function
 
