@@ -150,6 +150,18 @@ Public Class ContactsTests
     End Sub
 
     <Fact>
+    Public Sub The_contact_filters_offer_the_lists_their_columns_hold()
+        Dim C As New Cls_Contacts
+        Dim Columns As Integer() = {C.Code_SL_City.Foreign_Key, C.Code_SL_Madrak.Foreign_Key, C.Code_SL_Jop.Foreign_Key, C.Code_SL_Grade.Foreign_Key, C.Code_SL_First_C.Foreign_Key, C.Code_SL_Tamas_C.Foreign_Key, C.List_Social.Foreign_Key}
+        Assert.Equal(Columns, On_Form(Function() New frm_G_Contacts(), Function(F) {F.ZZ_City, F.ZZ_Madrak, F.ZZ_Jop, F.ZZ_Grade, F.ZZ_First, F.ZZ_Tamas, F.ZZ_Social}.Select(Function(Z) CInt(Z.Noe_Form)).ToArray))
+        Assert.Equal(Columns, CrmHarness.UI(Function()
+                                                Using R As New UC_RPT_Contact
+                                                    Return {R.ZZ_City, R.ZZ_Madrak, R.ZZ_Jop, R.ZZ_Grade, R.ZZ_First, R.ZZ_Tamas, R.ZZ_Social}.Select(Function(Z) CInt(Z.Noe_Form)).ToArray
+                                                End Using
+                                            End Function))
+    End Sub
+
+    <Fact>
     Public Sub A_meeting_saved_and_its_minutes_with_a_task_mark_it_held()
         Dim Title As String = "جلسه " & Now.ToString("HHmmssf")
         Dim Saved As DialogResult = On_Form(Function() New frm_C_Jalase(),
@@ -490,6 +502,21 @@ Public Class ContactsTests
         Assert.Equal(Before, After_Empty)
         Assert.Equal("آزمون تهران/ونک شمالی", Path)
         Assert.Equal(Before, Count())
+    End Sub
+    <Fact>
+    Public Sub An_address_moves_under_another_but_not_under_itself_or_one_below_it()
+        CrmHarness.Exec("Delete From ST_ADD Where Code_ST_ADD In (9606, 9607, 9608)")
+        CrmHarness.Exec("Insert Into ST_ADD (Code_ST_ADD, Name_ST_ADD, Code_ST_GH) Values (9606, N'اصفهان', 0), (9607, N'نقش جهان', 9606), (9608, N'کاشان', 0)")
+        Cleanup.Add("Delete From ST_ADD Where Code_ST_ADD In (9606, 9607, 9608)")
+        Dim Move As Func(Of Long, Long, DialogResult) = Function(Address, Parent) On_Form(Function() New frm_S_ADD_Convert(Address, Parent),
+                                                                                           Function(F)
+                                                                                               F.CmdSave.PerformClick()
+                                                                                               Return F.DialogResult
+                                                                                           End Function)
+        Assert.Equal(DialogResult.OK, Move(9606, 9608))
+        Assert.NotEqual(DialogResult.OK, Move(9608, 9607))
+        Assert.NotEqual(DialogResult.OK, Move(9606, 9606))
+        Assert.Equal("9608 0", Scalar_Text("Select ltrim(A.Code_ST_GH) + ' ' + ltrim(B.Code_ST_GH) From ST_ADD A, ST_ADD B Where A.Code_ST_ADD = 9606 And B.Code_ST_ADD = 9608"))
     End Sub
     <Fact>
     Public Sub The_address_picker_of_the_contact_form_picks_a_node_and_shows_no_edit_bar()

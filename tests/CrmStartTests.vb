@@ -42,6 +42,22 @@ Public Class CrmStartTests
     End Sub
 
     <Fact>
+    Public Sub A_units_filter_takes_the_users_of_the_unit_and_those_below_it_only()
+        Dim Clean As String = "Delete From User_Setting Where Code_User In (9501, 9502, 9503); Delete From G_Vahed Where Code_G_Vahed In (95, 96, 195)"
+        CrmHarness.Exec(Clean)
+        CrmHarness.Exec("Insert Into G_Vahed (Code_G_Vahed, Name_G_Vahed, Code_GH, NG) Values (95, N'فروش', 1, '0195'), (96, N'فروش شمال', 95, '019501'), (195, N'انبار', 1, '0295')")
+        CrmHarness.Exec("Insert Into User_Setting (Code_User, Name_User, Code_G_Vahed) Values (9501, N'الف', 95), (9502, N'ب', 96), (9503, N'ج', 195)")
+        Dim Old As Integer = CrmHarness.UI(Function() E_User.z_User.Vahed)
+        Try
+            CrmHarness.UI(Sub() E_User.z_User.Vahed = 95)
+            Assert.Equal("9501 9502", CStr(CrmHarness.Scalar("Select ltrim(Min(Code_User)) + ' ' + ltrim(Max(Code_User)) From User_Setting U Where Code_User In (9501, 9502, 9503)" & Mdls_Amval.Filter_User_Vahed("U"))))
+        Finally
+            CrmHarness.UI(Sub() E_User.z_User.Vahed = Old)
+            CrmHarness.Exec(Clean)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub A_user_made_in_the_user_form_passes_the_user_check()
         Dim Code As Long = 0
         Try

@@ -128,6 +128,26 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub A_stored_service_invoice_above_the_users_level_shows_neither_save_button()
+        Seed_Service(0)
+        CrmHarness.Exec("Insert Into K_Khadamat (Code_K_Khadamat, Date_K_Khadamat, Code_Contacts, Price_Kol, Level_U) Values (9501, '1405/01/15', 9501, 350000, 1)")
+        Dim Old As Integer = CrmHarness.UI(Function() E_User.z_User.Level_User)
+        Try
+            CrmHarness.UI(Sub() E_User.z_User.Level_User = 2)
+            Assert.Equal({False, False}, CrmHarness.UI(Function()
+                                                           Dim F As New frm_K_Khadamat(9501)
+                                                           F.Show()
+                                                           Dim Shown As Boolean() = {F.CmdSave.Visible, F.cmdNaghd.Visible}
+                                                           F.Dispose()
+                                                           Return Shown
+                                                       End Function))
+        Finally
+            CrmHarness.UI(Sub() E_User.z_User.Level_User = Old)
+            Clean_Service()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub A_service_line_takes_the_price_of_the_contacts_tier()
         ' Noe_Price 2 is the third price.
         Seed_Service(2)

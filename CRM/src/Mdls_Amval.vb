@@ -1092,9 +1092,9 @@ Module Mdls_Amval
 
             SQL_V = " "
         Else
-            ' NG is compared as text with LIKE, so unit 5 also selects any unit whose NG contains
-            ' "5" anywhere, for example "15" or "50".
-            SQL_V = " AND " & Name_Table & ".Code_User in(Select Code_User From S_User_Setting Where Code_G_Vahed in (Select Code_G_Vahed From G_Vahed Where Code_G_Vahed = " & E_User.z_User.Vahed & " OR NG like '%" & E_User.z_User.Vahed & "%') )"
+            ' The user's unit and the units under it: those whose NG starts with the NG of the
+            ' user's unit.
+            SQL_V = " AND " & Name_Table & ".Code_User in(Select Code_User From S_User_Setting Where Code_G_Vahed in (Select Code_G_Vahed From G_Vahed Where Code_G_Vahed = " & E_User.z_User.Vahed & " OR NG like (Select NG From G_Vahed Where Code_G_Vahed = " & E_User.z_User.Vahed & ") + '%') )"
         End If
         Return SQL_V
     End Function

@@ -511,13 +511,13 @@ Module Mdls_CRM
 
         xi = 215
         RALVELIN_User.Short_z_Obj(xi).zID_Sc = xi
-        RALVELIN_User.Short_z_Obj(xi).zName = "Visible_Email"
+        RALVELIN_User.Short_z_Obj(xi).zName = "Visible_SMS"
         RALVELIN_User.Short_z_Obj(xi).zCaption = "مشاهده سامانه پیامک"
         RALVELIN_User.Short_z_Obj(xi).Visible = False
 
         xi = 216
         RALVELIN_User.Short_z_Obj(xi).zID_Sc = xi
-        RALVELIN_User.Short_z_Obj(xi).zName = "Visible_SMS"
+        RALVELIN_User.Short_z_Obj(xi).zName = "Visible_Email"
         RALVELIN_User.Short_z_Obj(xi).zCaption = "مشاهده سامانه ایمیل"
         RALVELIN_User.Short_z_Obj(xi).Visible = False
 

@@ -338,7 +338,7 @@ Partial Class UC_RPT_Contact
         Me.ZZ_First.IS_NextFocus = True
         Me.ZZ_First.Location = New System.Drawing.Point(8, 284)
         Me.ZZ_First.Name = "ZZ_First"
-        Me.ZZ_First.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Contact_Tabliq
+        Me.ZZ_First.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Gheshre_Aval
         Me.ZZ_First.Size = New System.Drawing.Size(298, 36)
         Me.ZZ_First.SQL_Filter = Nothing
         Me.ZZ_First.TabIndex = 13
@@ -389,7 +389,7 @@ Partial Class UC_RPT_Contact
         Me.ZZ_Madrak.IS_NextFocus = True
         Me.ZZ_Madrak.Location = New System.Drawing.Point(8, 97)
         Me.ZZ_Madrak.Name = "ZZ_Madrak"
-        Me.ZZ_Madrak.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Contact_Madrak
+        Me.ZZ_Madrak.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Madrak
         Me.ZZ_Madrak.Size = New System.Drawing.Size(298, 36)
         Me.ZZ_Madrak.SQL_Filter = Nothing
         Me.ZZ_Madrak.TabIndex = 5
@@ -438,7 +438,7 @@ Partial Class UC_RPT_Contact
         Me.ZZ_City.IS_NextFocus = True
         Me.ZZ_City.Location = New System.Drawing.Point(8, 143)
         Me.ZZ_City.Name = "ZZ_City"
-        Me.ZZ_City.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Contact_Contacts
+        Me.ZZ_City.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.City_C
         Me.ZZ_City.Size = New System.Drawing.Size(298, 36)
         Me.ZZ_City.SQL_Filter = Nothing
         Me.ZZ_City.TabIndex = 7
@@ -463,7 +463,7 @@ Partial Class UC_RPT_Contact
         Me.ZZ_Grade.IS_NextFocus = True
         Me.ZZ_Grade.Location = New System.Drawing.Point(8, 236)
         Me.ZZ_Grade.Name = "ZZ_Grade"
-        Me.ZZ_Grade.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Contact_Grade
+        Me.ZZ_Grade.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Jygah_shaghli
         Me.ZZ_Grade.Size = New System.Drawing.Size(298, 36)
         Me.ZZ_Grade.SQL_Filter = Nothing
         Me.ZZ_Grade.TabIndex = 11
@@ -477,7 +477,7 @@ Partial Class UC_RPT_Contact
         Me.ZZ_Social.IS_NextFocus = True
         Me.ZZ_Social.Location = New System.Drawing.Point(8, 572)
         Me.ZZ_Social.Name = "ZZ_Social"
-        Me.ZZ_Social.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Contact_Tabliq
+        Me.ZZ_Social.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Social_Net
         Me.ZZ_Social.Size = New System.Drawing.Size(298, 36)
         Me.ZZ_Social.SQL_Filter = Nothing
         Me.ZZ_Social.TabIndex = 25
@@ -491,7 +491,7 @@ Partial Class UC_RPT_Contact
         Me.ZZ_Jop.IS_NextFocus = True
         Me.ZZ_Jop.Location = New System.Drawing.Point(8, 189)
         Me.ZZ_Jop.Name = "ZZ_Jop"
-        Me.ZZ_Jop.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Contact_Ashnaei
+        Me.ZZ_Jop.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Jop_C
         Me.ZZ_Jop.Size = New System.Drawing.Size(298, 36)
         Me.ZZ_Jop.SQL_Filter = Nothing
         Me.ZZ_Jop.TabIndex = 9
@@ -505,7 +505,7 @@ Partial Class UC_RPT_Contact
         Me.ZZ_Tamas.IS_NextFocus = True
         Me.ZZ_Tamas.Location = New System.Drawing.Point(8, 524)
         Me.ZZ_Tamas.Name = "ZZ_Tamas"
-        Me.ZZ_Tamas.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Contact_Tabliq
+        Me.ZZ_Tamas.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Tamas_Ba_C
         Me.ZZ_Tamas.Size = New System.Drawing.Size(298, 36)
         Me.ZZ_Tamas.SQL_Filter = Nothing
         Me.ZZ_Tamas.TabIndex = 23

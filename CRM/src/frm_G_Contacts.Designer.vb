@@ -718,7 +718,7 @@ Partial Class frm_G_Contacts
         Me.ZZ_Jop.IS_NextFocus = True
         Me.ZZ_Jop.Location = New System.Drawing.Point(6, 208)
         Me.ZZ_Jop.Name = "ZZ_Jop"
-        Me.ZZ_Jop.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Jop
+        Me.ZZ_Jop.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Jop_C
         Me.ZZ_Jop.Size = New System.Drawing.Size(298, 36)
         Me.ZZ_Jop.SQL_Filter = Nothing
         Me.ZZ_Jop.TabIndex = 9
@@ -732,7 +732,7 @@ Partial Class frm_G_Contacts
         Me.ZZ_Grade.IS_NextFocus = True
         Me.ZZ_Grade.Location = New System.Drawing.Point(6, 255)
         Me.ZZ_Grade.Name = "ZZ_Grade"
-        Me.ZZ_Grade.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Grade_DS
+        Me.ZZ_Grade.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Jygah_shaghli
         Me.ZZ_Grade.Size = New System.Drawing.Size(298, 36)
         Me.ZZ_Grade.SQL_Filter = Nothing
         Me.ZZ_Grade.TabIndex = 11
@@ -746,7 +746,7 @@ Partial Class frm_G_Contacts
         Me.ZZ_City.IS_NextFocus = True
         Me.ZZ_City.Location = New System.Drawing.Point(6, 161)
         Me.ZZ_City.Name = "ZZ_City"
-        Me.ZZ_City.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.City
+        Me.ZZ_City.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.City_C
         Me.ZZ_City.Size = New System.Drawing.Size(298, 36)
         Me.ZZ_City.SQL_Filter = Nothing
         Me.ZZ_City.TabIndex = 7
@@ -760,7 +760,7 @@ Partial Class frm_G_Contacts
         Me.ZZ_Madrak.IS_NextFocus = True
         Me.ZZ_Madrak.Location = New System.Drawing.Point(6, 114)
         Me.ZZ_Madrak.Name = "ZZ_Madrak"
-        Me.ZZ_Madrak.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Madrak_Tahsili
+        Me.ZZ_Madrak.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Madrak
         Me.ZZ_Madrak.Size = New System.Drawing.Size(298, 36)
         Me.ZZ_Madrak.SQL_Filter = Nothing
         Me.ZZ_Madrak.TabIndex = 5
@@ -774,7 +774,7 @@ Partial Class frm_G_Contacts
         Me.ZZ_First.IS_NextFocus = True
         Me.ZZ_First.Location = New System.Drawing.Point(6, 302)
         Me.ZZ_First.Name = "ZZ_First"
-        Me.ZZ_First.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.First_C
+        Me.ZZ_First.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Gheshre_Aval
         Me.ZZ_First.Size = New System.Drawing.Size(298, 36)
         Me.ZZ_First.SQL_Filter = Nothing
         Me.ZZ_First.TabIndex = 13
@@ -788,7 +788,7 @@ Partial Class frm_G_Contacts
         Me.ZZ_Social.IS_NextFocus = True
         Me.ZZ_Social.Location = New System.Drawing.Point(20, 376)
         Me.ZZ_Social.Name = "ZZ_Social"
-        Me.ZZ_Social.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.First_C
+        Me.ZZ_Social.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Social_Net
         Me.ZZ_Social.Size = New System.Drawing.Size(298, 36)
         Me.ZZ_Social.SQL_Filter = Nothing
         Me.ZZ_Social.TabIndex = 18
@@ -802,7 +802,7 @@ Partial Class frm_G_Contacts
         Me.ZZ_Tamas.IS_NextFocus = True
         Me.ZZ_Tamas.Location = New System.Drawing.Point(20, 329)
         Me.ZZ_Tamas.Name = "ZZ_Tamas"
-        Me.ZZ_Tamas.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.First_C
+        Me.ZZ_Tamas.Noe_Form = CRM.Z_MVC.MVC_Classes.Noe_Child.Tamas_Ba_C
         Me.ZZ_Tamas.Size = New System.Drawing.Size(298, 36)
         Me.ZZ_Tamas.SQL_Filter = Nothing
         Me.ZZ_Tamas.TabIndex = 16

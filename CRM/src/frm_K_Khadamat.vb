@@ -146,9 +146,10 @@ Public Class frm_K_Khadamat
 
         Else
             Try
-                ' Save is hidden when Z_User_Combo1.L_Data returns False for the stored Code_Shobe
-                ' and Level_U.
+                ' Save and Save-and-settle are hidden when Z_User_Combo1.L_Data returns False for the
+                ' stored Code_Shobe and Level_U.
                 CmdSave.Visible = Z_User_Combo1.L_Data(xCls_Object.Code_Shobe.Value, xCls_Object.Level_U.Value)
+                cmdNaghd.Visible = CmdSave.Visible
 
                 Code_K_Khadamat.Value = xCls_Object.Code_K_Khadamat.Value
                 Date_K_Khadamat.Value = xCls_Object.Date_K_Khadamat.Value

@@ -20,6 +20,16 @@ Public Class frm_S_ADD_Convert
     Public Sub CmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSave.Click
         If Z_Groh1.Check_Validate() = False Then Return
         If Z_Groh2.Check_Validate() = False Then Return
+        ' The new parent may be neither the address itself nor one below it (walked up through
+        ' Code_ST_GH, as deep as Get_ADD goes).
+        Dim xParent As Object = Z_Groh2.ID
+        For Depth As Integer = 1 To 50
+            If Val(xParent) <= 0 Then Exit For
+            If Val(xParent) = Val(Z_Groh1.ID) Then E_Error.MDL_MsgBox("جابجایی " & Z_Groh1.Text & " به زیر مجموعه خودش ممکن نیست") : Return
+            Dim xPa As New RALVELIN.Data.Databank.RALVELIN_ParametrCollection
+            xPa.Add("@Code_ST_ADD", SqlDbType.Int, Val(xParent))
+            xParent = E_Data.Find_Data(Me, "Select Code_ST_GH From ST_ADD Where Code_ST_ADD = @Code_ST_ADD", xPa.Params)
+        Next
         If E_Error.MDL_MsgBox("مایل به جابجایی " & Z_Groh1.Text & " به زیر مجموعه " & Z_Groh2.Text & " هستید؟", RALVELIN.Error.RALVELIN_Error.Noe_Msgbox.Question) <> MsgBoxResult.Yes Then Return
 
         Dim SQL_Save As String
