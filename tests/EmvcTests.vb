@@ -64,6 +64,11 @@ Public Class EmvcTests
     End Sub
 
     <Fact>
+    Public Sub Report_Prints_A_Payment_Amount_In_Words()
+        Assert.Contains("dbo.Fun_Convert_Number_To_Alphabet(Price_F_Pardakht) AS ", New Cls_F_N_Pardakht().RENMENO_Report())
+    End Sub
+
+    <Fact>
     Public Sub Load_Fills_Values_From_The_First_Row()
         Dim DT As New DataTable
         DT.Columns.Add("Code_C_Meeting", GetType(Integer))

@@ -162,6 +162,24 @@ Public Class SalesTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub A_fixed_commission_amount_stays_when_a_line_is_added()
+        Seed_Service(0)
+        Try
+            Dim Invoice As frm_K_Khadamat = Opened(Of frm_K_Khadamat)(Sub() CrmHarness.Main_Form().MT_K_Khadamat.PerformClick())
+            CrmHarness.UI(Sub()
+                              Invoice.Code_Contacts.Value = 9501
+                              Invoice.CB_Porsant.SelectedIndex = 2
+                              Invoice.Porsant_Price.Value = 30000
+                          End Sub)
+            Add_Line(Invoice, 1)
+            Assert.Equal(30000.0, CrmHarness.UI(Function() Invoice.Porsant_Price.Value))
+            CrmHarness.UI(Sub() Invoice.CmdExit.PerformClick())
+        Finally
+            Clean_Service()
+        End Try
+    End Sub
+
     ''' <summary>The appointment of contact 9501 made in its form, with service 9501 ticked, in reservation kind 1551.</summary>
     Private Shared Function Saved_Appointment() As Long
         Dim Nobat As frm_K_Nobat = Opened(Of frm_K_Nobat)(Sub() CrmHarness.Main_Form().MT_K_Nobat.PerformClick())

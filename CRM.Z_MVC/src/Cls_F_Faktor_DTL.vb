@@ -108,20 +108,22 @@ using " & Name_TMP & " as s
  "
         Sql += "WHEN MATCHED then
      UPDATE SET "
-        Sql += All_Filds_Update("", "S.").Replace("S." & Code_F_Faktor.DB_Name, "S." & Code_F_Faktor.DB_Name)
+        Sql += All_Filds_Update("", "S.").Replace("S." & Code_F_Faktor.DB_Name, "@" & Code_F_Faktor.DB_Name)
         Sql += "
      WHEN  NOT MATCHED then"
         ' Column list and VALUES both come from All_Filds, which keeps their order in step.
         Sql += "
-           INSERT  " & All_Filds(Nothing) & " "
+           INSERT  (" & All_Filds(Nothing) & ") "
         Sql += "
-           VALUES " & All_Filds("S.").Replace("S." & Code_F_Faktor.DB_Name, "S." & Code_F_Faktor.DB_Name) & " "
+           VALUES (" & All_Filds("S.").Replace("S." & Code_F_Faktor.DB_Name, "@" & Code_F_Faktor.DB_Name) & ") "
+        Sql += "
+     WHEN NOT MATCHED BY SOURCE AND T." & Code_F_Faktor.DB_Name_Param(, ) & " then DELETE"
         ' SQL Server requires MERGE to end with a semicolon before the next statement.
         Sql += ";
-        update " & Code_F_Faktor.DB_Name & " 
+        update F_Faktor 
         set "
         Sql += "Prcie_Mosavab =
-        dbo.CalePriceEndF(Code_F_Faktor)"
+        dbo.CalePriceEndF(Code_F_Faktor) where " & Code_F_Faktor.DB_Name_Param(,)
         Return Sql
     End Function
 

@@ -50,7 +50,7 @@ Public Class Cls_F_N_Pardakht
         Me.CH_Sarresid = New V_Object("CH_Sarresid", "Expiration date of the check", V_Object.DataType.Dt_Date, 0, False, V_Object.List_View_Type.Lv_Show)
         ' The same ordering rule applies here: Price_F_Pardakht must already exist because its
         ' DB_Name is built into this name.
-        Me.Price_Horof = New V_Object("Amount in words " + Me.Price_F_Pardakht.DB_Name + "", "", V_Object.DataType.Dt_String, 50, True, V_Object.List_View_Type.Lv_Only_Report)
+        Me.Price_Horof = New V_Object("dbo.Fun_Convert_Number_To_Alphabet(" + Me.Price_F_Pardakht.DB_Name + ")", "", V_Object.DataType.Dt_String, 50, True, V_Object.List_View_Type.Lv_Only_Report)
         Me.Level_U = New V_Object("Level_U", "Access level", V_Object.DataType.Dt_Int_List, 0, True, V_Object.List_View_Type.Lv_None)
         Me.Status = New V_Object("Status", "Statuse", V_Object.DataType.Dt_Int_List, 0, True, V_Object.List_View_Type.Lv_Hide)
         Me.Code_User = New V_Object("Code_User", "Operator code", True, 200, V_Object.List_View_Type.Lv_Hide, False)

@@ -404,10 +404,11 @@ Public Class frm_K_Khadamat
         Me.Price_Kol.Tag = PMjmoe
 
         Me.Price_Kala.Tag = 1
-        ' A Tag of -1 tells RENMENO to keep the discount and voucher when lines are reloaded, so they
-        ' survive quantity edits once set.
+        ' A Tag of -1 tells RENMENO to keep the discount, voucher and commission amount when lines
+        ' are reloaded, so they survive quantity edits once set.
         Me.Takhfif_K_Khadamat.Tag = -1
         Me.Price_Bon.Tag = -1
+        Me.Porsant_Price.Tag = -1
         ' Index 1 means a percent of the invoice, so commission follows the payable total.
         ' Example: 1,020,000 at 5 gives 51,000. Other modes keep whatever is in Porsant_Price.
         If Me.CB_Porsant.SelectedIndex = 1 Then
