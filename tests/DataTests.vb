@@ -7,7 +7,7 @@ Imports Xunit
 Public Class DataCollection
 End Class
 
-''' <summary>Databank against the SQL Server stand-in: queries with parameters, identities, duplicate keys, transactions, codes, backup.</summary>
+''' <summary>Databank against the SQL Server stand-in: queries with parameters, identities, duplicate keys, transactions, codes, table copies, backup.</summary>
 <Collection("Data")>
 Public Class DataTests
     Implements IDisposable
@@ -115,6 +115,19 @@ Public Class DataTests
         Assert.True(Insert(5, "A"))
         Assert.True(Insert(9, "B"))
         Assert.Equal(10.0, E_Data.Max_Data(Nothing, Table, "Code"))
+    End Sub
+
+    <Fact>
+    Public Sub Table_To_SQL_Keeps_The_Fraction_Of_A_Decimal()
+        Dim Dt As New DataTable
+        Dt.Columns.Add("Price", GetType(Decimal))
+        Dt.Rows.Add(12.5D)
+        Try
+            Assert.True(E_Data.Table_To_SQL(Nothing, Table & "_Copy", Dt))
+            Assert.Equal(12.5D, CDec(E_Data.Find_Data(Nothing, "SELECT Price FROM " & Table & "_Copy")))
+        Finally
+            E_Data.Sql_Command(Nothing, "DROP TABLE " & Table & "_Copy", False)
+        End Try
     End Sub
 
     <Fact>

@@ -91,6 +91,38 @@ Public Class ToolsScreensTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Form_Maker_new_table_gets_its_placeholder_row()
+        Dim Tmp As String = Pub.Get_TMP_Name("TMP_FM_Table", False)
+        Dim T As New frm_FM_Table(Nothing)
+        Try
+            T.Show()
+            Assert.Equal(1, CInt(Scalar("Select Count(*) From FM_Table Where [Name] = '" & Tmp & "'")))
+        Finally
+            T.Dispose()
+            Data.Sql_Command(Nothing, "Delete From FM_Table Where [Name] = '" & Tmp & "'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Form_Maker_attachments_saved_again_are_not_doubled()
+        Dim Table As String = "Table_A" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim A As New Z_Atach
+        A.File_Atachs.Add(New Z_Atach.File_Atach With {.FileName = "a.txt", .FileByte = New Byte() {1, 2, 3}})
+        Dim F As New FM_Filde(Enum_Fild_Type.T_Atach, "Atach", "", "", "", False, False, False, False, Nothing, "", 0) With {.xObj = A}
+        Dim C As New FM_Create_Object(Nothing, 300, "", "", Table, 7)
+        Try
+            ' Saved, loaded back into the control as the record is opened, and saved again.
+            C.Value_Save(F)
+            C.Value_Load(F, Nothing)
+            Assert.Equal("a.txt", A.File_Atachs.Single.FileName)
+            C.Value_Save(F)
+            Assert.Equal(1, CInt(Scalar("Select Count(*) From E_Atachment Where Table_Code = '" & Table & "' And ID_Code = 7")))
+        Finally
+            Data.Sql_Command(Nothing, "Delete From E_Atachment Where Table_Code = '" & Table & "'")
+        End Try
+    End Sub
+
     ''' <summary>A one-sheet .xlsx workbook (Code, Name) written with DotNetZip.</summary>
     Friend Shared Sub Write_Sheet(Path As String, Sheet As String, ParamArray Rows()() As Object)
         Const Rel As String = "http://schemas.openxmlformats.org/officeDocument/2006/relationships"

@@ -151,25 +151,26 @@ Module Mdls_Update
             RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER TABLE dbo.AT_Kala	DROP CONSTRAINT FK_AT_Kala_AT_Vahed", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER TABLE dbo.AT_Amval_Dtl	DROP CONSTRAINT FK_AT_Amval_Dtl_AT_Vahed", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "DROP TABLE [dbo].[AT_Vahed]", True, "", Nothing)
+            ' The columns become int first, so they hold the prefixed codes and match ID_SC, which
+            ' the foreign key needs.
+            RALVELIN_Data.Sql_Command(frm_ST_Load, "Alter Table AT_Kala Alter Column Code_AT_Vahed int Not Null", True, "", Nothing)
+            RALVELIN_Data.Sql_Command(frm_ST_Load, "Alter Table AT_Amval_Dtl Alter Column Code_AT_Vahed int Not Null", True, "", Nothing)
             ' Old codes get the same '100' prefix used for ID_SC, so each one names its copied
             ' SUB_Child row.
             RALVELIN_Data.Sql_Command(frm_ST_Load, "Update AT_Kala Set Code_AT_Vahed = '100' + ltrim(Code_AT_Vahed)", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "Update AT_Amval_Dtl Set Code_AT_Vahed = '100' + ltrim(Code_AT_Vahed)", True, "", Nothing)
-            ' The column becomes int so it matches ID_SC, which the foreign key needs.
-            RALVELIN_Data.Sql_Command(frm_ST_Load, "Alter Table AT_Kala Alter Column Code_AT_Vahed int Not Null", True, "", Nothing)
-            RALVELIN_Data.Sql_Command(frm_ST_Load, "Alter Table AT_Amval_Dtl Alter Column Code_AT_Vahed int Not Null", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER TABLE dbo.AT_Kala ADD CONSTRAINT FK_AT_Kala_SUB_Child FOREIGN KEY (Code_AT_Vahed) REFERENCES dbo.SUB_Child(ID_SC) ", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER TABLE dbo.AT_Kala SET (LOCK_ESCALATION = TABLE)", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER TABLE dbo.AT_Amval_Dtl ADD CONSTRAINT FK_AT_Amval_Dtl_SUB_Child FOREIGN KEY (Code_AT_Vahed) REFERENCES dbo.SUB_Child(ID_SC)", True, "", Nothing)
             ' Cost codes follow the same sequence with prefix '102': drop the key to AT_Hazine,
-            ' rewrite, widen to int, then point at SUB_Child.
+            ' widen to int, rewrite, then point at SUB_Child.
             RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER TABLE dbo.A_Enteghal DROP CONSTRAINT FK_A_Enteghal_AT_Hazine", True, "", Nothing)
-            RALVELIN_Data.Sql_Command(frm_ST_Load, "Update A_Enteghal Set Code_AT_Hazine = '102' + ltrim(Code_AT_Hazine)", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "Alter Table A_Enteghal Alter Column Code_AT_Hazine int Not Null", True, "", Nothing)
+            RALVELIN_Data.Sql_Command(frm_ST_Load, "Update A_Enteghal Set Code_AT_Hazine = '102' + ltrim(Code_AT_Hazine)", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER TABLE dbo.A_Enteghal ADD CONSTRAINT FK_A_Enteghal_SUB_Child_Hazine FOREIGN KEY (Code_AT_Hazine) REFERENCES dbo.SUB_Child(ID_SC) ", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER TABLE dbo.A_Tahvil DROP CONSTRAINT FK_A_Tahvil_AT_Hazine", True, "", Nothing)
-            RALVELIN_Data.Sql_Command(frm_ST_Load, "Update A_Tahvil Set Code_AT_Hazine = '102' + ltrim(Code_AT_Hazine)", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "Alter Table A_Tahvil Alter Column Code_AT_Hazine int Not Null", True, "", Nothing)
+            RALVELIN_Data.Sql_Command(frm_ST_Load, "Update A_Tahvil Set Code_AT_Hazine = '102' + ltrim(Code_AT_Hazine)", True, "", Nothing)
             RALVELIN_Data.Sql_Command(frm_ST_Load, "ALTER TABLE dbo.A_Tahvil ADD CONSTRAINT FK_A_Tahvil_SUB_Child_Hazine FOREIGN KEY (Code_AT_Hazine) REFERENCES dbo.SUB_Child(ID_SC) ", True, "", Nothing)
 
             ' Runs only after both keys that referenced AT_Hazine are gone.

@@ -503,13 +503,13 @@ Public Class FM_Create_Object
                 Return DirectCast(MyFilde.xObj, Z_Time).Text
             Case Enum_Fild_Type.T_Pic
                 Return DirectCast(MyFilde.xObj, Z_Pic).Z_Save_Byte()
-            ' Attachments are not returned as a column value. When the command on the attachment
-            ' table for this Table_Code and ID_Code succeeds, each file is zipped with Pass_Atach
+            ' Attachments are not returned as a column value. When the old rows of the attachment
+            ' table for this Table_Code and ID_Code are deleted, each file is zipped with Pass_Atach
             ' and inserted as its own row. Inserting stops at the first failed row, and the case
             ' ends at Return Nothing.
             Case Enum_Fild_Type.T_Atach
                 Dim Atx As Z_Atach.File_Atach
-                If E_Data.ExecuteNonquery(MyForm, "Select * from " & E_AtachDBName & " where Table_Code = '" & Replace(MyTable_Name, "'", "''") & "' and ID_Code=" & ID_Code, True) Then
+                If E_Data.ExecuteNonquery(MyForm, "Delete from " & E_AtachDBName & " where Table_Code = '" & Replace(MyTable_Name, "'", "''") & "' and ID_Code=" & ID_Code, True) Then
                     For Each Atx In DirectCast(MyFilde.xObj, Z_Atach).File_Atachs
                         If Not Atach_Save_SQL(Atx.FileName, Atx.ZipByte(Pass_Atach), Atx.FileType) Then
                             Exit For
@@ -626,7 +626,8 @@ Public Class FM_Create_Object
         For i As Integer = 0 To dbl.Rows.Count - 1
             aa = dbl.Rows(i)("Atach")
             xAtach(i).FileName = dbl.Rows(i)("File_Atach")
-            xAtach(i).FilePath = dbl.Rows(i)("FilePath")
+            ' FilePath carries the row's ID, not a disk path (Atach_Save_SQL writes no path).
+            xAtach(i).FilePath = dbl.Rows(i)("ID")
             xAtach(i).FileType = dbl.Rows(i)("Noe_file")
             xAtach(i).IS_SQL_Saves = True
             Dim Str As String

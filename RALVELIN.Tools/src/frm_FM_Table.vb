@@ -9,8 +9,8 @@ Public Class frm_FM_Table
     Public Sub New(ByVal Name_Table As String)
         InitializeComponent()
         ' The parameter shadows the field, so the "Table_" prefix is added before the name is
-        ' stored; "Orders" is kept as "Table_Orders".
-        Name_Table = "Table_" + Name_Table
+        ' stored; "Orders" is kept as "Table_Orders". No name (a new table) stays Nothing.
+        If Name_Table <> Nothing Then Name_Table = "Table_" + Name_Table
         Me.Name_Table = Name_Table
         Me.BackColor = zForm_BackColor
         CmdSave.BackColor = zcmd_BackColor

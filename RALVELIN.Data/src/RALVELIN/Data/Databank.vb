@@ -967,7 +967,7 @@ L1:
                 Case "SYSTEM.STRING"
                     sqlsc.AppendFormat(" [NVARCHAR]({0}) ", IIf(table.Columns(i).MaxLength = -1, 4000, table.Columns(i).MaxLength))
                 Case "SYSTEM.DECIMAL"
-                    sqlsc.Append(" [Decimal] ")
+                    sqlsc.Append(" [Decimal](38, 10) ")
                     IS_Date = True
                 Case "SYSTEM.DATETIME"
                     sqlsc.Append(" [DateTime] ")
@@ -985,7 +985,7 @@ L1:
                     sqlsc.AppendFormat(" [VARBINARY](MAX) ")
                     IS_Date = True
                 Case Else
-                    sqlsc.AppendFormat(" [NVARCHAR]({0}) ", IIf(table.Columns(i).MaxLength = -1, 5000, table.Columns(i).MaxLength))
+                    sqlsc.AppendFormat(" [NVARCHAR]({0}) ", IIf(table.Columns(i).MaxLength = -1, 4000, table.Columns(i).MaxLength))
 
             End Select
 

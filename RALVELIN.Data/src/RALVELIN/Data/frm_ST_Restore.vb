@@ -13,6 +13,8 @@ Public Class frm_ST_Restore
 
     Public E_Data As Databank
     Dim DIR_RESTORE As String
+    ' The backup set shown (its Position in the file), which the restore then reads.
+    Dim File_Position As Integer = 1
 
 
     Public Sub New(ByVal E_Data As Databank)
@@ -42,6 +44,7 @@ Public Class frm_ST_Restore
         ' RESTORE HEADERONLY returns one row per backup set. The last row describes the newest
         ' set.
         Dim in_last As Integer = dt.Rows.Count - 1
+        File_Position = dt.Rows(in_last).Item("Position")
         LI_BackupName.Text = AppGlobals2.PublicTools.Null_Load(dt.Rows(in_last).Item("BackupName"))
         LI_ServerName.Text = dt.Rows(in_last).Item("ServerName")
         LI_DatabaseName.Text = dt.Rows(in_last).Item("DatabaseName")
@@ -163,7 +166,7 @@ Public Class frm_ST_Restore
         ' the same batch.
         If is_close_program Then txt &= "alter database " & database_name & " set single_user with rollback immediate " & vbCrLf
         ' The path's single quotes are doubled so it stays inside the T-SQL string literal.
-        txt &= "Restore Database " & database_name & " from disk='" & Replace(file_backup, "'", "''") & "' WITH FILE=1, NOUNLOAD, STATS=30" & vbCrLf
+        txt &= "Restore Database " & database_name & " from disk='" & Replace(file_backup, "'", "''") & "' WITH FILE=" & File_Position & ", NOUNLOAD, STATS=30" & vbCrLf
         ' The line break is plain whitespace to SQL Server, so this comma continues the WITH
         ' option list. REPLACE lets the restore overwrite an existing database.
         If is_Replace Then txt &= ", REPLACE" & vbCrLf
