@@ -42,6 +42,17 @@ Public Class ViewsTests
     End Sub
 
     <Fact>
+    Public Sub Viewer_with_no_dashboard_to_list_removes_its_wait_message()
+        Dim Conn As New RALVELIN.Public.Poblic.SQL_Conn With {.db_Server = "127.0.0.1", .db_Database = "CRM"}
+        Using Viewer As New frm_D_Viewer(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()), Conn)
+            ' What Load does: the wait message, then the list of the (missing) folder.
+            Viewer.E_Public.Mdl_Wait(Viewer)
+            Viewer.L_Data()
+            Assert.Empty(Viewer.Controls.Find("Z_Wait_Panel", False))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Map_layers_built_from_rows_hold_their_own_points_with_longitude_as_x()
         ' Columns as GIS_MAP reads them: layer kind, layer name, code, caption, description, x (longitude), y (latitude).
         Dim Rows As New DataTable

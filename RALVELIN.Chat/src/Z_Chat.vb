@@ -63,11 +63,12 @@ Public Class Z_Chat
         Else
             If Split(Name_Server, ".").Length <> 4 Then
                 LocalIP = System.Net.Dns.GetHostAddresses(Name_Server)
+                ' The address at DNS_Index is the one just tried (set by SetSession or the last
+                ' retry), so advance first to retry the following address. Each call makes only
+                ' one retry.
+                DNS_Index += 1
                 If LocalIP.Length > DNS_Index Then
                     AppState.ServerIp = LocalIP(DNS_Index).ToString
-                    ' Advance the index so the next failed Login tries the following address. Each
-                    ' call makes only one retry.
-                    DNS_Index += 1
                     m_Chat = New Chat_Client(Chat_Client.Noe_Software.CRM, AppState.CurrentUser.z_User.Code_User, AppState.CurrentUser.z_User.Name_User, AppState.ServerIp, AppState.ServerPort)
                     m_Chat.Enabled = True
                     Return m_Chat.Enabled

@@ -115,8 +115,8 @@ Public Class frm_D_Viewer : Inherits RALVELIN.Tools.Form
             E_Error.Error_Box(EX, Me, True, EX.Message & " - Error Open File " & FileName)
         Finally
             ' Setting SelectedIndex fires SelectedIndexChanged, which loads the first layout and
-            ' removes the wait message shown during Load.
-            If ReportSelector.Items.Count > 0 Then ReportSelector.SelectedIndex = 0
+            ' removes the wait message shown during Load. With no layout listed it is removed here.
+            If ReportSelector.Items.Count > 0 Then ReportSelector.SelectedIndex = 0 Else E_Public.Mdl_Wait_Remove(Me)
         End Try
 
     End Sub

@@ -181,14 +181,15 @@ errHndl:
         If Len(response) > 1 Then
             ReciveSms = response.Split("$"c)
             For i As Integer = 0 To ReciveSms.Length - 1
-                ' Record layout: field 0 is the sender, 1 the text, 3 the date; field 2 is not
-                ' read. The caller must size all four arrays to at least the record count.
+                ' Record layout: sender, text, a field that is not read, date. The text may hold
+                ' hyphens, so the date is the last field and the text all between the first and the
+                ' last two. The caller must size all four arrays to at least the record count.
                 senders(i) = ReciveSms(i).Split("-"c)(0)
-                texts(i) = ReciveSms(i).Split("-"c)(1)
+                texts(i) = String.Join("-", ReciveSms(i).Split("-"c), 1, ReciveSms(i).Split("-"c).Length - 3)
                 ' These ids are positions 0, 1, 2 and so on, not ids from the service.
                 ids(i) = i
                 ' The date text is converted using the current culture.
-                receiveDates(i) = ReciveSms(i).Split("-"c)(3)
+                receiveDates(i) = ReciveSms(i).Split("-"c)(ReciveSms(i).Split("-"c).Length - 1)
             Next
             Return ReciveSms.Length
         Else

@@ -124,9 +124,6 @@ Public Class GIS_MAP
             Shape_field.Width = 100
             Shape_Points.EditInsertField(Shape_field, 0)
 
-            Shape_Points.StopEditingShapes(True)
-            Shape_Points.Save()
-
             Dim Shape_Point As New MapWinGIS.Shape
             Dim Point_GIS As New MapWinGIS.Point
             Dim b As Boolean
@@ -149,6 +146,9 @@ Public Class GIS_MAP
                 b = Shape_Points.EditCellValue(Shape_Points.FieldIndexByName("Lon"), 0, Point_GIS.x)
                 b = Shape_Points.EditCellValue(Shape_Points.FieldIndexByName("Lat"), 0, Point_GIS.y)
             Next
+
+            Shape_Points.StopEditingShapes(True)
+            Shape_Points.Save()
 
             Return Shape_Points
         Catch ex As Exception
