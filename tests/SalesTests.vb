@@ -148,23 +148,9 @@ Public Class SalesTests
     End Sub
 
     <Fact>
-    Public Sub A_service_line_takes_the_price_of_the_contacts_tier()
+    Public Sub A_service_line_takes_the_price_of_the_contacts_tier_and_keeps_a_fixed_commission()
         ' Noe_Price 2 is the third price.
         Seed_Service(2)
-        Try
-            Dim Invoice As frm_K_Khadamat = Opened(Of frm_K_Khadamat)(Sub() CrmHarness.Main_Form().MT_K_Khadamat.PerformClick())
-            CrmHarness.UI(Sub() Invoice.Code_Contacts.Value = 9501)
-            Add_Line(Invoice, 1)
-            Assert.Equal(150000.0, CrmHarness.UI(Function() Invoice.Price_Kala.Value))
-            CrmHarness.UI(Sub() Invoice.CmdExit.PerformClick())
-        Finally
-            Clean_Service()
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub A_fixed_commission_amount_stays_when_a_line_is_added()
-        Seed_Service(0)
         Try
             Dim Invoice As frm_K_Khadamat = Opened(Of frm_K_Khadamat)(Sub() CrmHarness.Main_Form().MT_K_Khadamat.PerformClick())
             CrmHarness.UI(Sub()
@@ -173,6 +159,8 @@ Public Class SalesTests
                               Invoice.Porsant_Price.Value = 30000
                           End Sub)
             Add_Line(Invoice, 1)
+            Assert.Equal(150000.0, CrmHarness.UI(Function() Invoice.Price_Kala.Value))
+            ' A fixed commission amount survives the reload of the lines.
             Assert.Equal(30000.0, CrmHarness.UI(Function() Invoice.Porsant_Price.Value))
             CrmHarness.UI(Sub() Invoice.CmdExit.PerformClick())
         Finally
