@@ -131,6 +131,23 @@ Public Class DataTests
     End Sub
 
     <Fact>
+    Public Sub Table_To_SQL_Hands_The_Copy_To_The_Merge_Procedure()
+        ' A merge procedure of this run that stores the table name it is given.
+        Dim Proc As String = "PR_Merg_" & Table
+        Assert.True(E_Data.Sql_Command(Nothing, "CREATE PROCEDURE " & Proc & " @Table_Name VARCHAR(100), @Table_NameTmp VARCHAR(100), @Is_Date_Check BIT, @Is_Ident BIT, @Is_Delete BIT, @Column2 VARCHAR(100) AS INSERT INTO " & Table & " (Code, Name) VALUES (1, @Table_Name)"))
+        Dim Dt As New DataTable
+        Dt.Columns.Add("Code", GetType(Integer))
+        Dt.Columns.Add("Name", GetType(String))
+        Dt.Rows.Add(5, "A")
+        Try
+            Assert.True(E_Data.Table_To_SQL(Nothing, Table, Dt, "Code, Name", False, PR_Merg_Sync:=Proc))
+            Assert.Equal(Table, CStr(E_Data.Find_Data(Nothing, "SELECT Name FROM " & Table & " WHERE Code = 1")))
+        Finally
+            E_Data.Sql_Command(Nothing, "DROP PROCEDURE " & Proc, False)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Backup_Then_Restore_Brings_The_Row_Back()
         ' A scratch database, so the shared CRM database is never replaced.
         Dim Db As String = "RALVELIN_DataTest_" & Guid.NewGuid().ToString("N").Substring(0, 8)

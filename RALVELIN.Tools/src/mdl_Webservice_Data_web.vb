@@ -268,7 +268,13 @@ Module Mdl_Webservice_Data_Web
             ' Decompression reads from the start of the copied payload, after the 4-byte prefix
             ' has been skipped.
             Using g As New GZipStream(st, CompressionMode.Decompress)
-                g.Read(db, 0, db.Length)
+                ' One Read may return fewer bytes than asked, so read until the buffer is full.
+                Dim n As Integer = 0
+                Do While n < db.Length
+                    Dim r As Integer = g.Read(db, n, db.Length - n)
+                    If r = 0 Then Exit Do
+                    n += r
+                Loop
             End Using
 
             Return Encoding.Unicode.GetString(db, 0, db.Length)

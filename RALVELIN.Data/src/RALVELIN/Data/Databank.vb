@@ -768,7 +768,7 @@ L1:
             Try
                 Dim myComm As New SqlCommand
                 myComm.CommandType = CommandType
-                myComm.CommandText = AppGlobals2.PublicTools.ConvertCharArabicToPersian(CommandText) & vbCrLf & "SELECT SCOPE_IDENTITY();"
+                myComm.CommandText = AppGlobals2.PublicTools.ConvertCharArabicToPersian(CommandText) & If(CommandType = CommandType.Text, vbCrLf & "SELECT SCOPE_IDENTITY();", "")
                 If Params IsNot Nothing Then
                     For Each exSpc As RALVELIN_Parametr In Params
                         myComm.Parameters.Add(exSpc.To_SQL_Paramter)
@@ -897,7 +897,7 @@ L1:
                         cpy_sql.WriteToServer(MyTable)
                     End Using
                     If ExtraCommand <> Nothing Then ExecuteNonquery(Meform, ExtraCommand.Replace("@number", Tmp_Table_Name), CommandType.Text, Params.Params)
-                    If ExecuteNonquery(Meform, DatabaseName & PR_Merg_Sync & "]", CommandType.Text, Params.Params) Then
+                    If ExecuteNonquery(Meform, DatabaseName & PR_Merg_Sync, CommandType.StoredProcedure, Params.Params) Then
                         Return True
                     Else
                         Error_Back = Exp.Message

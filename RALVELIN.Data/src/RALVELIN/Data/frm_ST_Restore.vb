@@ -158,7 +158,7 @@ Public Class frm_ST_Restore
         E_Data.Dir_Server(-1)
         ' The session moves to master because a database cannot be restored while this connection
         ' is using it.
-        If E_Data.Database_Open("master", "master", "\") = False Then Return False
+        If E_Data.Database_Open("master", "master", "\") = False Then GoTo 1
 
         txt = Nothing
         ' ROLLBACK IMMEDIATE ends other sessions so the restore can get exclusive access.
@@ -177,7 +177,7 @@ Public Class frm_ST_Restore
         Call AppGlobals2.ErrorHandler.MDL_MsgBox("اطلاعات با موفقیت بازیابی شد", Noe_Msgbox.ME_Msgbox_Information, "", Noe_Button.ME_button_YesNo)
         E_Data.Delete_TMP_View()
         Return True
-1:      If E_Data.Database_Open(database_name, database_name, "\") = False Then Return False
+1:      If E_Data.Database_Open(database_name, database_name, "\") = False Then Call AppGlobals2.PublicTools.Mdl_Wait_Remove(frm) : Return False
         Call AppGlobals2.PublicTools.Mdl_Wait_Remove(frm)
         Return False
     End Function
