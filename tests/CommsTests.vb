@@ -50,8 +50,13 @@ Public Class CommsTests
         Dim A As New Chat_Client(Chat_Client.Noe_Software.CRM, 1, "علی", "127.0.0.1", Port)
         Dim B As New Chat_Client(Chat_Client.Noe_Software.CRM, 2, "رضا", "127.0.0.1", Port)
         Dim Got As MessageEventArgs = Nothing
+        Dim Texts As New Concurrent.ConcurrentQueue(Of String)
         AddHandler B.Recived, Sub(S As Object, E As MessageEventArgs)
-                                  If E.Message = "سلام، خوبی؟" Then Got = E
+                                  Texts.Enqueue(E.Message)
+                                  If E.Message <> "سلام، خوبی؟" Then Return
+                                  Got = E
+                                  ' B's reader is held here, so the next two messages wait in its socket and come in one read.
+                                  Thread.Sleep(500)
                               End Sub
         Try
             A.Enabled = True
@@ -61,6 +66,10 @@ Public Class CommsTests
             Assert.True(WaitFor(Function() Got IsNot Nothing))
             Assert.Equal(1L, Got.User_Send)
             Assert.Equal("علی", Got.User_Send_Name)
+            A.Send("2", "دوم", Chat_Client.Noe_Event_Chat.Chat_Send)
+            A.Send("2", "سوم", Chat_Client.Noe_Event_Chat.Chat_Send)
+            Assert.True(WaitFor(Function() Texts.Contains("سوم")))
+            Assert.Contains("دوم", Texts)
         Finally
             A.Dispose()
             B.Dispose()

@@ -79,7 +79,46 @@ Public Class ViewsTests
         Assert.Equal(51.42, CDbl(Contacts.CellValue(Contacts.FieldIndexByName("Lon"), Ali)))
         Assert.Equal(35.7, CDbl(Contacts.CellValue(Contacts.FieldIndexByName("Lat"), Ali)))
         Assert.Equal("Ali", Contacts.CellValue(Contacts.FieldIndexByName("Caption"), Ali))
+        ' The same layers handed over as a dictionary give the same shapefiles.
+        Assert.Equal(2, New GIS_MAP(Map.Z_Layers).Convert_TO_Shape()(1).NumShapes)
     End Sub
+
+    <Fact>
+    Public Sub Map_form_used_again_and_saved_without_a_pick_returns_no_point()
+        ' The CRM keeps one map form: opened first on a contact's saved point, then for a contact with none.
+        Dim UI As Form = UiThread.Form()
+        Dim Map As frm_Map = UI.Invoke(Function() New frm_Map(Nothing, Nothing))
+        Dim Box As AxMapWinGIS.AxMap = UI.Invoke(Function() Map.Controls.Find("AxMap1", True)(0))
+        Dim Point As GIS_Z_Point = Nothing
+        Dim Done As Boolean = False
+        Try
+            UI.BeginInvoke(Sub() Done = Map.SET_New(New GIS_MAP(New DataTable), False, False, Point, New GIS_Z_Point(0, "Ali", "", 51.42, 35.7)))
+            ' The saved point is put on the map when the load timer ticks.
+            Assert.True(Wait(Function() Map.Visible AndAlso Math.Abs(Box.Extents.xMin + Box.Extents.xMax - 2 * 51.42) < 0.001))
+            UI.Invoke(Sub() Map.CmdSave_Click(Nothing, Nothing))
+            Assert.True(Wait(Function() Done))
+            Assert.Equal(51.42, Point.X)
+
+            Done = False
+            UI.BeginInvoke(Sub() Done = Map.SET_New(New GIS_MAP(New DataTable), False, False, Point))
+            Assert.True(Wait(Function() Map.Visible))
+            UI.Invoke(Sub() Map.CmdSave_Click(Nothing, Nothing))
+            Assert.True(Wait(Function() Done))
+            ' X + Y = 0 is what the caller takes as no point picked.
+            Assert.Equal(0.0, Point.X + Point.Y)
+        Finally
+            UI.Invoke(Sub() Map.Dispose())
+        End Try
+    End Sub
+
+    ''' <summary>Checks the condition on the UI thread until it holds or 10 s pass.</summary>
+    Private Shared Function Wait(ByVal Check As Func(Of Boolean)) As Boolean
+        For I As Integer = 1 To 100
+            If CBool(UiThread.Form().Invoke(Check)) Then Return True
+            Threading.Thread.Sleep(100)
+        Next
+        Return False
+    End Function
 
     <Fact>
     Public Sub Scheduler_shows_the_appointments_handed_over_from_a_table()

@@ -206,52 +206,57 @@ Public Class Chat_Client
 
             ComandStr = textEncoding.GetString(receiveBuffer, 0, bytesRead)
 
-            If Left(ComandStr, 1) = "ا" Then
-                Dim DS() = Split(ComandStr, "،")
-                For IJ = 1 To DS.Length - 1
-                    DS(IJ) = RALVELIN_Public.Mdl_DecryptStr(DS(IJ), "^")
-                Next
+            ' Each message starts with "ا" and its fields are Base64, so a read holding several
+            ' messages is split before each "ا". With no end marker, a message cut across two reads
+            ' is still not joined.
+            For Each ComandStr In Text.RegularExpressions.Regex.Split(ComandStr, "(?=ا)")
+                If Left(ComandStr, 1) = "ا" Then
+                    Dim DS() = Split(ComandStr, "،")
+                    For IJ = 1 To DS.Length - 1
+                        DS(IJ) = RALVELIN_Public.Mdl_DecryptStr(DS(IJ), "^")
+                    Next
 
-                Try
-                    Dim Noe_Event As Noe_Event_Chat = CType( _
-                        Val(Mid(DS(0), 2, 1)) _
-                        , Noe_Event_Chat)
-                    Select Case Noe_Event
+                    Try
+                        Dim Noe_Event As Noe_Event_Chat = CType( _
+                            Val(Mid(DS(0), 2, 1)) _
+                            , Noe_Event_Chat)
+                        Select Case Noe_Event
 
-                        Case Noe_Event_Chat.Chat_Client_Rec
-                        Case Noe_Event_Chat.Caht_Get_List_User
-                            RaiseEvent Refresh_User(Split(DS(1), "-"))
-                        Case Noe_Event_Chat.Chat_Server_Rec
-                            Send("", Now.ToString(), Noe_Event_Chat.Chat_Client_Rec)
-                        Case Noe_Event_Chat.Chat_Send, _
-                            Noe_Event_Chat.Chat_LogOut, Noe_Event_Chat.Chat_Login
-                            If Val(Mid(DS(0), 3, 1)) = softwareType Then
-                                Dim Re_User As String = DS(3)
-                                Dim Is_User As Boolean = False
-                                Dim RA() = Split(Re_User, "-")
-                                If RA.Length > 0 Then
-                                    For A = 0 To RA.Length - 1
-                                        If Val(RA(A)) = Code_User Then Is_User = True
-                                    Next
-                                    Is_User = Is_User Or (Re_User = "")
-                                    If Is_User Then
-                                        RaiseEvent Recived(Me, New MessageEventArgs(DS(4), CLng(Val(DS(1))), DS(2), Re_User))
+                            Case Noe_Event_Chat.Chat_Client_Rec
+                            Case Noe_Event_Chat.Caht_Get_List_User
+                                RaiseEvent Refresh_User(Split(DS(1), "-"))
+                            Case Noe_Event_Chat.Chat_Server_Rec
+                                Send("", Now.ToString(), Noe_Event_Chat.Chat_Client_Rec)
+                            Case Noe_Event_Chat.Chat_Send, _
+                                Noe_Event_Chat.Chat_LogOut, Noe_Event_Chat.Chat_Login
+                                If Val(Mid(DS(0), 3, 1)) = softwareType Then
+                                    Dim Re_User As String = DS(3)
+                                    Dim Is_User As Boolean = False
+                                    Dim RA() = Split(Re_User, "-")
+                                    If RA.Length > 0 Then
+                                        For A = 0 To RA.Length - 1
+                                            If Val(RA(A)) = Code_User Then Is_User = True
+                                        Next
+                                        Is_User = Is_User Or (Re_User = "")
+                                        If Is_User Then
+                                            RaiseEvent Recived(Me, New MessageEventArgs(DS(4), CLng(Val(DS(1))), DS(2), Re_User))
+                                        End If
                                     End If
                                 End If
-                            End If
-                            Select Case Noe_Event
-                                Case Noe_Event_Chat.Chat_Login, Noe_Event_Chat.Chat_LogOut
-                                    Threading.Thread.Sleep(50)
-                                    Send_Get_User()
-                            End Select
+                                Select Case Noe_Event
+                                    Case Noe_Event_Chat.Chat_Login, Noe_Event_Chat.Chat_LogOut
+                                        Threading.Thread.Sleep(50)
+                                        Send_Get_User()
+                                End Select
 
-                    End Select
+                        End Select
 
-                Catch ex As Exception
-                    AppState.LogException(ex)
-                End Try
+                    Catch ex As Exception
+                        AppState.LogException(ex)
+                    End Try
 
-            End If
+                End If
+            Next
         Loop
     End Sub
 

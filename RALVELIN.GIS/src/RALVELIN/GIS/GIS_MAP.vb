@@ -38,11 +38,12 @@ Public Class GIS_MAP
     End Sub
 
     ''' <summary>
-    ''' Name_Layer stays Nothing here, so Point_Default_Zoom returns Nothing even when Zoom_Location
-    ''' is set.
+    ''' Name_Layer takes the dictionary's keys in their order; an empty dictionary leaves it Nothing,
+    ''' as an empty table does.
     ''' </summary>
     Public Sub New(ByVal Z_Layers As Dictionary(Of String, GIS_Z_Layers))
         Me.Z_Layers = Z_Layers
+        If Z_Layers.Count > 0 Then Name_Layer = Z_Layers.Keys.ToArray
     End Sub
 
 #Region "Function"

@@ -120,6 +120,9 @@ Public Class frm_Map
         Next
 
         AxMap1.ClearDrawings()
+        ' No point is picked yet on this use; a point from an earlier use must not come back.
+        RD_Xn = 0
+        RD_Yn = 0
 
         ' Loading runs from a 500 ms timer because ShowDialog below blocks. The tick fires in the
         ' dialog's message loop once the form is up. IS_New also loads the .shp files from disk;
@@ -150,7 +153,7 @@ Public Class frm_Map
         ' Escape returns False and leaves Location unchanged.
         If Me.ShowDialog = Windows.Forms.DialogResult.Yes Then
             ' RD_Xn and RD_Yn hold the last picked point, or the preset Add_Location if nothing
-            ' was picked.
+            ' was picked, or zero, which the caller takes as no point.
             Location = New GIS_Z_Point(0, Nothing, Nothing, RD_Xn, RD_Yn)
             Return True
         Else
