@@ -61,6 +61,8 @@ Public Class EmvcTests
         Assert.Equal(SqlDbType.Int, T)
         ' Detail forms list a temp copy by swapping the table name after a space.
         Assert.DoesNotContain("MA_C_Meeting", Cls.RENMENO_SQL().Replace(" " & Cls.Z_Name_Table, " #TMP"))
+        ' Occasions are filtered on a bound date and type.
+        Assert.Equal(" AND [Date_S_Monasebat] = @Date_S_Monasebat AND [Noe_S_Monasebat] = @Noe_S_Monasebat", New CLs_S_Monasebat().Get_Monasebat())
     End Sub
 
     <Fact>

@@ -55,8 +55,8 @@ Public Class CLs_S_Monasebat
     End Function
     Public Function Get_Monasebat() As String
         ' The clause opens with " AND ", so the caller's query must already hold a WHERE condition
-        ' before it is appended.
-        Return " AND " & Date_S_Monasebat.DB_Name & "=" & Noe_S_Monasebat.DB_Name & " AND " & Date_S_Monasebat.DB_Name & "=" & Noe_S_Monasebat.DB_Name & ""
+        ' before it is appended. The caller binds the date and the type.
+        Return " AND " & Date_S_Monasebat.DB_Name_Param() & " AND " & Noe_S_Monasebat.DB_Name_Param()
     End Function
 
 

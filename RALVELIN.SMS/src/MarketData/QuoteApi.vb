@@ -4,7 +4,8 @@ Imports Newtonsoft.Json
 Namespace MarketData
 Module QuoteApi
     Public LoginName As String
-    Private ServerAddress As String
+    ' Configure replaces this default.
+    Private ServerAddress As String = "http://api.marketdata.example"
     Private AppId As String
     Public DealerCode As String
 
@@ -48,7 +49,7 @@ Module QuoteApi
     End Function
 
     Function RequestToken(ByVal series As String, ByVal contractDesc As String, ByRef errorCode As Integer) As Double
-        Dim client As New RestClient("http://api.marketdata.example/v1/quote/token")
+        Dim client As New RestClient(ServerAddress & "/v1/quote/token")
         Dim request As New RestRequest(Method.POST)
         request.AddHeader("AppId", AppId)
         request.AddParameter("DealerCode", DealerCode)
@@ -97,7 +98,7 @@ Module QuoteApi
             Array.Copy(series, index, seriesBatch, 0, size)
             Array.Copy(contracts, index, contractBatch, 0, size)
 
-            Dim client As New RestClient("http://api.marketdata.example/v1/quote/getDataByMultiSeries")
+            Dim client As New RestClient(ServerAddress & "/v1/quote/getDataByMultiSeries")
             Dim request As New RestRequest(Method.POST)
             request.AddHeader("AppId", AppId)
             request.AddParameter("DealerCode", DealerCode)
@@ -129,7 +130,7 @@ ErrorHandler:
     Function GetQuotes(ByRef series() As String, ByRef contracts() As String, ByRef values() As Double) As Integer
         On Error GoTo ErrorHandler
         Dim parts As String() = Nothing
-        Dim client As New RestClient("http://api.marketdata.example/v1/quote/getDataByMultiSeries")
+        Dim client As New RestClient(ServerAddress & "/v1/quote/getDataByMultiSeries")
         Dim request As New RestRequest(Method.POST)
         request.AddHeader("AppId", AppId)
         request.AddParameter("DealerCode", DealerCode)
@@ -162,7 +163,7 @@ ErrorHandler:
         Dim ids() As Long = {}
         ' Prices are sent as comma-joined text, so {1.5, 2} becomes "1.5,2".
         Dim instruments = String.Join(",", Array.ConvertAll(Of Double, String)(prices, Function(num) num.ToString()))
-        Dim url = "http://api.marketdata.example/v1/quote/minute?time=" & interval
+        Dim url = ServerAddress & "/v1/quote/minute?time=" & interval
         Dim client As New RestClient(url)
         Dim request As New RestRequest(Method.POST)
         request.AddHeader("AppId", AppId)
@@ -178,6 +179,7 @@ ErrorHandler:
                 Return Array.ConvertAll(Of String, Integer)(parts, Function(part) Integer.Parse(part))
             End If
         End If
+        Return Nothing
 ErrorHandler:
         MsgBox(Err.Description)
         Return Nothing
@@ -185,7 +187,7 @@ ErrorHandler:
 
     Function GetItems(ByRef values() As Double, ByRef codes() As String, ByRef names() As String, ByRef times() As Date) As Integer
         On Error GoTo ErrorHandler
-        Dim client As New RestClient("http://api.marketdata.example/v1/quote/minute?time=30")
+        Dim client As New RestClient(ServerAddress & "/v1/quote/minute?time=30")
         Dim request As New RestRequest(Method.POST)
         request.AddHeader("AppId", AppId)
         request.AddParameter("Sender", DealerCode)
@@ -215,6 +217,7 @@ ErrorHandler:
             End If
             Return Nothing
         End If
+        Return -1
 ErrorHandler:
         MsgBox(Err.Description)
         Return Err.Number

@@ -196,7 +196,8 @@ errHndl:
             Return 0
         End If
 errHndl:
-        Return Err.Number
+        ' An error comes back negative, so it can't be read as a message count.
+        Return -Err.Number
     End Function
     Public Function ProcessReceivedValue(value As String) As Integer
         On Error GoTo jude

@@ -140,18 +140,21 @@ Block:
         Dim SMSArray() As WS_Almas.ArrayList = Nothing
         Dim TempStr As String
         TempStr = mService.GetSMS(mUsername, mPassword, 1, ErrorCode, SMSArray)
-        ' With no messages the result is 0 and the output arrays stay unchanged; success returns
-        ' 1.
-        If SMSArray Is Nothing Then Return 0
+        ' With no messages the output arrays stay unchanged. The service's error code is returned,
+        ' 0 on success.
+        If SMSArray Is Nothing Then Return ErrorCode
+        ReDim REFID(SMSArray.Length - 1)
         ReDim DateTime(SMSArray.Length - 1)
         ReDim PMNumber(SMSArray.Length - 1)
         ReDim SMSCcontent(SMSArray.Length - 1)
         For i = 0 To SMSArray.Length - 1
+            ' REFID holds positions 0, 1, 2 and so on, not ids from the service.
+            REFID(i) = i
             PMNumber(i) = SMSArray(i).Sender
             SMSCcontent(i) = SMSArray(i).SMSPM
             DateTime(i) = CDate(SMSArray(i).TimeStamp)
         Next
-        GetSMS = 1
+        GetSMS = ErrorCode
         Exit Function
 Block:
         GetSMS = Err.Number
