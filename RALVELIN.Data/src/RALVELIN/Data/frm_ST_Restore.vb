@@ -177,7 +177,7 @@ Public Class frm_ST_Restore
         Call AppGlobals2.ErrorHandler.MDL_MsgBox("اطلاعات با موفقیت بازیابی شد", Noe_Msgbox.ME_Msgbox_Information, "", Noe_Button.ME_button_YesNo)
         E_Data.Delete_TMP_View()
         Return True
-1:      If E_Data.Database_Open(database_name, database_name, "\") = False Then Call AppGlobals2.PublicTools.Mdl_Wait_Remove(frm) : Return False
+1:      E_Data.Database_Open(database_name, database_name, "\")
         Call AppGlobals2.PublicTools.Mdl_Wait_Remove(frm)
         Return False
     End Function
